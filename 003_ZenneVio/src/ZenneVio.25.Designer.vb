@@ -1,0 +1,55 @@
+Partial Class ZenneVio
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LayoutControlCardHolder As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents btPersonDelete As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btPersonNew As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents pbPersonPhoto As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents tbPersonPassword1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btPersonSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents tbPersonCardNo1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tbPersonName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tbPersonID As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grSearchList As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvSearchList As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents tbSearch As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btSearch As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlGroup As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents cbAccessRight12 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbAccessRight11 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonTitle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonDepartment As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonCompany As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents tbPersonMemo As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents tbPersonNationality As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tbPersonPlateNo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tbPersonTel2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tbPersonTel1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tbPersonEmail As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents deEnrollmentDate1 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents deExpirationDate1 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cbPersonCardMode1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonCardType1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonVisitorLevel As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonArmDisarmLevel As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonAntipassbackLevel As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonAccessLevel As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btAccessRightDelete As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btAccessRightSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btAccessRightNew As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents tbAccessRightName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents tbAccessGroupMemo As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents grdAccessRightList As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvAccessRightList As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btAccessRightRemove As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents grdAccessRightDoorList As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvDoorList As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdAccessRightTimezoneList As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvTimeList As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btAccessRightAdd As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btTimescheduleRegister As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btTimescheduleNew As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents Bar As DevExpress.XtraBars.Bar
+End Class

@@ -1,0 +1,54 @@
+Partial Class ZenneVio
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents tbTimescheduleName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents EmptySpaceItem37 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem38 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents tbTimescheduleMemo As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents ceAccessCardEnable1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cbSearchType As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents deRegistrationDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents tbPersonETC As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tbPersonSocialNo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tbPersonTel3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cePersonCredit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tbPersonCredit1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ceEnrollmentDate1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cePersonCardMode1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ceExpirationDate1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grdAccessRightList1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvAccessRightList1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cbAccessRight32 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbAccessRight31 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonCardType3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonOutputGroup3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonCardMode3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents tbPersonCredit3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cePersonCredit3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cePersonCardMode3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ceExpirationDate3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents deExpirationDate3 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cePersonOutputGroup3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ceAccessCardEnable3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents deEnrollmentDate3 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents deExpirationDate2 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents deEnrollmentDate2 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents ceEnrollmentDate3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tbPersonCredit2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cbPersonOutputGroup2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbPersonCardMode2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cePersonOutputGroup2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cePersonCardMode2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cePersonCredit2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ceExpirationDate2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ceEnrollmentDate2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grdAccessRightList2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvAccessRightList2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cbAccessRight23 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbAccessRight22 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbAccessRight21 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents tbPersonPassword2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tbPersonCardNo2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cbPersonCardType2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ceAccessCardEnable2 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,66 @@
+Partial Class ZENMELINInfoSetupEvent
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btRdGlobalOPApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbeRdGlobalOPCount As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeRdGlobalOPTimeOFF As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeRdGlobalOPTimeON As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeRdGlobalOPMode As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeRdGlobalOutput As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grdInGlobalOP As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvInGlobalOP As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btInGlobalOPApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbeInGlobalOPCount As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInGlobalOPTimeOFF As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInGlobalOPTimeON As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInGlobalOPMode As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInGlobalOutput As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeRdLocalOutputID As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btRdLocalOPApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbeRdLocalOPCount As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeRdLocalOPTimeOFF As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeRdLocalOPTimeON As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents teRdLocalOutputName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cbeRdLocalOPMode As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grdInLocalOP As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvInLocalOP As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btInLocalOPApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbeInLocalOPCount As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInLocalOPTimeOFF As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInLocalOPTimeON As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInLocalOPMode As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents teInLocalOutputName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cbeInLocalOPOutputID As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grdInGlobalLinkOP As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvInGlobalLinkOP As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btInGlobalLinkOPApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbeInGlobalLinkOPCount As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInGlobalLinkOPTimeOFF As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInGlobalLinkOPTimeON As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInGlobalLinkOPMode As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInGlobalLinkOutput As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grdInLocalLinkOP As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvInLocalLinkOP As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btInLocalLinkOPApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbeInLocalLinkOPCount As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInLocalLinkOPTimeOFF As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInLocalLinkOPTimeON As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeInLocalLinkOPMode As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents teInLocalLinkOutputName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cbeInLocalLinkOPOutputID As DevExpress.XtraEditors.ComboBoxEdit
+
+    Friend WithEvents tabCoEvent As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents TabbedControlGroup9 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents tabCoGlobalOP As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lbCoGlobalOutputName As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lbCoGlobalOPMode As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lbCoGlobalOPTimeON As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lbCoGlobalOPTimeOFF As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lbCoGlobalOPCount As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem58 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lbCoGlobalOPList As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents tabCoLocalOP As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lbCoLocalOutputID As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lbCoLocalOutputName As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lbCoLocalOPMode As DevExpress.XtraLayout.LayoutControlItem
+End Class

@@ -1,0 +1,4 @@
+Partial Class BrabeLix
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,944 @@
+Imports System.Data.OleDb
+Imports System.Runtime.InteropServices
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
+Imports CyteTecon.CommonFunctions
+Imports CyteTecon.DatabaseHelper
+Imports DevExpress.XtraGrid.Views.Grid
+Imports DevExpress.XtraEditors
+Imports DevExpress.Utils
+Imports System.Drawing.Point
+Imports System.Math
+Imports CyteTecon
+
+Partial Public Class ZalmeVio
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    ''' <summary>
+    ''' Restarts every controller listed in Comm_Device_Status, in SystemWorkID then DeviceID order,
+    ''' and queues a CTR6 upload for each one whose IDs are both non-empty.
+    ''' </summary>
+    Private Sub ReleaseFireAlarm()
+        Dim rsDevice As OleDbDataReader
+
+        Dim paDeviceID As String
+        Dim paDeviceIP As String
+        Dim paSystemWorkID As String
+
+        Dim MyMacServer As String = ""
+
+        System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+        Dim HostEntry As System.Net.IPHostEntry
+        HostEntry = System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName())
+        Dim i As Integer
+        ' The first IPv4 address of this host is sent with every command as the server address. If
+        ' the host has only IPv6 addresses, it stays an empty string.
+        For i = 0 To HostEntry.AddressList.Length - 1
+            If HostEntry.AddressList(i).AddressFamily = AddressFamily.InterNetwork Then
+                MyMacServer = HostEntry.AddressList(i).ToString
+                Exit For
+            End If
+        Next i
+
+
+        Dim fsql As String
+
+        fsql = "SELECT * FROM Comm_Device_Status ORDER BY SystemWorkID, DeviceID"
+
+        ' When the reader comes back as Nothing, no controller gets any command.
+        rsDevice = cmdExcuteReader(fsql)
+
+        If IsNothing(rsDevice) = False Then
+            Do While rsDevice.Read
+                paSystemWorkID = rsDevice("SystemWorkID")
+                paDeviceID = rsDevice("DeviceID")
+                ' DeviceIP is looked up in System_Device once per row rather than joined, so each
+                ' controller costs one extra query.
+                paDeviceIP = getFieldValue("DeviceIP", "System_Device", "DeviceID", paDeviceID)
+                ' RSTART goes out for every row, even one with an empty ID. Only the CTR6 upload
+                ' below is skipped in that case.
+                Call CommunicationFunctions.CommunicationModuleControl(MyMacServer, paDeviceIP, "RSTART", paSystemWorkID, paDeviceID)
+                If paSystemWorkID <> "" And paDeviceID <> "" Then Call CommunicationFunctions.InsertUploadDataToDevice(paSystemWorkID, paDeviceID, MyMacServer, paDeviceIP, "CTR6", "", "", "", "", "", "", "SW")
+            Loop
+            rsDevice.Close()
+        End If
+
+        rsDevice = Nothing
+
+    End Sub
+
+    ''' <summary>
+    ''' Door menu. Items 0 and 1 never send anything. Items 2 to 5 send a length with True, and item
+    ''' 6 sends zero with False. Any higher index does nothing. The door lock and output handlers
+    ''' use the same mapping, so keep all three in step.
+    ''' </summary>
+    Private Sub DoorMenuStrip_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles DoorMenuStrip.ItemClicked
+        Dim item$ = DoorMenuStrip.Items(0).Text
+        ' IndexOf returns an Integer, and assigning it to a String turns it into text, so the
+        ' cases below compare "2", "3" and so on. An index of -1 matches no case.
+        Dim index$ = DoorMenuStrip.Items.IndexOf(e.ClickedItem)
+
+        Dim paOperationTimeLength As String
+        Dim paOperationDeviceID As String
+        Dim paOperationCommand As String
+
+        If index$ = "0" Or index$ = "1" Then
+            Exit Sub
+        Else
+            Select Case index$
+                Case "2"
+                    paOperationCommand = "OPC0"
+                    ' paOperationDeviceID is a String, so 1 is passed on as "1".
+                    paOperationDeviceID = 1
+                    ' Lengths are handed over as text, so the callee receives "65535", "30", "100"
+                    ' or "600" rather than numbers.
+                    paOperationTimeLength = "65535"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoor, paOperationDeviceID, paOperationTimeLength, True)
+                Case "3"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "30"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoor, paOperationDeviceID, paOperationTimeLength, True)
+                Case "4"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "100"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoor, paOperationDeviceID, paOperationTimeLength, True)
+                Case "5"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "600"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoor, paOperationDeviceID, paOperationTimeLength, True)
+                Case "6"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 0
+                    ' The Integer 0 is stored in a String and reaches the callee as "0".
+                    paOperationTimeLength = 0
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoor, paOperationDeviceID, paOperationTimeLength, False)
+            End Select
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Door lock menu. It has the same index-to-command mapping as the door menu but acts on
+    ''' gvMapMoDoorLock.
+    ''' </summary>
+    Private Sub DoorLockMenuStrip_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles DoorLockMenuStrip.ItemClicked
+        Dim item$ = DoorLockMenuStrip.Items(0).Text
+        ' The Integer index is held as text, as in the door handler.
+        Dim index$ = DoorLockMenuStrip.Items.IndexOf(e.ClickedItem)
+
+        Dim paOperationTimeLength As String
+        Dim paOperationDeviceID As String
+        Dim paOperationCommand As String
+
+        If index$ = "0" Or index$ = "1" Then
+            Exit Sub
+        Else
+            Select Case index$
+                Case "2"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "65535"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoorLock, paOperationDeviceID, paOperationTimeLength, True)
+                Case "3"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "30"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoorLock, paOperationDeviceID, paOperationTimeLength, True)
+                Case "4"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "100"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoorLock, paOperationDeviceID, paOperationTimeLength, True)
+                Case "5"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "600"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoorLock, paOperationDeviceID, paOperationTimeLength, True)
+                Case "6"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 0
+                    paOperationTimeLength = 0
+                    Call UploadOutputOperationCommandToDevice(gvMapMoDoorLock, paOperationDeviceID, paOperationTimeLength, False)
+            End Select
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Output menu. It has the same index-to-command mapping as the door menu but acts on
+    ''' gvMapMoOutput.
+    ''' </summary>
+    Private Sub OutputMenuStrip_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles OutputMenuStrip.ItemClicked
+        Dim item$ = OutputMenuStrip.Items(0).Text
+        Dim index$ = OutputMenuStrip.Items.IndexOf(e.ClickedItem)
+
+        Dim paOperationTimeLength As String
+        Dim paOperationDeviceID As String
+        Dim paOperationCommand As String
+
+        If index$ = "0" Or index$ = "1" Then
+            Exit Sub
+        Else
+            Select Case index$
+                Case "2"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "65535"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoOutput, paOperationDeviceID, paOperationTimeLength, True)
+                Case "3"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "30"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoOutput, paOperationDeviceID, paOperationTimeLength, True)
+                Case "4"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "100"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoOutput, paOperationDeviceID, paOperationTimeLength, True)
+                Case "5"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 1
+                    paOperationTimeLength = "600"
+                    Call UploadOutputOperationCommandToDevice(gvMapMoOutput, paOperationDeviceID, paOperationTimeLength, True)
+                Case "6"
+                    paOperationCommand = "OPC0"
+                    paOperationDeviceID = 0
+                    paOperationTimeLength = 0
+                    Call UploadOutputOperationCommandToDevice(gvMapMoOutput, paOperationDeviceID, paOperationTimeLength, False)
+            End Select
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Purges Log_Device_Normal_View of two kinds of row: those ten or more minutes old, and those
+    ''' stamped a year or more ahead.
+    ''' </summary>
+    Private Sub tmrViewEventMngt_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrViewEventMngt.Tick
+        ' The timer stays off while the deletes run and is switched back on at the end. That way
+        ' the next interval counts from when this purge finished, and no tick fires during a slow
+        ' delete.
+        tmrViewEventMngt.Enabled = False
+
+        ' Each delete has its own Try, so a failure in the first still lets the second run. Errors
+        ' are dropped without notice, and the timer is always re-enabled because both blocks catch
+        ' everything.
+        Try
+            Dim paDateTime As Date
+            Dim paLogDate As String
+            Dim paLogTime As String
+            Dim fsqlDelete As String
+
+            ' The cutoff uses local time, so it only matches rows if LogDate and LogTime are
+            ' written in local time too.
+            paDateTime = Now.AddMinutes(-10)
+            paLogDate = Format(paDateTime, "yyyyMMdd")
+            ' "HH" is the 24-hour clock. With "hh", 15:00 and 03:00 would both give "03", and the
+            ' text comparison below would lose time order.
+            paLogTime = Format(paDateTime, "HHmmss")
+            fsqlDelete = "DELETE FROM Log_Device_Normal_View"
+            ' The text comparison follows time order only while LogDate is eight digits and
+            ' LogTime six, both zero-padded. For example, a cutoff at 14:07:09 ends in "140709",
+            ' and a row from 09:05:00 on the same date ends in "090500". That sorts lower, so the
+            ' row is deleted. The literal is built only from Format output, so it holds digits
+            ' alone.
+            fsqlDelete = fsqlDelete & " WHERE LogDate + LogTime <= N'" & paLogDate & paLogTime & "'"
+            Call CyteTecon.DatabaseHelper.cmdExcuteNonQuery(fsqlDelete)
+        Catch
+
+        End Try
+
+        Try
+            Dim paDateTime As Date
+            Dim paLogDate As String
+            Dim paLogTime As String
+            Dim fsqlDelete As String
+
+            ' A row stamped at least a year ahead never falls behind the ten-minute cutoff, so
+            ' this delete is the only one that removes it. Rows less than a year ahead are kept.
+            paDateTime = Now.AddYears(1)
+            paLogDate = Format(paDateTime, "yyyyMMdd")
+            paLogTime = Format(paDateTime, "HHmmss")
+            fsqlDelete = "DELETE FROM Log_Device_Normal_View"
+            fsqlDelete = fsqlDelete & " WHERE LogDate + LogTime >= N'" & paLogDate & paLogTime & "'"
+            Call CyteTecon.DatabaseHelper.cmdExcuteNonQuery(fsqlDelete)
+        Catch
+
+        End Try
+
+
+        tmrViewEventMngt.Enabled = True
+    End Sub
+
+
+
+End Class
+
+''' <summary>
+''' Plain holder for one device entry. Every field is a String and nothing is checked.
+''' </summary>
+Class DeviceList
+    Private _DeviceName As String
+    Private _DeviceLocationArea As String
+    Private _DeviceLocationFloor As String
+    Private _SystemWorkID As String
+    Private _DeviceID As String
+    Private _ExpBoardType As String
+    Private _ExpBoardIndex As String
+    Private _ItemID As String
+    Private _ItemType As String
+
+
+    ''' <summary>
+    ''' paAreaName fills DeviceLocationArea and paFloorName fills DeviceLocationFloor. Every
+    ''' parameter is a String, so arguments given in the wrong order still compile and land in the
+    ''' wrong fields.
+    ''' </summary>
+    Public Sub New(ByVal paDeviceName As String, ByVal paAreaName As String, ByVal paFloorName As String, ByVal paSystemWorkID As String, ByVal paDeviceID As String, _
+                   ByVal paExpBoardType As String, ByVal paExpBoardIndex As String, ByVal paItemID As String, ByVal paItemType As String)
+        _DeviceName = paDeviceName
+        _DeviceLocationArea = paAreaName
+        _DeviceLocationFloor = paFloorName
+        _SystemWorkID = paSystemWorkID
+        _DeviceID = paDeviceID
+        _ExpBoardType = paExpBoardType
+        _ExpBoardIndex = paExpBoardIndex
+        _ItemID = paItemID
+        _ItemType = paItemType
+    End Sub
+
+    Public Property DeviceName() As String
+        Get
+            Return _DeviceName
+        End Get
+        Set(ByVal value As String)
+            _DeviceName = value
+        End Set
+    End Property
+
+    Public Property DeviceLocationArea() As String
+        Get
+            Return _DeviceLocationArea
+        End Get
+        Set(ByVal value As String)
+            _DeviceLocationArea = value
+        End Set
+    End Property
+
+    Public Property DeviceLocationFloor() As String
+        Get
+            Return _DeviceLocationFloor
+        End Get
+        Set(ByVal value As String)
+            _DeviceLocationFloor = value
+        End Set
+    End Property
+
+    Public Property SystemWorkID() As String
+        Get
+            Return _SystemWorkID
+        End Get
+        Set(ByVal value As String)
+            _SystemWorkID = value
+        End Set
+    End Property
+
+    Public Property DeviceID() As String
+        Get
+            Return _DeviceID
+        End Get
+        Set(ByVal value As String)
+            _DeviceID = value
+        End Set
+    End Property
+
+    Public Property ExpBoardType() As String
+        Get
+            Return _ExpBoardType
+        End Get
+        Set(ByVal value As String)
+            _ExpBoardType = value
+        End Set
+    End Property
+
+    Public Property ExpBoardIndex() As String
+        Get
+            Return _ExpBoardIndex
+        End Get
+        Set(ByVal value As String)
+            _ExpBoardIndex = value
+        End Set
+    End Property
+
+    Public Property ItemID() As String
+        Get
+            Return _ItemID
+        End Get
+        Set(ByVal value As String)
+            _ItemID = value
+        End Set
+    End Property
+
+    Public Property ItemType() As String
+        Get
+            Return _ItemType
+        End Get
+        Set(ByVal value As String)
+            _ItemType = value
+        End Set
+    End Property
+End Class
+
+''' <summary>
+''' Plain holder for one door and its status, all as strings with no checks.
+''' </summary>
+Class DoorStatusClass
+    Private _SystemWorkID As String
+    Private _DeviceID As String
+    Private _ExpBoardType As String
+    Private _ExpBoardIndex As String
+
+    Private _DoorID As String
+    Private _DoorName As String
+    Private _DoorLocationArea As String
+    Private _DoorLocationFloor As String
+    Private _DoorEntryReader As String
+    Private _DoorExitReader As String
+    Private _DoorExit As String
+    Private _DoorContact As String
+    Private _DoorRelay As String
+
+    Private _DoorContactStatus As String
+    Private _DoorRelayStatus As String
+
+    Private _DoorStatus As String
+    Private _DoorArmStatus As String
+
+    ''' <summary>
+    ''' All seventeen arguments are Strings taken by position, so a swapped pair compiles and lands
+    ''' in the wrong fields.
+    ''' </summary>
+    Public Sub New(ByVal SystemWorkID As String, ByVal DeviceID As String, _
+               ByVal ExpBoardType As String, ByVal ExpBoardIndex As String, _
+               ByVal DoorID As String, ByVal DoorName As String, ByVal DoorLocationArea As String, ByVal DoorLocationFloor As String, _
+               ByVal DoorEntryReader As String, ByVal DoorExitReader As String, _
+               ByVal DoorExit As String, ByVal DoorContact As String, ByVal DoorRelay As String, _
+               ByVal DoorContactStatus As String, ByVal DoorRelayStatus As String, _
+               ByVal DoorStatus As String, ByVal DoorArmStatus As String)
+
+        _SystemWorkID = SystemWorkID
+        _DeviceID = DeviceID
+        _ExpBoardType = ExpBoardType
+        _ExpBoardIndex = ExpBoardIndex
+
+        _DoorID = DoorID
+        _DoorName = DoorName
+        _DoorLocationArea = DoorLocationArea
+        _DoorLocationFloor = DoorLocationFloor
+
+        _DoorEntryReader = DoorEntryReader
+        _DoorExitReader = DoorExitReader
+        _DoorExit = DoorExit
+        _DoorContact = DoorContact
+        _DoorRelay = DoorRelay
+
+        _DoorContactStatus = DoorContactStatus
+        _DoorRelayStatus = DoorRelayStatus
+
+        _DoorStatus = DoorStatus
+        _DoorArmStatus = DoorArmStatus
+
+    End Sub
+
+    Public Property SystemWorkID() As String
+        Get
+            Return _SystemWorkID
+        End Get
+        Set(ByVal value As String)
+            _SystemWorkID = value
+        End Set
+    End Property
+
+    Public Property DeviceID() As String
+        Get
+            Return _DeviceID
+        End Get
+        Set(ByVal value As String)
+            _DeviceID = value
+        End Set
+    End Property
+
+    Public Property ExpBoardType() As String
+        Get
+            Return _ExpBoardType
+        End Get
+        Set(ByVal value As String)
+            _ExpBoardType = value
+        End Set
+    End Property
+
+    Public Property ExpBoardIndex() As String
+        Get
+            Return _ExpBoardIndex
+        End Get
+        Set(ByVal value As String)
+            _ExpBoardIndex = value
+        End Set
+    End Property
+
+    Public Property DoorID() As String
+        Get
+            Return _DoorID
+        End Get
+        Set(ByVal value As String)
+            _DoorID = value
+        End Set
+    End Property
+
+    Public Property DoorName() As String
+        Get
+            Return _DoorName
+        End Get
+        Set(ByVal value As String)
+            _DoorName = value
+        End Set
+    End Property
+
+    Public Property DoorLocationArea() As String
+        Get
+            Return _DoorLocationArea
+        End Get
+        Set(ByVal value As String)
+            _DoorLocationArea = value
+        End Set
+    End Property
+
+    Public Property DoorLocationFloor() As String
+        Get
+            Return _DoorLocationFloor
+        End Get
+        Set(ByVal value As String)
+            _DoorLocationFloor = value
+        End Set
+    End Property
+
+    Public Property DoorEntryReader() As String
+        Get
+            Return _DoorEntryReader
+        End Get
+        Set(ByVal value As String)
+            _DoorEntryReader = value
+        End Set
+    End Property
+
+    Public Property DoorExitReader() As String
+        Get
+            Return _DoorExitReader
+        End Get
+        Set(ByVal value As String)
+            _DoorExitReader = value
+        End Set
+    End Property
+
+    Public Property DoorExit() As String
+        Get
+            Return _DoorExit
+        End Get
+        Set(ByVal value As String)
+            _DoorExit = value
+        End Set
+    End Property
+
+    Public Property DoorContact() As String
+        Get
+            Return _DoorContact
+        End Get
+        Set(ByVal value As String)
+            _DoorContact = value
+        End Set
+    End Property
+
+    Public Property DoorRelay() As String
+        Get
+            Return _DoorRelay
+        End Get
+        Set(ByVal value As String)
+            _DoorRelay = value
+        End Set
+    End Property
+
+    Public Property DoorContactStatus() As String
+        Get
+            Return _DoorContactStatus
+        End Get
+        Set(ByVal value As String)
+            _DoorContactStatus = value
+        End Set
+    End Property
+
+    Public Property DoorRelayStatus() As String
+        Get
+            Return _DoorRelayStatus
+        End Get
+        Set(ByVal value As String)
+            _DoorRelayStatus = value
+        End Set
+    End Property
+
+    Public Property DoorStatus() As String
+        Get
+            Return _DoorStatus
+        End Get
+        Set(ByVal value As String)
+            _DoorStatus = value
+        End Set
+    End Property
+
+    Public Property DoorArmStatus() As String
+        Get
+            Return _DoorArmStatus
+        End Get
+        Set(ByVal value As String)
+            _DoorArmStatus = value
+        End Set
+    End Property
+
+
+End Class
+
+''' <summary>
+''' Plain holder for one input and its status, all as strings with no checks.
+''' </summary>
+Class InputStatusClass
+    Private _SystemWorkID As String
+    Private _DeviceID As String
+    Private _ExpBoardType As String
+    Private _ExpBoardIndex As String
+    Private _InputID As String
+    Private _InputStatusType As String
+    Private _InputOPType As String
+    Private _InputName As String
+    Private _InputLocationArea As String
+    Private _InputLocationFloor As String
+    Private _InputType As String
+    Private _InputStatus As String
+
+    ''' <summary>
+    ''' All twelve arguments are Strings taken by position, so keep callers in this exact order.
+    ''' </summary>
+    Public Sub New(ByVal SystemWorkID As String, ByVal DeviceID As String, _
+                   ByVal ExpBoardType As String, ByVal ExpBoardIndex As String, _
+                   ByVal InputID As String, ByVal InputStatusType As String, ByVal InputOPType As String, ByVal InputName As String, _
+                   ByVal InputLocationArea As String, ByVal InputLocationFloor As String, ByVal InputType As String, ByVal InputStatus As String)
+        _SystemWorkID = SystemWorkID
+        _DeviceID = DeviceID
+        _ExpBoardType = ExpBoardType
+        _ExpBoardIndex = ExpBoardIndex
+        _InputID = InputID
+        _InputStatusType = InputStatusType
+        _InputOPType = InputOPType
+        _InputName = InputName
+        _InputLocationArea = InputLocationArea
+        _InputLocationFloor = InputLocationFloor
+        _InputType = InputType
+        _InputStatus = InputStatus
+    End Sub
+
+    Public Property SystemWorkID() As String
+        Get
+            Return _SystemWorkID
+        End Get
+        Set(ByVal value As String)
+            _SystemWorkID = value
+        End Set
+    End Property
+
+    Public Property DeviceID() As String
+        Get
+            Return _DeviceID
+        End Get
+        Set(ByVal value As String)
+            _DeviceID = value
+        End Set
+    End Property
+
+    Public Property ExpBoardType() As String
+        Get
+            Return _ExpBoardType
+        End Get
+        Set(ByVal value As String)
+            _ExpBoardType = value
+        End Set
+    End Property
+
+    Public Property ExpBoardIndex() As String
+        Get
+            Return _ExpBoardIndex
+        End Get
+        Set(ByVal value As String)
+            _ExpBoardIndex = value
+        End Set
+    End Property
+
+    Public Property InputID() As String
+        Get
+            Return _InputID
+        End Get
+        Set(ByVal value As String)
+            _InputID = value
+        End Set
+    End Property
+
+    Public Property InputStatusType() As String
+        Get
+            Return _InputStatusType
+        End Get
+        Set(ByVal value As String)
+            _InputStatusType = value
+        End Set
+    End Property
+
+    Public Property InputOPType() As String
+        Get
+            Return _InputOPType
+        End Get
+        Set(ByVal value As String)
+            _InputOPType = value
+        End Set
+    End Property
+
+    Public Property InputName() As String
+        Get
+            Return _InputName
+        End Get
+        Set(ByVal value As String)
+            _InputName = value
+        End Set
+    End Property
+
+    Public Property InputLocationArea() As String
+        Get
+            Return _InputLocationArea
+        End Get
+        Set(ByVal value As String)
+            _InputLocationArea = value
+        End Set
+    End Property
+
+    Public Property InputLocationFloor() As String
+        Get
+            Return _InputLocationFloor
+        End Get
+        Set(ByVal value As String)
+            _InputLocationFloor = value
+        End Set
+    End Property
+
+    Public Property InputType() As String
+        Get
+            Return _InputType
+        End Get
+        Set(ByVal value As String)
+            _InputType = value
+        End Set
+    End Property
+
+    Public Property InputStatus() As String
+        Get
+            Return _InputStatus
+        End Get
+        Set(ByVal value As String)
+            _InputStatus = value
+        End Set
+    End Property
+
+End Class
+
+''' <summary>
+''' Plain holder for one output and its status, all as strings with no checks.
+''' </summary>
+Class OutputStatusClass
+    Private _SystemWorkID As String
+    Private _DeviceID As String
+    Private _ExpBoardType As String
+    Private _ExpBoardIndex As String
+    Private _OutputID As String
+    Private _OutputName As String
+    Private _OutputLocationArea As String
+    Private _OutputLocationFloor As String
+    Private _OutputType As String
+    Private _OutputStatus As String
+
+    ''' <summary>
+    ''' All ten arguments are Strings taken by position, so keep callers in this exact order.
+    ''' </summary>
+    Public Sub New(ByVal SystemWorkID As String, ByVal DeviceID As String, _
+               ByVal ExpBoardType As String, ByVal ExpBoardIndex As String, _
+               ByVal OutputID As String, ByVal OutputName As String, _
+               ByVal OutputLocationArea As String, ByVal OutputLocationFloor As String, _
+               ByVal OutputType As String, ByVal OutputStatus As String)
+        _SystemWorkID = SystemWorkID
+        _DeviceID = DeviceID
+        _ExpBoardType = ExpBoardType
+        _ExpBoardIndex = ExpBoardIndex
+        _OutputID = OutputID
+        _OutputName = OutputName
+        _OutputLocationArea = OutputLocationArea
+        _OutputLocationFloor = OutputLocationFloor
+        _OutputType = OutputType
+        _OutputStatus = OutputStatus
+
+    End Sub
+
+    Public Property SystemWorkID() As String
+        Get
+            Return _SystemWorkID
+        End Get
+        Set(ByVal value As String)
+            _SystemWorkID = value
+        End Set
+    End Property
+
+    Public Property DeviceID() As String
+        Get
+            Return _DeviceID
+        End Get
+        Set(ByVal value As String)
+            _DeviceID = value
+        End Set
+    End Property
+
+    Public Property ExpBoardType() As String
+        Get
+            Return _ExpBoardType
+        End Get
+        Set(ByVal value As String)
+            _ExpBoardType = value
+        End Set
+    End Property
+
+    Public Property ExpBoardIndex() As String
+        Get
+            Return _ExpBoardIndex
+        End Get
+        Set(ByVal value As String)
+            _ExpBoardIndex = value
+        End Set
+    End Property
+
+    Public Property OutputID() As String
+        Get
+            Return _OutputID
+        End Get
+        Set(ByVal value As String)
+            _OutputID = value
+        End Set
+    End Property
+
+    Public Property OutputName() As String
+        Get
+            Return _OutputName
+        End Get
+        Set(ByVal value As String)
+            _OutputName = value
+        End Set
+    End Property
+
+    Public Property OutputLocationArea() As String
+        Get
+            Return _OutputLocationArea
+        End Get
+        Set(ByVal value As String)
+            _OutputLocationArea = value
+        End Set
+    End Property
+
+    Public Property OutputLocationFloor() As String
+        Get
+            Return _OutputLocationFloor
+        End Get
+        Set(ByVal value As String)
+            _OutputLocationFloor = value
+        End Set
+    End Property
+
+    Public Property OutputType() As String
+        Get
+            Return _OutputType
+        End Get
+        Set(ByVal value As String)
+            _OutputType = value
+        End Set
+    End Property
+
+    Public Property OutputStatus() As String
+        Get
+            Return _OutputStatus
+        End Get
+        Set(ByVal value As String)
+            _OutputStatus = value
+        End Set
+    End Property
+End Class
+
+''' <summary>
+''' Keeps the door icons shown on the map. Items are added only through AddDoorIcon, so every entry
+''' is a PictureEdit.
+''' </summary>
+Class MapDoorArrayCollection
+    Inherits System.Collections.CollectionBase
+
+    Private ReadOnly HostForm As ZalmeVio
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' Creates an icon and records it here, but does not put it on any form. The caller has to add
+    ''' the returned control to a Controls collection and move it from its starting point at 30,30.
+    ''' </summary>
+    Friend Function AddDoorIcon(ByVal paDoorName As String) As PictureEdit
+        Dim paNewDoor As New PictureEdit()
+        MyBase.List.Add(paNewDoor)
+
+        ' Every icon gets the same Name, "Door", so look icons up by index or by ToolTip, not by
+        ' Name.
+        paNewDoor.Name = "Door"
+        paNewDoor.ToolTip = paDoorName
+        paNewDoor.Size = New Size(32, 32)
+        paNewDoor.Location = New Point(30, 30)
+        ' Bitmap(Type, String) loads the embedded resource named by this type's namespace plus
+        ' "DCLL.png". Each icon gets its own Bitmap instance.
+        paNewDoor.Image = New Bitmap(Me.GetType(), "DCLL.png")
+        paNewDoor.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.UltraFlat
+        paNewDoor.Properties.SizeMode = DevExpress.XtraEditors.Controls.PictureSizeMode.Zoom
+        paNewDoor.Anchor = AnchorStyles.None
+
+        Return paNewDoor
+    End Function
+
+    ''' <summary>
+    ''' Removes the control at nIndex from HostForm.Controls and the entry at nIndex here, so both
+    ''' positions must refer to the same icon. Count &gt; 0 only guards the empty case, and an index
+    ''' out of range still throws from RemoveAt.
+    ''' </summary>
+    Public Sub RemoveDoorIcon(ByVal nIndex As Integer)
+        If Count > 0 Then
+            HostForm.Controls.RemoveAt(nIndex)
+            MyBase.List.RemoveAt(nIndex)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The cast holds because AddDoorIcon is the only way entries get into the list.
+    ''' </summary>
+    Default Public ReadOnly Property Item(ByVal Index As Integer) As PictureEdit
+        Get
+            Return CType(MyBase.List(Index), PictureEdit)
+        End Get
+    End Property
+End Class

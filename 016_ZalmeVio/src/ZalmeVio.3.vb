@@ -1,0 +1,4 @@
+Partial Public Class ZalmeVio
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
