@@ -20,7 +20,7 @@ Imports DevExpress.LookAndFeel
 Partial Public Class DrameZa
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub DrameZaForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DrameZaForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         DevExpress.UserSkins.BonusSkins.Register()
 

@@ -15,6 +15,7 @@ Partial Public Class DrameZa
 #Region "************************ Variable Declaration ***************************"
 
     Private intLogCount As Integer
+    Private strDateTime As String
 
     Dim receivePoint As System.Net.IPEndPoint
     Structure PacketHeader
@@ -620,7 +621,7 @@ Module modFireProcess
 
             '-- Insert Open Device Command
             '-- Open Door with 65535 and Allow empty relation
-            CommunicationFunctions.InsertUploadDataToDevice("1", pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, "1", "65535", "0", "0", "", "SW")
+            CommunicationFunctions.InsertUploadDataToDevice(pSYSTEMWORKID, pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, "1", "65535", "0", "0", "", "SW")
 
 
         Catch
@@ -732,7 +733,7 @@ Module modInputRelationProcess
             If pInputRelationOPTime = "0" Then
 
                 '-- Open Door with new open door duration
-                CommunicationFunctions.InsertUploadDataToDevice("1", pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, "0", "0", "0", "0", "", "SW")
+                CommunicationFunctions.InsertUploadDataToDevice(pSYSTEMWORKID, pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, "0", "0", "0", "0", "", "SW")
 
             ElseIf pInputRelationOPTime <> "" Then
                 '-- Open Device Command Table with 65535 and 2 parameter (Open Device Time, Unlock Schedule (Empty - No subroutine check))
@@ -754,14 +755,14 @@ Module modInputRelationProcess
                     pInputRelationOPTime = (pInputRelationOPTime) * 10
                 End If
 
-                CommunicationFunctions.InsertUploadDataToDevice("1", pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, "1", pInputRelationOPTime, "0", "0", "", "SW")
+                CommunicationFunctions.InsertUploadDataToDevice(pSYSTEMWORKID, pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, "1", pInputRelationOPTime, "0", "0", "", "SW")
             ElseIf pOutputMode <> "" Then
                 '-- Open Device Command Table with 3 parameter()
                 'CRT2 Open Door OutputMode (1 CHAR) + ONTIME (2 CHAR) + OFFTIME (2CHAR)+ REPEATCOUNT (2CHAR)
-                CommunicationFunctions.InsertUploadDataToDevice("1", pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, pOutputMode, pIOutputONTime, pIOutputOFFTime, pIOutputOPCount, "", "SW")
+                CommunicationFunctions.InsertUploadDataToDevice(pSYSTEMWORKID, pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, pOutputMode, pIOutputONTime, pIOutputOFFTime, pIOutputOPCount, "", "SW")
             Else
                 '* Indicate Open Time and Unlock Schedule
-                CommunicationFunctions.InsertUploadDataToDevice("1", pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, "1", "65535", "0", "0", "", "SW")
+                CommunicationFunctions.InsertUploadDataToDevice(pSYSTEMWORKID, pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, "1", "65535", "0", "0", "", "SW")
             End If
         Catch
 

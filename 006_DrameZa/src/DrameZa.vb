@@ -51,7 +51,7 @@ Partial Public Class DrameZa
     ''' <summary>
     ''' Holds grid column captions at indices 0 to 14, read from grd0100 to grd0114.
     ''' </summary>
-    Private grdColCommunicationStatus() As String
+    Private grdColCommunicationStatus(14) As String
     '****************************************
 
     Private Sub LoadLanguageXml(ByVal strLanguageFile As String)
@@ -150,14 +150,14 @@ Partial Public Class DrameZa
 
     '****************************************
 
-    Private Sub DrameZa_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub DrameZa_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
     ''' <summary>
     ''' Closing only really ends the program when gExit is True. Otherwise the close is cancelled
     ''' and the window drops to the tray, so the communication modules keep running.
     ''' </summary>
-    Private Sub DrameZa_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub DrameZa_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Not gExit Then
             NotifyIcon.Visible = True
 
@@ -209,7 +209,7 @@ Partial Public Class DrameZa
         End If
     End Sub
 
-    Private Sub DrameZa_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DrameZa_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             NotifyIcon.Visible = True
 

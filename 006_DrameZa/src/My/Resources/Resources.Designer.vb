@@ -204,5 +204,15 @@ Namespace My.Resources
                 Return CType(obj, System.Drawing.Icon)
             End Get
         End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Icon similar to (Icon).
+        '''</summary>
+        Friend ReadOnly Property Zalvefen_ICON() As System.Drawing.Icon
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Zalvefen_ICON", resourceCulture)
+                Return CType(obj, System.Drawing.Icon)
+            End Get
+        End Property
     End Module
 End Namespace
