@@ -37,6 +37,12 @@ Module Program
     Private ReadOnly logLock As New Object
     Private logWriter As StreamWriter
 
+    ''' <summary>
+    ''' Options: --ip --gateway --mask --server (dotted), --mac (00-1E-..), --port1..--port4 (Port3 is the TCP
+    ''' port), --type (CD4X, CD8X, ...), --password (8 characters), --hw --sw (e.g. 1040 for 01.04.0), --oem
+    ''' (16 characters), --board TYPE,INDEX,ADDRESS,BAUD,HW,FW (up to 4), --legacy, --events new|legacy
+    ''' (default: new for CD8X), --reply NAMECODE (default OK0000), --log FILE, --firmware-out FILE.
+    ''' </summary>
     Sub Main(ByVal args As String())
         Dim ipGiven As Boolean = False
         Dim layout As String = ""
