@@ -1,0 +1,68 @@
+''' <summary>
+''' Look-ups shared by the programs: one field of a table, the user's program permissions, this PC's address.
+''' </summary>
+Public Module CommonFunctions
+
+    ''' <summary>
+    ''' The value of strField in the first row of strTable whose strKeyField equals strKeyValue; "" when none.
+    ''' </summary>
+    Public Function getFieldValue(ByVal strField As String, ByVal strTable As String, ByVal strKeyField As String, ByVal strKeyValue As String) As String
+        Dim cmd As New OleDbCommand("SELECT " & strField & " FROM " & strTable & " WHERE " & strKeyField & " = ?", gDatabaseConnection)
+        cmd.Parameters.AddWithValue("@KeyValue", strKeyValue)
+        Return FirstValue(cmd)
+    End Function
+
+    ''' <summary>
+    ''' The value of strField in the first row of strTable that the caller's condition selects; "" when none.
+    ''' </summary>
+    Public Function getFieldValueWhere(ByVal strField As String, ByVal strTable As String, ByVal strWhere As String) As String
+        Dim cmd As New OleDbCommand("SELECT " & strField & " FROM " & strTable & " WHERE " & strWhere, gDatabaseConnection)
+        Return FirstValue(cmd)
+    End Function
+
+    Private Function FirstValue(ByVal cmd As OleDbCommand) As String
+        Try
+            Dim obj As Object = cmd.ExecuteScalar()
+            If obj Is Nothing OrElse IsDBNull(obj) Then
+                Return ""
+            End If
+            Return obj.ToString
+        Catch ex As Exception
+            Console.Error.WriteLine("getFieldValue: " & ex.Message & " [" & cmd.CommandText & "]")
+            Return ""
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' True when the user may use the program with this code (a row in Security_User_Detail):
+    ''' 0 quick device setup, 1 device information, 2 card holders, 3 event monitor, 4 device monitoring,
+    ''' 5 report, 6 management tools, 7 communication status, 8 graphic map, 9 time and attendance, 10 meal.
+    ''' </summary>
+    Public Function CheckUserAccountPermissioin(ByVal strLoginID As String, ByVal strApplication As String) As Boolean
+        Dim cmd As New OleDbCommand("SELECT COUNT(*) FROM Security_User_Detail WHERE UserID = ? AND UserApplication = ?", gDatabaseConnection)
+        cmd.Parameters.AddWithValue("@UserID", strLoginID)
+        cmd.Parameters.AddWithValue("@UserApplication", strApplication)
+        Try
+            Return CInt(cmd.ExecuteScalar()) > 0
+        Catch ex As Exception
+            Console.Error.WriteLine("CheckUserAccountPermissioin: " & ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' This PC's first IPv4 address ("127.0.0.1" when it has none).
+    ''' </summary>
+    Public Function getLocalIPAddress() As String
+        Try
+            For Each ip As System.Net.IPAddress In System.Net.Dns.GetHostAddresses(System.Net.Dns.GetHostName())
+                If ip.AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork Then
+                    Return ip.ToString
+                End If
+            Next
+        Catch ex As Exception
+        End Try
+        Return "127.0.0.1"
+    End Function
+
+End Module
