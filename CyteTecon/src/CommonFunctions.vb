@@ -20,6 +20,41 @@ Public Module CommonFunctions
         Return FirstValue(cmd)
     End Function
 
+    ''' <summary>
+    ''' The ID of the item of this kind with this name (of the device strDeviceID when it is not ""); "" when none.
+    ''' EntryReader and ExitReader give the door's entry and exit reader.
+    ''' </summary>
+    Public Function getID(ByVal strDeviceID As String, ByVal strName As String, ByVal strKind As String) As String
+        Dim strTable As String = ""
+        Dim strIDField As String = ""
+        Dim strNameField As String = ""
+
+        Select Case strKind
+            Case "Company" : strTable = "Data_Company" : strIDField = "CompanyID" : strNameField = "CompanyName"
+            Case "Department" : strTable = "Data_Department" : strIDField = "DepartmentID" : strNameField = "DepartmentName"
+            Case "Title" : strTable = "Data_Title" : strIDField = "TitleID" : strNameField = "TitleName"
+            Case "Holiday" : strTable = "System_Holiday_Master" : strIDField = "HolidayID" : strNameField = "HolidayName"
+            Case "Timeschedule" : strTable = "System_Timeschedule_Master" : strIDField = "TimescheduleID" : strNameField = "TimescheduleName"
+            Case "AccessRight" : strTable = "Data_AccessRight_Master" : strIDField = "AccessRightID" : strNameField = "AccessRightName"
+            Case "Device" : strTable = "System_Device" : strIDField = "DeviceID" : strNameField = "DeviceName"
+            Case "Door" : strTable = "System_Device_Door" : strIDField = "DoorID" : strNameField = "DoorName"
+            Case "EntryReader" : strTable = "System_Device_Door" : strIDField = "DoorEntryReader" : strNameField = "DoorName"
+            Case "ExitReader" : strTable = "System_Device_Door" : strIDField = "DoorExitReader" : strNameField = "DoorName"
+            Case "Reader" : strTable = "System_Device_Reader" : strIDField = "ReaderID" : strNameField = "ReaderName"
+            Case "Input" : strTable = "System_Device_Input" : strIDField = "InputID" : strNameField = "InputName"
+            Case "Output" : strTable = "System_Device_Output" : strIDField = "OutputID" : strNameField = "OutputName"
+            Case Else : Return ""
+        End Select
+
+        Dim cmd As New OleDbCommand("SELECT " & strIDField & " FROM " & strTable & " WHERE " & strNameField & " = ?", gDatabaseConnection)
+        cmd.Parameters.AddWithValue("@Name", strName)
+        If strDeviceID <> "" Then
+            cmd.CommandText &= " AND DeviceID = ?"
+            cmd.Parameters.AddWithValue("@DeviceID", strDeviceID)
+        End If
+        Return FirstValue(cmd)
+    End Function
+
     Private Function FirstValue(ByVal cmd As OleDbCommand) As String
         Try
             Dim obj As Object = cmd.ExecuteScalar()

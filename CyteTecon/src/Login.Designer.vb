@@ -74,7 +74,7 @@ Partial Class Login
         'Login
         '
         Me.AcceptButton = Me.btOK
-        Me.ClientSize = New System.Drawing.Size(320, 136)
+        Me.ClientSize = New System.Drawing.Size(320, 150)
         Me.ControlBox = False
         Me.Controls.Add(Me.lbUserID)
         Me.Controls.Add(Me.teUserID)

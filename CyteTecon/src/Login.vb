@@ -7,7 +7,6 @@ Public Class Login
     Private msg0001 As String
 
     Private Sub Login_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        LoadSetupXml()
         LoadLanguageXml(gLanguage)
     End Sub
 
