@@ -285,8 +285,8 @@ Partial Public Class frmDNXFWDN
         If buffer.Length >= 46 Then
             ' The version is padded to five digits, then dotted as "dd.dd.d". 102 gives "00102",
             ' then "0010.2", then "00.10.2".
-            strHardwareVersion = Right("00000" + Convert.ToString(wrapper.ushortHardwareVersion), 5)
-            strSoftwareVersion = Right("00000" + Convert.ToString(wrapper.ushortSoftwareVersion), 5)
+            strHardwareVersion = Strings.Right("00000" + Convert.ToString(wrapper.ushortHardwareVersion), 5)
+            strSoftwareVersion = Strings.Right("00000" + Convert.ToString(wrapper.ushortSoftwareVersion), 5)
 
 
             strHardwareVersion = strHardwareVersion.Insert(strHardwareVersion.Length - 1, ".")

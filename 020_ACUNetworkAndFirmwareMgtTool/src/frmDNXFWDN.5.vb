@@ -218,7 +218,7 @@ Partial Public Class frmDNXFWDN
                 ' rest to an integer, so a tail of "6.17.12" gives 61712. A shorter value is used
                 ' whole. A non-numeric one makes CInt throw, and the Catch below then skips the
                 ' layout switch.
-                nuIPPortNum = CInt((Replace(Strings.Right(gvControllerList.GetRowCellValue(gvControllerList.FocusedRowHandle, gvControllerList.Columns(8)).ToString, 7), ".", "")))
+                nuIPPortNum = CInt((Strings.Replace(Strings.Right(gvControllerList.GetRowCellValue(gvControllerList.FocusedRowHandle, gvControllerList.Columns(8)).ToString, 7), ".", "")))
                 ' And binds tighter than Or, so this reads as (CD4X or CD2S with a number from
                 ' 1999 to 61000) or any number above 61711 or any CD2X or CD8X. A CD4X at 61000
                 ' takes this branch; one at 61500 falls to the Else.

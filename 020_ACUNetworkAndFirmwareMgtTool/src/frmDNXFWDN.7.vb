@@ -3,8 +3,6 @@ Imports System.Net.Sockets
 Partial Public Class frmDNXFWDN
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Const UDP_PROT_SNI0 As Integer = &H534E4930
-    Private Const UDP_PROT_SNI1 As Integer = &H534E4931
 
     Private Sub SetNetworkInfo(ByVal paCmd As String)
         ' A blank field in any of these boxes makes the call do nothing. Device type and OEM code

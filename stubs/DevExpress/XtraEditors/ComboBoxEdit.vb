@@ -1,0 +1,35 @@
+' Stands in for DevExpress.XtraEditors.ComboBoxEdit: a Windows Forms combo box filled through Properties.Items.
+Namespace DevExpress.XtraEditors
+    Public Class ComboBoxEdit
+        Inherits System.Windows.Forms.ComboBox
+
+        Public Shadows Event SelectedValueChanged As EventHandler
+
+        Public Sub New()
+            Properties = New Repository.RepositoryItemComboBox(Me)
+        End Sub
+
+        Public ReadOnly Property Properties As Repository.RepositoryItemComboBox
+        Public Property StyleController As Object
+
+        Public Property EditValue As Object
+            Get
+                Return Text
+            End Get
+            Set(ByVal value As Object)
+                Text = If(value Is Nothing, "", value.ToString())
+            End Set
+        End Property
+
+        Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            RaiseEvent SelectedValueChanged(Me, e)
+        End Sub
+
+        ' With the text editor disabled or the editor read-only, only the list changes the value.
+        Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+            If Properties.ReadOnly OrElse Properties.TextEditStyle <> DevExpress.XtraEditors.Controls.TextEditStyles.Standard Then e.Handled = True
+            MyBase.OnKeyPress(e)
+        End Sub
+    End Class
+End Namespace

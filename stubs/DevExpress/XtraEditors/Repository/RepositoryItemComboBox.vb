@@ -1,0 +1,16 @@
+' Stands in for DevExpress.XtraEditors.Repository.RepositoryItemComboBox: the items and edit style of a combo box editor.
+Namespace DevExpress.XtraEditors.Repository
+    Public Class RepositoryItemComboBox
+        Inherits RepositoryItemTextEdit
+
+        Friend Sub New(ByVal owner As ComboBox)
+            MyBase.New(owner)
+            Items = New DevExpress.XtraEditors.Controls.ComboBoxItemCollection(owner.Items)
+        End Sub
+
+        Public ReadOnly Property Items As DevExpress.XtraEditors.Controls.ComboBoxItemCollection
+        Public ReadOnly Property Buttons As New DevExpress.XtraEditors.Controls.EditorButtonCollection
+        Public ReadOnly Property AppearanceDropDown As New DevExpress.Utils.AppearanceObject
+        Public Property TextEditStyle As DevExpress.XtraEditors.Controls.TextEditStyles
+    End Class
+End Namespace

@@ -1,0 +1,23 @@
+' Stands in for DevExpress.XtraEditors.Repository.RepositoryItemTextEdit: read-only flag, length and mask of a text editor.
+Namespace DevExpress.XtraEditors.Repository
+    Public Class RepositoryItemTextEdit
+        Inherits RepositoryItem
+
+        Friend Sub New(ByVal owner As Control)
+            MyBase.New(owner)
+        End Sub
+
+        Public ReadOnly Property Mask As New DevExpress.XtraEditors.Mask.MaskProperties
+        Public Property MaxLength As Integer
+
+        Public Overrides Property [ReadOnly] As Boolean
+            Get
+                Return MyBase.ReadOnly
+            End Get
+            Set(ByVal value As Boolean)
+                MyBase.ReadOnly = value
+                If TypeOf Owner Is TextBoxBase Then DirectCast(Owner, TextBoxBase).ReadOnly = value
+            End Set
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,29 @@
+' Stands in for DevExpress.XtraEditors.TextEdit: a Windows Forms text box whose EditValue is its text.
+Namespace DevExpress.XtraEditors
+    Public Class TextEdit
+        Inherits System.Windows.Forms.TextBox
+
+        Public Event EditValueChanged As EventHandler
+
+        Public Sub New()
+            Properties = New Repository.RepositoryItemTextEdit(Me)
+        End Sub
+
+        Public ReadOnly Property Properties As Repository.RepositoryItemTextEdit
+        Public Property StyleController As Object
+
+        Public Property EditValue As Object
+            Get
+                Return Text
+            End Get
+            Set(ByVal value As Object)
+                Text = If(value Is Nothing, "", value.ToString())
+            End Set
+        End Property
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            RaiseEvent EditValueChanged(Me, e)
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,59 @@
+' Stands in for DevExpress.XtraGrid.Columns.GridColumn: a column of a grid view, bound to a field by FieldName.
+Namespace DevExpress.XtraGrid.Columns
+    Public Class GridColumn
+        Inherits System.ComponentModel.Component
+
+        Private _caption As String = ""
+        Private _visible As Boolean
+        Private _visibleIndex As Integer = -1
+        Private _width As Integer = 75
+
+        Public Property Name As String
+        Public Property FieldName As String = ""
+        Friend Property View As DevExpress.XtraGrid.Views.Base.BaseView
+
+        Public Property Caption As String
+            Get
+                Return _caption
+            End Get
+            Set(ByVal value As String)
+                _caption = value
+                Changed()
+            End Set
+        End Property
+
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(ByVal value As Boolean)
+                _visible = value
+                Changed()
+            End Set
+        End Property
+
+        Public Property VisibleIndex As Integer
+            Get
+                Return _visibleIndex
+            End Get
+            Set(ByVal value As Integer)
+                _visibleIndex = value
+                Changed()
+            End Set
+        End Property
+
+        Public Property Width As Integer
+            Get
+                Return _width
+            End Get
+            Set(ByVal value As Integer)
+                _width = value
+                Changed()
+            End Set
+        End Property
+
+        Private Sub Changed()
+            If View IsNot Nothing Then View.LayoutChanged()
+        End Sub
+    End Class
+End Namespace

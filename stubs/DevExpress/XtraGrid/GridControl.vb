@@ -1,0 +1,146 @@
+' Stands in for DevExpress.XtraGrid.GridControl: shows its main view's rows from the DataSource in a DataGridView, and the detail rows of the focused row below it.
+Namespace DevExpress.XtraGrid
+    Public Class GridControl
+        Inherits System.Windows.Forms.Control
+        Implements System.ComponentModel.ISupportInitialize
+
+        Public Const InvalidRowHandle As Integer = -2147483648
+
+        Private ReadOnly masterGrid As New DataGridView
+        Private ReadOnly detailGrid As New DataGridView
+        Private ReadOnly masterSource As New BindingSource
+        Private ReadOnly detailSource As New BindingSource
+        Private _mainView As Views.Base.BaseView
+        Private detailView As Views.Base.BaseView
+        Private _dataSource As Object
+
+        Public Sub New()
+            For Each grid As DataGridView In {masterGrid, detailGrid}
+                grid.AutoGenerateColumns = False
+                grid.AllowUserToAddRows = False
+                grid.AllowUserToDeleteRows = False
+                grid.ReadOnly = True
+                grid.MultiSelect = False
+                grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                grid.RowHeadersWidth = 24
+                AddHandler grid.CellFormatting, AddressOf Grid_CellFormatting
+            Next
+            masterGrid.DataSource = masterSource
+            detailGrid.DataSource = detailSource
+            masterGrid.Dock = DockStyle.Fill
+            detailGrid.Dock = DockStyle.Bottom
+            detailGrid.Visible = False
+            Controls.Add(masterGrid)
+            Controls.Add(detailGrid)
+            AddHandler masterGrid.Click, Sub(s As Object, e As EventArgs) OnClick(e)
+            AddHandler masterSource.CurrentChanged, Sub(s As Object, e As EventArgs) ShowDetail()
+        End Sub
+
+        Public ReadOnly Property LevelTree As New GridLevelNode
+        Public ReadOnly Property ViewCollection As New ViewRepositoryCollection
+
+        Public Property MainView As Views.Base.BaseView
+            Get
+                Return _mainView
+            End Get
+            Set(ByVal value As Views.Base.BaseView)
+                _mainView = value
+                If value IsNot Nothing Then value.GridControl = Me
+                SyncColumns(value)
+            End Set
+        End Property
+
+        Public Property DataSource As Object
+            Get
+                Return _dataSource
+            End Get
+            Set(ByVal value As Object)
+                _dataSource = value
+                masterSource.DataSource = value
+                ShowDetail()
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            ShowDetail()
+        End Sub
+
+        ' The rows a view shows: the DataSource for the main view, the child rows of the focused row for the detail view.
+        Friend Function SourceOf(ByVal view As Views.Base.BaseView) As BindingSource
+            If view Is _mainView Then Return masterSource
+            If view Is detailView AndAlso detailSource.DataSource IsNot Nothing Then Return detailSource
+            Return Nothing
+        End Function
+
+        Private Function GridOf(ByVal view As Views.Base.BaseView) As DataGridView
+            If view Is Nothing Then Return Nothing
+            If view Is _mainView Then Return masterGrid
+            If view Is detailView Then Return detailGrid
+            Return Nothing
+        End Function
+
+        ' Rebuilds the DataGridView columns from the view's visible columns.
+        Friend Sub SyncColumns(ByVal view As Views.Base.BaseView)
+            Dim grid As DataGridView = GridOf(view)
+            Dim gridView As Views.Grid.GridView = TryCast(view, Views.Grid.GridView)
+            If grid Is Nothing OrElse gridView Is Nothing Then Return
+            grid.Columns.Clear()
+            Dim shown As New List(Of Columns.GridColumn)
+            For Each column As Columns.GridColumn In gridView.Columns
+                If column.Visible Then shown.Add(column)
+            Next
+            For Each column As Columns.GridColumn In shown.OrderBy(Function(c) If(c.VisibleIndex < 0, Integer.MaxValue, c.VisibleIndex))
+                Dim gridColumn As New DataGridViewTextBoxColumn
+                gridColumn.Name = If(String.IsNullOrEmpty(column.Name), column.FieldName, column.Name)
+                gridColumn.DataPropertyName = column.FieldName
+                gridColumn.HeaderText = column.Caption
+                gridColumn.Width = Math.Max(column.Width, 5)
+                grid.Columns.Add(gridColumn)
+            Next
+        End Sub
+
+        Friend Sub RefreshView(ByVal view As Views.Base.BaseView)
+            Dim source As BindingSource = SourceOf(view)
+            If source IsNot Nothing AndAlso Not TypeOf source.List Is System.ComponentModel.IBindingList Then source.ResetBindings(False)
+            If view Is _mainView Then ShowDetail()
+            Dim grid As DataGridView = GridOf(view)
+            If grid IsNot Nothing Then grid.Invalidate()
+        End Sub
+
+        ' Shows the rows related to the focused row through the first level's relation, when the data has that relation.
+        Private Sub ShowDetail()
+            Dim template As Views.Base.BaseView = Nothing
+            Dim relation As String = Nothing
+            For Each node As GridLevelNode In LevelTree.Nodes
+                If node.LevelTemplate IsNot Nothing Then
+                    template = node.LevelTemplate
+                    relation = node.RelationName
+                    Exit For
+                End If
+            Next
+            If template IsNot detailView Then
+                detailView = template
+                SyncColumns(template)
+            End If
+            Dim row As DataRowView = If(masterSource.Count > 0, TryCast(masterSource.Current, DataRowView), Nothing)
+            If template IsNot Nothing AndAlso row IsNot Nothing AndAlso row.DataView.Table.ChildRelations.Contains(relation) Then
+                detailSource.DataSource = row.CreateChildView(relation)
+                detailGrid.Height = Math.Max(Height \ 3, 60)
+                detailGrid.Visible = True
+            Else
+                detailSource.DataSource = Nothing
+                detailGrid.Visible = False
+            End If
+        End Sub
+
+        Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+            Dim view As Views.Grid.GridView = TryCast(If(sender Is masterGrid, _mainView, detailView), Views.Grid.GridView)
+            If view Is Nothing OrElse e.RowIndex < 0 Then Return
+            Dim color As Color = view.RowForeColor(e.RowIndex)
+            If Not color.IsEmpty AndAlso color.A > 0 Then e.CellStyle.ForeColor = color
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,29 @@
+' Stands in for the option classes of DevExpress.XtraGrid.Views.Grid.GridView (behaviour, detail, print, selection, view), held only.
+Namespace DevExpress.XtraGrid.Views.Grid
+    Public Class GridOptionsBehavior
+        Public Property AllowAddRows As DevExpress.Utils.DefaultBoolean
+        Public Property AllowDeleteRows As DevExpress.Utils.DefaultBoolean
+        Public Property Editable As Boolean = True
+    End Class
+
+    Public Class GridOptionsDetail
+        Public Property SmartDetailExpand As Boolean = True
+        Public Property ShowDetailTabs As Boolean = True
+    End Class
+
+    Public Class GridOptionsPrint
+        Public Property ExpandAllDetails As Boolean
+        Public Property PrintDetails As Boolean
+    End Class
+
+    Public Class GridOptionsSelection
+        Public Property EnableAppearanceFocusedCell As Boolean = True
+        Public Property EnableAppearanceFocusedRow As Boolean = True
+    End Class
+
+    Public Class GridOptionsView
+        Public Property AutoCalcPreviewLineCount As Boolean
+        Public Property ColumnAutoWidth As Boolean = True
+        Public Property ShowGroupPanel As Boolean = True
+    End Class
+End Namespace

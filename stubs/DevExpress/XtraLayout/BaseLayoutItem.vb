@@ -1,0 +1,42 @@
+' Stands in for DevExpress.XtraLayout.BaseLayoutItem: the place, size and caption the designer gives a layout item.
+Namespace DevExpress.XtraLayout
+    Public MustInherit Class BaseLayoutItem
+        Inherits System.ComponentModel.Component
+        Implements System.ComponentModel.ISupportInitialize
+
+        Private _visibility As DevExpress.XtraLayout.Utils.LayoutVisibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+
+        Public Property Name As String
+        Public Property Text As String
+        Public Property CustomizationFormText As String
+        Public Property Location As Point
+        Public Property Size As Size
+        Public Property MinSize As Size
+        Public Property MaxSize As Size
+        Public Property SizeConstraintsType As SizeConstraintsType
+        Public Property TextSize As Size
+        Public Property TextVisible As Boolean = True
+        Public Property TextToControlDistance As Integer = 5
+        Public Property AllowHotTrack As Boolean
+        Public ReadOnly Property AppearanceItemCaption As New DevExpress.Utils.AppearanceObject
+
+        Public Property Visibility As DevExpress.XtraLayout.Utils.LayoutVisibility
+            Get
+                Return _visibility
+            End Get
+            Set(ByVal value As DevExpress.XtraLayout.Utils.LayoutVisibility)
+                _visibility = value
+                OnVisibilityChanged()
+            End Set
+        End Property
+
+        Protected Overridable Sub OnVisibilityChanged()
+        End Sub
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
+    End Class
+End Namespace
