@@ -77,3 +77,508 @@ INSERT INTO Security_User_Auth_AreaFloor (UserID, Auth_AreaFloor) VALUES (N'admi
 INSERT INTO Security_User_Auth_Company (UserID, Auth_Company) VALUES (N'admin', N'ALL')
 INSERT INTO Security_User_Auth_AccessRight (UserID, Auth_AccessRight) VALUES (N'admin', N'ALL')
 GO
+
+-- 004_CyteTec (comm module): controllers, their queued commands and status, the events they send, and the
+-- tables the controller commands are built from
+
+CREATE TABLE System_Device (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    DeviceName nvarchar(100) NULL,
+    DeviceIP nvarchar(100) NULL,
+    DeviceSubnet nvarchar(100) NULL,
+    DeviceGateway nvarchar(100) NULL,
+    DeviceMAC nvarchar(100) NULL,
+    DevicePort nvarchar(100) NULL,
+    DeviceWebPort nvarchar(100) NULL,
+    DeviceType nvarchar(100) NULL,
+    DeviceVersion nvarchar(100) NULL,
+    FirmwareVersion nvarchar(100) NULL,
+    DeviceEventOverwrite nvarchar(100) NULL,
+    DeviceGlobalID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Comm_Send_Packet (
+    PacketIDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SenderIPAddress nvarchar(100) NULL,
+    DestIPAddress nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    PacketCommand nvarchar(100) NULL,
+    PacketData1 nvarchar(max) NULL,
+    PacketData2 nvarchar(max) NULL,
+    PacketData3 nvarchar(max) NULL,
+    PacketData4 nvarchar(max) NULL,
+    PacketData5 nvarchar(max) NULL,
+    PacketStatus nvarchar(100) NULL,
+    PacketResult nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Comm_Device_Status (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    DeviceName nvarchar(100) NULL,
+    DeviceIP nvarchar(100) NULL,
+    DeviceType nvarchar(100) NULL,
+    ConnectionStatus nvarchar(100) NULL,
+    CommunicationStatus nvarchar(100) NULL,
+    CommActivated nvarchar(100) NULL,
+    Log4Status nvarchar(100) NULL,
+    Log2Status nvarchar(100) NULL,
+    LogOutputStatus nvarchar(100) NULL,
+    LogArmStatus nvarchar(100) NULL,
+    LogExp4Status1 nvarchar(100) NULL,
+    LogExp4Status2 nvarchar(100) NULL,
+    LogExp4Status3 nvarchar(100) NULL,
+    LogExp4Status4 nvarchar(100) NULL,
+    LogExp2Status1 nvarchar(100) NULL,
+    LogExp2Status2 nvarchar(100) NULL,
+    LogExp2Status3 nvarchar(100) NULL,
+    LogExp2Status4 nvarchar(100) NULL,
+    LogExpAEInput4Status1 nvarchar(100) NULL,
+    LogExpAEInput4Status2 nvarchar(100) NULL,
+    LogExpAEInput2Status1 nvarchar(100) NULL,
+    LogExpAEInput2Status2 nvarchar(100) NULL,
+    LogExpREOutputStatus1 nvarchar(100) NULL,
+    LogExpREOutputStatus2 nvarchar(100) NULL,
+    LogExpREInput2Status1 nvarchar(100) NULL,
+    LogExpREInput2Status2 nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Log_Device_Normal (
+    LogIDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LogDate nvarchar(100) NULL,
+    LogTime nvarchar(100) NULL,
+    LogType nvarchar(100) NULL,
+    LogStatus nvarchar(100) NULL,
+    LogStatusName nvarchar(100) NULL,
+    LogSystemWorkID nvarchar(100) NULL,
+    LogDeviceID nvarchar(100) NULL,
+    LogDeviceName nvarchar(100) NULL,
+    LogReaderID nvarchar(100) NULL,
+    LogReaderName nvarchar(100) NULL,
+    LogDoorName nvarchar(100) NULL,
+    LogInputMode nvarchar(100) NULL,
+    LogInputID nvarchar(100) NULL,
+    LogInputName nvarchar(100) NULL,
+    LogLocationArea nvarchar(100) NULL,
+    LogLocationFloor nvarchar(100) NULL,
+    LogRFID nvarchar(100) NULL,
+    LogIDType nvarchar(100) NULL,
+    LogAuthType nvarchar(100) NULL,
+    LogIDCredit nvarchar(100) NULL,
+    LogPersonID nvarchar(100) NULL,
+    LogPersonLastName nvarchar(100) NULL,
+    LogCompanyName nvarchar(100) NULL,
+    LogDepartmentName nvarchar(100) NULL,
+    LogTitleName nvarchar(100) NULL,
+    Log4Status nvarchar(100) NULL,
+    Log2Status nvarchar(100) NULL,
+    LogOutputStatus nvarchar(100) NULL,
+    LogArmStatus nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Log_Device_Normal_View (
+    LogIDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LogDate nvarchar(100) NULL,
+    LogTime nvarchar(100) NULL,
+    LogType nvarchar(100) NULL,
+    LogStatus nvarchar(100) NULL,
+    LogStatusName nvarchar(100) NULL,
+    LogSystemWorkID nvarchar(100) NULL,
+    LogDeviceID nvarchar(100) NULL,
+    LogDeviceName nvarchar(100) NULL,
+    LogReaderID nvarchar(100) NULL,
+    LogReaderName nvarchar(100) NULL,
+    LogDoorName nvarchar(100) NULL,
+    LogInputMode nvarchar(100) NULL,
+    LogInputID nvarchar(100) NULL,
+    LogInputName nvarchar(100) NULL,
+    LogLocationArea nvarchar(100) NULL,
+    LogLocationFloor nvarchar(100) NULL,
+    LogRFID nvarchar(100) NULL,
+    LogIDType nvarchar(100) NULL,
+    LogAuthType nvarchar(100) NULL,
+    LogIDCredit nvarchar(100) NULL,
+    LogPersonID nvarchar(100) NULL,
+    LogPersonLastName nvarchar(100) NULL,
+    LogCompanyName nvarchar(100) NULL,
+    LogDepartmentName nvarchar(100) NULL,
+    LogTitleName nvarchar(100) NULL,
+    Log4Status nvarchar(100) NULL,
+    Log2Status nvarchar(100) NULL,
+    LogOutputStatus nvarchar(100) NULL,
+    LogArmStatus nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Reader (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    ReaderName nvarchar(100) NULL,
+    ReaderGlobalControllerID nvarchar(100) NULL,
+    ReaderGlobalReaderID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Reader_Function (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    ReaderWiegandType nvarchar(100) NULL,
+    ReaderAccessEnable nvarchar(100) NULL,
+    ReaderAccessLevel nvarchar(100) NULL,
+    ReaderMode nvarchar(100) NULL,
+    ReaderModeLevel nvarchar(100) NULL,
+    ReaderPINLevel nvarchar(100) NULL,
+    ReaderTimeschedule nvarchar(100) NULL,
+    ReaderModeTimeschedule nvarchar(100) NULL,
+    ReaderVisitorLevel nvarchar(100) NULL,
+    ReaderArmDisarmLevel nvarchar(100) NULL,
+    ReaderArmDisarmDelayTime nvarchar(100) NULL,
+    ReaderAntipassbackEnable nvarchar(100) NULL,
+    ReaderAntipassbackType nvarchar(100) NULL,
+    ReaderAntipassbackLevel nvarchar(100) NULL,
+    ReaderAntipassbackModeLevel nvarchar(100) NULL,
+    ReaderAntipassbackTimedDelay nvarchar(100) NULL,
+    ReaderSupervisedEnable nvarchar(100) NULL,
+    ReaderSupervisedData nvarchar(100) NULL,
+    ReaderDuressEnable nvarchar(100) NULL,
+    ReaderDuressCode nvarchar(100) NULL,
+    ReaderCountEnable nvarchar(100) NULL,
+    ReaderCountType nvarchar(100) NULL,
+    ReaderCount nvarchar(100) NULL,
+    ReaderTryOutAlarmEnable nvarchar(100) NULL,
+    ReaderTryOutAlarmCount nvarchar(100) NULL,
+    ReaderTryOutAlarmResetTime nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Door (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    DoorID nvarchar(100) NULL,
+    DoorName nvarchar(100) NULL,
+    DoorLocationArea nvarchar(100) NULL,
+    DoorLocationFloor nvarchar(100) NULL,
+    DoorEntryReader nvarchar(100) NULL,
+    DoorExitReader nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Global_AntiPassback (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    APBSystemWorkID nvarchar(100) NULL,
+    APBDeviceID nvarchar(100) NULL,
+    APBReaderID nvarchar(100) NULL,
+    APBPermitDeny nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Output (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    OutputID nvarchar(100) NULL,
+    OutputName nvarchar(100) NULL,
+    OutputTimeschedule nvarchar(100) NULL,
+    OutputTimescheduleOption nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Output_Group_List (
+    OutputGroupCode nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    OutputGroupSystemWorkID nvarchar(100) NULL,
+    OutputGroupDeviceID nvarchar(100) NULL,
+    OutputSetUpID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Output_Group_Set_Up_List (
+    DeviceID nvarchar(100) NULL,
+    OutputGroupSetUpID nvarchar(100) NULL,
+    OutputGroupSetUpLocalGlobal nvarchar(100) NULL,
+    OutputID nvarchar(100) NULL,
+    OutputDeviceID nvarchar(100) NULL,
+    OutputMode nvarchar(100) NULL,
+    OutputONTime nvarchar(100) NULL,
+    OutputOFFTime nvarchar(100) NULL,
+    OutputOperationCount nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Event_Local_Output_Time (
+    DeviceID nvarchar(100) NULL,
+    EventType nvarchar(100) NULL,
+    EventID nvarchar(100) NULL,
+    EventNo nvarchar(100) NULL,
+    LocalOutputID nvarchar(100) NULL,
+    LocalOutputMode nvarchar(100) NULL,
+    LocalOutputONTime nvarchar(100) NULL,
+    LocalOutputOFFTime nvarchar(100) NULL,
+    LocalOutputOperationCount nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Event_Global_Output_Time (
+    DeviceID nvarchar(100) NULL,
+    EventType nvarchar(100) NULL,
+    EventID nvarchar(100) NULL,
+    EventNo nvarchar(100) NULL,
+    GlobalDeviceID nvarchar(100) NULL,
+    GlobalOutputID nvarchar(100) NULL,
+    GlobalOutputMode nvarchar(100) NULL,
+    GlobalOutputONTime nvarchar(100) NULL,
+    GlobalOutputOFFTime nvarchar(100) NULL,
+    GlobalOutputOperationCount nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Input (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    InputID nvarchar(100) NULL,
+    InputStatusType nvarchar(100) NULL,
+    InputName nvarchar(100) NULL,
+    InputLocationArea nvarchar(100) NULL,
+    InputLocationFloor nvarchar(100) NULL,
+    InputOPType nvarchar(100) NULL,
+    InputType nvarchar(100) NULL,
+    InputNONC nvarchar(100) NULL,
+    InputDoorContactOutput nvarchar(100) NULL,
+    InputDoorOpenAlarmEnable nvarchar(100) NULL,
+    InputDoorOpenAlarmDelayTime nvarchar(100) NULL,
+    InputDoorForcedOpenAlarmEnable nvarchar(100) NULL,
+    InputDoorForcedOpenAlarmDelayTime nvarchar(100) NULL,
+    InputTimeschedule nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Input_Exp (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    InputID nvarchar(100) NULL,
+    InputStatusType nvarchar(100) NULL,
+    InputName nvarchar(100) NULL,
+    InputLocationArea nvarchar(100) NULL,
+    InputLocationFloor nvarchar(100) NULL,
+    InputOPType nvarchar(100) NULL,
+    InputType nvarchar(100) NULL,
+    InputNONC nvarchar(100) NULL,
+    InputDoorContactOutput nvarchar(100) NULL,
+    InputDoorOpenAlarmEnable nvarchar(100) NULL,
+    InputDoorOpenAlarmDelayTime nvarchar(100) NULL,
+    InputDoorForcedOpenAlarmEnable nvarchar(100) NULL,
+    InputDoorForcedOpenAlarmDelayTime nvarchar(100) NULL,
+    InputTimeschedule nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Event_Input_Local_Link_Output_Time (
+    DeviceID nvarchar(100) NULL,
+    InputID nvarchar(100) NULL,
+    InputStatusType nvarchar(100) NULL,
+    LocalOutputID nvarchar(100) NULL,
+    LocalOutputMode nvarchar(100) NULL,
+    LocalOutputONTime nvarchar(100) NULL,
+    LocalOutputOFFTime nvarchar(100) NULL,
+    LocalOutputOperationCount nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Event_Input_Global_Link_Output_Time (
+    DeviceID nvarchar(100) NULL,
+    InputID nvarchar(100) NULL,
+    InputStatusType nvarchar(100) NULL,
+    GlobalDeviceID nvarchar(100) NULL,
+    GlobalOutputID nvarchar(100) NULL,
+    GlobalOutputMode nvarchar(100) NULL,
+    GlobalOutputONTime nvarchar(100) NULL,
+    GlobalOutputOFFTime nvarchar(100) NULL,
+    GlobalOutputOperationCount nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Timeschedule_Master (
+    TimescheduleID nvarchar(100) NULL,
+    TimescheduleName nvarchar(100) NULL,
+    HolidayID_1 nvarchar(100) NULL,
+    HolidayID_2 nvarchar(100) NULL,
+    HolidayID_3 nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Timeschedule_Detail (
+    TimescheduleID nvarchar(100) NULL,
+    TimescheduleWeekID nvarchar(100) NULL,
+    TimescheduleTime1S nvarchar(100) NULL,
+    TimescheduleTime1E nvarchar(100) NULL,
+    TimescheduleTime2S nvarchar(100) NULL,
+    TimescheduleTime2E nvarchar(100) NULL,
+    TimescheduleTime3S nvarchar(100) NULL,
+    TimescheduleTime3E nvarchar(100) NULL,
+    TimescheduleTime4S nvarchar(100) NULL,
+    TimescheduleTime4E nvarchar(100) NULL,
+    TimescheduleTime5S nvarchar(100) NULL,
+    TimescheduleTime5E nvarchar(100) NULL,
+    TimescheduleTime6S nvarchar(100) NULL,
+    TimescheduleTime6E nvarchar(100) NULL,
+    TimescheduleTime7S nvarchar(100) NULL,
+    TimescheduleTime7E nvarchar(100) NULL,
+    TimescheduleTime8S nvarchar(100) NULL,
+    TimescheduleTime8E nvarchar(100) NULL,
+    TimescheduleTime9S nvarchar(100) NULL,
+    TimescheduleTime9E nvarchar(100) NULL,
+    TimescheduleTime10S nvarchar(100) NULL,
+    TimescheduleTime10E nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Holiday_Detail (
+    HolidayID nvarchar(100) NULL,
+    HolidayDate nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_AccessRight_Detail (
+    AccessRightID nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    TimescheduleID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person (
+    PersonID nvarchar(100) NULL,
+    PersonLastName nvarchar(100) NULL,
+    CompanyName nvarchar(100) NULL,
+    DepartmentName nvarchar(100) NULL,
+    TitleName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Cardholder (
+    PersonID nvarchar(100) NULL,
+    IDIndex nvarchar(100) NULL,
+    IDRF nvarchar(100) NULL,
+    IDPassword nvarchar(100) NULL,
+    IDType nvarchar(100) NULL,
+    IDStop nvarchar(100) NULL,
+    IDMode nvarchar(100) NULL,
+    IDAccessLevel nvarchar(100) NULL,
+    IDAccessModeLevel nvarchar(100) NULL,
+    IDAccessPINLevel nvarchar(100) NULL,
+    IDVisitorLevel nvarchar(100) NULL,
+    IDArmDisarmLevel nvarchar(100) NULL,
+    IDValidDateStartEnable nvarchar(100) NULL,
+    IDValidDateStart nvarchar(100) NULL,
+    IDValidDateEndEnable nvarchar(100) NULL,
+    IDValidDateEnd nvarchar(100) NULL,
+    IDAntipassbackEnable nvarchar(100) NULL,
+    IDAntipassbackMode nvarchar(100) NULL,
+    IDAntipassbackLevel nvarchar(100) NULL,
+    IDAntipassbackModeLevel nvarchar(100) NULL,
+    IDCreditEnable nvarchar(100) NULL,
+    IDCredit nvarchar(100) NULL,
+    IDOutputEnable nvarchar(100) NULL,
+    IDOutputID nvarchar(100) NULL,
+    IDAccessRightID1 nvarchar(100) NULL,
+    IDAccessRightID2 nvarchar(100) NULL,
+    IDAccessRightID3 nvarchar(100) NULL,
+    IDAccessRightID4 nvarchar(100) NULL,
+    IDAccessRightID5 nvarchar(100) NULL,
+    IDAccessRightID6 nvarchar(100) NULL,
+    IDAccessRightID7 nvarchar(100) NULL,
+    IDAccessRightID8 nvarchar(100) NULL,
+    IDAccessRightID9 nvarchar(100) NULL,
+    IDAccessRightID10 nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Visitor_VisitorEntryInfo (
+    VisitorAccessCardRealNo nvarchar(100) NULL,
+    EntryExitStatus nvarchar(100) NULL,
+    VisitorAccessRight1 nvarchar(100) NULL,
+    VisitorValidDateEnable nvarchar(100) NULL,
+    VisitorValidDateStartDate nvarchar(100) NULL,
+    VisitorValidDateStartTime nvarchar(100) NULL,
+    VisitorValidDateEndDate nvarchar(100) NULL,
+    VisitorValidDateEndTime nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Fire_Alarm_Door_Group (
+    FireAlarmCode nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Fire_Alarm_Door_Group_Code (
+    FireAlarmCode nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    InputID nvarchar(100) NULL,
+    InputStatusType nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Fire_Alarm_Door_Group_List (
+    FireAlarmCode nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    OutputID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Fire_Alarm_Relation_Device_Log (
+    FireAlarmCode nvarchar(100) NULL,
+    FireAlarmDescription nvarchar(100) NULL,
+    FireAlarmDate nvarchar(100) NULL,
+    FireAlarmTime nvarchar(100) NULL,
+    Confirmed nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Input_Relation_Output_Group_Code (
+    InputRelationOutputGroupCode nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    InputID nvarchar(100) NULL,
+    InputStatusType nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Input_Relation_Output_Group_List (
+    InputRelationOutputGroupCode nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    OutputID nvarchar(100) NULL,
+    OutputMode nvarchar(100) NULL,
+    OutputONTime nvarchar(100) NULL,
+    OutputOFFTime nvarchar(100) NULL,
+    OutputOperationCount nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Input_Relation_Output_Device_Log (
+    InputRelationCode nvarchar(100) NULL,
+    InputRelationOPTime nvarchar(100) NULL,
+    InputRelationDescription nvarchar(100) NULL,
+    InputRelationDate nvarchar(100) NULL,
+    InputRelationTime nvarchar(100) NULL,
+    Confirmed nvarchar(100) NULL
+)
+GO

@@ -77,4 +77,9 @@ Public Module Common
         Return strText
     End Function
 
+    ''' <summary>
+    ''' The card number format of the card holders: "1" = hexadecimal, "" or "0" = decimal.
+    ''' </summary>
+    Public gAppOptHexaCardFormat As String = ""
+
 End Module
