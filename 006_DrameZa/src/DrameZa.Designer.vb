@@ -177,6 +177,8 @@ Partial Class DrameZa
         Me.tmrFireUnlock = New System.Windows.Forms.Timer(Me.components)
         Me.tmrInputRelationOP = New System.Windows.Forms.Timer(Me.components)
         Me.NotifyIcon = New System.Windows.Forms.NotifyIcon(Me.components)
+        CType(Me.TabbedControlGroup2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TabbedControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl1.SuspendLayout()
         Me.LayoutControl1.SuspendLayout()
         Me.SuspendLayout()
@@ -194,7 +196,7 @@ Partial Class DrameZa
         '
         'lbTitle
         '
-        Me.lbTitle.Appearance.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Bold)
+        Me.lbTitle.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Bold)
         Me.lbTitle.Location = New System.Drawing.Point(12, 16)
         Me.lbTitle.Name = "lbTitle"
         Me.lbTitle.Size = New System.Drawing.Size(560, 24)
@@ -247,7 +249,7 @@ Partial Class DrameZa
         '
         'btEvtMo
         '
-        Me.btEvtMo.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btEvtMo.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btEvtMo.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btEvtMo.Location = New System.Drawing.Point(12, 44)
         Me.btEvtMo.Name = "btEvtMo"
@@ -256,7 +258,7 @@ Partial Class DrameZa
         '
         'btDeviceMoCon
         '
-        Me.btDeviceMoCon.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btDeviceMoCon.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btDeviceMoCon.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btDeviceMoCon.Location = New System.Drawing.Point(288, 44)
         Me.btDeviceMoCon.Name = "btDeviceMoCon"
@@ -265,7 +267,7 @@ Partial Class DrameZa
         '
         'btGraphicMap
         '
-        Me.btGraphicMap.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btGraphicMap.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btGraphicMap.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btGraphicMap.Location = New System.Drawing.Point(564, 44)
         Me.btGraphicMap.Name = "btGraphicMap"
@@ -274,7 +276,7 @@ Partial Class DrameZa
         '
         'btReport
         '
-        Me.btReport.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btReport.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btReport.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btReport.Location = New System.Drawing.Point(12, 154)
         Me.btReport.Name = "btReport"
@@ -283,7 +285,7 @@ Partial Class DrameZa
         '
         'btCardHolderMngt
         '
-        Me.btCardHolderMngt.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btCardHolderMngt.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btCardHolderMngt.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btCardHolderMngt.Location = New System.Drawing.Point(288, 154)
         Me.btCardHolderMngt.Name = "btCardHolderMngt"
@@ -292,7 +294,7 @@ Partial Class DrameZa
         '
         'btTimeAtt
         '
-        Me.btTimeAtt.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btTimeAtt.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btTimeAtt.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btTimeAtt.Location = New System.Drawing.Point(564, 154)
         Me.btTimeAtt.Name = "btTimeAtt"
@@ -301,7 +303,7 @@ Partial Class DrameZa
         '
         'btDvcInfoMngt
         '
-        Me.btDvcInfoMngt.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btDvcInfoMngt.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btDvcInfoMngt.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btDvcInfoMngt.Location = New System.Drawing.Point(12, 264)
         Me.btDvcInfoMngt.Name = "btDvcInfoMngt"
@@ -310,7 +312,7 @@ Partial Class DrameZa
         '
         'btQckDvcInfo
         '
-        Me.btQckDvcInfo.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btQckDvcInfo.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btQckDvcInfo.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btQckDvcInfo.Location = New System.Drawing.Point(288, 264)
         Me.btQckDvcInfo.Name = "btQckDvcInfo"
@@ -319,7 +321,7 @@ Partial Class DrameZa
         '
         'btMngtTool
         '
-        Me.btMngtTool.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btMngtTool.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btMngtTool.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btMngtTool.Location = New System.Drawing.Point(564, 264)
         Me.btMngtTool.Name = "btMngtTool"
@@ -328,7 +330,7 @@ Partial Class DrameZa
         '
         'btVideoManagement
         '
-        Me.btVideoManagement.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.btVideoManagement.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.btVideoManagement.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.btVideoManagement.Location = New System.Drawing.Point(12, 374)
         Me.btVideoManagement.Name = "btVideoManagement"
@@ -337,7 +339,7 @@ Partial Class DrameZa
         '
         'SimpleButton1
         '
-        Me.SimpleButton1.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.SimpleButton1.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.SimpleButton1.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.SimpleButton1.Location = New System.Drawing.Point(288, 374)
         Me.SimpleButton1.Name = "SimpleButton1"
@@ -346,7 +348,7 @@ Partial Class DrameZa
         '
         'SimpleButton2
         '
-        Me.SimpleButton2.Appearance.Font = New System.Drawing.Font("Tahoma", 11.25!)
+        Me.SimpleButton2.Font = New System.Drawing.Font("Tahoma", 11.25!)
         Me.SimpleButton2.ImageLocation = DevExpress.XtraEditors.ImageLocation.TopCenter
         Me.SimpleButton2.Location = New System.Drawing.Point(564, 374)
         Me.SimpleButton2.Name = "SimpleButton2"
@@ -469,7 +471,6 @@ Partial Class DrameZa
         '
         Me.picCompanyLogo.Location = New System.Drawing.Point(12, 516)
         Me.picCompanyLogo.Name = "picCompanyLogo"
-        Me.picCompanyLogo.Properties.SizeMode = DevExpress.XtraEditors.Controls.PictureSizeMode.Zoom
         Me.picCompanyLogo.Size = New System.Drawing.Size(160, 48)
         Me.picCompanyLogo.TabIndex = 30
         '
@@ -483,6 +484,7 @@ Partial Class DrameZa
         'LayoutControlGroup
         '
         Me.LayoutControlGroup.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.TabbedControlGroup2, Me.LayoutControlItem14, Me.LayoutControlItem15})
+        Me.LayoutControlGroup.GroupBordersVisible = False
         Me.LayoutControlGroup.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlGroup.Name = "LayoutControlGroup"
         Me.LayoutControlGroup.Size = New System.Drawing.Size(860, 584)
@@ -699,6 +701,8 @@ Partial Class DrameZa
         Me.Controls.Add(Me.PanelControl1)
         Me.Name = "DrameZa"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        CType(Me.TabbedControlGroup2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TabbedControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelControl1.ResumeLayout(False)
         Me.LayoutControl1.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -11,6 +11,10 @@ Namespace DevExpress.XtraLayout
 
         Public Property Root As LayoutControlGroup
 
+        ' The controls already sit where the designer sized them.
+        Public Sub BestFit()
+        End Sub
+
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 

@@ -7,5 +7,37 @@ Namespace DevExpress.XtraLayout
         Public Property GroupBordersVisible As Boolean = True
         Public Property EnableIndentsWithoutBorders As DevExpress.Utils.DefaultBoolean
         Public ReadOnly Property AppearanceGroup As New DevExpress.Utils.AppearanceObject
+
+        Private _enabled As Boolean = True
+
+        ' Disabling a group disables the controls of its items.
+        Public Property Enabled As Boolean
+            Get
+                Return _enabled
+            End Get
+            Set(ByVal value As Boolean)
+                _enabled = value
+                EnableItems(Items, value)
+            End Set
+        End Property
+
+        Private Shared Sub EnableItems(ByVal items As IEnumerable(Of BaseLayoutItem), ByVal value As Boolean)
+            For Each item As BaseLayoutItem In items
+                If TypeOf item Is LayoutControlItem AndAlso DirectCast(item, LayoutControlItem).Control IsNot Nothing Then
+                    DirectCast(item, LayoutControlItem).Control.Enabled = value
+                ElseIf TypeOf item Is LayoutControlGroup Then
+                    EnableItems(DirectCast(item, LayoutControlGroup).Items, value)
+                ElseIf TypeOf item Is TabbedControlGroup Then
+                    EnableItems(DirectCast(item, TabbedControlGroup).TabPages, value)
+                End If
+            Next
+        End Sub
+
+        ' The controls keep the places the designer gave them, so there is no layout to hold back.
+        Public Sub BeginUpdate()
+        End Sub
+
+        Public Sub EndUpdate()
+        End Sub
     End Class
 End Namespace

@@ -16,6 +16,13 @@ Namespace DevExpress.XtraGrid.Columns
             End Get
         End Property
 
+        ' The column bound to this field (Nothing when none is).
+        Default Public ReadOnly Property Item(ByVal fieldName As String) As GridColumn
+            Get
+                Return list.Find(Function(c) c.FieldName = fieldName)
+            End Get
+        End Property
+
         Public ReadOnly Property Count As Integer
             Get
                 Return list.Count

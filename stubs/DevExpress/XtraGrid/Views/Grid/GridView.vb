@@ -16,6 +16,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsPrint As New GridOptionsPrint
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
         Public ReadOnly Property OptionsView As New GridOptionsView
+        Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
         Public Property FocusRectStyle As DrawFocusRectStyle
 
         Public ReadOnly Property DataRowCount As Integer
@@ -80,6 +81,21 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If field.PropertyType Is GetType(String) OrElse Not GetType(IEnumerable).IsAssignableFrom(field.PropertyType) Then
                     Columns.Add(New DevExpress.XtraGrid.Columns.GridColumn With {.FieldName = field.Name, .Caption = field.DisplayName, .Visible = True, .VisibleIndex = Columns.Count})
                 End If
+            Next
+            EndUpdate()
+        End Sub
+
+        ' Widens each visible column to its caption and the longest text it shows.
+        Public Sub BestFitColumns()
+            Dim font As Font = If(GridControl Is Nothing, Control.DefaultFont, GridControl.Font)
+            BeginUpdate()
+            For Each column As DevExpress.XtraGrid.Columns.GridColumn In Columns
+                If Not column.Visible Then Continue For
+                Dim width As Integer = TextRenderer.MeasureText(If(column.Caption, ""), font).Width
+                For rowHandle As Integer = 0 To DataRowCount - 1
+                    width = Math.Max(width, TextRenderer.MeasureText(GetRowCellDisplayText(rowHandle, column), font).Width)
+                Next
+                column.Width = width + 20
             Next
             EndUpdate()
         End Sub
