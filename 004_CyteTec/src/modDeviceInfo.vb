@@ -154,7 +154,8 @@ Module modDeviceInfo
                 End If
                 ' This line runs after the first reply from another host has been handled,
                 ' whatever its length or header. So one call to getUDPDeviceInfo processes at most
-                ' one device reply before the receive thread ends itself.
+                ' one device reply before the receive thread closes the port and ends itself.
+                myUDPClient.Close()
                 startReceive.Abort()
                 startReceive = Nothing
             End If

@@ -322,7 +322,7 @@ Partial Module modMakePacket
         End While
         ' Entries from the first unfilled index through 199 are padded, giving 200 entries in all.
         ' With no rows, all 200 entries become 255.
-        If index <> 199 Then
+        If index <= 199 Then
             While index <= 199
                 With myPacketHolidaySetting
                     ' 255 fills both day and month of every entry with no date from the database.

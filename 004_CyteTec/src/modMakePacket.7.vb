@@ -155,23 +155,23 @@ Partial Module modMakePacket
                 ''''Lay gia tri time
                 .byteTSIndex(0) = CByte(Mid(strData5, 1, 3))
                 .byteHTSIndex(0) = CByte(getHolidayID(Mid(strData5, 1, 3), "1"))
-                .byteHTSIndex(1) = CByte(getHolidayID(Mid(strData5, 1, 3), "1"))
-                .byteHTSIndex(2) = CByte(getHolidayID(Mid(strData5, 1, 3), "1"))
+                .byteHTSIndex(1) = CByte(getHolidayID(Mid(strData5, 1, 3), "2"))
+                .byteHTSIndex(2) = CByte(getHolidayID(Mid(strData5, 1, 3), "3"))
 
                 .byteTSIndex(1) = CByte(Mid(strData5, 4, 3))
                 .byteHTSIndex(3) = CByte(getHolidayID(Mid(strData5, 4, 3), "1"))
-                .byteHTSIndex(4) = CByte(getHolidayID(Mid(strData5, 4, 3), "1"))
-                .byteHTSIndex(5) = CByte(getHolidayID(Mid(strData5, 4, 3), "1"))
+                .byteHTSIndex(4) = CByte(getHolidayID(Mid(strData5, 4, 3), "2"))
+                .byteHTSIndex(5) = CByte(getHolidayID(Mid(strData5, 4, 3), "3"))
 
                 .byteTSIndex(2) = CByte(Mid(strData5, 7, 3))
                 .byteHTSIndex(6) = CByte(getHolidayID(Mid(strData5, 7, 3), "1"))
-                .byteHTSIndex(7) = CByte(getHolidayID(Mid(strData5, 7, 3), "1"))
-                .byteHTSIndex(8) = CByte(getHolidayID(Mid(strData5, 7, 3), "1"))
+                .byteHTSIndex(7) = CByte(getHolidayID(Mid(strData5, 7, 3), "2"))
+                .byteHTSIndex(8) = CByte(getHolidayID(Mid(strData5, 7, 3), "3"))
 
                 .byteTSIndex(3) = CByte(Mid(strData5, 10, 3))
                 .byteHTSIndex(9) = CByte(getHolidayID(Mid(strData5, 10, 3), "1"))
-                .byteHTSIndex(10) = CByte(getHolidayID(Mid(strData5, 10, 3), "1"))
-                .byteHTSIndex(11) = CByte(getHolidayID(Mid(strData5, 10, 3), "1"))
+                .byteHTSIndex(10) = CByte(getHolidayID(Mid(strData5, 10, 3), "2"))
+                .byteHTSIndex(11) = CByte(getHolidayID(Mid(strData5, 10, 3), "3"))
 
                 .byteAPBSet = CByte(Trim(ds.Item("IDAntipassbackEnable").ToString))
                 .byteAPBMode = CByte(Trim(ds.Item("IDAntipassbackMode").ToString))

@@ -224,7 +224,7 @@ Partial Module modMakePacket
                         strTempData = strTempData & " FROM Data_Person_Cardholder INNER JOIN"
                         strTempData = strTempData & "       System_Device_Output_Group_List ON Data_Person_Cardholder.IDOutputID = System_Device_Output_Group_List.OutputGroupCode INNER JOIN"
                         strTempData = strTempData & "       System_Device ON System_Device_Output_Group_List.SystemWorkID = System_Device.SystemWorkID AND System_Device_Output_Group_List.DeviceID = System_Device.DeviceID"
-                        strTempData = strTempData & " WHERE Data_Person_Cardholder.IDRF = N'" & Replace(strData2, "'", "''") & "' AND System_Device.SystemWorkID = N'" & Replace(gSystemWorkID, "'", "''") & "' AND System_Device.DeviceID = N'" & Replace(gDeviceID, "'", "''") & "'"
+                        strTempData = strTempData & " WHERE Data_Person_Cardholder.IDRF = N'" & Replace(strParseCardNoString(j), "'", "''") & "' AND System_Device.SystemWorkID = N'" & Replace(gSystemWorkID, "'", "''") & "' AND System_Device.DeviceID = N'" & Replace(gDeviceID, "'", "''") & "'"
                         strTempData = strTempData & " ORDER BY System_Device_Output_Group_List.SystemWorkID, System_Device_Output_Group_List.DeviceID,System_Device_Output_Group_List.ReaderID"
 
                         Dim objMSRReader1 As OleDb.OleDbDataReader

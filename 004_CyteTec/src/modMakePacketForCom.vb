@@ -171,29 +171,21 @@ Partial Module modMakePacket
 
     'Arm Disarm Setting
     Public Function MakePacketArmDisarmSetting() As Byte()
-        Dim myPacketArmDisarmSetting As New modPacketClass.PacketArmDisarmSetting
-
         Dim arrByte(204) As Byte
         Dim arrTemp() As Byte
         Dim i As Integer
 
-        ' This packet is built from a new local PacketArmDisarmSetting rather than a module field.
-        ' It always sends reader 1, arm status 1, level 1, a delay of 30 (1E 00) and 1 in all 200
-        ' list bytes, whatever the caller has set.
+        ' The packet is built from the module field that MakeRDD3 fills from the reader's settings:
+        ' reader, arm status, level, delay (2 bytes) and the 200 list bytes.
         With myPacketArmDisarmSetting
-            .byteReaderIndex = 1
             arrByte(0) = .byteReaderIndex
-            .byteArmStatus = 1
             arrByte(1) = .byteArmStatus
-            .byteArmLevel = 1
             arrByte(2) = .byteArmLevel
-            .ushortArmDelay = 30
             arrTemp = BitConverter.GetBytes(.ushortArmDelay)
             arrByte(3) = arrTemp(0)
             arrByte(4) = arrTemp(1)
 
             For i = 0 To 199
-                .byteGlobalControllerNoAndReaderNo(i) = 1
                 arrByte(5 + i) = .byteGlobalControllerNoAndReaderNo(i)
             Next i
         End With
@@ -214,17 +206,11 @@ Partial Module modMakePacket
     End Function
 
     Public Function MakePacketControllerInfoSetting() As Byte()
-        Dim myPacketControllerInfoSetting As New modPacketClass.PacketControllerInfoSetting
-
         Dim arrByte(1) As Byte
 
-        ' This is built from a new local object and always sends the same two bytes, &HFE then 0.
+        ' Built from the module field that MakeCTR0 fills: &HFE, then the device's event overwrite flag.
         With myPacketControllerInfoSetting
-            .byteEventAliveFlag = &HFE
-
             arrByte(0) = .byteEventAliveFlag
-
-            .byteEventOverwriteFlag = 0
 
             arrByte(1) = .byteEventOverwriteFlag
         End With
