@@ -23,6 +23,19 @@ Partial Public Class frmDNXFWDN
         DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Metropolis Dark"
         AddHandler ComboBoxEdit1.SelectedIndexChanged, AddressOf ComboBoxEdit1_SelectedIndexChanged
         LoadgvControllerCaption()
+        ListDataSource = New System.Collections.ArrayList
+        ListDataSourceExtBoard = New System.Collections.ArrayList
+        mtController = New DataTable
+        mtExtensionBoard = New DataTable
+        SetDataTableController(mtController)
+        SetDataTableExtensionBoard(mtExtensionBoard)
+        msController = New DataSet
+        msController.Tables.Add(mtController)
+        msController.Tables.Add(mtExtensionBoard)
+        ' The relation name is the grid's detail level; boards may be listed before their controller.
+        msController.Relations.Add("ExtensionBoard", mtController.Columns("MACAddress"), mtExtensionBoard.Columns("MACAddress"), False)
+        setGridDataSource(msController)
+        LoadgvExtensionBoardCaption()
         strSWType = "INTERNAL"
         strSWType = ""
         Me.ComboBoxEdit1.Properties.Items.Add("Sharp Plus")

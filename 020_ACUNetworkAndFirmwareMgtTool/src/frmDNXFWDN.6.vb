@@ -299,9 +299,9 @@ Partial Public Class frmDNXFWDN
                         bExist = False
                         For k As Integer = 0 To mtController.Rows.Count - 1
                             Try
-                                ' Existing rows are matched on DestMacAddress, while added
-                                ' rows store MacAddress.
-                                If mtController.Rows(k)("MacAddress").ToString = ControllerInfo.DestMacAddress Then
+                                ' Existing rows are matched on the controller's MAC, the key
+                                ' the added rows store.
+                                If mtController.Rows(k)("MacAddress").ToString = ControllerInfo.MacAddress Then
                                     ' "" and "v" mean the unit is already listed, so nothing
                                     ' is added.
                                     If ControllerInfo.Modified = "" Or ControllerInfo.Modified = "v" Then
@@ -397,6 +397,25 @@ Partial Public Class frmDNXFWDN
     ''' </summary>
     Private Sub btnIPSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewSetNetworkInfo.Click
         SetNetworkInfo("SNI0")
+    End Sub
+
+    ''' <summary>
+    ''' Asks every controller (or the one at txtIPSearch) for its network info, by GNI0 and by the legacy
+    ''' request. Start_Receive lists the replies and tmrGridShow shows them in the grid.
+    ''' </summary>
+    Private Sub btnSearchDevice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchDevice.Click
+        Dim host As String = If(chkIPSearch.Checked, txtIPSearch.Text.Trim, "255.255.255.255")
+        Dim gni0 As New List(Of Byte)(BitConverter.GetBytes(UDP_PROT_GNI0))
+        gni0.AddRange(Enumerable.Repeat(CByte(&HFF), 18))
+        Dim legacy As Byte() = System.Text.Encoding.ASCII.GetBytes(getDeviceInfo)
+
+        bGetSet = True
+        Try
+            myUDPClient.Send(gni0.ToArray(), gni0.Count, host, server_port)
+            myUDPClient.Send(legacy, legacy.Length, host, server_port)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
     End Sub
 
     Private Sub btnSetProductCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewSetNetMacOem.Click

@@ -21,6 +21,18 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        ' As the editor does, the value selects the item it names, or no item.
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                Dim index As Integer = If(String.IsNullOrEmpty(value), -1, FindStringExact(value))
+                If index <> SelectedIndex Then SelectedIndex = index
+                If index < 0 Then MyBase.Text = value
+            End Set
+        End Property
+
         Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
             RaiseEvent SelectedValueChanged(Me, e)

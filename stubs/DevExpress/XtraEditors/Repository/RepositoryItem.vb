@@ -16,7 +16,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 
-        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        Public Overridable Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
     End Class
 End Namespace

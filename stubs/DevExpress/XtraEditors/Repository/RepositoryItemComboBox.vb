@@ -12,5 +12,10 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property Buttons As New DevExpress.XtraEditors.Controls.EditorButtonCollection
         Public ReadOnly Property AppearanceDropDown As New DevExpress.Utils.AppearanceObject
         Public Property TextEditStyle As DevExpress.XtraEditors.Controls.TextEditStyles
+
+        ' The designer gives the value before the items: once both are in, the value selects its item.
+        Public Overrides Sub EndInit()
+            Owner.Text = Owner.Text
+        End Sub
     End Class
 End Namespace
