@@ -484,6 +484,9 @@ Namespace SqlServer
             Dim sql As New List(Of String)
             Dim positional As Integer = 0
             Dim ddl As Boolean = False
+            Dim dml As Boolean = False
+            Dim dates As New List(Of HashSet(Of Integer))
+            SyncLock _connection
             Try
                 Dim translator As Translator = SqlServer.Database.TranslatorFor(_connection.Sqlite)
                 Dim current As String = _connection.Database
@@ -496,7 +499,9 @@ Namespace SqlServer
                         End If
                     Next
                     ddl = ddl OrElse statement(0).Is_("CREATE", "ALTER", "DROP")
+                    dml = dml OrElse statement(0).Is_("INSERT", "UPDATE", "DELETE")
                     sql.Add(translator.Translate(statement))
+                    If statement(0).Is_("SELECT") Then dates.Add(translator.DateColumns)
                 Next
                 If sql.Count = 0 Then Return results
                 Using cmd As New SqliteCommand(String.Join(";" & vbLf, sql), _connection.Sqlite)
@@ -505,18 +510,27 @@ Namespace SqlServer
                         Dim name As String = If(positional > 0, "@p" & (i + 1), "@" & p.ParameterName.TrimStart("@"c, ":"c))
                         cmd.Parameters.Add(New SqliteParameter(name, ToSqlite(p.Value)))
                     Next
+                    ' rows changed: SQLite's count leaves out those of triggers (a view's DELETE), so the total is compared
+                    Dim changed As Long = If(dml, TotalChanges(), 0)
                     Using r As SqliteDataReader = cmd.ExecuteReader()
                         Do
-                            If r.FieldCount > 0 Then results.Add(ResultSet.Load(r))
+                            If r.FieldCount > 0 Then results.Add(ResultSet.Load(r, If(results.Count < dates.Count, dates(results.Count), Nothing)))
                         Loop While r.NextResult()
-                        records = r.RecordsAffected
                     End Using
+                    records = If(dml, CInt(TotalChanges() - changed), -1)
                 End Using
                 If ddl Then SqlServer.Database.Forget()
             Catch ex As SqliteException
                 Throw _connection.Failure(ex.Message.Replace("SQLite error" & vbLf, "").Replace(vbLf, " "), ex)
             End Try
+            End SyncLock
             Return results
+        End Function
+
+        Private Function TotalChanges() As Long
+            Using cmd As New SqliteCommand("SELECT total_changes()", _connection.Sqlite)
+                Return CLng(cmd.ExecuteScalar())
+            End Using
         End Function
 
     End Class
@@ -528,13 +542,15 @@ Namespace SqlServer
         Public Types As Type()
         Public ReadOnly Rows As New List(Of Object())
 
-        Public Shared Function Load(ByVal r As SqliteDataReader) As ResultSet
+        ''' <summary>Reads a result; dates are the columns that a CONVERT or CAST makes dates (text in SQLite).</summary>
+        Public Shared Function Load(ByVal r As SqliteDataReader, ByVal dates As HashSet(Of Integer)) As ResultSet
             Dim n As Integer = r.FieldCount
             Dim rs As New ResultSet With {.Names = New String(n - 1) {}, .Declared = New String(n - 1) {}, .Types = New Type(n - 1) {}}
             Dim fits(n - 1) As Boolean
             For i As Integer = 0 To n - 1
                 rs.Names(i) = r.GetName(i)
                 rs.Declared(i) = DeclaredType(r, i)
+                If String.IsNullOrEmpty(rs.Declared(i)) AndAlso dates IsNot Nothing AndAlso dates.Contains(i) Then rs.Declared(i) = "datetime"
                 rs.Types(i) = TypeOfDeclared(rs.Declared(i))
                 fits(i) = True
             Next

@@ -200,15 +200,110 @@ Namespace SqlServer
             Return result
         End Function
 
+        ''' <summary>Columns of the last query translated that CONVERT or CAST to a date (SQLite gives them as text).</summary>
+        Public DateColumns As New HashSet(Of Integer)
+
         ''' <summary>The statement as SQLite text.</summary>
         Public Function Translate(ByVal statement As List(Of Token)) As String
             Dim t As New List(Of Token)(statement)
             Names(t)
+            DateColumns = DateItems(t)
+            Dim view As String = ViewTriggers(t)
             Functions(t)
             Top(t)
             Concatenation(t)
             If t.Count > 1 AndAlso t(0).Is_("CREATE", "ALTER") Then Definition(t)
-            Return Join(t)
+            Return Join(t) & view
+        End Function
+
+        Private Shared ReadOnly DateTypes As String() = {"datetime", "smalldatetime", "date", "datetime2"}
+
+        ''' <summary>The positions in the SELECT list of CONVERT(date type, ...) and CAST(... AS date type); none when it holds *.</summary>
+        Private Shared Function DateItems(ByVal t As List(Of Token)) As HashSet(Of Integer)
+            Dim found As New HashSet(Of Integer)
+            If t.Count = 0 OrElse Not t(0).Is_("SELECT") Then Return found
+            Dim start As Integer = 1
+            While start < t.Count AndAlso t(start).Is_("DISTINCT", "ALL")
+                start += 1
+            End While
+            If start < t.Count AndAlso t(start).Is_("TOP") Then
+                start += 1
+                If start < t.Count AndAlso t(start).Is_("(") Then start = Matching(t, start)
+                start += 1
+                If start < t.Count AndAlso t(start).Is_("PERCENT") Then start += 1
+            End If
+            Dim item As Integer = 0
+            Dim depth As Integer = 0
+            For j As Integer = start To t.Count
+                Dim k As Token = If(j < t.Count, t(j), New Token(TokenKind.Word, "FROM"))
+                If k.Is_("(") Then depth += 1
+                If k.Is_(")") Then depth -= 1
+                If depth <> 0 Then Continue For
+                If k.Is_("*") AndAlso (j = start OrElse t(j - 1).Is_(",", ".")) Then Return New HashSet(Of Integer)
+                If k.Is_(",", "FROM") Then
+                    If start + 2 < j AndAlso t(start + 1).Is_("(") Then
+                        Dim typeName As String = ""
+                        If t(start).Is_("CONVERT") Then typeName = t(start + 2).Text
+                        If t(start).Is_("CAST") Then
+                            Dim close As Integer = Matching(t, start + 1)
+                            If close - 1 > start AndAlso t(close - 2).Is_("AS") Then typeName = t(close - 1).Text
+                        End If
+                        If DateTypes.Contains(typeName.ToLowerInvariant()) OrElse t(start).Is_("DATEADD", "GETDATE") Then found.Add(item)
+                    End If
+                    If k.Is_("FROM") Then Exit For
+                    item += 1
+                    start = j + 1
+                End If
+            Next
+            Return found
+        End Function
+
+        '''
+        ''' A view over one table takes DELETE, UPDATE and INSERT in SQL Server; SQLite needs INSTEAD OF triggers for
+        ''' that. They are made for CREATE VIEW v AS SELECT columns FROM table [WHERE ...]; else none.
+        '''
+        Private Shared Function ViewTriggers(ByVal t As List(Of Token)) As String
+            If t.Count < 6 OrElse Not t(0).Is_("CREATE") OrElse Not t(1).Is_("VIEW") OrElse Not t(3).Is_("AS") OrElse Not t(4).Is_("SELECT") Then Return ""
+            Dim view As String = t(2).Text
+            Dim from As Integer = t.FindIndex(Function(k) k.Is_("FROM"))
+            If from < 0 OrElse from + 1 >= t.Count Then Return ""
+            If from + 2 < t.Count AndAlso Not t(from + 2).Is_("WHERE") Then Return ""
+            If t.Skip(from).Any(Function(k) k.Is_("JOIN", "GROUP", "UNION", "(", ",")) Then Return ""
+            Dim table As String = t(from + 1).Text
+            Dim columns As New List(Of String)
+            Dim names As New List(Of String)
+            Dim item As New List(Of Token)
+            For j As Integer = 5 To from
+                If j < from AndAlso Not t(j).Is_(",") Then
+                    item.Add(t(j))
+                    Continue For
+                End If
+                ' column | table.column, with an alias or none
+                Dim alias_ As String = Nothing
+                If item.Count >= 2 AndAlso item(item.Count - 2).Is_("AS") Then
+                    alias_ = item(item.Count - 1).Text
+                    item.RemoveRange(item.Count - 2, 2)
+                End If
+                If item.Count = 3 AndAlso item(1).Is_(".") Then item.RemoveRange(0, 2)
+                If item.Count = 2 AndAlso alias_ Is Nothing Then
+                    alias_ = item(1).Text
+                    item.RemoveAt(1)
+                End If
+                If item.Count <> 1 OrElse (item(0).Kind <> TokenKind.Word AndAlso item(0).Kind <> TokenKind.Quoted) OrElse item(0).Is_("DISTINCT", "TOP", "*") Then Return ""
+                columns.Add(Q(item(0).Text))
+                names.Add(Q(If(alias_, item(0).Text)))
+                item.Clear()
+            Next
+            Dim match As String = String.Join(" AND ", columns.Select(Function(c, i) c & " IS OLD." & names(i)))
+            Return ";" & vbLf & "CREATE TRIGGER " & Q(view & "_delete") & " INSTEAD OF DELETE ON " & Q(view) & " BEGIN DELETE FROM " & Q(table) & " WHERE " & match & "; END;" & vbLf &
+                "CREATE TRIGGER " & Q(view & "_update") & " INSTEAD OF UPDATE ON " & Q(view) & " BEGIN UPDATE " & Q(table) & " SET " &
+                String.Join(", ", columns.Select(Function(c, i) c & " = NEW." & names(i))) & " WHERE " & match & "; END;" & vbLf &
+                "CREATE TRIGGER " & Q(view & "_insert") & " INSTEAD OF INSERT ON " & Q(view) & " BEGIN INSERT INTO " & Q(table) & " (" & String.Join(", ", columns) &
+                ") VALUES (" & String.Join(", ", names.Select(Function(n) "NEW." & n)) & "); END"
+        End Function
+
+        Private Shared Function Q(ByVal name As String) As String
+            Return """" & name.Replace("""", """""") & """"
         End Function
 
         Public Shared Function Join(ByVal t As List(Of Token)) As String
