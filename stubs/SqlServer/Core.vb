@@ -520,8 +520,10 @@ Namespace SqlServer
                     records = If(dml, CInt(TotalChanges() - changed), -1)
                 End Using
                 If ddl Then SqlServer.Database.Forget()
-            Catch ex As SqliteException
-                Throw _connection.Failure(ex.Message.Replace("SQLite error" & vbLf, "").Replace(vbLf, " "), ex)
+            Catch ex As Exception When Not TypeOf ex Is DbException OrElse TypeOf ex Is SqliteException
+                Dim message As String = ex.Message
+                If message.StartsWith("SQLite error") Then message = message.Substring(12).Trim()
+                Throw _connection.Failure(message.Replace(vbCr, "").Replace(vbLf, " "), ex)
             End Try
             End SyncLock
             Return results

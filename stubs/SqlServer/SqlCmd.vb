@@ -37,6 +37,12 @@ Namespace SqlServer
             End If
             Dim failed As Integer = 0
             For Each file_ As String In inputs
+                If Not File.Exists(file_) Then
+                    Console.Error.WriteLine("Sqlcmd: '" & file_ & "': Invalid filename.")
+                    Return 1
+                End If
+            Next
+            For Each file_ As String In inputs
                 failed += SqlServer.Database.RunScript(database, File.ReadAllText(file_), Console.Error)
             Next
             If query IsNot Nothing AndAlso Not SqlServer.Database.Exists(database) Then
