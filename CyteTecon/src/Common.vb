@@ -22,13 +22,6 @@ Public Module Common
     Public gSIIntegDatabaseName As String = ""
 
     ''' <summary>
-    ''' The settings are read from Setup.xml when a program first uses them.
-    ''' </summary>
-    Sub New()
-        LoadSetupXml()
-    End Sub
-
-    ''' <summary>
     ''' Reads Setup.xml from the startup path: the language file name, the database (server, name,
     ''' login, password, by position) and the skin.
     ''' </summary>

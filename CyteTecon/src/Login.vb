@@ -7,6 +7,10 @@ Public Class Login
     Private msg0001 As String
 
     Private Sub Login_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' The settings are read from Setup.xml once, at the program's first login.
+        If gLanguage = "" Then
+            LoadSetupXml()
+        End If
         LoadLanguageXml(gLanguage)
     End Sub
 
