@@ -26,11 +26,13 @@ Partial Public Class SyriTec
 
     Dim msgUserPermissionDeny As String
     Dim msgAdminPermissionDeny As String
+    Dim msg0801 As String
+    Dim msg0901 As String
 
     Dim itm1001 As String
 
 
-    Private Sub SyriTec_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SyriTec_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         DevExpress.UserSkins.BonusSkins.Register()
         Me.Text = "Management Tools :: VantagePoint"
@@ -80,11 +82,11 @@ Partial Public Class SyriTec
 
     End Sub
 
-    Private Sub SyriTec_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub SyriTec_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
     End Sub
 
-    Private Sub SyriTec_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SyriTec_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         ShowUserAccountList()
         ShowEventOption()
@@ -385,7 +387,7 @@ Partial Public Class SyriTec
             strSql += " LastUpdateLoginID = N'" & SqlText(Common.gLoginID) & "',"
             strSql += " LastUpdateIP = N'192.0.0.1'"
 
-            strSql += " WHERE UserID = N'" & SqlText(strUserID) & "'"
+            strSql += " WHERE UserID = N'" & SqlText(m_UserID) & "'"
         End If
 
         DatabaseHelper.cmdExcuteNonQuery(strSql)

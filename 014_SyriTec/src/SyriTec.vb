@@ -191,6 +191,7 @@ Partial Public Class SyriTec
         LoadUserCompanyList()
         'Add items in User access right list
         LoadUserAccessRightList()
+        LoadSoundTypeItemList()
 
     End Sub
 
@@ -388,10 +389,7 @@ Partial Public Class SyriTec
 
 #Region "Form Events"
 
-    ''' <summary>
-    ''' This handler has no Handles clause, so it runs only when attached with AddHandler.
-    ''' </summary>
-    Private Sub SyriTec_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub SyriTec_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The source name is the title caption read from the language file, so the logged name
         ' follows the loaded language.
         LogManagement.SaveConnectionLog(Common.gLoginID, lbManagementToolTitle.Text, "Logout", "")

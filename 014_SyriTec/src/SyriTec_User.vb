@@ -18,15 +18,22 @@ Partial Public Class SyriTec
     Private itm0110 As String
     Private itm0111 As String
     Private itm1002 As String
+    Private itm0201 As String
+    Private itm0202 As String
+    Private itmAll As String
+    Private cit0013 As String
+    Private cit0014 As String
 
     Private itmse00 As String
     Private itmse01 As String
     Private itmse02 As String
     Private itmse70 As String
+    Private itmse50, itmse51, itmse52, itmse53, itmse54, itmse55, itmse56 As String
 
-    Private itmre() As String
-    Private itmie4() As String
-    Private grdUserCol() As String
+    Private itmre(49) As String
+    Private itmie4(7) As String
+    Private itmie2(1) As String
+    Private grdUserCol(5) As String
 
 #Region " -- User Account "
 
@@ -351,8 +358,8 @@ Partial Public Class SyriTec
             gvEventNotiOption.Columns.Item(2).FieldName = "EventName"
             gvEventNotiOption.Columns.Item(3).FieldName = "EventMonitoring"
             gvEventNotiOption.Columns.Item(4).FieldName = "EventSave"
-            gvEventNotiOption.Columns.Item(5).FieldName = "AlarmSound"
-            gvEventNotiOption.Columns.Item(6).FieldName = "NotificationDisplay"
+            gvEventNotiOption.Columns.Item(5).FieldName = "NotificationDisplay"
+            gvEventNotiOption.Columns.Item(6).FieldName = "AlarmSound"
             gvEventNotiOption.Columns.Item(7).FieldName = "SoundType"
 
             gvEventNotiOption.RefreshData()
