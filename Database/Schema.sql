@@ -582,3 +582,100 @@ CREATE TABLE Input_Relation_Output_Device_Log (
     Confirmed nvarchar(100) NULL
 )
 GO
+
+-- 014_SyriTec (management tools): the event-notification options (one row per reader, input and system event,
+-- monitored and saved, no notification and no sound), the area/floor of inputs and outputs, companies and access rights
+
+CREATE TABLE App_EventOption (
+    EvtType nvarchar(10) NOT NULL,
+    EvtStatus nvarchar(10) NOT NULL,
+    EvtMonitoring nvarchar(1) NULL,
+    EvtSave nvarchar(1) NULL,
+    EvtNoti nvarchar(1) NULL,
+    EvtSound nvarchar(1) NULL,
+    EvtSoundType nvarchar(1) NULL
+)
+GO
+
+INSERT INTO App_EventOption (EvtType, EvtStatus, EvtMonitoring, EvtSave, EvtNoti, EvtSound, EvtSoundType) VALUES
+(N'0', N'00', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'01', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'02', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'03', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'04', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'05', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'06', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'07', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'08', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'09', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'10', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'11', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'12', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'13', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'14', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'15', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'16', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'17', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'18', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'19', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'20', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'21', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'22', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'23', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'24', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'25', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'26', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'27', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'28', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'29', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'30', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'31', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'32', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'33', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'34', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'35', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'36', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'37', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'38', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'39', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'40', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'41', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'42', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'48', N'1', N'1', N'0', N'0', N'N'),
+(N'0', N'49', N'1', N'1', N'0', N'0', N'N'),
+(N'1', N'00', N'1', N'1', N'0', N'0', N'N'),
+(N'1', N'01', N'1', N'1', N'0', N'0', N'N'),
+(N'1', N'02', N'1', N'1', N'0', N'0', N'N'),
+(N'1', N'03', N'1', N'1', N'0', N'0', N'N'),
+(N'1', N'04', N'1', N'1', N'0', N'0', N'N'),
+(N'1', N'05', N'1', N'1', N'0', N'0', N'N'),
+(N'1', N'06', N'1', N'1', N'0', N'0', N'N'),
+(N'1', N'07', N'1', N'1', N'0', N'0', N'N'),
+(N'3', N'00', N'1', N'1', N'0', N'0', N'N'),
+(N'3', N'01', N'1', N'1', N'0', N'0', N'N'),
+(N'3', N'02', N'1', N'1', N'0', N'0', N'N'),
+(N'3', N'70', N'1', N'1', N'0', N'0', N'N')
+GO
+
+ALTER TABLE System_Device_Door ADD DoorEnable nvarchar(1) NULL
+GO
+ALTER TABLE System_Device_Input ADD InputEnable nvarchar(1) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputLocationArea nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputLocationFloor nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputEnable nvarchar(1) NULL
+GO
+
+CREATE TABLE Data_Company (
+    CompanyID nvarchar(100) NOT NULL,
+    CompanyName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_AccessRight_Master (
+    AccessRightID nvarchar(100) NOT NULL,
+    AccessRightName nvarchar(100) NULL
+)
+GO

@@ -86,6 +86,13 @@ Public Module CommonFunctions
     End Function
 
     ''' <summary>
+    ''' True when the user is an administrator (Security_User_Master.UserAdmin "1", user type Administrator).
+    ''' </summary>
+    Public Function CheckUserAdministrator(ByVal strLoginID As String) As Boolean
+        Return getFieldValue("UserAdmin", "Security_User_Master", "UserID", strLoginID) = "1"
+    End Function
+
+    ''' <summary>
     ''' This PC's first IPv4 address ("127.0.0.1" when it has none).
     ''' </summary>
     Public Function getLocalIPAddress() As String
