@@ -10,7 +10,7 @@ Partial Public Class CalvaLix
 
     Dim datEventQueryDate As String
     Dim EventMonitoringList As ArrayList
-    Dim blnFirstEventStatus As Boolean
+    Dim blnFirstEventStatus As Boolean = True
     Dim PauseEventMonitoring As Boolean
 
     Private LastIndex As Integer
@@ -18,7 +18,9 @@ Partial Public Class CalvaLix
     Private AlarmWarning As NotificationScr
 
     Dim msg0901, msg0904 As String
-    Dim grdColEventStatus() As String
+    Dim msg0001, msg0002, msg0202, msg0902, msg0903, msg0905, msgUserPermissionDeny As String
+    Dim itm0100, itm0101, itm0110, itm0111, itm1003, itm3001, itm3002, itmucom0, itmucim0, itmucim1, itmucim2 As String
+    Dim grdColEventStatus(20) As String
 
     ''' <summary>
     ''' Layouts are saved only when a grid has rows, so an empty grid never overwrites a saved file.

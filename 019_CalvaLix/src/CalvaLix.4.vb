@@ -47,8 +47,8 @@ Partial Public Class CalvaLix
 
     Private mDeviceCount As Integer
 
-    Private grdColCommunicationStatus() As String
-    Private grdColDoorStatus() As String
+    Private grdColCommunicationStatus(9) As String
+    Private grdColDoorStatus(6) As String
 
 #End Region
 

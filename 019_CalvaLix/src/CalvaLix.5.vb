@@ -299,7 +299,7 @@ Partial Public Class CalvaLix
                         View.Columns("DoorArmStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
                 End Select
 
-                If _DoorRelayStatusColor = itm0201 And _
+                If _DoorArmStatusColor = itm0201 And _
                     Not (_DoorContactStatusColor = itm0150) And _
                     Not (_DoorRelayStatusColor = itm0160) Then
                     View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor

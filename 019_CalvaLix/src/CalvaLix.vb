@@ -132,6 +132,7 @@ Partial Class CalvaLix
 
                 ElseIf dttLanguage.TableName = "MonitoringMessage" Then
                     msg0001 = dtrLanguage("msg0001").ToString.Trim
+                    msg0002 = dtrLanguage("msg0002").ToString.Trim
                 ElseIf dttLanguage.TableName = "commonMessage" Then
                     msgUserPermissionDeny = dtrLanguage("msgUserPermissionDeny").ToString.Trim
                     msg0901 = dtrLanguage("msg0901").ToString.Trim
@@ -169,7 +170,7 @@ Partial Class CalvaLix
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub CalvaLix_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub CalvaLix_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SaveGridLayout()
         ' The logout entry uses the localized title text, the same value as the Login entry.
         CyteTecon.LogManagement.SaveConnectionLog(CyteTecon.Common.gLoginID, Me.lbViewTitle.Text, "Logout", "")
@@ -177,7 +178,7 @@ Partial Class CalvaLix
         CyteTecon.DatabaseHelper.DisconnectDatabase()
     End Sub
 
-    Private Sub CalvaLix_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CalvaLix_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' Bonus skins are registered before the form shows, so a skin from that set can be applied
         ' to it.
@@ -229,7 +230,7 @@ Partial Class CalvaLix
         ' The timers start only after the query stamp is set and the door list is first shown.
         Me.tmrEventStatus.Enabled = True
         Me.tmrCommAndDeviceStatus.Enabled = True
-        Me.tmrEventStatus.Enabled = True
+        Me.tmrViewEventMngt.Enabled = True
         Me.WindowState = FormWindowState.Maximized
 
         ' The Login entry is written only after the permission check passes. It uses the localized

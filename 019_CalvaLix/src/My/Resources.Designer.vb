@@ -1,0 +1,24 @@
+' My.Resources of the event monitor: the placeholder picture shown for a person without a photo.
+Namespace My.Resources
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("CalvaLix.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property PersonPic() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("PersonPic"), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
