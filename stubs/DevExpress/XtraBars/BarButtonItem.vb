@@ -1,6 +1,9 @@
-' Stands in for DevExpress.XtraBars.BarButtonItem: the forms declare it and set nothing on it.
+' Stands in for DevExpress.XtraBars.BarButtonItem: a bar item (see BarItem).
 Namespace DevExpress.XtraBars
     Public Class BarButtonItem
-        Inherits System.ComponentModel.Component
+        Inherits BarItem
+
+        Public Property ButtonStyle As BarButtonStyle
+        Public Property GroupIndex As Integer
     End Class
 End Namespace

@@ -1,6 +1,11 @@
-' Stands in for DevExpress.XtraBars.BarStaticItem: the forms declare it and set nothing on it.
+' Stands in for DevExpress.XtraBars.BarStaticItem: a bar item (see BarItem).
 Namespace DevExpress.XtraBars
     Public Class BarStaticItem
-        Inherits System.ComponentModel.Component
+        Inherits BarItem
+
+        Public Property AutoSize As BarStaticItemSize
+        Public Property TextAlignment As StringAlignment
+        Public Property RightIndent As Integer
+        Public Property Width As Integer
     End Class
 End Namespace

@@ -1,6 +1,10 @@
-' Stands in for DevExpress.XtraBars.BarSubItem: the forms declare it and set nothing on it.
+' Stands in for DevExpress.XtraBars.BarSubItem: a bar item (see BarItem).
 Namespace DevExpress.XtraBars
     Public Class BarSubItem
-        Inherits System.ComponentModel.Component
+        Inherits BarItem
+
+        Public ReadOnly Property LinksPersistInfo As New List(Of LinkPersistInfo)
+        Public Property MenuBarWidth As Integer
+        Public Property PaintStyle As BarItemPaintStyle
     End Class
 End Namespace

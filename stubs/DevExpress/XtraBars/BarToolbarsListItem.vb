@@ -1,6 +1,6 @@
-' Stands in for DevExpress.XtraBars.BarToolbarsListItem: the forms declare it and set nothing on it.
+' Stands in for DevExpress.XtraBars.BarToolbarsListItem: a bar item (see BarItem).
 Namespace DevExpress.XtraBars
     Public Class BarToolbarsListItem
-        Inherits System.ComponentModel.Component
+        Inherits BarItem
     End Class
 End Namespace
