@@ -4,10 +4,12 @@ Namespace DevExpress.XtraEditors
         Inherits System.Windows.Forms.CheckBox
 
         Public Sub New()
-            Appearance = System.Windows.Forms.Appearance.Button
+            MyBase.Appearance = System.Windows.Forms.Appearance.Button
             TextAlign = ContentAlignment.MiddleCenter
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub
 
+        Public Shadows ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public Property StyleController As Object
     End Class
 End Namespace

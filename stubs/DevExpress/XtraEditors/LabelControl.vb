@@ -1,6 +1,13 @@
-' Stands in for DevExpress.XtraEditors.LabelControl: a Windows Forms label.
+' Stands in for DevExpress.XtraEditors.LabelControl: a Windows Forms label showing its Appearance's font and colours.
 Namespace DevExpress.XtraEditors
     Public Class LabelControl
         Inherits System.Windows.Forms.Label
+
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+        End Sub
+
+        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        Public Property StyleController As Object
     End Class
 End Namespace

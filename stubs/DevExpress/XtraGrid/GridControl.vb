@@ -36,6 +36,7 @@ Namespace DevExpress.XtraGrid
             AddHandler masterSource.CurrentChanged, Sub(s As Object, e As EventArgs) ShowDetail()
         End Sub
 
+        Public Property MenuManager As Object
         Public ReadOnly Property LevelTree As New GridLevelNode
         Public ReadOnly Property ViewCollection As New ViewRepositoryCollection
 
@@ -57,6 +58,7 @@ Namespace DevExpress.XtraGrid
             Set(ByVal value As Object)
                 _dataSource = value
                 masterSource.DataSource = value
+                ShowRows()
                 ShowDetail()
             End Set
         End Property
@@ -102,7 +104,40 @@ Namespace DevExpress.XtraGrid
             Next
         End Sub
 
+        Public Sub RefreshDataSource()
+            RefreshView(_mainView)
+        End Sub
+
+        ' Shows the rows in the order of the main view's sorted columns: a table through its view's sort, a list through a sorted copy.
+        Private Sub ShowRows()
+            Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
+            If view Is Nothing Then Return
+            Dim sorted As List(Of Columns.GridColumn) = view.SortedColumns()
+            If sorted.Count = 0 Then Return
+            Dim list As IList = TryCast(_dataSource, IList)
+            If list Is Nothing OrElse TypeOf _dataSource Is System.ComponentModel.IBindingList Then
+                If masterSource.SupportsSorting Then masterSource.Sort = String.Join(",", sorted.Select(Function(c) c.FieldName & If(c.SortOrder = DevExpress.Data.ColumnSortOrder.Descending, " DESC", " ASC")))
+                Return
+            End If
+            Dim fields As System.ComponentModel.PropertyDescriptorCollection = ListBindingHelper.GetListItemProperties(list)
+            Dim rows As IEnumerable(Of Object) = list.Cast(Of Object)()
+            Dim ordered As IOrderedEnumerable(Of Object) = Nothing
+            For Each column As Columns.GridColumn In sorted
+                Dim field As System.ComponentModel.PropertyDescriptor = fields.Find(column.FieldName, True)
+                If field Is Nothing Then Continue For
+                Dim key As Func(Of Object, Object) = Function(row) field.GetValue(row)
+                Dim descending As Boolean = (column.SortOrder = DevExpress.Data.ColumnSortOrder.Descending)
+                If ordered Is Nothing Then
+                    ordered = If(descending, rows.OrderByDescending(key, Comparer(Of Object).Default), rows.OrderBy(key, Comparer(Of Object).Default))
+                Else
+                    ordered = If(descending, ordered.ThenByDescending(key, Comparer(Of Object).Default), ordered.ThenBy(key, Comparer(Of Object).Default))
+                End If
+            Next
+            If ordered IsNot Nothing Then masterSource.DataSource = New ArrayList(ordered.ToArray())
+        End Sub
+
         Friend Sub RefreshView(ByVal view As Views.Base.BaseView)
+            If view Is _mainView Then ShowRows()
             Dim source As BindingSource = SourceOf(view)
             If source IsNot Nothing AndAlso Not TypeOf source.List Is System.ComponentModel.IBindingList Then source.ResetBindings(False)
             If view Is _mainView Then ShowDetail()
@@ -139,8 +174,14 @@ Namespace DevExpress.XtraGrid
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
             Dim view As Views.Grid.GridView = TryCast(If(sender Is masterGrid, _mainView, detailView), Views.Grid.GridView)
             If view Is Nothing OrElse e.RowIndex < 0 Then Return
-            Dim color As Color = view.RowForeColor(e.RowIndex)
-            If Not color.IsEmpty AndAlso color.A > 0 Then e.CellStyle.ForeColor = color
+            Dim row As DevExpress.Utils.AppearanceObject = view.RowAppearance(e.RowIndex)
+            Dim cell As Columns.GridColumn = view.Columns(DirectCast(sender, DataGridView).Columns(e.ColumnIndex).DataPropertyName)
+            If cell IsNot Nothing Then
+                If Not cell.AppearanceCell.ForeColor.IsEmpty AndAlso cell.AppearanceCell.ForeColor.A > 0 Then e.CellStyle.ForeColor = cell.AppearanceCell.ForeColor
+                If Not cell.AppearanceCell.BackColor.IsEmpty AndAlso cell.AppearanceCell.BackColor.A > 0 Then e.CellStyle.BackColor = cell.AppearanceCell.BackColor
+            End If
+            If Not row.ForeColor.IsEmpty AndAlso row.ForeColor.A > 0 Then e.CellStyle.ForeColor = row.ForeColor
+            If Not row.BackColor.IsEmpty AndAlso row.BackColor.A > 0 Then e.CellStyle.BackColor = row.BackColor
         End Sub
     End Class
 End Namespace

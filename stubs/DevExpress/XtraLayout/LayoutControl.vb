@@ -10,6 +10,7 @@ Namespace DevExpress.XtraLayout
         End Sub
 
         Public Property Root As LayoutControlGroup
+        Public ReadOnly Property OptionsCustomizationForm As New OptionsCustomizationForm
 
         ' The controls already sit where the designer sized them.
         Public Sub BestFit()

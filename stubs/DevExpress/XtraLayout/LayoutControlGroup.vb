@@ -33,6 +33,22 @@ Namespace DevExpress.XtraLayout
             Next
         End Sub
 
+        ' Hiding a group hides the controls of its items.
+        Protected Overrides Sub OnVisibilityChanged()
+            ShowItems(Items, Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
+        End Sub
+
+        Private Shared Sub ShowItems(ByVal items As IEnumerable(Of BaseLayoutItem), ByVal visible As Boolean)
+            For Each item As BaseLayoutItem In items
+                Dim shown As Boolean = visible AndAlso item.Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+                If TypeOf item Is LayoutControlItem AndAlso DirectCast(item, LayoutControlItem).Control IsNot Nothing Then
+                    DirectCast(item, LayoutControlItem).Control.Visible = shown
+                ElseIf TypeOf item Is LayoutControlGroup Then
+                    ShowItems(DirectCast(item, LayoutControlGroup).Items, shown)
+                End If
+            Next
+        End Sub
+
         ' The controls keep the places the designer gave them, so there is no layout to hold back.
         Public Sub BeginUpdate()
         End Sub

@@ -20,6 +20,15 @@ Namespace DevExpress.XtraLayout
             End Set
         End Property
 
+        Public Property SelectedTabPageIndex As Integer
+            Get
+                Return TabPages.IndexOf(_selectedTabPage)
+            End Get
+            Set(ByVal value As Integer)
+                SelectedTabPage = TryCast(TabPages(value), LayoutControlGroup)
+            End Set
+        End Property
+
         Public Shadows Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 

@@ -7,9 +7,11 @@ Namespace DevExpress.XtraGrid.Columns
         Private _visible As Boolean
         Private _visibleIndex As Integer = -1
         Private _width As Integer = 75
+        Private _sortOrder As DevExpress.Data.ColumnSortOrder
 
         Public Property Name As String
         Public Property FieldName As String = ""
+        Public ReadOnly Property AppearanceCell As New DevExpress.Utils.AppearanceObject
         Friend Property View As DevExpress.XtraGrid.Views.Base.BaseView
 
         Public Property Caption As String
@@ -49,6 +51,17 @@ Namespace DevExpress.XtraGrid.Columns
             Set(ByVal value As Integer)
                 _width = value
                 Changed()
+            End Set
+        End Property
+
+        ' Sorting by this column orders the rows the grid shows.
+        Public Property SortOrder As DevExpress.Data.ColumnSortOrder
+            Get
+                Return _sortOrder
+            End Get
+            Set(ByVal value As DevExpress.Data.ColumnSortOrder)
+                _sortOrder = value
+                If View IsNot Nothing Then View.RefreshData()
             End Set
         End Property
 

@@ -18,6 +18,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
         Public Property FocusRectStyle As DrawFocusRectStyle
+        Public ReadOnly Property OptionsLayout As New GridOptionsLayout
+        Public ReadOnly Property SortInfo As New DevExpress.XtraGrid.Columns.GridColumnSortInfoCollection
+        Public Property GroupCount As Integer
+        Public Property FindFilterText As String = ""
+        Public Property ActiveFilterEnabled As Boolean = True
 
         Public ReadOnly Property DataRowCount As Integer
             Get
@@ -102,9 +107,86 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ' The fore colour the RowStyle handlers give a row.
         Friend Function RowForeColor(ByVal rowHandle As Integer) As Color
+            Return RowAppearance(rowHandle).ForeColor
+        End Function
+
+        ' The appearance the RowStyle handlers give a row.
+        Friend Function RowAppearance(ByVal rowHandle As Integer) As DevExpress.Utils.AppearanceObject
             Dim e As New RowStyleEventArgs(rowHandle)
             RaiseEvent RowStyle(Me, e)
-            Return e.Appearance.ForeColor
+            Return e.Appearance
         End Function
+
+        ' A field's value in a row, whether or not a column shows the field.
+        Public Function GetRowCellValue(ByVal rowHandle As Integer, ByVal fieldName As String) As Object
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return Nothing
+            Dim field As System.ComponentModel.PropertyDescriptor = Source.GetItemProperties(Nothing).Find(fieldName, True)
+            If field Is Nothing Then Return Nothing
+            Return field.GetValue(Source(rowHandle))
+        End Function
+
+        Public Sub SetRowCellValue(ByVal rowHandle As Integer, ByVal fieldName As String, ByVal value As Object)
+            SetRowCellValue(rowHandle, New DevExpress.XtraGrid.Columns.GridColumn With {.FieldName = fieldName}, value)
+        End Sub
+
+        ' The sorted columns, in the order they sort.
+        Friend Function SortedColumns() As List(Of DevExpress.XtraGrid.Columns.GridColumn)
+            Dim sorted As New List(Of DevExpress.XtraGrid.Columns.GridColumn)
+            For Each column As DevExpress.XtraGrid.Columns.GridColumn In Columns
+                If column.SortOrder <> DevExpress.Data.ColumnSortOrder.None Then sorted.Add(column)
+            Next
+            Return sorted
+        End Function
+
+        Public Sub BeginDataUpdate()
+            BeginUpdate()
+        End Sub
+
+        Public Sub EndDataUpdate()
+            EndUpdate()
+            RefreshData()
+        End Sub
+
+        ' The stand-in shows no groups and no master rows, so there is nothing to expand.
+        Public Sub ExpandAllGroups()
+        End Sub
+
+        Public Sub ExpandMasterRow(ByVal rowHandle As Integer, ByVal relationIndex As Integer)
+        End Sub
+
+        ' Writes each column's field, caption, visibility, place, width and sort order to an XML file.
+        Public Sub SaveLayoutToXml(ByVal path As String)
+            Dim doc As New System.Xml.XmlDocument
+            Dim root As System.Xml.XmlElement = doc.CreateElement("GridLayout")
+            doc.AppendChild(root)
+            For Each column As DevExpress.XtraGrid.Columns.GridColumn In Columns
+                Dim node As System.Xml.XmlElement = doc.CreateElement("Column")
+                node.SetAttribute("FieldName", column.FieldName)
+                node.SetAttribute("Caption", column.Caption)
+                node.SetAttribute("Visible", column.Visible.ToString())
+                node.SetAttribute("VisibleIndex", column.VisibleIndex.ToString())
+                node.SetAttribute("Width", column.Width.ToString())
+                node.SetAttribute("SortOrder", column.SortOrder.ToString())
+                root.AppendChild(node)
+            Next
+            doc.Save(path)
+        End Sub
+
+        ' Gives the columns the settings a saved layout holds for their fields; a missing file throws.
+        Public Sub RestoreLayoutFromXml(ByVal path As String)
+            Dim doc As New System.Xml.XmlDocument
+            doc.Load(path)
+            BeginUpdate()
+            For Each node As System.Xml.XmlElement In doc.DocumentElement.SelectNodes("Column")
+                Dim column As DevExpress.XtraGrid.Columns.GridColumn = Columns(node.GetAttribute("FieldName"))
+                If column Is Nothing Then Continue For
+                column.Caption = node.GetAttribute("Caption")
+                column.Visible = Boolean.Parse(node.GetAttribute("Visible"))
+                column.VisibleIndex = Integer.Parse(node.GetAttribute("VisibleIndex"))
+                column.Width = Integer.Parse(node.GetAttribute("Width"))
+                column.SortOrder = CType([Enum].Parse(GetType(DevExpress.Data.ColumnSortOrder), node.GetAttribute("SortOrder")), DevExpress.Data.ColumnSortOrder)
+            Next
+            EndUpdate()
+        End Sub
     End Class
 End Namespace

@@ -1,9 +1,11 @@
-' Stands in for the option classes of DevExpress.XtraGrid.Views.Grid.GridView (behaviour, detail, print, selection, view), held only.
+' Stands in for the option classes of DevExpress.XtraGrid.Views.Grid.GridView (behaviour, detail, print, selection, view, layout), held only.
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsBehavior
         Public Property AllowAddRows As DevExpress.Utils.DefaultBoolean
         Public Property AllowDeleteRows As DevExpress.Utils.DefaultBoolean
         Public Property Editable As Boolean = True
+        Public Property KeepFocusedRowOnUpdate As Boolean = True
+        Public Property [ReadOnly] As Boolean
     End Class
 
     Public Class GridOptionsDetail
@@ -25,5 +27,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property AutoCalcPreviewLineCount As Boolean
         Public Property ColumnAutoWidth As Boolean = True
         Public Property ShowGroupPanel As Boolean = True
+        Public Property ShowGroupedColumns As Boolean
+    End Class
+
+    Public Class GridOptionsLayout
+        Public Property StoreAllOptions As Boolean
     End Class
 End Namespace
