@@ -582,3 +582,48 @@ CREATE TABLE Input_Relation_Output_Device_Log (
     Confirmed nvarchar(100) NULL
 )
 GO
+
+-- 019 CalvaLix (event monitor): the columns it reads beside those above, and the expansion board outputs
+
+ALTER TABLE System_Device_Reader ADD ReaderNotification nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Door ADD DoorExit nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Door ADD DoorContact nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Door ADD DoorRelay nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Door ADD DoorEnable nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputLocationArea nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputLocationFloor nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputType nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputEnable nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Input ADD InputEnable nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Input ADD InputNotification nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Input_Exp ADD InputEnable nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Input_Exp ADD InputNotification nvarchar(100) NULL
+GO
+ALTER TABLE Data_Person ADD PersonPhoto image NULL
+GO
+
+CREATE TABLE System_Device_Output_Exp (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL,
+    OutputID nvarchar(100) NULL,
+    OutputName nvarchar(100) NULL,
+    OutputLocationArea nvarchar(100) NULL,
+    OutputLocationFloor nvarchar(100) NULL,
+    OutputType nvarchar(100) NULL,
+    OutputEnable nvarchar(100) NULL
+)
+GO
