@@ -583,8 +583,53 @@ CREATE TABLE Input_Relation_Output_Device_Log (
 )
 GO
 
+-- 019 CalvaLix (event monitor): the columns it reads beside those above, and the expansion board outputs
+
+ALTER TABLE System_Device_Reader ADD ReaderNotification nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Door ADD DoorExit nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Door ADD DoorContact nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Door ADD DoorRelay nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Door ADD DoorEnable nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputLocationArea nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputLocationFloor nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputType nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Output ADD OutputEnable nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Input ADD InputEnable nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Input ADD InputNotification nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Input_Exp ADD InputEnable nvarchar(100) NULL
+GO
+ALTER TABLE System_Device_Input_Exp ADD InputNotification nvarchar(100) NULL
+GO
+ALTER TABLE Data_Person ADD PersonPhoto image NULL
+GO
+
+CREATE TABLE System_Device_Output_Exp (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL,
+    OutputID nvarchar(100) NULL,
+    OutputName nvarchar(100) NULL,
+    OutputLocationArea nvarchar(100) NULL,
+    OutputLocationFloor nvarchar(100) NULL,
+    OutputType nvarchar(100) NULL,
+    OutputEnable nvarchar(100) NULL
+)
+GO
+
 -- 014_SyriTec (management tools): the event-notification options (one row per reader, input and system event,
--- monitored and saved, no notification and no sound), the area/floor of inputs and outputs, companies and access rights
+-- monitored and saved, no notification and no sound), companies and access rights
 
 CREATE TABLE App_EventOption (
     EvtType nvarchar(10) NOT NULL,
@@ -657,28 +702,6 @@ INSERT INTO App_EventOption (EvtType, EvtStatus, EvtMonitoring, EvtSave, EvtNoti
 (N'3', N'70', N'1', N'1', N'0', N'0', N'N')
 GO
 
-ALTER TABLE System_Device_Door ADD DoorEnable nvarchar(1) NULL
-GO
-ALTER TABLE System_Device_Input ADD InputEnable nvarchar(1) NULL
--- 019 CalvaLix (event monitor): the columns it reads beside those above, and the expansion board outputs
-
-ALTER TABLE System_Device_Reader ADD ReaderNotification nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Door ADD DoorExit nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Door ADD DoorContact nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Door ADD DoorRelay nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Door ADD DoorEnable nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Output ADD OutputLocationArea nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Output ADD OutputLocationFloor nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Output ADD OutputEnable nvarchar(1) NULL
-GO
-
 CREATE TABLE Data_Company (
     CompanyID nvarchar(100) NOT NULL,
     CompanyName nvarchar(100) NULL
@@ -688,31 +711,5 @@ GO
 CREATE TABLE Data_AccessRight_Master (
     AccessRightID nvarchar(100) NOT NULL,
     AccessRightName nvarchar(100) NULL
-ALTER TABLE System_Device_Output ADD OutputType nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Output ADD OutputEnable nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Input ADD InputEnable nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Input ADD InputNotification nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Input_Exp ADD InputEnable nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Input_Exp ADD InputNotification nvarchar(100) NULL
-GO
-ALTER TABLE Data_Person ADD PersonPhoto image NULL
-GO
-
-CREATE TABLE System_Device_Output_Exp (
-    SystemWorkID nvarchar(100) NULL,
-    DeviceID nvarchar(100) NULL,
-    ExpBoardType nvarchar(100) NULL,
-    ExpBoardIndex nvarchar(100) NULL,
-    OutputID nvarchar(100) NULL,
-    OutputName nvarchar(100) NULL,
-    OutputLocationArea nvarchar(100) NULL,
-    OutputLocationFloor nvarchar(100) NULL,
-    OutputType nvarchar(100) NULL,
-    OutputEnable nvarchar(100) NULL
 )
 GO
