@@ -11,6 +11,7 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Properties As Repository.RepositoryItemTextEdit
         Public Property StyleController As Object
+        Public Property MenuManager As Object
 
         Public Property EditValue As Object
             Get

@@ -37,6 +37,7 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         Public Property MenuManager As Object
+        Public ReadOnly Property RepositoryItems As New DevExpress.XtraEditors.Repository.RepositoryItemCollection
         Public ReadOnly Property LevelTree As New GridLevelNode
         Public ReadOnly Property ViewCollection As New ViewRepositoryCollection
 

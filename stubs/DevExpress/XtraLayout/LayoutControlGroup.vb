@@ -7,6 +7,7 @@ Namespace DevExpress.XtraLayout
         Public Property GroupBordersVisible As Boolean = True
         Public Property EnableIndentsWithoutBorders As DevExpress.Utils.DefaultBoolean
         Public ReadOnly Property AppearanceGroup As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
 
         Private _enabled As Boolean = True
 

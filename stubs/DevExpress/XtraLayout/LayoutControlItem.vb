@@ -5,6 +5,8 @@ Namespace DevExpress.XtraLayout
 
         Private _control As Control
 
+        Public Property TextLocation As DevExpress.Utils.Locations
+
         Public Property Control As Control
             Get
                 Return _control

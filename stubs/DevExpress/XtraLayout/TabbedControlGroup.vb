@@ -9,6 +9,7 @@ Namespace DevExpress.XtraLayout
         Private header As TabStrip
 
         Public ReadOnly Property TabPages As New LayoutGroupItemCollection
+        Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get

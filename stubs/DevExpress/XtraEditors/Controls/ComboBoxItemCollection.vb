@@ -11,6 +11,10 @@ Namespace DevExpress.XtraEditors.Controls
             Return list.Add(item)
         End Function
 
+        Public Sub Clear()
+            list.Clear()
+        End Sub
+
         Public Sub AddRange(ByVal items As Object())
             list.AddRange(items)
         End Sub

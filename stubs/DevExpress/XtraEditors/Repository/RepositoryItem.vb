@@ -10,6 +10,8 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        Public Property Name As String
+        Public Property AutoHeight As Boolean = True
 
         Public Overridable Property [ReadOnly] As Boolean
 

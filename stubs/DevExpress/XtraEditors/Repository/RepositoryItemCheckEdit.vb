@@ -7,6 +7,11 @@ Namespace DevExpress.XtraEditors.Repository
             MyBase.New(owner)
         End Sub
 
+        ' A grid column's editor: a check box of its own that is not shown.
+        Public Sub New()
+            Me.New(New CheckBox)
+        End Sub
+
         Public Property Caption As String
             Get
                 Return Owner.Text

@@ -8,10 +8,23 @@ Namespace DevExpress.XtraEditors.Repository
             Items = New DevExpress.XtraEditors.Controls.ComboBoxItemCollection(owner.Items)
         End Sub
 
+        ' A grid column's editor: its items are held in a combo box of its own that is not shown.
+        Public Sub New()
+            Me.New(New ComboBox)
+        End Sub
+
         Public ReadOnly Property Items As DevExpress.XtraEditors.Controls.ComboBoxItemCollection
         Public ReadOnly Property Buttons As New DevExpress.XtraEditors.Controls.EditorButtonCollection
         Public ReadOnly Property AppearanceDropDown As New DevExpress.Utils.AppearanceObject
         Public Property TextEditStyle As DevExpress.XtraEditors.Controls.TextEditStyles
+
+        Public Sub BeginUpdate()
+            DirectCast(Owner, ComboBox).BeginUpdate()
+        End Sub
+
+        Public Sub EndUpdate()
+            DirectCast(Owner, ComboBox).EndUpdate()
+        End Sub
 
         ' The designer gives the value before the items: once both are in, the value selects its item.
         Public Overrides Sub EndInit()

@@ -10,6 +10,15 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property Mask As New DevExpress.XtraEditors.Mask.MaskProperties
         Public Property MaxLength As Integer
 
+        Public Property UseSystemPasswordChar As Boolean
+            Get
+                Return DirectCast(Owner, TextBox).UseSystemPasswordChar
+            End Get
+            Set(ByVal value As Boolean)
+                DirectCast(Owner, TextBox).UseSystemPasswordChar = value
+            End Set
+        End Property
+
         Public Overrides Property [ReadOnly] As Boolean
             Get
                 Return MyBase.ReadOnly

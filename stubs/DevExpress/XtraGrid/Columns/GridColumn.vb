@@ -12,6 +12,8 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property Name As String
         Public Property FieldName As String = ""
         Public ReadOnly Property AppearanceCell As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property OptionsColumn As New OptionsColumn
+        Public Property ColumnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
         Friend Property View As DevExpress.XtraGrid.Views.Base.BaseView
 
         Public Property Caption As String

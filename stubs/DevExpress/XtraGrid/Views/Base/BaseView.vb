@@ -22,9 +22,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             If GridControl IsNot Nothing Then GridControl.RefreshView(Me)
         End Sub
 
+        ' The rows of one master row that a detail view (GetDetailView) holds.
+        Friend Property DetailRows As BindingSource
+
         ' The rows this view shows, or Nothing while it shows none.
         Protected ReadOnly Property Source As BindingSource
             Get
+                If DetailRows IsNot Nothing Then Return DetailRows
                 Return If(GridControl Is Nothing, Nothing, GridControl.SourceOf(Me))
             End Get
         End Property

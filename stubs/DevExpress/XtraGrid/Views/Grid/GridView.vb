@@ -154,6 +154,19 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub ExpandMasterRow(ByVal rowHandle As Integer, ByVal relationIndex As Integer)
         End Sub
 
+        ' The grid shows the detail rows of the focused row only, so there are none to collapse.
+        Public Sub CollapseAllDetails()
+        End Sub
+
+        ' A view of the detail rows of one master row, through its level's relation (Nothing when the row has none).
+        Public Function GetDetailView(ByVal rowHandle As Integer, ByVal relationIndex As Integer) As DevExpress.XtraGrid.Views.Base.BaseView
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount OrElse relationIndex >= GridControl.LevelTree.Nodes.Count Then Return Nothing
+            Dim row As DataRowView = TryCast(Source(rowHandle), DataRowView)
+            Dim relation As String = GridControl.LevelTree.Nodes(relationIndex).RelationName
+            If row Is Nothing OrElse Not row.DataView.Table.ChildRelations.Contains(relation) Then Return Nothing
+            Return New GridView With {.DetailRows = New BindingSource(row.CreateChildView(relation), Nothing)}
+        End Function
+
         ' Writes each column's field, caption, visibility, place, width and sort order to an XML file.
         Public Sub SaveLayoutToXml(ByVal path As String)
             Dim doc As New System.Xml.XmlDocument
