@@ -3,7 +3,9 @@ Namespace DevExpress.XtraEditors
     Public Class LabelControl
         Inherits System.Windows.Forms.Label
 
+        ' As the editor's label, it shows what lies behind it.
         Public Sub New()
+            BackColor = Color.Transparent
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub
 

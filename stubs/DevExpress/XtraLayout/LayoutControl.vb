@@ -39,6 +39,12 @@ Namespace DevExpress.XtraLayout
                 Dim bounds As Rectangle = Rectangle.Empty
                 If TypeOf item Is LayoutControlGroup Then
                     bounds = PaintGroup(g, DirectCast(item, LayoutControlGroup))
+                ElseIf TypeOf item Is TabbedControlGroup Then
+                    ' Only the shown page's controls are visible, so only its captions are drawn.
+                    For Each page As LayoutControlGroup In DirectCast(item, TabbedControlGroup).TabPages.OfType(Of LayoutControlGroup)()
+                        Dim pageArea As Rectangle = PaintGroup(g, page)
+                        If Not pageArea.IsEmpty Then bounds = If(bounds.IsEmpty, pageArea, Rectangle.Union(bounds, pageArea))
+                    Next
                 ElseIf TypeOf item Is LayoutControlItem Then
                     Dim c As Control = DirectCast(item, LayoutControlItem).Control
                     If c IsNot Nothing AndAlso c.Visible Then

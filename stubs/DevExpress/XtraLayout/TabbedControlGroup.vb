@@ -26,7 +26,8 @@ Namespace DevExpress.XtraLayout
                 Return TabPages.IndexOf(_selectedTabPage)
             End Get
             Set(ByVal value As Integer)
-                SelectedTabPage = TryCast(TabPages(value), LayoutControlGroup)
+                ' The designer may set the index before it adds the pages; the page it sets first stays.
+                If value >= 0 AndAlso value < TabPages.Count Then SelectedTabPage = TryCast(TabPages(value), LayoutControlGroup)
             End Set
         End Property
 
@@ -100,6 +101,11 @@ Namespace DevExpress.XtraLayout
                 Dim tabs As New List(Of Rectangle)
                 Dim x As Integer = 0
                 For Each page As BaseLayoutItem In group.TabPages
+                    ' A page that is never shown has no tab.
+                    If page.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never Then
+                        tabs.Add(Rectangle.Empty)
+                        Continue For
+                    End If
                     Dim w As Integer = TextRenderer.MeasureText(g, If(page.Text, ""), Font).Width + 24
                     tabs.Add(New Rectangle(x, 0, w, Height - 1))
                     x += w + 2
@@ -111,6 +117,7 @@ Namespace DevExpress.XtraLayout
                 MyBase.OnPaint(e)
                 Dim tabs As List(Of Rectangle) = TabBounds(e.Graphics)
                 For i As Integer = 0 To tabs.Count - 1
+                    If tabs(i).IsEmpty Then Continue For
                     Dim page As BaseLayoutItem = group.TabPages(i)
                     Dim selected As Boolean = page Is group.SelectedTabPage
                     e.Graphics.FillRectangle(If(selected, SystemBrushes.Window, SystemBrushes.Control), tabs(i))
