@@ -3,9 +3,10 @@ Namespace DevExpress.XtraEditors
     Public Class LabelControl
         Inherits System.Windows.Forms.Label
 
-        ' As the editor's label, it shows what lies behind it.
+        ' As the editor's label, it shows what lies behind it and takes the size of its text.
         Public Sub New()
             BackColor = Color.Transparent
+            AutoSize = True
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub
 

@@ -33,7 +33,8 @@ Namespace DevExpress.XtraLayout
         End Sub
 
         ' Draws the captions of a group's items and returns the area they cover, so the group frame can be drawn round it.
-        Private Function PaintGroup(ByVal g As Graphics, ByVal group As LayoutControlGroup) As Rectangle
+        ' A tab page has no frame of its own: the tab strip names it.
+        Private Function PaintGroup(ByVal g As Graphics, ByVal group As LayoutControlGroup, Optional ByVal framed As Boolean = True) As Rectangle
             Dim area As Rectangle = Rectangle.Empty
             For Each item As BaseLayoutItem In group.Items
                 Dim bounds As Rectangle = Rectangle.Empty
@@ -42,9 +43,11 @@ Namespace DevExpress.XtraLayout
                 ElseIf TypeOf item Is TabbedControlGroup Then
                     ' Only the shown page's controls are visible, so only its captions are drawn.
                     For Each page As LayoutControlGroup In DirectCast(item, TabbedControlGroup).TabPages.OfType(Of LayoutControlGroup)()
-                        Dim pageArea As Rectangle = PaintGroup(g, page)
+                        Dim pageArea As Rectangle = PaintGroup(g, page, False)
                         If Not pageArea.IsEmpty Then bounds = If(bounds.IsEmpty, pageArea, Rectangle.Union(bounds, pageArea))
                     Next
+                    ' The tab strip sits above the pages.
+                    If Not bounds.IsEmpty Then bounds = Rectangle.Union(bounds, New Rectangle(bounds.Left, bounds.Top - 28, bounds.Width, 28))
                 ElseIf TypeOf item Is LayoutControlItem Then
                     Dim c As Control = DirectCast(item, LayoutControlItem).Control
                     If c IsNot Nothing AndAlso c.Visible Then
@@ -60,7 +63,7 @@ Namespace DevExpress.XtraLayout
                 End If
                 If Not bounds.IsEmpty Then area = If(area.IsEmpty, bounds, Rectangle.Union(area, bounds))
             Next
-            If Not area.IsEmpty AndAlso group.GroupBordersVisible Then
+            If Not area.IsEmpty AndAlso framed AndAlso group.GroupBordersVisible Then
                 area.Inflate(6, 6)
                 If group.TextVisible AndAlso Not String.IsNullOrEmpty(group.Text) Then
                     Dim header As New Rectangle(area.Left, area.Top - 20, area.Width, 20)
