@@ -73,6 +73,23 @@ Public Class ManagementToolTests
         Assert.Equal(1, form.gvUserList.DataRowCount)
     End Sub
 
+    ' The two gates the start passes a user through: the management tools' program, then the administrator type.
+    <Fact>
+    Public Sub LetsInOnlyAdministratorsGivenTheManagementTools()
+        form = ManagementTool.Start("admin", "admin")
+        EnterNewUser("user6", "pw", 6)
+        form.cbeUserType.SelectedIndex = 0
+        Click(form.btUserSave)
+        EnterNewUser("admin5", "pw", 5)
+        Click(form.btUserSave)
+
+        Assert.True(CommonFunctions.CheckUserAccountPermissioin("user6", AccessRightCode.frmManagement))
+        Assert.False(CommonFunctions.CheckUserAdministrator("user6"))
+        Assert.False(CommonFunctions.CheckUserAccountPermissioin("admin5", AccessRightCode.frmManagement))
+        Assert.True(CommonFunctions.CheckUserAdministrator("admin5"))
+        Assert.True(CommonFunctions.CheckUserAdministrator("admin"))
+    End Sub
+
     <Fact>
     Public Sub SavesANewUserWhoCanThenLogIn()
         form = ManagementTool.Start("admin", "admin")
