@@ -23,6 +23,19 @@ Partial Public Class frmDNXFWDN
         DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Metropolis Dark"
         AddHandler ComboBoxEdit1.SelectedIndexChanged, AddressOf ComboBoxEdit1_SelectedIndexChanged
         LoadgvControllerCaption()
+        ListDataSource = New System.Collections.ArrayList
+        ListDataSourceExtBoard = New System.Collections.ArrayList
+        mtController = New DataTable
+        mtExtensionBoard = New DataTable
+        SetDataTableController(mtController)
+        SetDataTableExtensionBoard(mtExtensionBoard)
+        msController = New DataSet
+        msController.Tables.Add(mtController)
+        msController.Tables.Add(mtExtensionBoard)
+        ' The relation name is the grid's detail level; boards may be listed before their controller.
+        msController.Relations.Add("ExtensionBoard", mtController.Columns("MACAddress"), mtExtensionBoard.Columns("MACAddress"), False)
+        setGridDataSource(msController)
+        LoadgvExtensionBoardCaption()
         strSWType = "INTERNAL"
         strSWType = ""
         Me.ComboBoxEdit1.Properties.Items.Add("Sharp Plus")
@@ -218,7 +231,7 @@ Partial Public Class frmDNXFWDN
                 ' rest to an integer, so a tail of "6.17.12" gives 61712. A shorter value is used
                 ' whole. A non-numeric one makes CInt throw, and the Catch below then skips the
                 ' layout switch.
-                nuIPPortNum = CInt((Replace(Strings.Right(gvControllerList.GetRowCellValue(gvControllerList.FocusedRowHandle, gvControllerList.Columns(8)).ToString, 7), ".", "")))
+                nuIPPortNum = CInt((Strings.Replace(Strings.Right(gvControllerList.GetRowCellValue(gvControllerList.FocusedRowHandle, gvControllerList.Columns(8)).ToString, 7), ".", "")))
                 ' And binds tighter than Or, so this reads as (CD4X or CD2S with a number from
                 ' 1999 to 61000) or any number above 61711 or any CD2X or CD8X. A CD4X at 61000
                 ' takes this branch; one at 61500 falls to the Else.

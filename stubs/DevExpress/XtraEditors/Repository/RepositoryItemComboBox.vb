@@ -1,0 +1,21 @@
+' Stands in for DevExpress.XtraEditors.Repository.RepositoryItemComboBox: the items and edit style of a combo box editor.
+Namespace DevExpress.XtraEditors.Repository
+    Public Class RepositoryItemComboBox
+        Inherits RepositoryItemTextEdit
+
+        Friend Sub New(ByVal owner As ComboBox)
+            MyBase.New(owner)
+            Items = New DevExpress.XtraEditors.Controls.ComboBoxItemCollection(owner.Items)
+        End Sub
+
+        Public ReadOnly Property Items As DevExpress.XtraEditors.Controls.ComboBoxItemCollection
+        Public ReadOnly Property Buttons As New DevExpress.XtraEditors.Controls.EditorButtonCollection
+        Public ReadOnly Property AppearanceDropDown As New DevExpress.Utils.AppearanceObject
+        Public Property TextEditStyle As DevExpress.XtraEditors.Controls.TextEditStyles
+
+        ' The designer gives the value before the items: once both are in, the value selects its item.
+        Public Overrides Sub EndInit()
+            Owner.Text = Owner.Text
+        End Sub
+    End Class
+End Namespace
