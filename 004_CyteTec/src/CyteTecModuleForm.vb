@@ -119,9 +119,14 @@ Public Class CyteTecModuleForm
 
         UpdateCommDeviceStatus("1", "P", "1")
         For Each drSend As DataRow In dtSend.Rows
-            checkPacketCommand(gIP, Trim(drSend("SystemWorkID").ToString), Trim(drSend("DeviceID").ToString), Trim(drSend("PacketCommand").ToString), _
-                               Trim(drSend("PacketData1").ToString), Trim(drSend("PacketData2").ToString), Trim(drSend("PacketData3").ToString), _
-                               Trim(drSend("PacketData4").ToString), Trim(drSend("PacketData5").ToString))
+            ' A row whose data the builder cannot convert is logged and left 'SW'.
+            Try
+                checkPacketCommand(gIP, Trim(drSend("SystemWorkID").ToString), Trim(drSend("DeviceID").ToString), Trim(drSend("PacketCommand").ToString), _
+                                   Trim(drSend("PacketData1").ToString), Trim(drSend("PacketData2").ToString), Trim(drSend("PacketData3").ToString), _
+                                   Trim(drSend("PacketData4").ToString), Trim(drSend("PacketData5").ToString))
+            Catch ex As Exception
+                SaveCommLog(gSystemWorkID & "-" & gDeviceID & " " & gIP & ":" & gPort, drSend("PacketCommand").ToString & " " & ex.Message)
+            End Try
         Next
         UpdateCommDeviceStatus("1", "1", "1")
 
@@ -208,7 +213,7 @@ Public Class CyteTecModuleForm
         dr = GetDataRow("SELECT DeviceName FROM System_Device WHERE SystemWorkID = ? AND DeviceID = ?", gSystemWorkID, gDeviceID)
         If dr IsNot Nothing Then strDeviceName = dr(0).ToString
 
-        Dim strStatusName As String = Choose(CInt(strTranData(0)) + 1, "Card", "Input", "Output", "System") & " " & strTranData(1)
+        Dim strStatusName As String = CStr(Choose(CInt(strTranData(0)) + 1, "Card", "Input", "Output", "System")) & " " & strTranData(1)
         Dim strColumns() As String = {"LogDate", "LogTime", "LogType", "LogStatus", "LogStatusName", "LogSystemWorkID", "LogDeviceID", "LogDeviceName", _
                                       "LogReaderID", "LogReaderName", "LogDoorName", "LogInputMode", "LogInputID", "LogInputName", "LogLocationArea", "LogLocationFloor", _
                                       "LogRFID", "LogIDType", "LogAuthType", "LogIDCredit", "LogPersonID", "LogPersonLastName", "LogCompanyName", "LogDepartmentName", "LogTitleName", _

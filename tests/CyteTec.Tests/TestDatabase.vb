@@ -1,0 +1,8 @@
+' Test helper: a fresh database of the tests' own, made from Database/Schema.sql through the SQL Server stand-in.
+Public Module TestDatabase
+
+    Public Sub Create(ByVal strSchemaFile As String)
+        Throw New NotImplementedException("waiting for the SQL Server stand-in's runner")
+    End Sub
+
+End Module
