@@ -64,8 +64,8 @@ Public Class CyteTecModuleForm
         tmrPacket.Stop()
         CheckConnection()
         If socketConnection Then
-            MakeSendData()
             ReceiveEventData()
+            MakeSendData()
         End If
         tmrPacket.Start()
     End Sub
@@ -130,10 +130,12 @@ Public Class CyteTecModuleForm
         Next
         UpdateCommDeviceStatus("1", "1", "1")
 
-        ' Each command left its reply (or a read still waiting for one) behind; the next frame is an event.
-        receiveDone.Reset()
-        byteResponse = New Byte() {}
-        blnReceiving = True
+        ' A read left waiting for events took the first reply, and the last command's own read waits on
+        ' in its place: the next frame it gets is an event.
+        If blnReceiving Then
+            receiveDone.Reset()
+            byteResponse = New Byte() {}
+        End If
     End Sub
 
     ''' <summary>

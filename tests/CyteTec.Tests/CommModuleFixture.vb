@@ -9,7 +9,7 @@ Public Class CommModuleFixture
     Public Const NAME As String = "h6cyt"
     Public Const IP As String = "10.197.6.2"
     Public Const MAC As String = "00-1E-06-00-00-06"
-    Public ReadOnly Root As String = IO.Path.GetFullPath(IO.Path.GetDirectoryName(GetType(CommModuleFixture).Assembly.Location) & "/..")
+    Public ReadOnly Root As String = IO.Path.GetFullPath(TestDatabase.OutputFolder() & "/..")
     Public ReadOnly Form As CyteTecModuleForm
 
     Public Sub New()
@@ -21,7 +21,7 @@ Public Class CommModuleFixture
         Common.gDatabaseName = "CyteTecTests"
         TestDatabase.Create(Root & "/Database/Schema.sql")
         DatabaseHelper.ConnectDatabase()
-        Execute("INSERT INTO System_Device (SystemWorkID, DeviceID, DeviceName, DeviceIP, DevicePort, DeviceType, DeviceEventOverwrite) VALUES ('1', '1', 'Controller 1', '" & IP & "', '5000', 'CD4X', '1')")
+        Seed("System_Device", "SystemWorkID=1", "DeviceID=1", "DeviceName=Controller 1", "DeviceIP=" & IP, "DevicePort=5000", "DeviceType=CD4X", "DeviceEventOverwrite=1", "DeviceGlobalID=1")
         Execute("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, DeviceName, DeviceIP, DeviceType, ConnectionStatus, CommunicationStatus, CommActivated) VALUES ('1', '1', 'Controller 1', '" & IP & "', 'CD4X', '0', '0', '0')")
 
         Seed("Data_Person", "PersonID=P1", "PersonLastName=Kim", "CompanyName=ACME")

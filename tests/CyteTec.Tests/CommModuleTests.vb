@@ -134,9 +134,10 @@ Public Class CommModuleTests
 
     <Fact>
     Public Sub CommunicationStatusFollowsQueuedRowsUntilSentAndTheCommLogIsWritten()
-        Queue("CTR4", "ServerTime")
-        Queue("OPC0", "2", "1", "50", "0", "1")
-        Dim frm As New CommunicationStatus With {.gSenderIPAddress = SENDER, .gCommunicationType = "DEVICE_CONTROL", .gCommunicationTypeName = "Device control"}
+        ' rows of a sender of their own (a PC that queued them)
+        CommunicationFunctions.InsertUploadDataToDevice("1", "1", "10.197.6.5", CommModuleFixture.IP, "CTR4", "ServerTime", "", "", "", "", "", "SW")
+        CommunicationFunctions.InsertUploadDataToDevice("1", "1", "10.197.6.5", CommModuleFixture.IP, "OPC0", "2", "1", "50", "0", "1", "", "SW")
+        Dim frm As New CommunicationStatus With {.gSenderIPAddress = "10.197.6.5", .gCommunicationType = "DEVICE_CONTROL", .gCommunicationTypeName = "Device control"}
         frm.Show()
         Dim grid As DataGridView = CType(frm.Controls("grdStatus"), DataGridView)
         Assert.Equal(2, grid.Rows.Count)

@@ -2,18 +2,29 @@
 ' sqlcmd (bin/SqlServer.exe).
 Public Module TestDatabase
 
+    ''' <summary>
+    ''' The shared output folder (bin/), where the tests are built beside the programs.
+    ''' </summary>
+    Public Function OutputFolder() As String
+        Return IO.Path.GetDirectoryName(New Uri(GetType(TestDatabase).Assembly.CodeBase).LocalPath)
+    End Function
+
     Public Sub Create(ByVal strSchemaFile As String)
-        Dim strBin As String = IO.Path.GetDirectoryName(GetType(TestDatabase).Assembly.Location)
-        SqlCmd(strBin, "-Q ""DROP DATABASE " & Common.gDatabaseName & """")
-        Assert.Equal(0, SqlCmd(strBin, "-i """ & strSchemaFile & """"))
+        SqlCmd("-Q ""DROP DATABASE " & Common.gDatabaseName & """")
+        Assert.Equal("", SqlCmd("-i """ & strSchemaFile & """"))
     End Sub
 
-    Private Function SqlCmd(ByVal strBin As String, ByVal strArguments As String) As Integer
-        Dim psi As New ProcessStartInfo("mono", """" & strBin & "/SqlServer.exe"" -S localhost -d " & Common.gDatabaseName & " " & strArguments)
+    ''' <summary>
+    ''' Runs sqlcmd on the tests' database; its error output when it fails.
+    ''' </summary>
+    Private Function SqlCmd(ByVal strArguments As String) As String
+        Dim psi As New ProcessStartInfo("mono", """" & OutputFolder() & "/SqlServer.exe"" -S localhost -d " & Common.gDatabaseName & " " & strArguments)
         psi.UseShellExecute = False
+        psi.RedirectStandardError = True
         Using p As Process = Process.Start(psi)
+            Dim strError As String = p.StandardError.ReadToEnd()
             p.WaitForExit()
-            Return p.ExitCode
+            Return If(p.ExitCode = 0, "", strError)
         End Using
     End Function
 
