@@ -7,6 +7,7 @@ Namespace DevExpress.XtraLayout
         Public Property GroupBordersVisible As Boolean = True
         Public Property EnableIndentsWithoutBorders As DevExpress.Utils.DefaultBoolean
         Public ReadOnly Property AppearanceGroup As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
 
         Private _enabled As Boolean = True
 
@@ -29,6 +30,22 @@ Namespace DevExpress.XtraLayout
                     EnableItems(DirectCast(item, LayoutControlGroup).Items, value)
                 ElseIf TypeOf item Is TabbedControlGroup Then
                     EnableItems(DirectCast(item, TabbedControlGroup).TabPages, value)
+                End If
+            Next
+        End Sub
+
+        ' Hiding a group hides the controls of its items.
+        Protected Overrides Sub OnVisibilityChanged()
+            ShowItems(Items, Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
+        End Sub
+
+        Private Shared Sub ShowItems(ByVal items As IEnumerable(Of BaseLayoutItem), ByVal visible As Boolean)
+            For Each item As BaseLayoutItem In items
+                Dim shown As Boolean = visible AndAlso item.Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+                If TypeOf item Is LayoutControlItem AndAlso DirectCast(item, LayoutControlItem).Control IsNot Nothing Then
+                    DirectCast(item, LayoutControlItem).Control.Visible = shown
+                ElseIf TypeOf item Is LayoutControlGroup Then
+                    ShowItems(DirectCast(item, LayoutControlGroup).Items, shown)
                 End If
             Next
         End Sub
