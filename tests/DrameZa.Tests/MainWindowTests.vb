@@ -69,11 +69,12 @@ Public Class MainWindowTests
         IO.File.Copy("/bin/sleep", folder & "/SyriTec")
         Dim running As Process = Process.Start(folder & "/SyriTec", "60")
         Try
+            Dim before As Integer() = Started("SyriTec.exe").Keys.ToArray()
             Dim messages As List(Of String) = WatchMessageBoxes(DialogResult.OK)
             Find(Of SimpleButton)(form, "btMngtTool").PerformClick()
 
             Assert.Equal({"This program is already running."}, messages)
-            Assert.Equal(1, Started("SyriTec.exe").Count)
+            Assert.Empty(Started("SyriTec.exe").Keys.Except(before))
         Finally
             running.Kill()
             IO.Directory.Delete(folder, True)
