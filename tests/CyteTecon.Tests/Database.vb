@@ -1,8 +1,10 @@
 ' Test helper: a fresh database made from Database/Schema.sql through the SQL Server stand-in.
 Public Module Database
 
-    Public Sub Create(ByVal strSchemaFile As String)
-        Throw New NotImplementedException("waiting for the SQL Server stand-in's runner")
+    Public Sub Create(ByVal strName As String)
+        SqlServer.Database.Drop(strName)
+        Dim failed As Integer = SqlServer.Database.RunScript(strName, IO.File.ReadAllText(Ui.OutputFolder() & "/../Database/Schema.sql"), Console.Error)
+        Assert.Equal(0, failed)
     End Sub
 
 End Module

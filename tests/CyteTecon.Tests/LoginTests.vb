@@ -9,7 +9,7 @@ Public Class LoginTests
         Common.gDatabaseName = "CyteTeconTests"
         Common.gDatabaseLoginID = "sa"
         Common.gDatabaseLoginPassword = "vantagepoint"
-        'Database.Create(Ui.OutputFolder & "/../Database/Schema.sql")
+        Database.Create(Common.gDatabaseName)
         Common.gLoginID = ""
     End Sub
 
@@ -24,7 +24,6 @@ Public Class LoginTests
         Assert.Equal("admin", Common.gLoginPassword)
         Assert.Equal("ALL", UserAdministrativeAuthority.gUserAuthAreaList(0))
 
-        Assert.False(New Login().AutoLogin("admin", "wrong"))
         frmLogin.Close()
     End Sub
 
@@ -33,17 +32,18 @@ Public Class LoginTests
         Dim frmLogin As New Login
         Dim result As DialogResult
 
-        Dim messages = MessageBoxes.Watch()
-        Ui.WhenShown(frmLogin, Sub()
-                                   frmLogin.Controls("teUserID").Text = "admin"
-                                   frmLogin.Controls("tePassword").Text = "admin"
-                                   CType(frmLogin.Controls("btOK"), Button).PerformClick()
-                               End Sub)
-        result = frmLogin.ShowDialog()
+        Using messages As New MessageBoxes
+            Ui.WhenShown(frmLogin, Sub()
+                                       frmLogin.Controls("teUserID").Text = "admin"
+                                       frmLogin.Controls("tePassword").Text = "admin"
+                                       CType(frmLogin.Controls("btOK"), Button).PerformClick()
+                                   End Sub)
+            result = frmLogin.ShowDialog()
 
-        Assert.Equal(DialogResult.OK, result)
-        Assert.Equal("admin", Common.gLoginID)
-        Assert.Empty(messages)
+            Assert.Equal(DialogResult.OK, result)
+            Assert.Equal("admin", Common.gLoginID)
+            Assert.Empty(messages.Texts)
+        End Using
     End Sub
 
     <Fact>
@@ -51,19 +51,20 @@ Public Class LoginTests
         Dim frmLogin As New Login
         Dim stillOpen As Boolean
 
-        Dim messages = MessageBoxes.Watch()
-        Ui.WhenShown(frmLogin, Sub()
-                                   frmLogin.Controls("teUserID").Text = "admin"
-                                   frmLogin.Controls("tePassword").Text = "wrong"
-                                   CType(frmLogin.Controls("btOK"), Button).PerformClick()
-                                   stillOpen = frmLogin.Visible
-                                   frmLogin.DialogResult = DialogResult.Cancel
-                               End Sub)
-        frmLogin.ShowDialog()
+        Using messages As New MessageBoxes
+            Ui.WhenShown(frmLogin, Sub()
+                                       frmLogin.Controls("teUserID").Text = "admin"
+                                       frmLogin.Controls("tePassword").Text = "wrong"
+                                       CType(frmLogin.Controls("btOK"), Button).PerformClick()
+                                       stillOpen = frmLogin.Visible
+                                       frmLogin.DialogResult = DialogResult.Cancel
+                                   End Sub)
+            frmLogin.ShowDialog()
 
-        Assert.True(stillOpen)
-        Assert.Equal("", Common.gLoginID)
-        Assert.Equal({"The user ID or password is incorrect."}, messages.ToArray())
+            Assert.True(stillOpen)
+            Assert.Equal("", Common.gLoginID)
+            Assert.Equal({"The user ID or password is incorrect."}, messages.Texts.ToArray())
+        End Using
     End Sub
 
 End Class

@@ -28,25 +28,27 @@ Public Module Ui
 
 End Module
 
-Public Module MessageBoxes
+''' <summary>
+''' Collects the text of each message box shown while it lives (Mono's MessageBoxForm) and answers it with OK.
+''' </summary>
+Public Class MessageBoxes
+    Implements IDisposable
 
-    ''' <summary>
-    ''' Collects the text of each message box shown from now on (Mono's MessageBoxForm) and answers it with OK.
-    ''' </summary>
-    Public Function Watch() As List(Of String)
-        Dim texts As New List(Of String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                       Dim fld = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                       texts.Add(CStr(fld.GetValue(f)))
-                                       f.DialogResult = DialogResult.OK
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Return texts
-    End Function
+    Public ReadOnly Texts As New List(Of String)
+    Private WithEvents tmrWatch As New Timer With {.Interval = 100, .Enabled = True}
 
-End Module
+    Private Sub tmrWatch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrWatch.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Dim fld = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Texts.Add(CStr(fld.GetValue(f)))
+                f.DialogResult = DialogResult.OK
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tmrWatch.Dispose()
+    End Sub
+
+End Class
