@@ -28,7 +28,7 @@ Public Module DatabaseHelper
                 ";Initial Catalog=" & gDatabaseName & ";Data Source=" & gDatabaseServer
             gDatabaseConnection.Open()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "VantagePoint")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Application.ProductName)
         End Try
     End Sub
 

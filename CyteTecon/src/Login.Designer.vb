@@ -86,7 +86,7 @@ Partial Class Login
         Me.Name = "Login"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Login :: VantagePoint"
+        Me.Text = "Login"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -73,7 +73,7 @@ Public Class Login
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Else
-            MsgBox(msg0001, MsgBoxStyle.Exclamation, "VantagePoint")
+            MsgBox(msg0001, MsgBoxStyle.Exclamation, Me.Text)
             tePassword.Text = ""
             tePassword.Focus()
         End If

@@ -8,7 +8,7 @@ Public Class LoginTests
         Common.gDatabaseServer = "localhost"
         Common.gDatabaseName = "CyteTeconTests"
         Common.gDatabaseLoginID = "sa"
-        Common.gDatabaseLoginPassword = "vantagepoint"
+        Common.gDatabaseLoginPassword = "sa"
         Database.Create(Common.gDatabaseName)
         Common.gLoginID = ""
     End Sub
