@@ -28,10 +28,13 @@ Public Class CyteTecModuleForm
     End Sub
 
     ''' <summary>
-    ''' Setup.xml is read by CyteTecon.Common, so the connection can be opened first. All five arguments
+    ''' Setup.xml supplies the database, so it loads before the connection is opened. All five arguments
     ''' are required; a missing index throws before the timer is ever enabled.
     ''' </summary>
     Private Sub CyteTecModuleForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' load xml information
+        Common.LoadSetupXml()
+
         ' connect to database
         DatabaseHelper.ConnectDatabase()
 

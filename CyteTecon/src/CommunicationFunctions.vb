@@ -8,6 +8,11 @@ Public Module CommunicationFunctions
     Private Const COMM_MODULE As String = "CyteTec"
     Private Const COMM_BIOMETRICS_MODULE As String = "GalviVo"
 
+    ''' <summary>
+    ''' The modules this program started: under Mono they run as "mono-sgen", so their names don't find them.
+    ''' </summary>
+    Private mStartedModules As New List(Of Diagnostics.Process)
+
     Public Sub KillCommModule()
         KillProcess(COMM_MODULE)
     End Sub
@@ -123,14 +128,16 @@ Public Module CommunicationFunctions
             psi.Arguments = """" & String.Join(""" """, strArguments) & """"
             psi.UseShellExecute = False
             psi.WorkingDirectory = Application.StartupPath
-            Diagnostics.Process.Start(psi)
+            mStartedModules.Add(Diagnostics.Process.Start(psi))
         Catch ex As Exception
             Console.Error.WriteLine("StartProcess " & strModule & ": " & ex.Message)
         End Try
     End Sub
 
     Private Sub KillProcess(ByVal strModule As String)
-        For Each p As Diagnostics.Process In Diagnostics.Process.GetProcessesByName(strModule)
+        Dim started As List(Of Diagnostics.Process) = mStartedModules.FindAll(Function(p) p.StartInfo.FileName.EndsWith("/" & strModule & ".exe"))
+        mStartedModules.RemoveAll(Function(p) started.Contains(p))
+        For Each p As Diagnostics.Process In Diagnostics.Process.GetProcessesByName(strModule).Concat(started)
             Try
                 p.Kill()
                 p.Close()
