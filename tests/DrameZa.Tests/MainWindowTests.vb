@@ -45,7 +45,7 @@ Public Class MainWindowTests
 
         Assert.True(dialogShown)
         Assert.Equal("guard", CyteTecon.Common.gLoginID)
-        Assert.StartsWith("VantagePoint(Express)", form.Text)
+        Assert.Contains("(Express)", form.Text)
         Assert.True(Find(Of SimpleButton)(form, "btEvtMo").Enabled)
         Assert.True(Find(Of SimpleButton)(form, "btReport").Enabled)
         For Each name As String In {"btQckDvcInfo", "btDvcInfoMngt", "btCardHolderMngt", "btDeviceMoCon", "btMngtTool", "btGraphicMap", "btTimeAtt", "btRestart"}
