@@ -92,7 +92,7 @@ Public Class MainWindowTests
         Assert.Equal("Front door", gvCommStatus.GetRowCellDisplayText(0, gvCommStatus.Columns("DeviceName")))
         Assert.Equal("Disconnected", gvCommStatus.GetRowCellDisplayText(0, gvCommStatus.Columns("ConnectionStatus")))
 
-        Kill("CyteTec.exe")
+        Dim firstModule As Integer = Started("CyteTec.exe").Keys.Single()
         DirectCast(Member(form, "TabbedControlGroup2"), DevExpress.XtraLayout.TabbedControlGroup).SelectedTabPage = Member(form, "tabCommunication")
         Find(Of SimpleButton)(form, "btRestart").PerformClick()
         Assert.Single(Rows("SELECT PacketIDX FROM Comm_Send_Packet WHERE PacketCommand = N'RST0'"))
@@ -100,7 +100,7 @@ Public Class MainWindowTests
         Raise(form, "tmrCommStatus_Tick", EventArgs.Empty)
 
         Assert.Empty(Rows("SELECT PacketIDX FROM Comm_Send_Packet WHERE PacketCommand = N'RST0'"))
-        Assert.True(WaitFor(Function() Started("CyteTec.exe").Count = 1))
+        Assert.True(WaitFor(Function() Started("CyteTec.exe").Count = 1 AndAlso Not Started("CyteTec.exe").ContainsKey(firstModule)))
         Assert.Equal(1, gvCommStatus.DataRowCount)
     End Sub
 
