@@ -21,9 +21,11 @@ Friend Module Monitor
     ''' A new database from Database/Schema.sql, and the settings a program reads from Setup.xml pointed at it.
     ''' </summary>
     Friend Sub NewDatabase()
-        SqlServer.Database.Drop(DatabaseName)
+        Dim server As Type = Reflection.Assembly.LoadFrom(OutputFolder() & "/SqlServer.exe").GetType("SqlServer.Database")
+        server.GetMethod("Drop").Invoke(Nothing, New Object() {DatabaseName})
         Dim errors As New IO.StringWriter
-        SqlServer.Database.RunScript(DatabaseName, IO.File.ReadAllText(OutputFolder() & "/../Database/Schema.sql"), errors)
+        server.GetMethod("RunScript").Invoke(Nothing, New Object() {DatabaseName, IO.File.ReadAllText(OutputFolder() & "/../Database/Schema.sql"), errors})
+        If errors.ToString() <> "" Then Console.Error.WriteLine(errors.ToString())
         CyteTecon.Common.gLanguage = "English.xml"
         CyteTecon.Common.gDatabaseServer = "localhost"
         CyteTecon.Common.gDatabaseName = DatabaseName

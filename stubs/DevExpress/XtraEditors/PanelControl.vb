@@ -1,12 +1,8 @@
-' Stands in for DevExpress.XtraEditors.PanelControl: a Windows Forms panel showing its Appearance's back colour.
+' Stands in for DevExpress.XtraEditors.PanelControl: a Windows Forms panel (its appearance and skin are held, not drawn).
 Namespace DevExpress.XtraEditors
     Public Class PanelControl
         Inherits System.Windows.Forms.Panel
         Implements System.ComponentModel.ISupportInitialize
-
-        Public Sub New()
-            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
-        End Sub
 
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel

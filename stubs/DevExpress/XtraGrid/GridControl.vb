@@ -58,6 +58,9 @@ Namespace DevExpress.XtraGrid
             Set(ByVal value As Object)
                 _dataSource = value
                 masterSource.DataSource = value
+                ' A view without columns makes one for each field of the data (DevExpress's AutoPopulateColumns).
+                Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
+                If view IsNot Nothing AndAlso view.Columns.Count = 0 AndAlso value IsNot Nothing Then view.PopulateColumns(value)
                 ShowRows()
                 ShowDetail()
             End Set

@@ -66,7 +66,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Else
                 Dim field As System.ComponentModel.PropertyDescriptor = Source.GetItemProperties(Nothing).Find(column.FieldName, True)
                 If field IsNot Nothing Then field.SetValue(row, value)
-                RefreshData()
+                ' The rows stay as they are (a row style handler may set a value while the grid paints); only the cells are redrawn.
+                If GridControl IsNot Nothing Then GridControl.Invalidate(True)
             End If
         End Sub
 
