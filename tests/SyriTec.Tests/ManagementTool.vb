@@ -14,7 +14,7 @@ Friend Module ManagementTool
         Common.gDatabaseServer = "localhost"
         Common.gDatabaseName = DatabaseName
         Common.gDatabaseLoginID = "sa"
-        Common.gDatabaseLoginPassword = "vantagepoint"
+        Common.gDatabaseLoginPassword = "sa"
         Common.gLoginID = ""
         Global.SqlServer.Database.Drop(DatabaseName)
         Dim schema As String = IO.File.ReadAllText(IO.Path.Combine(OutputFolder(), "..", "Database", "Schema.sql"))
