@@ -263,7 +263,7 @@ Partial Public Class DrameZa
             'DNX Database Autobackup
             'Private variable
             Const strProcessFileName As String = "TalroTo.exe"
-            Dim psiTalroTo As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+            Dim psiTalroTo As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
             psiTalroTo.Arguments = gLoginID & " " & gLoginPassword
             psiTalroTo.WindowStyle = ProcessWindowStyle.Hidden
@@ -422,7 +422,7 @@ Partial Public Class DrameZa
 
         'Private variable
         Const strProcessFileName As String = "CalvaLix.exe"
-        Dim psiCalvaLix As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+        Dim psiCalvaLix As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
         psiCalvaLix.WindowStyle = ProcessWindowStyle.Normal
         psiCalvaLix.Arguments = gLoginID & " " & gLoginPassword
@@ -443,7 +443,7 @@ Partial Public Class DrameZa
 
             'Private variable
             Const strProcessFileName As String = "EvteTro.exe"
-            Dim psiCalvaLix As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+            Dim psiCalvaLix As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
             psiCalvaLix.WindowStyle = ProcessWindowStyle.Normal
             psiCalvaLix.Arguments = gLoginID & " " & gLoginPassword
@@ -466,7 +466,7 @@ Partial Public Class DrameZa
 
             'Private variable
             Const strProcessFileName As String = "SyriTec.exe"
-            Dim psiSyriTec As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+            Dim psiSyriTec As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
             psiSyriTec.WindowStyle = ProcessWindowStyle.Normal
             psiSyriTec.Arguments = gLoginID & " " & gLoginPassword
@@ -480,7 +480,7 @@ Partial Public Class DrameZa
 
         'Private variable
         Const strProcessFileName As String = "IxnoRio.exe"
-        Dim psiIxnoRio As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+        Dim psiIxnoRio As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
         psiIxnoRio.WindowStyle = ProcessWindowStyle.Normal
         'Arguments 
@@ -492,7 +492,7 @@ Partial Public Class DrameZa
     Private Sub btGraphicMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGraphicMap.Click
 
         Const strProcessFileName As String = "ZalmeVio.exe"
-        Dim psiStartProcess As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+        Dim psiStartProcess As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
         psiStartProcess.WindowStyle = ProcessWindowStyle.Normal
         psiStartProcess.Arguments = gLoginID & " " & gLoginPassword
@@ -513,7 +513,7 @@ Partial Public Class DrameZa
 
             'Private variable
             Const strProcessFileName As String = "RenviTo.exe"
-            Dim psiRenviTo As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+            Dim psiRenviTo As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
             psiRenviTo.WindowStyle = ProcessWindowStyle.Normal
             'Arguments
@@ -536,7 +536,7 @@ Partial Public Class DrameZa
 
 
             Const strProcessFileName As String = "ZenneVio.exe"
-            Dim psiStartProcess As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+            Dim psiStartProcess As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
             psiStartProcess.WindowStyle = ProcessWindowStyle.Normal
             'Arguments 
@@ -560,7 +560,7 @@ Partial Public Class DrameZa
 
             'Private variable
             Const strProcessFileName As String = "BrabeLix.exe"
-            Dim psiDNXTimeAtt As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+            Dim psiDNXTimeAtt As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
             psiDNXTimeAtt.WindowStyle = ProcessWindowStyle.Normal
             'Argument Setting
@@ -583,7 +583,7 @@ Partial Public Class DrameZa
 
             'Private variable
             Const strProcessFileName As String = "ZalviRel.exe"
-            Dim psiZalviRel As New ProcessStartInfo(Application.StartupPath & "\" & strProcessFileName)
+            Dim psiZalviRel As New ProcessStartInfo(System.IO.Path.Combine(Application.StartupPath, strProcessFileName))
 
             psiZalviRel.WindowStyle = ProcessWindowStyle.Normal
             psiZalviRel.Arguments = gLoginID & " " & gLoginPassword
