@@ -62,6 +62,8 @@ Namespace DevExpress.XtraGrid
                 Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
                 If view IsNot Nothing AndAlso view.Columns.Count = 0 AndAlso value IsNot Nothing Then view.PopulateColumns(value)
                 ShowRows()
+                ' Columns made before the data came are bound again, or they stay empty.
+                SyncColumns(_mainView)
                 ShowDetail()
             End Set
         End Property
