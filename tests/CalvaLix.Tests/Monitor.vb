@@ -30,7 +30,8 @@ Friend Module Monitor
         CyteTecon.Common.gDatabaseServer = "localhost"
         CyteTecon.Common.gDatabaseName = DatabaseName
         CyteTecon.Common.gDatabaseLoginID = "sa"
-        CyteTecon.Common.gDatabaseLoginPassword = "vantagepoint"
+        CyteTecon.Common.gDatabaseLoginPassword = "sa"
+        CyteTecon.Common.gLoginID = ""
         If IO.Directory.Exists(OutputFolder() & "/GridLayout") Then
             For Each f As String In IO.Directory.GetFiles(OutputFolder() & "/GridLayout", "CalvaLix_*")
                 IO.File.Delete(f)
@@ -39,7 +40,7 @@ Friend Module Monitor
     End Sub
 
     Friend Function Execute(ByVal sql As String, ByVal ParamArray values As Object()) As Integer
-        Using cn As New OleDb.OleDbConnection("Provider=SQLOLEDB.1;Password=vantagepoint;User ID=sa;Initial Catalog=" & DatabaseName & ";Data Source=localhost")
+        Using cn As New OleDb.OleDbConnection("Provider=SQLOLEDB.1;Password=sa;User ID=sa;Initial Catalog=" & DatabaseName & ";Data Source=localhost")
             cn.Open()
             Using cmd As New OleDb.OleDbCommand(sql, cn)
                 For i As Integer = 0 To values.Length - 1
@@ -51,7 +52,7 @@ Friend Module Monitor
     End Function
 
     Friend Function Scalar(ByVal sql As String) As Object
-        Using cn As New OleDb.OleDbConnection("Provider=SQLOLEDB.1;Password=vantagepoint;User ID=sa;Initial Catalog=" & DatabaseName & ";Data Source=localhost")
+        Using cn As New OleDb.OleDbConnection("Provider=SQLOLEDB.1;Password=sa;User ID=sa;Initial Catalog=" & DatabaseName & ";Data Source=localhost")
             cn.Open()
             Using cmd As New OleDb.OleDbCommand(sql, cn)
                 Return cmd.ExecuteScalar()

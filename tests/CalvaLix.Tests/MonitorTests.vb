@@ -31,6 +31,27 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub StartsThroughTheLoginDialogWithoutArguments()
+        Dim asked As Boolean = False
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim login As CyteTecon.Login = Monitor.OpenForm(Of CyteTecon.Login)()
+                               If login Is Nothing OrElse Not login.Visible Then Return
+                               t.Stop()
+                               asked = True
+                               login.Controls("teUserID").Text = "admin"
+                               login.Controls("tePassword").Text = "admin"
+                               CType(login.Controls("btOK"), Button).PerformClick()
+                           End Sub
+        t.Start()
+        form = Monitor.Open()
+
+        Assert.True(asked)
+        Assert.Equal("admin", CyteTecon.Common.gLoginID)
+        Assert.True(Monitor.Field(Of Timer)(form, "tmrEventStatus").Enabled)
+    End Sub
+
+    <Fact>
     Public Sub ControllerEventsAppearNewestFirstWithTheirColoursAndCaptions()
         form = Monitor.Open("admin", "admin")
         Monitor.AddEvent("0", "0", "P1", "Kim", strIDType:="1")
