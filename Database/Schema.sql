@@ -224,7 +224,8 @@ CREATE TABLE System_Device_Reader (
     ReaderID nvarchar(100) NULL,
     ReaderName nvarchar(100) NULL,
     ReaderGlobalControllerID nvarchar(100) NULL,
-    ReaderGlobalReaderID nvarchar(100) NULL
+    ReaderGlobalReaderID nvarchar(100) NULL,
+    ReaderNotification nvarchar(100) NULL
 )
 GO
 
@@ -271,7 +272,11 @@ CREATE TABLE System_Device_Door (
     DoorLocationArea nvarchar(100) NULL,
     DoorLocationFloor nvarchar(100) NULL,
     DoorEntryReader nvarchar(100) NULL,
-    DoorExitReader nvarchar(100) NULL
+    DoorExitReader nvarchar(100) NULL,
+    DoorExit nvarchar(100) NULL,
+    DoorContact nvarchar(100) NULL,
+    DoorRelay nvarchar(100) NULL,
+    DoorEnable nvarchar(100) NULL
 )
 GO
 
@@ -292,7 +297,11 @@ CREATE TABLE System_Device_Output (
     OutputID nvarchar(100) NULL,
     OutputName nvarchar(100) NULL,
     OutputTimeschedule nvarchar(100) NULL,
-    OutputTimescheduleOption nvarchar(100) NULL
+    OutputTimescheduleOption nvarchar(100) NULL,
+    OutputLocationArea nvarchar(100) NULL,
+    OutputLocationFloor nvarchar(100) NULL,
+    OutputType nvarchar(100) NULL,
+    OutputEnable nvarchar(100) NULL
 )
 GO
 
@@ -363,7 +372,9 @@ CREATE TABLE System_Device_Input (
     InputDoorOpenAlarmDelayTime nvarchar(100) NULL,
     InputDoorForcedOpenAlarmEnable nvarchar(100) NULL,
     InputDoorForcedOpenAlarmDelayTime nvarchar(100) NULL,
-    InputTimeschedule nvarchar(100) NULL
+    InputTimeschedule nvarchar(100) NULL,
+    InputEnable nvarchar(100) NULL,
+    InputNotification nvarchar(100) NULL
 )
 GO
 
@@ -385,7 +396,9 @@ CREATE TABLE System_Device_Input_Exp (
     InputDoorForcedOpenAlarmDelayTime nvarchar(100) NULL,
     InputTimeschedule nvarchar(100) NULL,
     ExpBoardType nvarchar(100) NULL,
-    ExpBoardIndex nvarchar(100) NULL
+    ExpBoardIndex nvarchar(100) NULL,
+    InputEnable nvarchar(100) NULL,
+    InputNotification nvarchar(100) NULL
 )
 GO
 
@@ -469,7 +482,8 @@ CREATE TABLE Data_Person (
     PersonLastName nvarchar(100) NULL,
     CompanyName nvarchar(100) NULL,
     DepartmentName nvarchar(100) NULL,
-    TitleName nvarchar(100) NULL
+    TitleName nvarchar(100) NULL,
+    PersonPhoto image NULL
 )
 GO
 
@@ -585,36 +599,7 @@ CREATE TABLE Input_Relation_Output_Device_Log (
 )
 GO
 
--- 019 CalvaLix (event monitor): the columns it reads beside those above, and the expansion board outputs
-
-ALTER TABLE System_Device_Reader ADD ReaderNotification nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Door ADD DoorExit nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Door ADD DoorContact nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Door ADD DoorRelay nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Door ADD DoorEnable nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Output ADD OutputLocationArea nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Output ADD OutputLocationFloor nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Output ADD OutputType nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Output ADD OutputEnable nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Input ADD InputEnable nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Input ADD InputNotification nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Input_Exp ADD InputEnable nvarchar(100) NULL
-GO
-ALTER TABLE System_Device_Input_Exp ADD InputNotification nvarchar(100) NULL
-GO
-ALTER TABLE Data_Person ADD PersonPhoto image NULL
-GO
+-- 019 CalvaLix (event monitor): the expansion board outputs (its other columns stand in the tables above)
 
 CREATE TABLE System_Device_Output_Exp (
     SystemWorkID nvarchar(100) NULL,
