@@ -10,7 +10,7 @@ Imports System.Data.OleDb
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Columns
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
     ' Upload functions

@@ -4,7 +4,7 @@ Imports CyteTecon
 Imports DevExpress.XtraGrid.Views.Base
 Imports ZenneVio
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits XtraForm
 
     Private Sub DisplaySelectedReaderData(ByVal strReaderName As String)

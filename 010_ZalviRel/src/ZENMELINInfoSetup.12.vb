@@ -9,7 +9,7 @@ Imports CyteTecon.CommonFunctions
 Imports System.Math
 Imports ZenneVio.CardHolderList
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Sub tvwDeviceList_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvwDeviceList.AfterSelect

@@ -26,7 +26,7 @@ Imports ZenneVio
 ''' <summary>
 ''' This class is used to maintain Setup Information
 ''' </summary>
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
 

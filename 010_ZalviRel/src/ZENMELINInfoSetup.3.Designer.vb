@@ -1,4 +1,4 @@
-Partial Class ZENMELINInfoSetup
+Partial Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _

@@ -15,7 +15,7 @@ Imports ZenneVio
 #End Region
 
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Procedure Declare"

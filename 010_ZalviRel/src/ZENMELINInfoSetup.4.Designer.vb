@@ -1,4 +1,4 @@
-Partial Class ZENMELINInfoSetup
+Partial Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
     'NOTE: The following procedure is required by the Windows Form Designer

@@ -11,7 +11,7 @@ Imports DevExpress.XtraEditors.Controls
 Imports CyteTecon.DatabaseHelper
 Imports CyteTecon.WiegandHelper
 Imports System.Drawing.Drawing2D
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
 

@@ -6,26 +6,8 @@ Imports CyteTecon.PublicFunctions
 Imports CyteTecon.modLicense
 Imports DevExpress.Utils
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
-
-    Private m_bDeviceNew As Boolean
-    Private m_DeviceID As String
-    Private m_ExpBoardName As String
-
-    Private msg0201 As String
-    Private msg0202 As String
-
-    Private msg0905 As String
-
-    Private msg0003 As String
-    Private msg0004 As String
-    Private msg0005 As String
-    Private msg0006 As String
-    Private msg0007 As String
-    Private msg0008 As String
-    Private msg0018 As String
-    Private msg0082 As String
 
     ''' <summary>
     ''' Doubles each single quote so the value can sit inside an N'...' literal; for example O'Neil

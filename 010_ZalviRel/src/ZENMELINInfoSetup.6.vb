@@ -1,24 +1,7 @@
 Imports CyteTecon
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
-
-    Private m_ReaderID As String
-    Private m_ReaderName As String
-
-    Private msg0061 As String
-    Private msg0019 As String
-    Private msg0020 As String
-    Private msg0021 As String
-    Private msg0022 As String
-    Private msg1621 As String
-    Private msg1622 As String
-    Private msg1721 As String
-
-    Private itm2021 As String
-
-    Friend WithEvents ceRdReaderEnable As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents teRdFingerprintPort As DevExpress.XtraEditors.TextEdit
 
     Private Function SaveReaderData() As Boolean
         Dim flagReturn As Boolean

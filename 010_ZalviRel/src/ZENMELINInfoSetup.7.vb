@@ -5,7 +5,7 @@ Imports CyteTecon.DatabaseHelper
 
 Imports DevExpress.XtraEditors.Controls
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Door Function"

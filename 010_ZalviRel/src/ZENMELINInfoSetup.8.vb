@@ -6,26 +6,8 @@ Imports System.Text
 Imports System.Net
 Imports System.Net.Sockets
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
-
-    Friend WithEvents teCoMACAddress As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents teCoVersion As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents lbCoMACAddress As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents tmrUDPReceive As System.Windows.Forms.Timer
-    Friend WithEvents cbeOuTimescheduleOption As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ceOuOutputEnable As DevExpress.XtraEditors.CheckEdit
-
-    Private m_DeviceCtrlExpType As String
-    Private m_ExpBoardType, m_ExpBoardIndex As String
-    Private m_OutputID, m_OutputName As String
-
-    Private msg0301 As String
-    Private msg0009 As String
-    Private msg0071 As String
-    Private msg0081 As String
-    Private msg1611, msg1612 As String
-    Private msg0045, msg0046, msg0047, msg0048 As String
 
     ''' <summary>
     ''' Returns False when validation fails or the name is taken, and True after the update is sent.
@@ -295,19 +277,7 @@ Partial Public Class ZENMELINInfoSetup
         Me.Cursor = Cursors.Arrow
     End Sub
 #Region "CoIPSearch"
-    Dim m_IPAddress, m_GateWay, m_Subnet, m_MACAddress As String
-    Dim m_ServerIP, m_Port1, m_Port2, m_Port3, m_Port4 As String
-    Dim m_DeviceType, m_DevicePassword, m_HardwareVersion, m_SoftwareVersion As String
-    Private m_bUDPSearchResult As Boolean
-    Private myUDPClient As UdpClient
-    Private receivePoint As IPEndPoint
-    Private thUDPReceive As Threading.Thread
-    Private Const server_port As Integer = 1973
-    Private Const getDeviceInfo As String = "Get_istControl"
-    Private bGetSet As Boolean
-    Dim strCompMACAddress As String 'for compare CoMACAddress
 
-    Dim tmExpired As Date
     Private Sub btCoIPSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCoIPSearch.Click
         Try
             ' Binding local port 1973 throws if another socket already holds it, for example a

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraEditors
 Imports CyteTecon
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 #Region "Upload data to device"
 

@@ -9,7 +9,7 @@ Imports DevExpress.XtraGrid.Views
 Imports CyteTecon
 Imports ZenneVio
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()>

@@ -1,31 +1,7 @@
 Imports CyteTecon
 
-Partial Public Class ZENMELINInfoSetupEvent
+Partial Public Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
-
-    Friend WithEvents gvSystemEventType As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents lbCoEventType As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents rcboOperatingMode As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents rcboOperatingTimeON As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents rcboOperatingTimeOFF As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents rcboOperatingTimeCount As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents grdInputEventType As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gvInputEventType As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents grdReaderEventType As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gvReaderEventType As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents lbInEventType As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents lbRdEventType As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents btInUpload As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents btRdUpload As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents EmptySpaceItem7 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents tmrShowDeviceList As System.Windows.Forms.Timer
 
 #Region "Language"
     ''' <summary>

@@ -12,7 +12,7 @@ Imports ZalviRel.CyteTecon
 Imports ZalviRel.DNXIDFormat
 Imports ZalviRel.DSDNXInfoSetupTableAdapters
 
-Partial Public Class ZENMELINInfoSetupEvent
+Partial Public Class DNXInfoSetupEvent
     Inherits XtraForm
 
 #Region "Main Functions"

@@ -1,4 +1,4 @@
-Partial Class ZENMELINInfoSetupEvent
+Partial Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _

@@ -5,7 +5,7 @@ Imports ZalviRel.frmDialogSample
 Imports CyteTecon
 
 
-Partial Public Class ZENMELINInfoSetupEvent
+Partial Public Class DNXInfoSetupEvent
     Inherits XtraForm
 
 #Region "Device Information Load - Load List OP Item"

@@ -1,6 +1,6 @@
 Imports CyteTecon
 
-Partial Public Class ZENMELINInfoSetupEvent
+Partial Public Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
 
 

@@ -1,6 +1,6 @@
 Imports CyteTecon
 
-Partial Class ZENMELINInfoSetupEvent
+Partial Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>

@@ -1,4 +1,4 @@
-Partial Class ZENMELINInfoSetupEvent
+Partial Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -6,7 +6,7 @@ Partial Class ZENMELINInfoSetupEvent
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart8()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ZENMELINInfoSetupEvent))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DNXInfoSetupEvent))
         Me.tabInLocalLinkOPSetup.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.lbInLocalLinkOutputName, Me.lbInLocalLinkOPMode, Me.lbInLocalLinkOPTimeON, Me.lbInLocalLinkOPTimeOFF, Me.lbInLocalLinkOPCount, Me.LayoutControlItem98, Me.EmptySpaceItem20, Me.lbInLocalLinkOPList})
         Me.tabInLocalLinkOPSetup.Location = New System.Drawing.Point(0, 0)
         Me.tabInLocalLinkOPSetup.Name = "tabInLocalLinkOPSetup"

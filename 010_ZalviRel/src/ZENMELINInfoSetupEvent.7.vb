@@ -6,7 +6,7 @@ Imports DevExpress.XtraEditors.Repository
 
 Imports CyteTecon
 
-Partial Public Class ZENMELINInfoSetupEvent
+Partial Public Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Set Output Operation"

@@ -1,14 +1,5 @@
-Partial Public Class ZENMELINInfoSetupEvent
+Partial Public Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
-
-    Friend WithEvents cbeCoGlobalOPCount As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cbeCoGlobalOPTimeOFF As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cbeCoGlobalOPTimeON As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cbeCoGlobalOPMode As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cbeCoLocalOPCount As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cbeCoLocalOPTimeOFF As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cbeCoLocalOPTimeON As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cbeCoLocalOPMode As DevExpress.XtraEditors.ComboBoxEdit
 
     ''' <summary>
     ''' Copies the focused row of gvInLocalOP into the edit fields. Columns are read by position: 0

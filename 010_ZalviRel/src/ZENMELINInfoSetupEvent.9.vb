@@ -6,7 +6,7 @@ Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Base
 Imports DevExpress.XtraGrid.Views.Grid
 
-Partial Public Class ZENMELINInfoSetupEvent
+Partial Public Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "___Event Header Combobox Values___"
@@ -15,16 +15,6 @@ Partial Public Class ZENMELINInfoSetupEvent
     ''' The row-style handlers compare each row's mode cell text against these fields. itm0061 to
     ''' itm0070 are tested in that order and get the colours of mode index 0 to 9 respectively.
     ''' </summary>
-    Dim itm0061 As String
-    Dim itm0062 As String
-    Dim itm0063 As String
-    Dim itm0064 As String
-    Dim itm0065 As String
-    Dim itm0066 As String
-    Dim itm0067 As String
-    Dim itm0068 As String
-    Dim itm0069 As String
-    Dim itm0070 As String
 
 #End Region
 

@@ -7,7 +7,7 @@ Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Grid
 
 
-Partial Public Class ZENMELINInfoSetupEvent
+Partial Public Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>

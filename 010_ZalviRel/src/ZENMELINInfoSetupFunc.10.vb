@@ -4,11 +4,8 @@ Imports DevExpress.XtraEditors
 Imports System.Data.OleDb
 
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
-
-
-    Dim msg0501 As String
 
 
     ''' <summary>

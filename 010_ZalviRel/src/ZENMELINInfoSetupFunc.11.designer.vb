@@ -1,4 +1,4 @@
-Partial Class ZENMELINInfoSetupFunc
+Partial Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -6,7 +6,7 @@ Partial Class ZENMELINInfoSetupFunc
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart12()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ZENMELINInfoSetupFunc))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DNXInfoSetupFunc))
         LayoutControlItem5.TextVisible = False
         grpFuGADARelatedInputs.AppearanceGroup.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         grpFuGADARelatedInputs.AppearanceGroup.ForeColor = System.Drawing.Color.DarkOrange

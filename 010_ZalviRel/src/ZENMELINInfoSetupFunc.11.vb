@@ -2,11 +2,8 @@ Imports System.Data.OleDb
 Imports CyteTecon.DatabaseHelper
 Imports CyteTecon.Common
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
-
-    Friend WithEvents grdFuOutputSetUpOutputListOfOutputSetUpLocal As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gvFuOutputSetUpOutputListOfOutputSetUpLocal As DevExpress.XtraGrid.Views.Grid.GridView
 
 #Region "Global Arm Disarm Variables - GADA"
 
@@ -14,12 +11,10 @@ Partial Public Class ZENMELINInfoSetupFunc
     ''' Readers that can still be linked, shown in grdFuGADAReaders. Add and Remove move entries
     ''' between this list and alGADAArmReaderList.
     ''' </summary>
-    Dim alGADAReaderList As ArrayList
     ''' <summary>
     ''' Readers linked to the current reader, bound to grdFuGADARelatedReaders. Add limits it to 100
     ''' entries.
     ''' </summary>
-    Dim alGADAArmReaderList As ArrayList
 
 #End Region
 
@@ -29,12 +24,9 @@ Partial Public Class ZENMELINInfoSetupFunc
     ''' Every enabled output, bound to grdFuOutputSetUpOutputList. Outputs of the chosen main
     ''' controller are removed from it.
     ''' </summary>
-    Dim myOutputListOfOutputSetUp As ArrayList
     ''' <summary>
     ''' Outputs of the chosen main controller, with mode and timing columns.
     ''' </summary>
-    Dim myLocalOutputListOfOutputSetUp As ArrayList
-    Dim myGlobalOutputListOfOutputSetUp As ArrayList
 
 
 #End Region

@@ -1,7 +1,7 @@
 Imports CyteTecon.CommonFunctions
 Imports CyteTecon.DatabaseHelper
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region " --- END CODE --- OUTPUT SET UP OF OUTPUT "

@@ -9,7 +9,7 @@ Imports System.Xml.XPath
 Imports CyteTecon
 Imports DevExpress.XtraGrid.Columns
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
 

@@ -7,28 +7,21 @@ Imports System.Data.OleDb
 
 Imports CyteTecon.DatabaseHelper
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
     ''' Readers not yet in the group. Add takes entries out of this list and Remove puts them back;
     ''' it is bound to grdFuOutputGroupReaderList.
     ''' </summary>
-    Private myReaderListOfOutputGroupList As ArrayList
-    Private myOutputSetUpListOfOutputGroup As ArrayList
     ''' <summary>
     ''' Reader and output set-up pairs in the current group, bound to grdFuOutputGroupList and
     ''' written to the database by SaveOutputGroup.
     ''' </summary>
-    Private myOutputGroupList As ArrayList
 
     ''' <summary>
     ''' Shown when the focused output set-up row has an empty first cell.
     ''' </summary>
-    Private msg0411 As String
-
-    Friend WithEvents grdFuOutputGroupOutputSetUpList As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gvFuOutputGroupOutputSetUpList As DevExpress.XtraGrid.Views.Grid.GridView
 
     ''' <summary>
     ''' Pairs every selected reader with the focused output set-up, then moves those readers from

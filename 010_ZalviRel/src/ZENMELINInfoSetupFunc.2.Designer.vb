@@ -1,4 +1,4 @@
-Partial Class ZENMELINInfoSetupFunc
+Partial Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     'NOTE: The following procedure is required by the Windows Form Designer

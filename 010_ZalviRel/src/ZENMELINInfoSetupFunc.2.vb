@@ -7,7 +7,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraGrid.Views.Grid.ViewInfo
 Imports DevExpress.XtraGrid.Views.BandedGrid
 Imports CyteTecon
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     'Language

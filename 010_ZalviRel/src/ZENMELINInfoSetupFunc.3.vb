@@ -6,28 +6,20 @@ Imports CyteTecon.DatabaseHelper
 Imports System.Net
 Imports System.Net.Sockets
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
     ''' Last local IPv4 address found by UploadInputEventOPDataToDevice; it is the source address
     ''' for every record that method queues.
     ''' </summary>
-    Dim m_LocalIPAddress As String
     ''' <summary>
     ''' Text of the three fixed child nodes added under every global arm/disarm group.
     ''' </summary>
-    Private cit0013 As String
-    Private cit0014 As String
-    Private cit0015 As String
     ''' <summary>
     ''' Labels shown before a global anti-passback partner: itm2151 for "P" entries, itm2152 for the
     ''' rest.
     ''' </summary>
-    Private itm2151 As String
-    Private itm2152 As String
-
-    Friend WithEvents tvwFuFireDoorLockGroupList As System.Windows.Forms.TreeView
 
     ''' <summary>
     ''' Sends RSTART to the controller, then queues its clock, input event records and input records

@@ -1,4 +1,4 @@
-Partial Class ZENMELINInfoSetupFunc
+Partial Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     'NOTE: 次のプロシージャは Windows フォーム デザイナーで必要です

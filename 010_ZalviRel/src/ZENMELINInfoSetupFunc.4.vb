@@ -10,7 +10,7 @@ Imports DevExpress.XtraGrid.Views.Base.ColumnFilterButton
 Imports ZenneVio
 Imports CyteTecon
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits XtraForm
 
 

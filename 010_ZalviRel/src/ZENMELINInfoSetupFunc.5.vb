@@ -1,28 +1,8 @@
 Imports CyteTecon
 Imports ZenneVio
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
-
-    Private msg0201 As String
-    Private msg0601 As String
-    Private msg0004 As String
-    Private msg0006 As String
-    Private itm0061 As String
-    Private itm0062 As String
-    Private itm0063 As String
-    Private itm0064 As String
-    Private itm0065 As String
-    Private itm0066 As String
-    Private itm0067 As String
-    Private itm0068 As String
-    Private itm0069 As String
-    Private itm0070 As String
-    Private itm1002 As String
-    Private itm1004 As String
-
-    Friend WithEvents cbeFuGADAGroup As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cmbFuOutputSetUpController As DevExpress.XtraEditors.ComboBoxEdit
 
 #Region "Fire Setup"
     ''' <summary>

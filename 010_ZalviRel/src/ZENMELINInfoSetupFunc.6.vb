@@ -6,7 +6,7 @@ Imports System.Threading
 Imports DevExpress.XtraTab
 
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits XtraForm
 
 #Region "Properties"

@@ -2,30 +2,16 @@ Imports System.Data.OleDb
 Imports DevExpress.Utils
 Imports CyteTecon.DatabaseHelper
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
     ''' Locks in the chosen group, held as FireDoorLockGroupList items. The move routines keep each
     ''' lock in either this list or myFireDoorLockList, never both.
     ''' </summary>
-    Private myFireDoorLockGroupDoorLockList As System.Collections.ArrayList
     ''' <summary>
     ''' Enabled locks not yet in the group, held as DoorLockList items.
     ''' </summary>
-    Private myFireDoorLockList As System.Collections.ArrayList
-    Private itm2101 As String
-    Private grdColDoorLock As String
-    Private grdColArea As String
-    Private grdColFloor As String
-
-    Friend WithEvents cmbFireGroupCode As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cmbFireInputDevice As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents txtFireDoorLockGroupName As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents grdFuDoorLockListInFireDoorGroupSetting As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gvFuDoorLockListInFireDoorGroupSetting As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents grdFuDoorLockListOfFireDoorGroup As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gvFuDoorLockListOfFireDoorGroup As DevExpress.XtraGrid.Views.Grid.GridView
 
     ''' <summary>
     ''' Removes the header row first and then the member rows, both keyed on the group code text

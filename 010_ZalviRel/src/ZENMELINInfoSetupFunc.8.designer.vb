@@ -1,4 +1,4 @@
-Partial Class ZENMELINInfoSetupFunc
+Partial Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _

@@ -1,28 +1,16 @@
 Imports System.Data.OleDb
 Imports CyteTecon
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
     ''' Outputs in the group being edited, as InputRelationOutputGroupList entries bound to
     ''' grdFuInputRelationOutputListOfOutputGroup.
     ''' </summary>
-    Dim myInputRelationOutputGroupOutputList As System.Collections.ArrayList
     ''' <summary>
     ''' Outputs not in the group, as OutputList entries bound to grdFuInputRelationOutputList.
     ''' </summary>
-    Dim myInputRelationOutputList As System.Collections.ArrayList
-
-    Dim msg1801 As String
-
-    Dim itm1005 As String
-
-    Dim grdColOutput As String
-    Dim grdColOPMode As String
-    Dim grdColOPONTime As String
-    Dim grdColOPOFFTime As String
-    Dim grdColOPCount As String
 
     ''' <summary>
     ''' Saves the group on screen as one row in Input_Relation_Output_Group_Code, then one row in

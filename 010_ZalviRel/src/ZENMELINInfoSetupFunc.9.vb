@@ -1,7 +1,7 @@
 Imports System.Data
 Imports System.Data.OleDb
 Imports CyteTecon.DatabaseHelper
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Variables"
@@ -10,22 +10,14 @@ Partial Public Class ZENMELINInfoSetupFunc
     ''' Antipassback readers still unassigned, permitted and denied for the chosen reader, in that
     ''' order.
     ''' </summary>
-    Private myGAPBReaderList As ArrayList
-    Private myGAPBPermitReaderList As ArrayList
-    Private myGAPBDenyReaderList As ArrayList
 
     ''' <summary>
     ''' Text shown when a group has no input device.
     ''' </summary>
-    Private itm2102 As String
 
     ''' <summary>
     ''' Column captions for the three antipassback grids, in the order door, reader, area, floor.
     ''' </summary>
-    Private grdDoor As String
-    Private grdReader As String
-    Private grdArea As String
-    Private grdFloor As String
 
 #End Region
     Private Sub SetOutputListOfInputRelationOutputGroup()

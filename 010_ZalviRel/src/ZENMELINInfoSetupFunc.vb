@@ -6,7 +6,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraLayout.Utils
 Imports DevExpress.XtraTab
 
-Partial Public Class ZENMELINInfoSetupFunc
+Partial Public Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     'NOTE: The following procedure is required by the Windows Form Designer
