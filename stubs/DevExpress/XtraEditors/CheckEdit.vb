@@ -9,5 +9,16 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Properties As Repository.RepositoryItemCheckEdit
         Public Property StyleController As Object
+
+        ' With EnterMoveNextControl, the Enter key moves the focus on to the next control.
+        Public Property EnterMoveNextControl As Boolean
+
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If EnterMoveNextControl AndAlso e.KeyCode = Keys.Enter AndAlso Parent IsNot Nothing Then
+                Parent.SelectNextControl(Me, True, True, True, True)
+                e.Handled = True
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
     End Class
 End Namespace

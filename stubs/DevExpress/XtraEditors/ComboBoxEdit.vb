@@ -4,6 +4,7 @@ Namespace DevExpress.XtraEditors
         Inherits System.Windows.Forms.ComboBox
 
         Public Shadows Event SelectedValueChanged As EventHandler
+        Public Event EditValueChanged As EventHandler
 
         Public Sub New()
             Properties = New Repository.RepositoryItemComboBox(Me)
@@ -12,6 +13,17 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Properties As Repository.RepositoryItemComboBox
         Public Property StyleController As Object
         Public Property MenuManager As Object
+
+        ' With EnterMoveNextControl, the Enter key moves the focus on to the next control.
+        Public Property EnterMoveNextControl As Boolean
+
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If EnterMoveNextControl AndAlso e.KeyCode = Keys.Enter AndAlso Parent IsNot Nothing Then
+                Parent.SelectNextControl(Me, True, True, True, True)
+                e.Handled = True
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
 
         Public Property EditValue As Object
             Get
@@ -33,6 +45,11 @@ Namespace DevExpress.XtraEditors
                 If index < 0 Then MyBase.Text = value
             End Set
         End Property
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            RaiseEvent EditValueChanged(Me, e)
+        End Sub
 
         Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)

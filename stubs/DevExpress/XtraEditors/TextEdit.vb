@@ -13,6 +13,17 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
         Public Property MenuManager As Object
 
+        ' With EnterMoveNextControl, the Enter key moves the focus on to the next control.
+        Public Property EnterMoveNextControl As Boolean
+
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If EnterMoveNextControl AndAlso e.KeyCode = Keys.Enter AndAlso Parent IsNot Nothing Then
+                Parent.SelectNextControl(Me, True, True, True, True)
+                e.Handled = True
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
+
         Public Property EditValue As Object
             Get
                 Return Text

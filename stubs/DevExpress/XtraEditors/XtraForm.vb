@@ -4,5 +4,6 @@ Namespace DevExpress.XtraEditors
         Inherits System.Windows.Forms.Form
 
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
+        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
     End Class
 End Namespace

@@ -17,6 +17,7 @@ Namespace DevExpress.XtraLayout
         Public Property TextSize As Size
         Public Property TextVisible As Boolean = True
         Public Property TextToControlDistance As Integer = 5
+        Public Property TextLocation As DevExpress.Utils.Locations
         Public Property AllowHotTrack As Boolean
         Public ReadOnly Property AppearanceItemCaption As New DevExpress.Utils.AppearanceObject
 

@@ -11,6 +11,15 @@ Namespace DevExpress.XtraLayout
 
         Public Property Root As LayoutControlGroup
         Public ReadOnly Property OptionsCustomizationForm As New OptionsCustomizationForm
+        Public ReadOnly Property HiddenItems As New HiddenItemCollection
+        Public Property AllowCustomizationMenu As Boolean = True
+
+        ' The controls keep the places the designer gave them, so there is no layout to hold back.
+        Public Sub BeginUpdate()
+        End Sub
+
+        Public Sub EndUpdate()
+        End Sub
 
         ' The controls already sit where the designer sized them.
         Public Sub BestFit()

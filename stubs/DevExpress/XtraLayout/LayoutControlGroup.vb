@@ -3,11 +3,14 @@ Namespace DevExpress.XtraLayout
     Public Class LayoutControlGroup
         Inherits BaseLayoutItem
 
+        Public Event Click As EventHandler
+
         Public ReadOnly Property Items As New LayoutGroupItemCollection
         Public Property GroupBordersVisible As Boolean = True
         Public Property EnableIndentsWithoutBorders As DevExpress.Utils.DefaultBoolean
         Public ReadOnly Property AppearanceGroup As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
+        Public ReadOnly Property OptionsItemText As New OptionsItemText
 
         Private _enabled As Boolean = True
 

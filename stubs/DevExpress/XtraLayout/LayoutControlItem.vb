@@ -5,8 +5,6 @@ Namespace DevExpress.XtraLayout
 
         Private _control As Control
 
-        Public Property TextLocation As DevExpress.Utils.Locations
-
         Public Property Control As Control
             Get
                 Return _control

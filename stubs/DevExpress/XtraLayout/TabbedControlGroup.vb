@@ -10,6 +10,20 @@ Namespace DevExpress.XtraLayout
 
         Public ReadOnly Property TabPages As New LayoutGroupItemCollection
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
+        Public ReadOnly Property AppearanceGroup As New DevExpress.Utils.AppearanceObject
+
+        Public ReadOnly Property SelectedTabPageName As String
+            Get
+                Return If(_selectedTabPage Is Nothing, "", _selectedTabPage.Name)
+            End Get
+        End Property
+
+        ' The controls keep the places the designer gave them, so there is no layout to hold back.
+        Public Sub BeginUpdate()
+        End Sub
+
+        Public Sub EndUpdate()
+        End Sub
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get

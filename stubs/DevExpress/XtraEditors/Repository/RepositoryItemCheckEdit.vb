@@ -12,6 +12,8 @@ Namespace DevExpress.XtraEditors.Repository
             Me.New(New CheckBox)
         End Sub
 
+        Public Property GlyphAlignment As DevExpress.Utils.HorzAlignment
+
         Public Property Caption As String
             Get
                 Return Owner.Text

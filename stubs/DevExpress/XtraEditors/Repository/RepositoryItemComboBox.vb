@@ -6,7 +6,10 @@ Namespace DevExpress.XtraEditors.Repository
         Friend Sub New(ByVal owner As ComboBox)
             MyBase.New(owner)
             Items = New DevExpress.XtraEditors.Controls.ComboBoxItemCollection(owner.Items)
+            AddHandler owner.SelectedIndexChanged, Sub(sender As Object, e As EventArgs) RaiseEvent SelectedIndexChanged(sender, e)
         End Sub
+
+        Public Event SelectedIndexChanged As EventHandler
 
         ' A grid column's editor: its items are held in a combo box of its own that is not shown.
         Public Sub New()
@@ -16,6 +19,16 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property Items As DevExpress.XtraEditors.Controls.ComboBoxItemCollection
         Public ReadOnly Property Buttons As New DevExpress.XtraEditors.Controls.EditorButtonCollection
         Public ReadOnly Property AppearanceDropDown As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceDisabled As New DevExpress.Utils.AppearanceObject
+
+        Public Property DropDownRows As Integer
+            Get
+                Return DirectCast(Owner, ComboBox).MaxDropDownItems
+            End Get
+            Set(ByVal value As Integer)
+                DirectCast(Owner, ComboBox).MaxDropDownItems = value
+            End Set
+        End Property
         Public Property TextEditStyle As DevExpress.XtraEditors.Controls.TextEditStyles
 
         Public Sub BeginUpdate()

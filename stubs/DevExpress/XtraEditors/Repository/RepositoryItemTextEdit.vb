@@ -9,6 +9,19 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public ReadOnly Property Mask As New DevExpress.XtraEditors.Mask.MaskProperties
         Public Property MaxLength As Integer
+        Public Property AllowNullInput As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
+        Public Property ValidateOnEnterKey As Boolean
+        Public ReadOnly Property DisplayFormat As New DevExpress.Utils.FormatInfo
+        Public ReadOnly Property EditFormat As New DevExpress.Utils.FormatInfo
+
+        Public Property PasswordChar As Char
+            Get
+                Return DirectCast(Owner, TextBox).PasswordChar
+            End Get
+            Set(ByVal value As Char)
+                DirectCast(Owner, TextBox).PasswordChar = value
+            End Set
+        End Property
 
         Public Property UseSystemPasswordChar As Boolean
             Get

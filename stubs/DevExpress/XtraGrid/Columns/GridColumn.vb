@@ -12,7 +12,9 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property Name As String
         Public Property FieldName As String = ""
         Public ReadOnly Property AppearanceCell As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceHeader As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property OptionsColumn As New OptionsColumn
+        Public ReadOnly Property OptionsFilter As New OptionsColumnFilter
         Public Property ColumnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
         Friend Property View As DevExpress.XtraGrid.Views.Base.BaseView
 

@@ -1,15 +1,11 @@
 ' Stands in for DevExpress.XtraGrid.Views.Grid.GridView: columns, focused row and cell values, answered from the rows the grid control shows.
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridView
-        Inherits DevExpress.XtraGrid.Views.Base.BaseView
+        Inherits DevExpress.XtraGrid.Views.Base.ColumnView
 
         Public Event RowStyle As RowStyleEventHandler
+        Public Event RowCellStyle As RowCellStyleEventHandler
 
-        Public Sub New()
-            Columns = New DevExpress.XtraGrid.Columns.GridColumnCollection(Me)
-        End Sub
-
-        Public ReadOnly Property Columns As DevExpress.XtraGrid.Columns.GridColumnCollection
         Public ReadOnly Property Appearance As New GridViewAppearances
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsDetail As New GridOptionsDetail
@@ -138,6 +134,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
             Return sorted
         End Function
+
+        ' The stand-in's cells are not edited in place, so there is no open cell editor to close.
+        Public Sub CloseEditor()
+        End Sub
 
         Public Sub BeginDataUpdate()
             BeginUpdate()

@@ -27,6 +27,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property AutoCalcPreviewLineCount As Boolean
         Public Property ColumnAutoWidth As Boolean = True
         Public Property ShowGroupPanel As Boolean = True
+        Public Property ShowColumnHeaders As Boolean = True
         Public Property ShowGroupedColumns As Boolean
     End Class
 
