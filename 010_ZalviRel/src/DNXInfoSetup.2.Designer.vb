@@ -23,25 +23,25 @@ Partial Public Class DNXInfoSetup
         Me.tabOuBasic.AppearanceItemCaption.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.tabOuBasic.AppearanceItemCaption.Options.UseFont = True
         Me.tabOuBasic.CustomizationFormText = "Output Basic Setup"
-        Me.tabOuBasic.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.lbOuArea, Me.lbOuLocationFloor, Me.LayoutControlItem14, Me.LayoutControlItem15, Me.EmptySpaceItem28, Me.lbOuType})
+        Me.tabOuBasic.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.lbOuLocationArea, Me.lbOuLocationFloor, Me.LayoutControlItem14, Me.LayoutControlItem15, Me.EmptySpaceItem28, Me.lbOuType})
         Me.tabOuBasic.Location = New System.Drawing.Point(0, 98)
         Me.tabOuBasic.Name = "tabOuBasic"
         Me.tabOuBasic.Size = New System.Drawing.Size(775, 129)
         Me.tabOuBasic.Text = "Basic Setup"
         '
-        'lbOuArea
+        'lbOuLocationArea
         '
-        Me.lbOuArea.AppearanceItemCaption.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbOuArea.AppearanceItemCaption.ForeColor = System.Drawing.Color.Red
-        Me.lbOuArea.AppearanceItemCaption.Options.UseFont = True
-        Me.lbOuArea.AppearanceItemCaption.Options.UseForeColor = True
-        Me.lbOuArea.Control = Me.cbeOuArea
-        Me.lbOuArea.CustomizationFormText = "LayoutControlItem12"
-        Me.lbOuArea.Location = New System.Drawing.Point(0, 0)
-        Me.lbOuArea.Name = "lbOuArea"
-        Me.lbOuArea.Size = New System.Drawing.Size(631, 26)
-        Me.lbOuArea.Text = "Area"
-        Me.lbOuArea.TextSize = New System.Drawing.Size(203, 13)
+        Me.lbOuLocationArea.AppearanceItemCaption.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbOuLocationArea.AppearanceItemCaption.ForeColor = System.Drawing.Color.Red
+        Me.lbOuLocationArea.AppearanceItemCaption.Options.UseFont = True
+        Me.lbOuLocationArea.AppearanceItemCaption.Options.UseForeColor = True
+        Me.lbOuLocationArea.Control = Me.cbeOuArea
+        Me.lbOuLocationArea.CustomizationFormText = "LayoutControlItem12"
+        Me.lbOuLocationArea.Location = New System.Drawing.Point(0, 0)
+        Me.lbOuLocationArea.Name = "lbOuArea"
+        Me.lbOuLocationArea.Size = New System.Drawing.Size(631, 26)
+        Me.lbOuLocationArea.Text = "Area"
+        Me.lbOuLocationArea.TextSize = New System.Drawing.Size(203, 13)
         '
         'lbOuLocationFloor
         '

@@ -22,7 +22,7 @@ Partial Public Class DNXInfoSetup
     ''' Runs once at startup: signs the operator in, checks the permission for this screen, then
     ''' loads the lists and starts the timers.
     ''' </summary>
-    Private Sub DNXInfoSetup_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DNXInfoSetup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim CommandLineArg As String
         Dim CommandLineArg1 As String
         Dim fLogin As Login

@@ -194,15 +194,11 @@ Partial Public Class DNXInfoSetup
         End If
     End Sub
 
-    ''' <summary>
-    ''' This box's caption is on layout item a, not on an lb-prefixed item like the other fields, so
-    ''' a rename must keep both in step.
-    ''' </summary>
     Private Sub cbeOuArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbeOuArea.SelectedIndexChanged
         If cbeOuArea.Text.Length > 0 Then
-            a.AppearanceItemCaption.ForeColor = Color.Empty
+            lbOuLocationArea.AppearanceItemCaption.ForeColor = Color.Empty
         Else
-            a.AppearanceItemCaption.ForeColor = Color.Red
+            lbOuLocationArea.AppearanceItemCaption.ForeColor = Color.Red
         End If
     End Sub
 

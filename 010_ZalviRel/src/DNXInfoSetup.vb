@@ -235,7 +235,7 @@ Partial Public Class DNXInfoSetup
     Friend WithEvents btOuAreaMngt As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cbeOuFloor As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents cbeOuArea As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents a As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lbOuLocationArea As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lbOuLocationFloor As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem

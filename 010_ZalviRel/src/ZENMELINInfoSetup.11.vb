@@ -326,7 +326,7 @@ Partial Public Class DNXInfoSetup
     ''' Every close of this screen writes one logout entry under the title in lbSetupTitle and then
     ''' drops the database connection. No query can run from this form after that.
     ''' </summary>
-    Private Sub ZENMELINInfoSetup_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ZENMELINInfoSetup_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Call LogManagement.SaveConnectionLog(Common.gLoginID, Me.lbSetupTitle.Text, "Logout", "")
         Call DatabaseHelper.DisconnectDatabase()
     End Sub

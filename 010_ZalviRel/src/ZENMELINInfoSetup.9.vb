@@ -258,7 +258,7 @@ Partial Public Class DNXInfoSetup
                         ' Right("00" & x, 2) pads only the caption text, turning "7" into "07".
                         ' Longer values keep just their last two characters, so "123" shows as
                         ' "23". The unpadded values are what is sent.
-                        wait.Caption = "(10/18) " & msg0902 & " - " & deviceName & " : IOD0 (" & Right("00" & EventType, 2) & Right("00" & EventID, 2) & Right("00" & EventNo, 2) & ")"
+                        wait.Caption = "(10/18) " & msg0902 & " - " & deviceName & " : IOD0 (" & Strings.Right("00" & EventType, 2) & Strings.Right("00" & EventID, 2) & Strings.Right("00" & EventNo, 2) & ")"
                         Application.DoEvents()
 
                         ' One IOD0 record is sent per distinct EventType, EventID and EventNo
@@ -291,7 +291,7 @@ Partial Public Class DNXInfoSetup
                         EventType = "4"
                         EventID = "0"
                         EventNo = CType(i, String)
-                        wait.Caption = "(11/18) " & msg0902 & " - " & deviceName & " : IOD0 (" & Right("00" & EventType, 2) & Right("00" & EventID, 2) & Right("00" & EventNo, 2) & ")"
+                        wait.Caption = "(11/18) " & msg0902 & " - " & deviceName & " : IOD0 (" & Strings.Right("00" & EventType, 2) & Strings.Right("00" & EventID, 2) & Strings.Right("00" & EventNo, 2) & ")"
                         Application.DoEvents()
 
                         CommunicationFunctions.InsertUploadDataToDevice(SystemWorkID, DeviceID, m_LocalIPAddress, DeviceIP, "IOD0", EventType, EventID, EventNo, "", "", "", "SW")
@@ -336,7 +336,7 @@ Partial Public Class DNXInfoSetup
                         InputID = rsE("InputID").ToString
                         ' The status type and input ID are each padded to two digits for the
                         ' caption only.
-                        wait.Caption = "(13/18) " & msg0902 & " - " & deviceName & " : ITO0 (" & Right("00" & InputStatus, 2) & Right("00" & InputID, 2) & ")"
+                        wait.Caption = "(13/18) " & msg0902 & " - " & deviceName & " : ITO0 (" & Strings.Right("00" & InputStatus, 2) & Strings.Right("00" & InputID, 2) & ")"
                         Application.DoEvents()
 
                         ' One ITO0 record is sent per distinct input status type and input ID
@@ -370,7 +370,7 @@ Partial Public Class DNXInfoSetup
                         InputID = rsE("InputID").ToString
                         ' All four values are padded to two digits for display. The record sent
                         ' uses the unpadded values.
-                        wait.Caption = "(14/18) " & msg0902 & " - " & deviceName & " : IIO0 (" & Right("00" & ExpBoard_Value_1, 2) & Right("00" & ExpBoard_Value_2, 2) & Right("00" & InputStatus, 2) & Right("00" & InputID, 2) & ")"
+                        wait.Caption = "(14/18) " & msg0902 & " - " & deviceName & " : IIO0 (" & Strings.Right("00" & ExpBoard_Value_1, 2) & Strings.Right("00" & ExpBoard_Value_2, 2) & Strings.Right("00" & InputStatus, 2) & Strings.Right("00" & InputID, 2) & ")"
                         Application.DoEvents()
 
                         ' Both values are strings, so + joins them rather than adding. For
@@ -414,7 +414,7 @@ Partial Public Class DNXInfoSetup
 
                     While rsG.Read
                         OutputID = rsG("OutputID").ToString
-                        wait.Caption = "(16/18) " & msg0902 & " - " & deviceName & " : OPT0 (" & Right("00" & OutputID, 2) & ")"
+                        wait.Caption = "(16/18) " & msg0902 & " - " & deviceName & " : OPT0 (" & Strings.Right("00" & OutputID, 2) & ")"
                         Application.DoEvents()
 
                         ' One OPT0 record is sent per distinct OutputID. A device with no output
