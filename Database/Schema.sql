@@ -95,7 +95,16 @@ CREATE TABLE System_Device (
     DeviceVersion nvarchar(100) NULL,
     FirmwareVersion nvarchar(100) NULL,
     DeviceEventOverwrite nvarchar(100) NULL,
-    DeviceGlobalID nvarchar(100) NULL
+    DeviceGlobalID nvarchar(100) NULL,
+    DeviceEnable nvarchar(100) NULL,
+    DevicePassword nvarchar(100) NULL,
+    DeviceLocalID nvarchar(100) NULL,
+    DeviceDoorControlType nvarchar(100) NULL,
+    ExpansionBoardUse nvarchar(100) NULL,
+    DeviceMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 

@@ -117,6 +117,19 @@ Public Module CommunicationFunctions
         ExecuteCommand(cmd)
     End Sub
 
+    ''' <summary>
+    ''' Asks the main window to restart every comm module (after controllers changed): an RST0 row, as its Restart button queues it.
+    ''' </summary>
+    Public Sub ResetCommunication()
+        Dim cmd As New OleDbCommand("INSERT INTO Comm_Send_Packet (SenderIPAddress, DestIPAddress, SystemWorkID, DeviceID, PacketCommand) VALUES (?, ?, ?, ?, ?)", gDatabaseConnection)
+        cmd.Parameters.AddWithValue("@SenderIPAddress", "0.0.0.0")
+        cmd.Parameters.AddWithValue("@DestIPAddress", "0.0.0.0")
+        cmd.Parameters.AddWithValue("@SystemWorkID", "0")
+        cmd.Parameters.AddWithValue("@DeviceID", "0")
+        cmd.Parameters.AddWithValue("@PacketCommand", "RST0")
+        ExecuteCommand(cmd)
+    End Sub
+
     Private Sub StartCommModule(ByVal row As DataRow)
         StartProcess(COMM_MODULE, row("DeviceIP").ToString.Trim, row("DevicePort").ToString.Trim, row("SystemWorkID").ToString.Trim, _
                      row("DeviceID").ToString.Trim, row("DeviceType").ToString.Trim)

@@ -12,10 +12,22 @@ Public Module modLicense
     Public gSWModule_MM As Boolean = False
 
     ''' <summary>
+    ''' The most doors the free edition keeps (System_Device_Door rows).
+    ''' </summary>
+    Public Const FREE_EDITION_DOOR_LIMIT As Integer = 16
+
+    ''' <summary>
     ''' True when the licence holds the module of this code. There is no licence.
     ''' </summary>
     Public Function CheckLicense(ByVal strModuleCode As String) As Boolean
         Return False
+    End Function
+
+    ''' <summary>
+    ''' True once the registered doors reach the free edition's limit: no more controllers may be added.
+    ''' </summary>
+    Public Function CheckDoorLimitation() As Boolean
+        Return CInt(cmdExcuteScalar("SELECT COUNT(*) FROM System_Device_Door")) >= FREE_EDITION_DOOR_LIMIT
     End Function
 
 End Module
