@@ -599,6 +599,42 @@ CREATE TABLE Input_Relation_Output_Device_Log (
 )
 GO
 
+-- 010_ZalviRel (device information setup): the fingerprint and iris devices of a reader, read by CyteTecon
+-- (the biometric comm modules started at each start), 003 and 005
+
+CREATE TABLE System_Device_Reader_Fingerprint (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    ReaderEnable nvarchar(100) NULL,
+    ReaderName nvarchar(100) NULL,
+    FingerprintModel nvarchar(100) NULL,
+    FingerprintDeviceID nvarchar(100) NULL,
+    FingerprintIP nvarchar(100) NULL,
+    FingerprintPort nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Reader_Iris (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    ReaderEnable nvarchar(100) NULL,
+    ReaderName nvarchar(100) NULL,
+    IrisModel nvarchar(100) NULL,
+    IrisIP nvarchar(100) NULL,
+    IrisSecurityID nvarchar(100) NULL,
+    IrisUserID nvarchar(100) NULL,
+    IrisPassword nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
 -- 019 CalvaLix (event monitor): the expansion board outputs (its other columns stand in the tables above)
 
 CREATE TABLE System_Device_Output_Exp (
