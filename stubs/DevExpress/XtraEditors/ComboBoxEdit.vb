@@ -34,6 +34,16 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        ' As the editor does, an index outside the list selects no item (the list control would throw).
+        Public Overrides Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(ByVal value As Integer)
+                MyBase.SelectedIndex = If(value < -1 OrElse value >= Items.Count, -1, value)
+            End Set
+        End Property
+
         ' As the editor does, the value selects the item it names, or no item.
         Public Overrides Property Text As String
             Get
