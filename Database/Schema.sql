@@ -234,7 +234,13 @@ CREATE TABLE System_Device_Reader (
     ReaderName nvarchar(100) NULL,
     ReaderGlobalControllerID nvarchar(100) NULL,
     ReaderGlobalReaderID nvarchar(100) NULL,
-    ReaderNotification nvarchar(100) NULL
+    ReaderNotification nvarchar(100) NULL,
+    ReaderEnable nvarchar(100) NULL,
+    ReaderInOut nvarchar(100) NULL,
+    ReaderMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -269,7 +275,10 @@ CREATE TABLE System_Device_Reader_Function (
     ReaderCount nvarchar(100) NULL,
     ReaderTryOutAlarmEnable nvarchar(100) NULL,
     ReaderTryOutAlarmCount nvarchar(100) NULL,
-    ReaderTryOutAlarmResetTime nvarchar(100) NULL
+    ReaderTryOutAlarmResetTime nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -285,7 +294,11 @@ CREATE TABLE System_Device_Door (
     DoorExit nvarchar(100) NULL,
     DoorContact nvarchar(100) NULL,
     DoorRelay nvarchar(100) NULL,
-    DoorEnable nvarchar(100) NULL
+    DoorEnable nvarchar(100) NULL,
+    DoorMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -310,7 +323,11 @@ CREATE TABLE System_Device_Output (
     OutputLocationArea nvarchar(100) NULL,
     OutputLocationFloor nvarchar(100) NULL,
     OutputType nvarchar(100) NULL,
-    OutputEnable nvarchar(100) NULL
+    OutputEnable nvarchar(100) NULL,
+    OutputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -339,6 +356,7 @@ CREATE TABLE System_Device_Output_Group_Set_Up_List (
 GO
 
 CREATE TABLE System_Device_Event_Local_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     EventType nvarchar(100) NULL,
     EventID nvarchar(100) NULL,
@@ -352,6 +370,7 @@ CREATE TABLE System_Device_Event_Local_Output_Time (
 GO
 
 CREATE TABLE System_Device_Event_Global_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     EventType nvarchar(100) NULL,
     EventID nvarchar(100) NULL,
@@ -383,7 +402,12 @@ CREATE TABLE System_Device_Input (
     InputDoorForcedOpenAlarmDelayTime nvarchar(100) NULL,
     InputTimeschedule nvarchar(100) NULL,
     InputEnable nvarchar(100) NULL,
-    InputNotification nvarchar(100) NULL
+    InputNotification nvarchar(100) NULL,
+    InputDoorContactAlarmEnable nvarchar(100) NULL,
+    InputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -407,11 +431,17 @@ CREATE TABLE System_Device_Input_Exp (
     ExpBoardType nvarchar(100) NULL,
     ExpBoardIndex nvarchar(100) NULL,
     InputEnable nvarchar(100) NULL,
-    InputNotification nvarchar(100) NULL
+    InputNotification nvarchar(100) NULL,
+    InputDoorContactAlarmEnable nvarchar(100) NULL,
+    InputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
 CREATE TABLE System_Device_Event_Input_Local_Link_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     InputID nvarchar(100) NULL,
     InputStatusType nvarchar(100) NULL,
@@ -424,6 +454,7 @@ CREATE TABLE System_Device_Event_Input_Local_Link_Output_Time (
 GO
 
 CREATE TABLE System_Device_Event_Input_Global_Link_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     InputID nvarchar(100) NULL,
     InputStatusType nvarchar(100) NULL,
@@ -644,6 +675,41 @@ CREATE TABLE System_Device_Reader_Iris (
 )
 GO
 
+-- 010_ZalviRel (device information setup): a controller's expansion boards (AE16 inputs, RE16 relays), its
+-- global ID and reader types (deleted with the controller)
+
+CREATE TABLE System_Device_ExpBoard (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL,
+    ExpBoardAddress nvarchar(100) NULL,
+    ExpBoardBaudRate nvarchar(100) NULL,
+    ExpBoardName nvarchar(100) NULL,
+    ExpBoardLocationArea nvarchar(100) NULL,
+    ExpBoardLocationFloor nvarchar(100) NULL,
+    ExpBoardMemo nvarchar(max) NULL,
+    ExpBoardEnable nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Global_ID (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    DeviceGlobalID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Reader_Type (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL
+)
+GO
+
 -- 019 CalvaLix (event monitor): the expansion board outputs (its other columns stand in the tables above)
 
 CREATE TABLE System_Device_Output_Exp (
@@ -656,7 +722,13 @@ CREATE TABLE System_Device_Output_Exp (
     OutputLocationArea nvarchar(100) NULL,
     OutputLocationFloor nvarchar(100) NULL,
     OutputType nvarchar(100) NULL,
-    OutputEnable nvarchar(100) NULL
+    OutputEnable nvarchar(100) NULL,
+    OutputTimeschedule nvarchar(100) NULL,
+    OutputTimescheduleOption nvarchar(100) NULL,
+    OutputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 

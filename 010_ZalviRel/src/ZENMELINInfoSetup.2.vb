@@ -399,6 +399,33 @@ Partial Public Class DNXInfoSetup
                     msg0011 = drLanguage("msg0011").ToString().Trim()  'Outputs of doors have been used by another devices. Please recheck.
 
                     msg0012 = drLanguage("msg0012").ToString().Trim()  'Please use the other ControllerID. 
+                    ' The texts of the field checks (SetError).
+                    msg0013 = drLanguage("msg0013").ToString().Trim()
+                    msg0014 = drLanguage("msg0014").ToString().Trim()
+                    msg0018 = drLanguage("msg0018").ToString().Trim()
+                    msg0019 = drLanguage("msg0019").ToString().Trim()
+                    msg0020 = drLanguage("msg0020").ToString().Trim()
+                    msg0021 = drLanguage("msg0021").ToString().Trim()
+                    msg0022 = drLanguage("msg0022").ToString().Trim()
+                    msg0029 = drLanguage("msg0029").ToString().Trim()
+                    msg0030 = drLanguage("msg0030").ToString().Trim()
+                    msg0031 = drLanguage("msg0031").ToString().Trim()
+                    msg0032 = drLanguage("msg0032").ToString().Trim()
+                    msg0033 = drLanguage("msg0033").ToString().Trim()
+                    msg0034 = drLanguage("msg0034").ToString().Trim()
+                    msg0035 = drLanguage("msg0035").ToString().Trim()
+                    msg0036 = drLanguage("msg0036").ToString().Trim()
+                    msg0039 = drLanguage("msg0039").ToString().Trim()
+                    msg0040 = drLanguage("msg0040").ToString().Trim()
+                    msg0041 = drLanguage("msg0041").ToString().Trim()
+                    msg0042 = drLanguage("msg0042").ToString().Trim()
+                    msg0043 = drLanguage("msg0043").ToString().Trim()
+                    msg0044 = drLanguage("msg0044").ToString().Trim()
+                    msg0045 = drLanguage("msg0045").ToString().Trim()
+                    msg0046 = drLanguage("msg0046").ToString().Trim()
+                    msg0047 = drLanguage("msg0047").ToString().Trim()
+                    msg0048 = drLanguage("msg0048").ToString().Trim()
+                    msg0061 = drLanguage("msg0061").ToString().Trim()
 
                     msg0101 = drLanguage("msg0101").ToString().Trim()  'This expansion board is already exist. Please use another one.
 
