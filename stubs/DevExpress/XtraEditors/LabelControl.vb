@@ -12,5 +12,15 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public Property StyleController As Object
+
+        ' None keeps the size the designer gives; Default and Horizontal fit the text.
+        Public Property AutoSizeMode As LabelAutoSizeMode
+            Get
+                Return If(AutoSize, LabelAutoSizeMode.Horizontal, LabelAutoSizeMode.None)
+            End Get
+            Set(ByVal value As LabelAutoSizeMode)
+                AutoSize = (value = LabelAutoSizeMode.Default OrElse value = LabelAutoSizeMode.Horizontal)
+            End Set
+        End Property
     End Class
 End Namespace

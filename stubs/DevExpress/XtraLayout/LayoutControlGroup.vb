@@ -8,6 +8,7 @@ Namespace DevExpress.XtraLayout
         Public Property EnableIndentsWithoutBorders As DevExpress.Utils.DefaultBoolean
         Public ReadOnly Property AppearanceGroup As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
+        Public ReadOnly Property OptionsItemText As New OptionsItemText
 
         Private _enabled As Boolean = True
 

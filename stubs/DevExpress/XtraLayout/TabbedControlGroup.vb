@@ -10,6 +10,7 @@ Namespace DevExpress.XtraLayout
 
         Public ReadOnly Property TabPages As New LayoutGroupItemCollection
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
+        Public Property TextLocation As DevExpress.Utils.Locations
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get

@@ -1,4 +1,4 @@
-' Stands in for DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit: caption and auto width of a check editor.
+' Stands in for DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit: caption, auto width and check-box side of a check editor.
 Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemCheckEdit
         Inherits RepositoryItem
@@ -27,6 +27,16 @@ Namespace DevExpress.XtraEditors.Repository
             End Get
             Set(ByVal value As Boolean)
                 Owner.AutoSize = value
+            End Set
+        End Property
+
+        ' Far puts the check box after the caption.
+        Public Property GlyphAlignment As DevExpress.Utils.HorzAlignment
+            Get
+                Return If(DirectCast(Owner, CheckBox).CheckAlign = ContentAlignment.MiddleRight, DevExpress.Utils.HorzAlignment.Far, DevExpress.Utils.HorzAlignment.Near)
+            End Get
+            Set(ByVal value As DevExpress.Utils.HorzAlignment)
+                DirectCast(Owner, CheckBox).CheckAlign = If(value = DevExpress.Utils.HorzAlignment.Far, ContentAlignment.MiddleRight, ContentAlignment.MiddleLeft)
             End Set
         End Property
     End Class
