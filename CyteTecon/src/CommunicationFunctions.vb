@@ -117,6 +117,33 @@ Public Module CommunicationFunctions
         ExecuteCommand(cmd)
     End Sub
 
+    ''' <summary>
+    ''' Logs a command an operator sent (LogType "u", the command's code and text) as an event row in
+    ''' Log_Device_Normal (reports) and Log_Device_Normal_View (monitors): the device, the door or else the
+    ''' output (object), the area and floor, and the operator in the person columns. The arguments the
+    ''' callers leave empty (reserved) are not stored.
+    ''' </summary>
+    Public Sub InsertUserControlEvent(ByVal strSystemWorkID As String, ByVal strDeviceID As String, ByVal strLogType As String, ByVal strLogStatus As String, ByVal strLogStatusName As String, _
+                                      ByVal strReserved1 As String, ByVal strReserved2 As String, ByVal strReserved3 As String, ByVal strReserved4 As String, ByVal strReserved5 As String, _
+                                      ByVal strSourceDeviceID As String, ByVal strDeviceIP As String, ByVal strDeviceName As String, ByVal strReaderID As String, ByVal strReaderName As String, _
+                                      ByVal strDoorID As String, ByVal strDoorName As String, ByVal strReserved6 As String, ByVal strObjectID As String, ByVal strReserved7 As String, ByVal strObjectName As String, _
+                                      ByVal strLocationArea As String, ByVal strLocationFloor As String, ByVal strOperatorID As String, ByVal strOperatorName As String, ByVal strOperatorLastName As String, _
+                                      ByVal strReserved8 As String, ByVal strReserved9 As String, ByVal strReserved10 As String, ByVal strReserved11 As String, ByVal strReserved12 As String, ByVal strReserved13 As String)
+        Dim strColumns() As String = {"LogDate", "LogTime", "LogType", "LogStatus", "LogStatusName", "LogSystemWorkID", "LogDeviceID", "LogDeviceName", _
+                                      "LogReaderID", "LogReaderName", "LogDoorName", "LogLocationArea", "LogLocationFloor", "LogPersonID", "LogPersonLastName", "LastUpdateDateTime"}
+        Dim strValues() As String = {Format(Now, "yyyyMMdd"), Format(Now, "HHmmss"), strLogType, strLogStatus, strLogStatusName, strSystemWorkID, strDeviceID, strDeviceName, _
+                                     strReaderID, strReaderName, If(strDoorName <> "", strDoorName, strObjectName), strLocationArea, strLocationFloor, strOperatorID, strOperatorLastName, _
+                                     Format(Now, "yyyyMMddHHmmss")}
+
+        For Each strTable As String In New String() {"Log_Device_Normal", "Log_Device_Normal_View"}
+            Dim cmd As New OleDbCommand("INSERT INTO " & strTable & " (" & String.Join(", ", strColumns) & ") VALUES (" & String.Join(", ", Enumerable.Repeat("?", strColumns.Length)) & ")", gDatabaseConnection)
+            For i As Integer = 0 To strColumns.Length - 1
+                cmd.Parameters.AddWithValue("@" & strColumns(i), If(strValues(i), ""))
+            Next
+            ExecuteCommand(cmd)
+        Next
+    End Sub
+
     Private Sub StartCommModule(ByVal row As DataRow)
         StartProcess(COMM_MODULE, row("DeviceIP").ToString.Trim, row("DevicePort").ToString.Trim, row("SystemWorkID").ToString.Trim, _
                      row("DeviceID").ToString.Trim, row("DeviceType").ToString.Trim)

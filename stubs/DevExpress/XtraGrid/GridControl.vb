@@ -13,6 +13,8 @@ Namespace DevExpress.XtraGrid
         Private _mainView As Views.Base.BaseView
         Private detailView As Views.Base.BaseView
         Private _dataSource As Object
+        ' Set while the grid's rows or their selection are remade from the main view, whose selection stays as it is.
+        Private showingSelection As Boolean
 
         Public Sub New()
             For Each grid As DataGridView In {masterGrid, detailGrid}
@@ -32,7 +34,15 @@ Namespace DevExpress.XtraGrid
             detailGrid.Visible = False
             Controls.Add(masterGrid)
             Controls.Add(detailGrid)
-            AddHandler masterGrid.Click, Sub(s As Object, e As EventArgs) OnClick(e)
+            AddHandler masterGrid.Click, Sub(s As Object, e As EventArgs)
+                                             OnClick(e)
+                                             If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseClick()
+                                         End Sub
+            AddHandler masterGrid.CellMouseDown, AddressOf MasterGrid_CellMouseDown
+            AddHandler masterGrid.SelectionChanged, Sub(s As Object, e As EventArgs) SelectionFromGrid()
+            AddHandler masterSource.PositionChanged, Sub(s As Object, e As EventArgs)
+                                                         If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseFocusedRowChanged()
+                                                     End Sub
             AddHandler masterSource.CurrentChanged, Sub(s As Object, e As EventArgs) ShowDetail()
         End Sub
 
@@ -58,6 +68,7 @@ Namespace DevExpress.XtraGrid
             End Get
             Set(ByVal value As Object)
                 _dataSource = value
+                If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).Selection.Clear()
                 masterSource.DataSource = value
                 ' A view without columns makes one for each field of the data (DevExpress's AutoPopulateColumns).
                 Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
@@ -96,6 +107,7 @@ Namespace DevExpress.XtraGrid
             Dim gridView As Views.Grid.GridView = TryCast(view, Views.Grid.GridView)
             If grid Is Nothing OrElse gridView Is Nothing Then Return
             grid.Columns.Clear()
+            grid.MultiSelect = gridView.OptionsSelection.MultiSelect
             Dim shown As New List(Of Columns.GridColumn)
             For Each column As Columns.GridColumn In gridView.Columns
                 If column.Visible Then shown.Add(column)
@@ -145,7 +157,12 @@ Namespace DevExpress.XtraGrid
         Friend Sub RefreshView(ByVal view As Views.Base.BaseView)
             If view Is _mainView Then ShowRows()
             Dim source As BindingSource = SourceOf(view)
-            If source IsNot Nothing AndAlso Not TypeOf source.List Is System.ComponentModel.IBindingList Then source.ResetBindings(False)
+            If source IsNot Nothing AndAlso Not TypeOf source.List Is System.ComponentModel.IBindingList Then
+                showingSelection = (view Is _mainView)
+                source.ResetBindings(False)
+                showingSelection = False
+                If view Is _mainView Then ShowSelection(view)
+            End If
             If view Is _mainView Then ShowDetail()
             Dim grid As DataGridView = GridOf(view)
             If grid IsNot Nothing Then grid.Invalidate()
@@ -175,6 +192,34 @@ Namespace DevExpress.XtraGrid
                 detailSource.DataSource = Nothing
                 detailGrid.Visible = False
             End If
+        End Sub
+
+        ' A click focuses the clicked cell: its row (the grid moves the position) and its column.
+        Private Sub MasterGrid_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
+            Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
+            If view Is Nothing OrElse e.ColumnIndex < 0 Then Return
+            view.FocusedColumn = view.Columns(masterGrid.Columns(e.ColumnIndex).DataPropertyName)
+        End Sub
+
+        ' The rows the user selected in the grid become the main view's selection.
+        Private Sub SelectionFromGrid()
+            Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
+            If view Is Nothing OrElse showingSelection Then Return
+            view.Selection.Clear()
+            For Each row As DataGridViewRow In masterGrid.SelectedRows
+                view.Selection.Add(row.Index)
+            Next
+        End Sub
+
+        ' Shows the main view's selection in the grid.
+        Friend Sub ShowSelection(ByVal view As Views.Base.BaseView)
+            Dim gridView As Views.Grid.GridView = TryCast(view, Views.Grid.GridView)
+            If view IsNot _mainView OrElse gridView Is Nothing OrElse Not gridView.OptionsSelection.MultiSelect Then Return
+            showingSelection = True
+            For Each row As DataGridViewRow In masterGrid.Rows
+                row.Selected = gridView.Selection.Contains(row.Index)
+            Next
+            showingSelection = False
         End Sub
 
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)

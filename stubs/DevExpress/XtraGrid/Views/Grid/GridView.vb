@@ -4,6 +4,14 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Inherits DevExpress.XtraGrid.Views.Base.BaseView
 
         Public Event RowStyle As RowStyleEventHandler
+        ' A click in the view, after the clicked cell took the focus (FocusedRowHandle, FocusedColumn).
+        Public Event Click As EventHandler
+        Public Event FocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
+
+        Private lastFocusedRowHandle As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
+
+        ' The selected row handles while OptionsSelection.MultiSelect is on; the grid control shows them.
+        Friend ReadOnly Property Selection As New SortedSet(Of Integer)
 
         Public Sub New()
             Columns = New DevExpress.XtraGrid.Columns.GridColumnCollection(Me)
@@ -45,6 +53,63 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If value >= 0 AndAlso value < DataRowCount Then Source.Position = value
             End Set
         End Property
+
+        Public Property FocusedColumn As DevExpress.XtraGrid.Columns.GridColumn
+
+        Public Function GetFocusedRowCellValue(ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As Object
+            Return GetRowCellValue(FocusedRowHandle, column)
+        End Function
+
+        Friend Sub RaiseClick()
+            RaiseEvent Click(Me, EventArgs.Empty)
+        End Sub
+
+        Friend Sub RaiseFocusedRowChanged()
+            Dim focused As Integer = FocusedRowHandle
+            If focused = lastFocusedRowHandle Then Return
+            Dim e As New DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs(lastFocusedRowHandle, focused)
+            lastFocusedRowHandle = focused
+            RaiseEvent FocusedRowChanged(Me, e)
+        End Sub
+
+        ' Without MultiSelect the focused row is the one selected row, and the selection calls change nothing.
+        Public Function IsRowSelected(ByVal rowHandle As Integer) As Boolean
+            If Not OptionsSelection.MultiSelect Then Return rowHandle >= 0 AndAlso rowHandle = FocusedRowHandle
+            Return rowHandle < DataRowCount AndAlso Selection.Contains(rowHandle)
+        End Function
+
+        Public Function GetSelectedRows() As Integer()
+            If Not OptionsSelection.MultiSelect Then Return If(FocusedRowHandle >= 0, New Integer() {FocusedRowHandle}, New Integer() {})
+            Return Selection.Where(Function(h) h < DataRowCount).ToArray()
+        End Function
+
+        Public ReadOnly Property SelectedRowsCount As Integer
+            Get
+                Return GetSelectedRows().Length
+            End Get
+        End Property
+
+        Public Sub SelectRow(ByVal rowHandle As Integer)
+            If Not OptionsSelection.MultiSelect OrElse rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return
+            Selection.Add(rowHandle)
+            If GridControl IsNot Nothing Then GridControl.ShowSelection(Me)
+        End Sub
+
+        Public Sub SelectAll()
+            If Not OptionsSelection.MultiSelect Then Return
+            Selection.UnionWith(Enumerable.Range(0, DataRowCount))
+            If GridControl IsNot Nothing Then GridControl.ShowSelection(Me)
+        End Sub
+
+        Public Sub ClearSelection()
+            If Not OptionsSelection.MultiSelect Then Return
+            Selection.Clear()
+            If GridControl IsNot Nothing Then GridControl.ShowSelection(Me)
+        End Sub
+
+        ' The stand-in filters no column, so there is no column filter to clear.
+        Public Sub ClearColumnsFilter()
+        End Sub
 
         Public Function GetRowCellValue(ByVal rowHandle As Integer, ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As Object
             If rowHandle < 0 OrElse rowHandle >= DataRowCount OrElse column Is Nothing Then Return Nothing
@@ -153,6 +218,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Public Sub ExpandMasterRow(ByVal rowHandle As Integer, ByVal relationIndex As Integer)
+        End Sub
+
+        Public Sub ExpandMasterRow(ByVal rowHandle As Integer)
         End Sub
 
         ' The grid shows the detail rows of the focused row only, so there are none to collapse.

@@ -21,6 +21,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsSelection
         Public Property EnableAppearanceFocusedCell As Boolean = True
         Public Property EnableAppearanceFocusedRow As Boolean = True
+        Public Property EnableAppearanceHideSelection As Boolean = True
+        ' More than one row may be selected (GridView.SelectRow, SelectAll; Ctrl and Shift clicks).
+        Public Property MultiSelect As Boolean
+        Public Property MultiSelectMode As GridMultiSelectMode
     End Class
 
     Public Class GridOptionsView
