@@ -700,3 +700,38 @@ CREATE TABLE Data_AccessRight_Master (
     AccessRightName nvarchar(100) NULL
 )
 GO
+
+-- 009_RenviTo (reports): the areas, floors and departments its filters list, and the card-holder management log it shows
+
+CREATE TABLE Data_Area (
+    AreaName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_AreaFloor (
+    Floor nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Department (
+    DepartmentID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    DepartmentName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE App_Cardholder_Mngt_Log (
+    Cardholder_Mngt_UserID nvarchar(50) NULL,
+    Cardholder_Mngt_UserName nvarchar(100) NULL,
+    Cardholder_Mngt_IPAddress nvarchar(50) NULL,
+    Cardholder_Mngt_DateTime nvarchar(20) NULL,
+    Cardholder_Mngt_Type nvarchar(50) NULL,
+    Cardholder_Mngt_Type_Name nvarchar(100) NULL,
+    Cardholder_Mngt_CardholderID nvarchar(100) NULL,
+    Cardholder_Mngt_Contents nvarchar(4000) NULL,
+    Cardholder_Mngt_Remark nvarchar(4000) NULL,
+    Cardholder_Mngt_UpdateDateTime nvarchar(8) NULL
+)
+GO

@@ -4,6 +4,13 @@ Namespace DevExpress.XtraBars
         Inherits System.ComponentModel.Component
         Implements System.ComponentModel.ISupportInitialize
 
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal container As System.ComponentModel.IContainer)
+            container.Add(Me)
+        End Sub
+
         Public ReadOnly Property Categories As New List(Of BarManagerCategory)
         Public ReadOnly Property DockControls As New List(Of BarDockControl)
         Public ReadOnly Property Items As New List(Of BarItem)

@@ -9,5 +9,6 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Properties As Repository.RepositoryItemCheckEdit
         Public Property StyleController As Object
+        Public Property MenuManager As Object
     End Class
 End Namespace

@@ -4,8 +4,27 @@ Namespace DevExpress.XtraEditors
         Inherits System.Windows.Forms.CheckedListBox
         Implements System.ComponentModel.ISupportInitialize
 
+        Private changing As Boolean
+
+        ' Raised after an item's check state has changed (the Windows Forms list raises its own before).
+        Public Shadows Event ItemCheck As Controls.ItemCheckEventHandler
+
         Public Sub New()
             Items = New Controls.CheckedListBoxItemCollection(Me)
+        End Sub
+
+        ' The new state is set first, then ItemCheck is raised; the list then keeps whatever state the handlers left.
+        Protected Overrides Sub OnItemCheck(ByVal ice As System.Windows.Forms.ItemCheckEventArgs)
+            MyBase.OnItemCheck(ice)
+            If changing Then Return
+            changing = True
+            Try
+                SetItemCheckState(ice.Index, ice.NewValue)
+            Finally
+                changing = False
+            End Try
+            RaiseEvent ItemCheck(Me, New Controls.ItemCheckEventArgs(ice.Index, ice.NewValue))
+            ice.NewValue = GetItemCheckState(ice.Index)
         End Sub
 
         Public Shadows ReadOnly Property Items As Controls.CheckedListBoxItemCollection

@@ -40,6 +40,14 @@ Namespace DevExpress.XtraGrid
         Public ReadOnly Property RepositoryItems As New DevExpress.XtraEditors.Repository.RepositoryItemCollection
         Public ReadOnly Property LevelTree As New GridLevelNode
         Public ReadOnly Property ViewCollection As New ViewRepositoryCollection
+        Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
+
+        ' A grid prints through DevExpress.XtraPrinting.PrintableComponentLink.
+        Public ReadOnly Property IsPrintingAvailable As Boolean
+            Get
+                Return True
+            End Get
+        End Property
 
         Public Property MainView As Views.Base.BaseView
             Get
@@ -153,20 +161,14 @@ Namespace DevExpress.XtraGrid
 
         ' Shows the rows related to the focused row through the first level's relation, when the data has that relation.
         Private Sub ShowDetail()
-            Dim template As Views.Base.BaseView = Nothing
-            Dim relation As String = Nothing
-            For Each node As GridLevelNode In LevelTree.Nodes
-                If node.LevelTemplate IsNot Nothing Then
-                    template = node.LevelTemplate
-                    relation = node.RelationName
-                    Exit For
-                End If
-            Next
+            Dim row As DataRowView = If(masterSource.Count > 0, TryCast(masterSource.Current, DataRowView), Nothing)
+            Dim level As GridLevelNode = DetailLevel(row)
+            Dim template As Views.Base.BaseView = If(level Is Nothing, Nothing, level.LevelTemplate)
+            Dim relation As String = If(level Is Nothing, Nothing, level.RelationName)
             If template IsNot detailView Then
                 detailView = template
                 SyncColumns(template)
             End If
-            Dim row As DataRowView = If(masterSource.Count > 0, TryCast(masterSource.Current, DataRowView), Nothing)
             If template IsNot Nothing AndAlso row IsNot Nothing AndAlso row.DataView.Table.ChildRelations.Contains(relation) Then
                 detailSource.DataSource = row.CreateChildView(relation)
                 detailGrid.Height = Math.Max(Height \ 3, 60)
@@ -176,6 +178,18 @@ Namespace DevExpress.XtraGrid
                 detailGrid.Visible = False
             End If
         End Sub
+
+        ' The level that shows a master row's details: the first whose relation the row's table has (else the first with a view).
+        Friend Function DetailLevel(ByVal row As Object) As GridLevelNode
+            Dim first As GridLevelNode = Nothing
+            Dim rowView As DataRowView = TryCast(row, DataRowView)
+            For Each node As GridLevelNode In LevelTree.Nodes
+                If node.LevelTemplate Is Nothing Then Continue For
+                If rowView IsNot Nothing AndAlso rowView.DataView.Table.ChildRelations.Contains(node.RelationName) Then Return node
+                If first Is Nothing Then first = node
+            Next
+            Return first
+        End Function
 
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
             Dim view As Views.Grid.GridView = TryCast(If(sender Is masterGrid, _mainView, detailView), Views.Grid.GridView)

@@ -7,6 +7,10 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     Public Class EditorButton
+        Public Sub New()
+            Me.New(ButtonPredefines.Combo)
+        End Sub
+
         Public Sub New(ByVal kind As ButtonPredefines)
             Me.Kind = kind
         End Sub

@@ -13,6 +13,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property Appearance As New GridViewAppearances
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsDetail As New GridOptionsDetail
+        Public ReadOnly Property OptionsFind As New GridOptionsFind
         Public ReadOnly Property OptionsPrint As New GridOptionsPrint
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
         Public ReadOnly Property OptionsView As New GridOptionsView
@@ -158,6 +159,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ' The grid shows the detail rows of the focused row only, so there are none to collapse.
         Public Sub CollapseAllDetails()
         End Sub
+
+        ' The data row (or list item) a row handle shows.
+        Friend Function RowObject(ByVal rowHandle As Integer) As Object
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return Nothing
+            Return Source(rowHandle)
+        End Function
 
         ' A view of the detail rows of one master row, through its level's relation (Nothing when the row has none).
         Public Function GetDetailView(ByVal rowHandle As Integer, ByVal relationIndex As Integer) As DevExpress.XtraGrid.Views.Base.BaseView

@@ -1,4 +1,4 @@
-' Stands in for the option classes of DevExpress.XtraGrid.Views.Grid.GridView (behaviour, detail, print, selection, view, layout), held only.
+' Stands in for the option classes of DevExpress.XtraGrid.Views.Grid.GridView (behaviour, detail, find, print, selection, view, layout), held only.
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsBehavior
         Public Property AllowAddRows As DevExpress.Utils.DefaultBoolean
@@ -11,6 +11,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsDetail
         Public Property SmartDetailExpand As Boolean = True
         Public Property ShowDetailTabs As Boolean = True
+    End Class
+
+    Public Class GridOptionsFind
+        Public Property AlwaysVisible As Boolean
     End Class
 
     Public Class GridOptionsPrint
