@@ -9,6 +9,7 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Properties As Repository.RepositoryItemCheckEdit
         Public Property StyleController As Object
+        Public Property MenuManager As Object
 
         ' With EnterMoveNextControl, the Enter key moves the focus on to the next control.
         Public Property EnterMoveNextControl As Boolean
