@@ -9,5 +9,14 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Properties As Repository.RepositoryItemCheckEdit
         Public Property StyleController As Object
+
+        Public Property EditValue As Object
+            Get
+                Return Checked
+            End Get
+            Set(ByVal value As Object)
+                Checked = CBool(value)
+            End Set
+        End Property
     End Class
 End Namespace

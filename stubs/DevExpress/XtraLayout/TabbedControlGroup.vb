@@ -1,7 +1,7 @@
 ' Stands in for DevExpress.XtraLayout.TabbedControlGroup: pages of layout items under a tab strip; only the selected page's controls show.
 Namespace DevExpress.XtraLayout
     Public Class TabbedControlGroup
-        Inherits BaseLayoutItem
+        Inherits TabbedGroup
         Implements System.ComponentModel.ISupportInitialize
 
         Private _selectedTabPage As LayoutControlGroup
@@ -21,7 +21,7 @@ Namespace DevExpress.XtraLayout
             End Set
         End Property
 
-        Public Property SelectedTabPageIndex As Integer
+        Public Overrides Property SelectedTabPageIndex As Integer
             Get
                 Return TabPages.IndexOf(_selectedTabPage)
             End Get
