@@ -700,3 +700,36 @@ CREATE TABLE Data_AccessRight_Master (
     AccessRightName nvarchar(100) NULL
 )
 GO
+
+-- 013_GalraLia (UC fingerprint comm server): the commands queued for the UC fingerprint terminals, the senders'
+-- start/stop control, and the persons' UC fingerprint data
+CREATE TABLE Comm_Send_Packet_Fingerprint_UC (
+    PacketIDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SenderIPAddress nvarchar(100) NULL,
+    TerminalID nvarchar(100) NULL,
+    PacketCommand nvarchar(100) NULL,
+    PacketData1 nvarchar(max) NULL,
+    PacketData2 nvarchar(max) NULL,
+    PacketData3 nvarchar(max) NULL,
+    PacketData4 nvarchar(max) NULL,
+    PacketData5 nvarchar(max) NULL,
+    PacketStatus nvarchar(100) NULL,
+    PacketResult nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Comm_Control_Fingerprint_UC (
+    SenderIPAddress nvarchar(100) NULL,
+    CommCommand nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_UC (
+    PersonID nvarchar(100) NULL,
+    IDRF nvarchar(100) NULL,
+    EnrollNo nvarchar(100) NULL,
+    Password nvarchar(100) NULL,
+    FingerprintUse bit NULL,
+    FingerprintTemplate nvarchar(max) NULL
+)
+GO

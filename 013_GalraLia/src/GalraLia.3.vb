@@ -78,10 +78,9 @@ Partial Public Class GalraLia
     End Sub
 
     ''' <summary>
-    ''' There is no Handles clause here, so this runs only where it is attached with AddHandler.
     ''' Minimizing shows the tray icon with a balloon requested for 2000 ms.
     ''' </summary>
-    Private Sub GalraLia_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GalraLia_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             NotifyIcon.Visible = True
             NotifyIcon.BalloonTipText = "Access Control System - Fingerprint Communication Server (UC)"

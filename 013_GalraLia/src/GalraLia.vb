@@ -14,13 +14,18 @@ Partial Public Class GalraLia
     Friend WithEvents chkHideTerminalStatus As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
 
+    ' Closing hides the server to the tray unless mExit is set.
+    Private mExit As Boolean
+    ' Where the face data a terminal sends with a user is written.
+    Private fileFaceData As String = Application.StartupPath & "/FaceData.dat"
+
 #Region "Background threads..."
 
 #End Region
 
 #Region "Mouse clicking events"
 
-    Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If mExit = False Then
             NotifyIcon.Visible = True
             NotifyIcon.BalloonTipText = "Access Control System - Fingerprint Communication Server (UC)"
@@ -40,6 +45,25 @@ Partial Public Class GalraLia
 
     Private Sub Application_ThreadException(ByVal sender As Object, ByVal e As System.Threading.ThreadExceptionEventArgs)
         MessageBox.Show(e.Exception.ToString())
+    End Sub
+
+    ' The start: the settings and the database of Setup.xml, then the terminals' server and the fingerprint SDK.
+    Private Sub GalraLia_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AddHandler Application.ThreadException, AddressOf Application_ThreadException
+        LoadSetupXml()
+        DatabaseHelper.ConnectDatabase()
+
+        ucsAPI = New UCSAPICOMLib.UCSAPI
+        serveruserData = ucsAPI.ServerUserData
+        terminalUserData = ucsAPI.TerminalUserData
+        serverAuthentication = ucsAPI.ServerAuthentication
+
+        ucBioBSP = New UCBioBSPCOMLib.UCBioBSP
+        fpData = ucBioBSP.FPData
+        device = ucBioBSP.Device
+        extraction = ucBioBSP.Extraction
+        fastSearch = ucBioBSP.FastSearch
+        matching = ucBioBSP.Matching
     End Sub
 
     Private Sub LoadLanguageXml(ByVal strLanguageFile As String)
@@ -190,12 +214,12 @@ Partial Public Class GalraLia
         Me.lbxMessage.Items.Clear()
     End Sub
 
-    Private Sub UCSCOMObj_EventTerminalConnected(ByVal connectedTerminalID As Integer, ByVal TerminalIP As String)
+    Private Sub UCSCOMObj_EventTerminalConnected(ByVal connectedTerminalID As Integer, ByVal TerminalIP As String) Handles ucsAPI.EventTerminalConnected
         lbxConnMessage.Items.Add("<-- Event Terminal Connected")
         lbxConnMessage.Items.Add(String.Format("   + Terminal ID: {0}", connectedTerminalID))
         lbxConnMessage.Items.Add(String.Format("   + Terminal IP: {0}", TerminalIP))
         lbxConnMessage.Items.Add(String.Format("   + Error Code: {0}", ucsAPI.ErrorCode))
-        lbxConnMessage.SelectedIndex = lbxConnMessage.Items.Count
+        lbxConnMessage.SelectedIndex = lbxConnMessage.Items.Count - 1
 
         terminalID = Convert.ToString(connectedTerminalID)
         txtTerminalID.Text = terminalID
@@ -223,11 +247,11 @@ Partial Public Class GalraLia
         RemoveMessage()
     End Sub
 
-    Private Sub UCSCOMObj_EventTerminalDisconnected(ByVal TerminalID As Integer)
+    Private Sub UCSCOMObj_EventTerminalDisconnected(ByVal TerminalID As Integer) Handles ucsAPI.EventTerminalDisconnected
         lbxConnMessage.Items.Add("<-- Complete Terminal Disconnected")
         lbxConnMessage.Items.Add(String.Format("   + Terminal ID: {0}", TerminalID))
         lbxConnMessage.Items.Add(String.Format("   + Error Code: {0}", ucsAPI.ErrorCode))
-        lbxConnMessage.SelectedIndex = lbxConnMessage.Items.Count
+        lbxConnMessage.SelectedIndex = lbxConnMessage.Items.Count - 1
 
         Try
             Dim i As Integer
@@ -238,7 +262,7 @@ Partial Public Class GalraLia
                 terminalSelected = lbxTerminals.Items(i).ToString().Split(New Char() {":"})
                 terminalValue = Trim(terminalSelected(1))
 
-                If (terminalValue = TerminalID + 1) Then
+                If (terminalValue = TerminalID) Then
                     lbxTerminals.Items.RemoveAt(i)
                     lbxTerminals.SortOrder = SortOrder.Ascending
                 End If
@@ -249,17 +273,17 @@ Partial Public Class GalraLia
         RemoveMessage()
     End Sub
 
-    Private Sub ucBioBSP_OnEnrollEvent(ByVal EventID As Integer)
+    Private Sub ucBioBSP_OnEnrollEvent(ByVal EventID As Integer) Handles ucBioBSP.OnEnrollEvent
         lbxMessage.Items.Add(String.Format("<-- Bio Enroll: Event ID({0})", EventID))
         lbxMessage.Items.Add(String.Format("   + Event ID: {0}", EventID))
         RemoveMessage()
     End Sub
 
     ' Do nothing
-    Private Sub ucBioBSP_OnCaptureEvent(ByVal Quality As Integer)
+    Private Sub ucBioBSP_OnCaptureEvent(ByVal Quality As Integer) Handles ucBioBSP.OnCaptureEvent
     End Sub
 
-    Private Sub ucsAPI_EventTerminalStatus(ByVal ClientID As Integer, ByVal TerminalID As Integer, ByVal TerminalStatus As Integer, ByVal DoorStatus As Integer, ByVal CoverStatus As Integer)
+    Private Sub ucsAPI_EventTerminalStatus(ByVal ClientID As Integer, ByVal TerminalID As Integer, ByVal TerminalStatus As Integer, ByVal DoorStatus As Integer, ByVal CoverStatus As Integer) Handles ucsAPI.EventTerminalStatus
         Dim isHide As Integer = Convert.ToInt32(chkHideTerminalStatus.Checked)
 
         If isHide = 1 Then
@@ -278,7 +302,7 @@ Partial Public Class GalraLia
 
 #Region "Get User Info List/ Data"
 
-    Private Sub ucsAPI_EventGetUserInfoList(ByVal ClientID As Integer, ByVal TerminalID As Integer)
+    Private Sub ucsAPI_EventGetUserInfoList(ByVal ClientID As Integer, ByVal TerminalID As Integer) Handles ucsAPI.EventGetUserInfoList
         lbxMessage.Items.Add("<-- Event Get User Info List")
         lbxMessage.Items.Add(String.Format("   + Client ID: {0}", ClientID))
         lbxMessage.Items.Add(String.Format("   + Terminal ID: {0}", TerminalID))
@@ -290,7 +314,7 @@ Partial Public Class GalraLia
         RemoveMessage()
     End Sub
 
-    Private Sub ucsAPI_EventGetUserData(ByVal ClientID As Integer, ByVal TerminalID As Integer)
+    Private Sub ucsAPI_EventGetUserData(ByVal ClientID As Integer, ByVal TerminalID As Integer) Handles ucsAPI.EventGetUserData
 
         Dim fingerData As Byte() = Nothing
         Dim secondFingerData As Byte() = Nothing
@@ -354,7 +378,7 @@ Partial Public Class GalraLia
     End Sub
 
 
-    Private Sub ucsAPI_EventGetUserCount(ByVal ClientID As Integer, ByVal TerminalID As Integer, ByVal AdminCount As Integer, ByVal UserCount As Integer)
+    Private Sub ucsAPI_EventGetUserCount(ByVal ClientID As Integer, ByVal TerminalID As Integer, ByVal AdminCount As Integer, ByVal UserCount As Integer) Handles ucsAPI.EventGetUserCount
         lbxMessage.Items.Add("<-- Event Get User Count")
         lbxMessage.Items.Add(String.Format("   + CID, TID: {0}, {1}", ClientID, TerminalID))
         lbxMessage.Items.Add(String.Format("   + Admin, User: {0}, {1}", AdminCount, UserCount))
@@ -363,7 +387,7 @@ Partial Public Class GalraLia
 
 #End Region
 
-    Private Sub ucsAPI_EventFingerImageData(ByVal TerminalID As Integer)
+    Private Sub ucsAPI_EventFingerImageData(ByVal TerminalID As Integer) Handles ucsAPI.EventFingerImageData
         lbxMessage.Items.Add("<-- Event Finger Image Data")
         lbxMessage.Items.Add(String.Format("   + Terminal ID: {0}", TerminalID))
         RemoveMessage()
@@ -371,7 +395,7 @@ Partial Public Class GalraLia
 
 #Region "Delete/Add User"
 
-    Private Sub ucsAPI_EventDeleteUser(ByVal ClientID As Integer, ByVal TerminalID As Integer, ByVal UserID As Integer)
+    Private Sub ucsAPI_EventDeleteUser(ByVal ClientID As Integer, ByVal TerminalID As Integer, ByVal UserID As Integer) Handles ucsAPI.EventDeleteUser
         lbxMessage.Items.Add("<-- Event Delete User")
         lbxMessage.Items.Add(String.Format("   + Client ID: {0}", ClientID))
         lbxMessage.Items.Add(String.Format("   + Terminal ID: {0}", TerminalID))
@@ -380,7 +404,7 @@ Partial Public Class GalraLia
         RemoveMessage()
     End Sub
 
-    Private Sub ucsAPI_EventDeleteAllUser(ByVal ClientID As Integer, ByVal TerminalID As Integer)
+    Private Sub ucsAPI_EventDeleteAllUser(ByVal ClientID As Integer, ByVal TerminalID As Integer) Handles ucsAPI.EventDeleteAllUser
         lbxMessage.Items.Add("<-- Event Delete All User")
         lbxMessage.Items.Add(String.Format("   + Client ID: {0}", ClientID))
         lbxMessage.Items.Add(String.Format("   + Terminal ID: {0}", TerminalID))
@@ -388,7 +412,7 @@ Partial Public Class GalraLia
         RemoveMessage()
     End Sub
 
-    Private Sub ucsAPI_EventAddUser(ByVal ClientID As Integer, ByVal TerminalID As Integer, ByVal UserID As Integer)
+    Private Sub ucsAPI_EventAddUser(ByVal ClientID As Integer, ByVal TerminalID As Integer, ByVal UserID As Integer) Handles ucsAPI.EventAddUser
         lbxMessage.Items.Add("<-- Event Add User")
         lbxMessage.Items.Add(String.Format("   + Client ID: {0}", ClientID))
         lbxMessage.Items.Add(String.Format("   + Terminal ID: {0}", TerminalID))
@@ -401,7 +425,7 @@ Partial Public Class GalraLia
 
 #Region "Verify Card"
 
-    Private Sub ucsAPI_EventVerifyCard(ByVal TerminalID As Integer, ByVal AuthMode As Integer, ByVal AntipassbackLevel As Integer, ByVal TextRFID As String)
+    Private Sub ucsAPI_EventVerifyCard(ByVal TerminalID As Integer, ByVal AuthMode As Integer, ByVal AntipassbackLevel As Integer, ByVal TextRFID As String) Handles ucsAPI.EventVerifyCard
         Dim deviceID As Integer = serverAuthentication.DeviceID
         Dim isAndOperation As Integer = Convert.ToInt32(chkAndOperation.Checked)
         Dim hasCard As Integer
@@ -431,7 +455,7 @@ Partial Public Class GalraLia
 
 #Region "Verify Fingerprint (1 to N)"
 
-    Private Sub ucsAPI_EventVerifyFinger1toN(ByVal TerminalID As Integer, ByVal AuthMode As Integer, ByVal InputIDLength As Integer, ByVal SecurityLevel As Integer, ByVal AntipassbackLevel As Integer, ByVal FingerData As Object)
+    Private Sub ucsAPI_EventVerifyFinger1toN(ByVal TerminalID As Integer, ByVal AuthMode As Integer, ByVal InputIDLength As Integer, ByVal SecurityLevel As Integer, ByVal AntipassbackLevel As Integer, ByVal FingerData As Object) Handles ucsAPI.EventVerifyFinger1toN
 
         lbxMessage.Items.Add("<--EventVerifyFinger1toN")
 
@@ -488,7 +512,7 @@ Partial Public Class GalraLia
 
 #Region "Verify Fingerprint (1 to 1)"
 
-    Private Sub ucsAPI_EventVerifyFinger1to1(ByVal TerminalID As Integer, ByVal UserID As Integer, ByVal AuthMode As Integer, ByVal SecurityLevel As Integer, ByVal AntipassbackLevel As Integer, ByVal FingerData As Object)
+    Private Sub ucsAPI_EventVerifyFinger1to1(ByVal TerminalID As Integer, ByVal UserID As Integer, ByVal AuthMode As Integer, ByVal SecurityLevel As Integer, ByVal AntipassbackLevel As Integer, ByVal FingerData As Object) Handles ucsAPI.EventVerifyFinger1to1
         lbxMessage.Items.Add("<--EventVerifyFinger1to1")
 
         ucBioBSP.SecurityLevelForVerify = 5
