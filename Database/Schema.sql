@@ -95,7 +95,16 @@ CREATE TABLE System_Device (
     DeviceVersion nvarchar(100) NULL,
     FirmwareVersion nvarchar(100) NULL,
     DeviceEventOverwrite nvarchar(100) NULL,
-    DeviceGlobalID nvarchar(100) NULL
+    DeviceGlobalID nvarchar(100) NULL,
+    DeviceEnable nvarchar(100) NULL,
+    DevicePassword nvarchar(100) NULL,
+    DeviceLocalID nvarchar(100) NULL,
+    DeviceDoorControlType nvarchar(100) NULL,
+    ExpansionBoardUse nvarchar(100) NULL,
+    DeviceMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -599,6 +608,42 @@ CREATE TABLE Input_Relation_Output_Device_Log (
 )
 GO
 
+-- 010_ZalviRel (device information setup): the fingerprint and iris devices of a reader, read by CyteTecon
+-- (the biometric comm modules started at each start), 003 and 005
+
+CREATE TABLE System_Device_Reader_Fingerprint (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    ReaderEnable nvarchar(100) NULL,
+    ReaderName nvarchar(100) NULL,
+    FingerprintModel nvarchar(100) NULL,
+    FingerprintDeviceID nvarchar(100) NULL,
+    FingerprintIP nvarchar(100) NULL,
+    FingerprintPort nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Reader_Iris (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    ReaderEnable nvarchar(100) NULL,
+    ReaderName nvarchar(100) NULL,
+    IrisModel nvarchar(100) NULL,
+    IrisIP nvarchar(100) NULL,
+    IrisSecurityID nvarchar(100) NULL,
+    IrisUserID nvarchar(100) NULL,
+    IrisPassword nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
 -- 019 CalvaLix (event monitor): the expansion board outputs (its other columns stand in the tables above)
 
 CREATE TABLE System_Device_Output_Exp (
@@ -731,5 +776,40 @@ CREATE TABLE Data_Person_Fingerprint_UC (
     Password nvarchar(100) NULL,
     FingerprintUse bit NULL,
     FingerprintTemplate nvarchar(max) NULL
+)
+GO
+
+-- 009_RenviTo (reports): the areas, floors and departments its filters list, and the card-holder management log it shows
+
+CREATE TABLE Data_Area (
+    AreaName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_AreaFloor (
+    Floor nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Department (
+    DepartmentID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    DepartmentName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE App_Cardholder_Mngt_Log (
+    Cardholder_Mngt_UserID nvarchar(50) NULL,
+    Cardholder_Mngt_UserName nvarchar(100) NULL,
+    Cardholder_Mngt_IPAddress nvarchar(50) NULL,
+    Cardholder_Mngt_DateTime nvarchar(20) NULL,
+    Cardholder_Mngt_Type nvarchar(50) NULL,
+    Cardholder_Mngt_Type_Name nvarchar(100) NULL,
+    Cardholder_Mngt_CardholderID nvarchar(100) NULL,
+    Cardholder_Mngt_Contents nvarchar(4000) NULL,
+    Cardholder_Mngt_Remark nvarchar(4000) NULL,
+    Cardholder_Mngt_UpdateDateTime nvarchar(8) NULL
 )
 GO

@@ -9,6 +9,7 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Properties As Repository.RepositoryItemCheckEdit
         Public Property StyleController As Object
+        Public Property MenuManager As Object
 
         Public Property EditValue As Object
             Get

@@ -1,4 +1,4 @@
-' Stands in for the option classes of DevExpress.XtraGrid.Views.Grid.GridView (behaviour, detail, print, selection, view, layout), held only.
+' Stands in for the option classes of DevExpress.XtraGrid.Views.Grid.GridView (behaviour, detail, find, print, selection, view, layout), held only.
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsBehavior
         Public Property AllowAddRows As DevExpress.Utils.DefaultBoolean
@@ -13,6 +13,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property ShowDetailTabs As Boolean = True
     End Class
 
+    Public Class GridOptionsFind
+        Public Property AlwaysVisible As Boolean
+    End Class
+
     Public Class GridOptionsPrint
         Public Property ExpandAllDetails As Boolean
         Public Property PrintDetails As Boolean
@@ -21,6 +25,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsSelection
         Public Property EnableAppearanceFocusedCell As Boolean = True
         Public Property EnableAppearanceFocusedRow As Boolean = True
+        Public Property EnableAppearanceHideSelection As Boolean = True
+        ' More than one row may be selected (GridView.SelectRow, SelectAll; Ctrl and Shift clicks).
+        Public Property MultiSelect As Boolean
+        Public Property MultiSelectMode As GridMultiSelectMode
     End Class
 
     Public Class GridOptionsView
