@@ -11,6 +11,15 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
         Public Property MenuManager As Object
 
+        Public Property EditValue As Object
+            Get
+                Return Checked
+            End Get
+            Set(ByVal value As Object)
+                Checked = CBool(value)
+            End Set
+        End Property
+
         ' With EnterMoveNextControl, the Enter key moves the focus on to the next control.
         Public Property EnterMoveNextControl As Boolean
 
