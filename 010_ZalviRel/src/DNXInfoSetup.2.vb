@@ -585,7 +585,7 @@ Partial Public Class DNXInfoSetup
         If ans = vbNo Then Exit Sub
 
         Using waitForm As New WaitDialogForm(msg0905, msg0202, New Size(1200, 80))
-            Call DeleteReaderDoorInputOutputData(strSystemWorkID, m_DeviceID, strDeviceID)
+            Call DeleteReaderDoorInputOutputData(strSystemWorkID, m_DeviceID, CInt(m_DeviceID))
 
             ' After deletion, the form is set back to a blank, disabled new-device state and the
             ' device list is reloaded.

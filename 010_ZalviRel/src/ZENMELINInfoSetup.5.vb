@@ -232,7 +232,7 @@ Partial Public Class DNXInfoSetup
         Dim strExpBoardType As String = IIf(cbeEpBoardType.Text = "AE16", "0", "1")
         Dim strBoardIndex As String = cbeEpBoardIndex.Text
         Dim strBoardName As String = teEpBoardName.Text
-        Dim strBoardAddress As String = cbeEpBoardAddress.Text
+        Dim strBoardAddress As String = CStr(1 << (CInt(cbeEpBoardAddress.Text) - 1))
         ' Strips the unit, so "9600 bps" is stored as "9600".
         Dim strBoardBaudRate As String = Trim(cbeEpBoardBaudRate.Text.Replace("bps", ""))
         Dim strBoardArea As String = cbeEpArea.Text

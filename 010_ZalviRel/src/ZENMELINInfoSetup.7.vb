@@ -73,11 +73,11 @@ Partial Public Class DNXInfoSetup
             Exit Function
         End If
 
-        vStrTestEntryReaderName = vStrDoorName + "." + lbDrEntryReader.Text
-        vStrTestExitReaderName = vStrDoorName + "." + lbDrExitReader.Text
-        vStrTestExitName = vStrDoorName + "." + lbDrExit.Text
-        vStrTestContactName = vStrDoorName + "." + lbDrContact.Text
-        vStrDoorLockName = vStrDoorName + "." + itm0052 + "'"
+        vStrTestEntryReaderName = vStrDoorName + "-" + lbDrEntryReader.Text
+        vStrTestExitReaderName = vStrDoorName + "-" + lbDrExitReader.Text
+        vStrTestExitName = vStrDoorName + "-" + itm0033
+        vStrTestContactName = vStrDoorName + "-" + itm0032
+        vStrDoorLockName = vStrDoorName + "-" + itm0052
 
         ' Duplicate checks run only when the door name changed. An unchanged name would always
         ' match the door's own row.

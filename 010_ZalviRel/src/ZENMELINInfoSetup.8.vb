@@ -45,7 +45,7 @@ Partial Public Class DNXInfoSetup
         ' The duplicate check runs only when the name changed, and it covers both controller and
         ' expansion board outputs.
         If m_OutputName <> strOutputName Then
-            If (CheckInputNameDuplicate(strOutputName) = True) Or (CheckInputNameDuplicateExp(strOutputName) = True) Then
+            If (CheckOuputNameDuplicate(strOutputName) = True) Or (CheckOuputNameDuplicateExp(strOutputName) = True) Then
                 MsgBox(msg0003, MsgBoxStyle.Exclamation, "VantagePoint")
                 Exit Function
             End If
@@ -588,6 +588,8 @@ Partial Public Class DNXInfoSetup
             MsgBox(msg0071, MsgBoxStyle.Exclamation, "VantagePoint")
 
             tmrUDPReceive.Enabled = False
+            thUDPReceive.Abort()
+            myUDPClient.Close()
             Exit Sub
         End If
 
