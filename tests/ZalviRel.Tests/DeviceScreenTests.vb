@@ -71,6 +71,7 @@ Public Class DeviceScreenTests
         Assert.Equal({"The data has been saved."}, messages.ToArray())
         Assert.Equal({"002|VC4|1010|12345678"}, Rows("SELECT DeviceID, DeviceType, ExpansionBoardUse, DevicePassword FROM System_Device WHERE DeviceName = N'Annex'"))
         Assert.Equal("4", Scalar("SELECT COUNT(*) FROM System_Device_Door WHERE DeviceID = N'002'"))
+        Assert.Equal({"RST0"}, Rows("SELECT PacketCommand FROM Comm_Send_Packet"))
         Assert.Equal({"0|0|1|1", "0|1|2|0", "1|0|4|1", "1|1|8|0"}, Rows("SELECT ExpBoardType, ExpBoardIndex, ExpBoardAddress, ExpBoardEnable FROM System_Device_ExpBoard WHERE DeviceID = N'002' ORDER BY ExpBoardType, ExpBoardIndex"))
 
         ' The tree shows the controller's doors, readers, inputs, outputs and the boards in use.
@@ -95,5 +96,153 @@ Public Class DeviceScreenTests
             Assert.Equal("0", Scalar("SELECT COUNT(*) FROM " & table & " WHERE DeviceID = N'002'"))
         Next
         Assert.Equal({"Lobby"}, form.tvwDeviceList.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub IPSearchFillsTheNetworkFieldsAndSearchesAgainAfterATimeout()
+        Using ctl As New ControllerStandIn("--type", "CD4X", "--mac", "02-00-00-00-00-15", "--port3", "2007", "--port4", "8080", "--password", "87654321")
+            form = DeviceScreen.Start("admin", "admin")
+            Click(form.btCoNew)
+
+            ' No controller answers at this address: after three seconds the search gives up.
+            form.teCoIP.Text = "10.197.15.9"
+            Click(form.btCoIPSearch)
+            Assert.True(WaitFor(Function() messages.Count = 1))
+            Assert.Equal("No controller answered the search.", messages(0))
+            ' The search lets go of the port: its receive thread ends.
+            Dim receiver As Threading.Thread = GetType(Global.ZalviRel.DNXInfoSetup).GetField("thUDPReceive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form)
+            Assert.True(WaitFor(Function() Not receiver.IsAlive))
+
+            ' The second search gets the controller's answer.
+            form.teCoIP.Text = ControllerStandIn.IP
+            Click(form.btCoIPSearch)
+            Assert.True(WaitFor(Function() form.teCoMACAddress.Text <> ""))
+            Assert.Single(messages)
+            Assert.Equal("02-00-00-00-00-15", form.teCoMACAddress.Text)
+            Assert.Equal(ControllerStandIn.IP, form.teCoIP.Text)
+            Assert.Equal("10.197.15.1", form.teCoGateway.Text)
+            Assert.Equal("255.255.255.0", form.teCoSubnet.Text)
+            Assert.Equal("2007", form.teCoPort.Text)
+            Assert.Equal("8080", form.teCoWebPort.Text)
+            Assert.Equal("87654321", form.teCoPassword.Text)
+        End Using
+    End Sub
+
+    ' A new VC4 controller "Annex" saved through the form, with its AE16 board in use.
+    Private Sub SaveAnnex()
+        EnterNewController("VC4", "Annex")
+        form.clbCoExpBoard.Items(0).CheckState = CheckState.Checked
+        Click(form.btCoSave)
+        messages.Clear()
+    End Sub
+
+    <Fact>
+    Public Sub SavesABoardADoorAReaderAnInputAndAnOutputAndRefusesAUsedName()
+        form = DeviceScreen.Start("admin", "admin")
+        SaveAnnex()
+
+        ' The board: its address is stored as its bit and shown again as picked.
+        DeviceScreen.Pick(form, "Expansion Board | AE16 | 0")
+        form.teEpBoardName.Text = "Inputs A"
+        form.cbeEpBoardAddress.Text = "3"
+        Click(form.btEpSave)
+        Assert.Equal({"Inputs A|4"}, Rows("SELECT ExpBoardName, ExpBoardAddress FROM System_Device_ExpBoard WHERE DeviceID = N'002' AND ExpBoardType = N'0' AND ExpBoardIndex = N'0'"))
+        DeviceScreen.Pick(form, "Expansion Board | AE16 | 0")
+        Assert.Equal("3", form.cbeEpBoardAddress.Text)
+
+        ' The door: it and its readers, inputs and lock take its name.
+        DeviceScreen.Pick(form, "Annex_Door.01")
+        form.teDoorName.Text = "Front"
+        Click(form.btDrSave)
+        Assert.Equal({"Front"}, Rows("SELECT DoorName FROM System_Device_Door WHERE DeviceID = N'002' AND DoorID = N'1'"))
+        Assert.Equal({"Front-Door Contact", "Front-Exit Button"}, Rows("SELECT InputName FROM System_Device_Input WHERE DeviceID = N'002' AND InputName LIKE N'Front-%' ORDER BY InputName"))
+        Assert.Equal({"Front-Door Lock"}, Rows("SELECT OutputName FROM System_Device_Output WHERE DeviceID = N'002' AND OutputID = N'1'"))
+
+        ' The reader, an input and an output.
+        DeviceScreen.Pick(form, "Front-Entry Reader")
+        form.teReaderName.Text = "Front in"
+        Click(form.btRdSave)
+        Assert.Equal({"Front in"}, Rows("SELECT ReaderName FROM System_Device_Reader WHERE DeviceID = N'002' AND ReaderID = N'1'"))
+        DeviceScreen.Pick(form, "Annex_Input.05_ExitButton")
+        form.teInputName.Text = "Rear-Exit Button"
+        Click(form.btInSave)
+        Assert.Equal({"Rear-Exit Button"}, Rows("SELECT InputName FROM System_Device_Input WHERE DeviceID = N'002' AND InputID = N'5'"))
+        DeviceScreen.Pick(form, "Annex_Output.02_DoorLock")
+        form.teOutputName.Text = "Siren"
+        Click(form.btOuSave)
+        Assert.Equal({"Siren"}, Rows("SELECT OutputName FROM System_Device_Output WHERE DeviceID = N'002' AND OutputID = N'2'"))
+        Assert.Equal(5, messages.Count)
+
+        ' Used names are refused: an output's among the outputs, a door's among the names its inputs would take.
+        messages.Clear()
+        DeviceScreen.Pick(form, "Annex_Output.03_DoorLock")
+        form.teOutputName.Text = "Siren"
+        Click(form.btOuSave)
+        DeviceScreen.Pick(form, "Annex_Door.03")
+        form.teDoorName.Text = "Rear"
+        Click(form.btDrSave)
+        Assert.Equal({"This name is already in use. Enter another name.", "This name is already in use. Enter another name. - Exit Device"}, messages.ToArray())
+        Assert.Equal({"Annex_Door.03"}, Rows("SELECT DoorName FROM System_Device_Door WHERE DeviceID = N'002' AND DoorID = N'3'"))
+        Assert.Equal({"Annex_Output.03_DoorLock"}, Rows("SELECT OutputName FROM System_Device_Output WHERE DeviceID = N'002' AND OutputID = N'3'"))
+    End Sub
+
+    <Fact>
+    Public Sub FunctionsTabQueuesTheSetUpTheTimeAndTheInitializationOfTheCheckedControllers()
+        form = DeviceScreen.Start("admin", "admin")
+        SaveAnnex()
+        ' The comm module of each controller runs already (the main window started it).
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, CommActivated) VALUES (N'1', N'001', N'1'), (N'1', N'002', N'1')")
+        DatabaseHelper.cmdExcuteNonQuery("DELETE FROM Comm_Send_Packet")
+        DeviceScreen.Pick(form, "Annex")
+        form.clbFuDeviceList.Items(0).CheckState = CheckState.Checked
+
+        form.rgpFuFunction.SelectedIndex = 1
+        Click(form.btFuUpload)
+        Assert.Equal({"002|CTR4"}, Rows("SELECT DeviceID, PacketCommand FROM Comm_Send_Packet"))
+        Assert.Single(Application.OpenForms.OfType(Of CommunicationStatus))
+
+        form.rgpFuFunction.SelectedIndex = 2
+        form.clbFuInitialization.Items(3).CheckState = CheckState.Checked
+        Click(form.btFuUpload)
+        Assert.Equal({"002|CTR5|3"}, Rows("SELECT DeviceID, PacketCommand, PacketData1 FROM Comm_Send_Packet WHERE PacketCommand = N'CTR5'"))
+
+        form.rgpFuFunction.SelectedIndex = 0
+        Click(form.btFuUpload)
+        Assert.Equal({"Initialization resets the chosen settings of the controllers. Do you want to continue?"}, messages.ToArray())
+        Assert.Equal({"CTR0", "CTR1", "CTR3", "CTR4", "EBI0", "FLW0", "IIO0", "IOD0", "ITO0", "OPT0", "RDD0", "RDD1", "RDD2", "RDD3"},
+                     Rows("SELECT DISTINCT PacketCommand FROM Comm_Send_Packet WHERE PacketCommand <> N'CTR5' ORDER BY PacketCommand"))
+        Assert.Equal({"002"}, Rows("SELECT DISTINCT DeviceID FROM Comm_Send_Packet"))
+        Assert.Equal(3, Application.OpenForms.OfType(Of CommunicationStatus).Count())
+    End Sub
+
+    <Fact>
+    Public Sub OpensTheEventAndFunctionDialogsLogsOutAndLogsTheExit()
+        form = DeviceScreen.Start("admin", "admin")
+        Dim opened As New List(Of String)
+        Dim closer As New Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    For Each dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Owner Is form).ToList()
+                                        opened.Add(dialog.GetType().Name)
+                                        dialog.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Click(form.btRdOutputOPMgnt)
+        Click(form.btFunction)
+        closer.Stop()
+        Assert.Equal({"DNXInfoSetupEvent", "DNXInfoSetupFunc"}, opened.ToArray())
+
+        ' Logout shows the Login dialog; another user logs in there.
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Master (UserID, UserName, UserPassword) VALUES (N'op', N'Operator', N'pw')")
+        DeviceScreen.LogInWhenAsked("op", "pw")
+        Click(form.lkLogout)
+        Assert.Equal({"Do you want to log out?"}, messages.ToArray())
+        Assert.Equal("op", Common.gLoginID)
+
+        ' Exit, once confirmed, logs the exit and closes the screen.
+        Click(form.lkExit)
+        Assert.True(form.IsDisposed OrElse Not form.Visible)
+        DatabaseHelper.ConnectDatabase()
+        Assert.Equal({"admin|Login", "op|Logout"}, Rows("SELECT ConLog_ID, ConLog_ConType FROM App_Connect_Log ORDER BY ConLog_ConType"))
     End Sub
 End Class
