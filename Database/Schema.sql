@@ -482,6 +482,7 @@ CREATE TABLE Data_AccessRight_Detail (
     SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     ReaderID nvarchar(100) NULL,
+    DoorID nvarchar(100) NULL,
     TimescheduleID nvarchar(100) NULL
 )
 GO
@@ -492,7 +493,17 @@ CREATE TABLE Data_Person (
     CompanyName nvarchar(100) NULL,
     DepartmentName nvarchar(100) NULL,
     TitleName nvarchar(100) NULL,
-    PersonPhoto image NULL
+    PersonPhoto image NULL,
+    PersonEmail nvarchar(100) NULL,
+    PersonOfficeNo nvarchar(100) NULL,
+    PersonHomeNo nvarchar(100) NULL,
+    PersonMobileNo nvarchar(100) NULL,
+    PersonSocialNo nvarchar(100) NULL,
+    PersonCarNo nvarchar(100) NULL,
+    PersonAddress nvarchar(400) NULL,
+    PersonRegistrationDate nvarchar(100) NULL,
+    LastAccessDateTime nvarchar(100) NULL,
+    LastAccessLocation nvarchar(100) NULL
 )
 GO
 
@@ -500,6 +511,7 @@ CREATE TABLE Data_Person_Cardholder (
     PersonID nvarchar(100) NULL,
     IDIndex nvarchar(100) NULL,
     IDRF nvarchar(100) NULL,
+    IDRFUSE nvarchar(100) NULL,
     IDPassword nvarchar(100) NULL,
     IDType nvarchar(100) NULL,
     IDStop nvarchar(100) NULL,

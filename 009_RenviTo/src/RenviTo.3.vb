@@ -275,8 +275,8 @@ Partial Public Class RenviTo
         SqlCom = "SELECT AccessRightName FROM Data_AccessRight_Master ORDER BY AccessRightName"
         rd = DatabaseHelper.cmdExcuteReader(SqlCom)
         If rd IsNot Nothing Then
-            ' citAll is offered only to unrestricted users. A restricted user sees just the access
-            ' rights whose names match an authority entry exactly.
+            ' Item 0 is citAll for every user. A restricted user sees just the access rights whose
+            ' names match an authority entry exactly.
             If UserAdministrativeAuthority.gUserAuthAccessRightList(0) = "ALL" Then
                 clbCHReportAccessRight.Items.Add(citAll)
                 While rd.Read()
@@ -284,6 +284,7 @@ Partial Public Class RenviTo
                 End While
                 rd.Close()
             Else
+                clbCHReportAccessRight.Items.Add(citAll)
                 While rd.Read()
                     For i = 0 To UserAdministrativeAuthority.gUserAuthAccessRightList.Count - 1
                         If (UserAdministrativeAuthority.gUserAuthAccessRightList(i) = rd("AccessRightName").ToString()) Then

@@ -2,7 +2,6 @@ Imports DevExpress.Utils
 Imports DevExpress.XtraEditors
 Imports System.Drawing
 Imports System.Data.SqlClient
-Imports System.Data.SqlDbType
 Imports DevExpress.XtraGrid.Views.Base
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.BandedGrid

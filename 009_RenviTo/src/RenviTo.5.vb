@@ -55,7 +55,8 @@ Partial Public Class RenviTo
         ' The wait dialog is created before the Try so the Finally can always dispose it.
         Dim fWaitForm As New DevExpress.Utils.WaitDialogForm(msg0902, msg0901)
         Try
-            grdEventReport.DataSource = Nothing
+            grdAccessibleDoorReport.DataSource = Nothing
+            grdAllowedCardHolderReport.DataSource = Nothing
             ' Index 0 selects the card-first report. Any other index, including -1, leaves
             ' bIsReportObjectAccessImd False, and the door-first Else branch runs.
             If rgpAAReportOption.SelectedIndex = 0 Then
@@ -620,7 +621,7 @@ Partial Public Class RenviTo
                 gridView.Columns(5).FieldName = "IDIndex"
                 gridView.Columns(6).FieldName = "IDRF"
                 gridView.Columns(7).FieldName = "IDType"
-                gridView.Columns(8).FieldName = "IDValidDateEnd"
+                gridView.Columns(8).FieldName = "IDValidDateStart"
                 gridView.Columns(9).FieldName = "IDValidDateEnd"
                 ' The caption arrays are read from index 1 upward; index 0 is not used here.
                 gridView.Columns(0).Caption = grdADReportCardHolderCol(1)

@@ -41,7 +41,7 @@ Partial Public Class RenviTo
         End Try
 
         'UserMngt Log = keep 3 Years
-        sql = "DELETE FROM App_User_Mngt_Log WHERE User_Mngt_UpdateDateTime < " & Format(Now.Date.AddYears(-3), "yyyyMMdd")
+        sql = "DELETE FROM App_Cardholder_Mngt_Log WHERE Cardholder_Mngt_UpdateDateTime < " & Format(Now.Date.AddYears(-3), "yyyyMMdd")
         ' The same rule applies with a three-year cutoff. AddYears also clamps 29 February to the
         ' 28th.
         Try

@@ -116,18 +116,12 @@ Partial Public Class RenviTo
     Dim itm0068 As String
     Dim itm0069 As String
     ''' <summary>
-    ''' This array is declared without bounds, so the field is Nothing until an array is assigned to
-    ''' it. Reading Length or any element before then throws NullReferenceException. UBound on it
-    ''' throws as well.
+    ''' Reader event texts 0-49, filled by LoadLanguageXml.
     ''' </summary>
-    Dim itmre() As String
+    Dim itmre(49) As String
     '-------Report Item------------
-    Dim itmie4() As String
-    ''' <summary>
-    ''' The same applies to these two arrays. Assign them before any code indexes them, or check
-    ''' them for Nothing first.
-    ''' </summary>
-    Dim itmie2() As String
+    Dim itmie4(7) As String
+    Dim itmie2(1) As String
 
     Dim itm0401 As String
     Dim itm0402 As String
@@ -143,26 +137,24 @@ Partial Public Class RenviTo
 
 
     ''' <summary>
-    ''' These caption arrays are also Nothing until assigned. An index past the assigned length
-    ''' throws IndexOutOfRangeException, so the number of entries must cover every index that code
-    ''' reads from them.
+    ''' Grid column captions, from index 1 to the highest index LoadLanguageXml fills.
     ''' </summary>
-    Dim grdEvtReportCol() As String
-    Dim grdCHReportNormalCol() As String
-    Dim grdCHReportPrivateCol() As String
-    Dim grdCHReportAccessCardCol() As String
+    Dim grdEvtReportCol(14) As String
+    Dim grdCHReportNormalCol(10) As String
+    Dim grdCHReportPrivateCol(5) As String
+    Dim grdCHReportAccessCardCol(9) As String
     Dim grdCHReportAdvancedCol() As String
 
-    Dim grdADReportCardHolderCol() As String
-    Dim grdADReportCardCol() As String
-    Dim grdADReportDoorCol() As String
+    Dim grdADReportCardHolderCol(5) As String
+    Dim grdADReportCardCol(6) As String
+    Dim grdADReportDoorCol(4) As String
 
-    Dim grdACReportDoorCol() As String
-    Dim grdACReportCardHolderCol() As String
+    Dim grdACReportDoorCol(3) As String
+    Dim grdACReportCardHolderCol(8) As String
 
-    Dim grdAppConnLogCol() As String
+    Dim grdAppConnLogCol(6) As String
 
-    Dim grdUserMngtLogCol() As String
+    Dim grdUserMngtLogCol(9) As String
 
 #End Region
 

@@ -207,7 +207,7 @@ Partial Public Class RenviTo
 
 #End Region
 
-    Private Sub RenviTos_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RenviTos_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' The bonus skins must be registered before any of them can be applied to the form.
         DevExpress.UserSkins.BonusSkins.Register()
@@ -287,7 +287,7 @@ Partial Public Class RenviTo
         dtAppUserLogEnd.DateTime = Now.Date
     End Sub
 
-    Private Sub RenviTo_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub RenviTo_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' used to save current Grid Layout when exit program
         SaveGridLayout()

@@ -211,6 +211,7 @@ Namespace SqlServer
             Dim view As String = ViewTriggers(t)
             Functions(t)
             Top(t)
+            NestedJoins(t)
             Concatenation(t)
             If t.Count > 1 AndAlso t(0).Is_("CREATE", "ALTER") Then Definition(t)
             Return Join(t) & view
@@ -300,6 +301,49 @@ Namespace SqlServer
                 String.Join(", ", columns.Select(Function(c, i) c & " = NEW." & names(i))) & " WHERE " & match & "; END;" & vbLf &
                 "CREATE TRIGGER " & Q(view & "_insert") & " INSTEAD OF INSERT ON " & Q(view) & " BEGIN INSERT INTO " & Q(table) & " (" & String.Join(", ", columns) &
                 ") VALUES (" & String.Join(", ", names.Select(Function(n) "NEW." & n)) & "); END"
+        End Function
+
+        ''' <summary>
+        ''' T-SQL lets a join's right side be a join itself, its ON later (A JOIN B JOIN C ON c1 ON c2); SQLite needs
+        ''' that side in parentheses: A JOIN (B JOIN C ON c1) ON c2. Each ON closes the nearest open JOIN of its level.
+        ''' </summary>
+        Private Shared Sub NestedJoins(ByVal t As List(Of Token))
+            If t.Count = 0 OrElse Not t.Any(Function(k) k.Is_("SELECT")) Then Return
+            Dim open As New Stack(Of List(Of Integer))
+            open.Push(New List(Of Integer))
+            Dim wraps As New List(Of Tuple(Of Integer, Integer))
+            For i As Integer = 0 To t.Count - 1
+                Dim k As Token = t(i)
+                If k.Is_("(") Then
+                    open.Push(New List(Of Integer))
+                ElseIf k.Is_(")") Then
+                    If open.Count > 1 Then open.Pop()
+                ElseIf k.Is_("WHERE", "GROUP", "ORDER", "HAVING", "UNION", "SELECT") Then
+                    open.Peek().Clear()
+                ElseIf k.Is_("JOIN") AndAlso Not (i > 0 AndAlso t(i - 1).Is_("CROSS")) Then
+                    open.Peek().Add(i)
+                ElseIf k.Is_("ON") AndAlso open.Peek().Count > 0 Then
+                    Dim joins As List(Of Integer) = open.Peek()
+                    Dim j As Integer = joins(joins.Count - 1)
+                    joins.RemoveAt(joins.Count - 1)
+                    ' Joins of this level between the JOIN and its ON make its right side a join.
+                    If Enumerable.Range(j + 1, i - j - 1).Any(Function(m) t(m).Is_("JOIN") AndAlso Depth(t, j, m) = 0) Then wraps.Add(Tuple.Create(j + 1, i))
+                End If
+            Next
+            ' Inserted from the end, so that each position still holds.
+            For Each mark As Tuple(Of Integer, String) In wraps.Select(Function(w) Tuple.Create(w.Item1, "(")).Concat(wraps.Select(Function(w) Tuple.Create(w.Item2, ")"))).OrderByDescending(Function(x) x.Item1)
+                t.Insert(mark.Item1, New Token(TokenKind.Symbol, mark.Item2))
+            Next
+        End Sub
+
+        ''' <summary>The parenthesis depth at position m, counted from position j.</summary>
+        Private Shared Function Depth(ByVal t As List(Of Token), ByVal j As Integer, ByVal m As Integer) As Integer
+            Dim d As Integer = 0
+            For x As Integer = j To m - 1
+                If t(x).Is_("(") Then d += 1
+                If t(x).Is_(")") Then d -= 1
+            Next
+            Return d
         End Function
 
         Private Shared Function Q(ByVal name As String) As String
