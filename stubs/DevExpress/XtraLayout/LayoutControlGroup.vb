@@ -3,6 +3,8 @@ Namespace DevExpress.XtraLayout
     Public Class LayoutControlGroup
         Inherits BaseLayoutItem
 
+        Public Event Click As EventHandler
+
         Public ReadOnly Property Items As New LayoutGroupItemCollection
         Public Property GroupBordersVisible As Boolean = True
         Public Property EnableIndentsWithoutBorders As DevExpress.Utils.DefaultBoolean
