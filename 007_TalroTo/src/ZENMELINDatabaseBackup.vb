@@ -67,6 +67,7 @@ Public Class ZENMELINDatabaseBackup
                     ' CardHolderFormMessage.
                     msg0101 = MyDataRow("msg1706").ToString.Trim
                 ElseIf MyDataTable.TableName = "commonMessage" Then
+                    msgUserPermissionDeny = MyDataRow("msgUserPermissionDeny").ToString.Trim
                     msg0801 = MyDataRow("msg0801").ToString.Trim
                     msg0901 = MyDataRow("msg0901").ToString.Trim
 
@@ -166,10 +167,11 @@ Public Class ZENMELINDatabaseBackup
     Private Sub ZENMELINDatabaseBackupMngt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         DevExpress.UserSkins.BonusSkins.Register()
         Me.Text = "Database Management :: VantagePoint"
-        ' Non-server machines set mExit so FormClosing lets the close go through.
+        ' Non-server machines set mExit so FormClosing lets the close go through, and go no further.
         If gSWMain_Server = False Then
             mExit = True
             Me.Close()
+            Exit Sub
         End If
 
         Try

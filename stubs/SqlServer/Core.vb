@@ -491,13 +491,13 @@ Namespace SqlServer
                 Dim translator As Translator = SqlServer.Database.TranslatorFor(_connection.Sqlite)
                 Dim current As String = _connection.Database
                 For Each statement As List(Of Token) In Translator.SplitStatements(Translator.Tokenize(_text))
-                    If SqlServer.Database.RunServerStatement(statement, current) Then Continue For
                     For Each k As Token In statement
                         If k.Kind = TokenKind.Param AndAlso k.Text = "?" Then
                             positional += 1
                             k.Text = "@p" & positional
                         End If
                     Next
+                    If SqlServer.Database.RunServerStatement(statement, current, Function(k) _parameters.Items(If(positional > 0, CInt(k.Text.Substring(2)) - 1, _parameters.IndexOf(k.Text))).Value) Then Continue For
                     ddl = ddl OrElse statement(0).Is_("CREATE", "ALTER", "DROP")
                     dml = dml OrElse statement(0).Is_("INSERT", "UPDATE", "DELETE")
                     sql.Add(translator.Translate(statement))

@@ -119,9 +119,10 @@ Namespace SqlServer
 
         ''' <summary>
         ''' Statements the server runs itself rather than SQLite: BACKUP DATABASE, CREATE/DROP DATABASE, USE, SET
-        ''' options, PRINT. Returns True when the statement was one of them; database is the current database.
+        ''' options, PRINT. Returns True when the statement was one of them; database is the current database;
+        ''' valueOf gives a parameter's value (BACKUP DATABASE @name TO DISK = @file).
         ''' </summary>
-        Friend Shared Function RunServerStatement(ByVal statement As List(Of Token), ByRef database As String) As Boolean
+        Friend Shared Function RunServerStatement(ByVal statement As List(Of Token), ByRef database As String, Optional ByVal valueOf As Func(Of Token, Object) = Nothing) As Boolean
             If statement.Count = 0 Then Return True
             Dim first As Token = statement(0)
             If first.Is_("SET", "PRINT") Then Return True
@@ -143,11 +144,17 @@ Namespace SqlServer
                 ' BACKUP DATABASE name TO DISK = N'file' [WITH ...]: a copy of the database file
                 Dim disk As Integer = statement.FindIndex(Function(k) k.Is_("DISK"))
                 If disk < 0 OrElse disk + 2 >= statement.Count Then Throw New ArgumentException("BACKUP DATABASE needs TO DISK = 'file'.")
-                Dim target As String = statement(disk + 2).Text.Trim("'"c).Replace("''", "'").Replace("\"c, "/"c)
-                Backup(statement(2).Text, target)
+                Dim target As String = TextOf(statement(disk + 2), valueOf).Replace("\"c, "/"c)
+                Backup(TextOf(statement(2), valueOf), target)
                 Return True
             End If
             Return False
+        End Function
+
+        ' A name or string's text, or the value of the parameter that stands in its place.
+        Private Shared Function TextOf(ByVal k As Token, ByVal valueOf As Func(Of Token, Object)) As String
+            If k.Kind = TokenKind.Param AndAlso valueOf IsNot Nothing Then Return CStr(valueOf(k))
+            Return k.Text.Trim("'"c).Replace("''", "'")
         End Function
 
         Public Shared Sub Backup(ByVal name As String, ByVal target As String)

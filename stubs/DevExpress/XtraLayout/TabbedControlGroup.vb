@@ -11,6 +11,7 @@ Namespace DevExpress.XtraLayout
         Public ReadOnly Property TabPages As New LayoutGroupItemCollection
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
         Public Property TextLocation As DevExpress.Utils.Locations
+        Public Property HeaderAutoFill As DevExpress.Utils.DefaultBoolean
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get

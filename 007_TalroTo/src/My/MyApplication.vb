@@ -1,0 +1,21 @@
+' Program start: 006 runs TalroTo.exe "<id> <password>" hidden at login (server edition); the form logs in from
+' those arguments in its Load.
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        Public Sub New()
+            MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
+            Me.IsSingleInstance = False
+            Me.EnableVisualStyles = True
+            Me.SaveMySettingsOnExit = True
+            Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+        End Sub
+
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.TalroTo.ZENMELINDatabaseBackup
+        End Sub
+
+    End Class
+
+End Namespace
