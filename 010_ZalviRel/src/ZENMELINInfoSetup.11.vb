@@ -4,7 +4,7 @@ Imports CyteTecon
 Imports DevExpress.XtraGrid.Views.Base
 Imports ZenneVio
 
-Partial Public Class ZENMELINInfoSetup
+Partial Public Class DNXInfoSetup
     Inherits XtraForm
 
     Private Sub DisplaySelectedReaderData(ByVal strReaderName As String)
@@ -326,7 +326,7 @@ Partial Public Class ZENMELINInfoSetup
     ''' Every close of this screen writes one logout entry under the title in lbSetupTitle and then
     ''' drops the database connection. No query can run from this form after that.
     ''' </summary>
-    Private Sub ZENMELINInfoSetup_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ZENMELINInfoSetup_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Call LogManagement.SaveConnectionLog(Common.gLoginID, Me.lbSetupTitle.Text, "Logout", "")
         Call DatabaseHelper.DisconnectDatabase()
     End Sub

@@ -1,9 +1,10 @@
 ' Stands in for DevExpress.XtraGrid.Views.Grid.GridView: columns, focused row and cell values, answered from the rows the grid control shows.
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridView
-        Inherits DevExpress.XtraGrid.Views.Base.BaseView
+        Inherits DevExpress.XtraGrid.Views.Base.ColumnView
 
         Public Event RowStyle As RowStyleEventHandler
+        Public Event RowCellStyle As RowCellStyleEventHandler
         ' A click in the view, after the clicked cell took the focus (FocusedRowHandle, FocusedColumn).
         Public Event Click As EventHandler
         Public Event FocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
@@ -13,11 +14,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ' The selected row handles while OptionsSelection.MultiSelect is on; the grid control shows them.
         Friend ReadOnly Property Selection As New SortedSet(Of Integer)
 
-        Public Sub New()
-            Columns = New DevExpress.XtraGrid.Columns.GridColumnCollection(Me)
-        End Sub
-
-        Public ReadOnly Property Columns As DevExpress.XtraGrid.Columns.GridColumnCollection
         Public ReadOnly Property Appearance As New GridViewAppearances
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsDetail As New GridOptionsDetail
@@ -204,6 +200,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
             Return sorted
         End Function
+
+        ' The stand-in's cells are not edited in place, so there is no open cell editor to close.
+        Public Sub CloseEditor()
+        End Sub
 
         Public Sub BeginDataUpdate()
             BeginUpdate()
