@@ -39,6 +39,33 @@ Public Class DeviceScreenTests
         Assert.Single(form.tvwDeviceList.Nodes)
     End Sub
 
+    <Fact>
+    Public Sub RefusesAUserWithoutTheRightToTheDeviceScreen()
+        DatabaseHelper.ConnectDatabase()
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Master (UserID, UserName, UserPassword) VALUES (N'op', N'Operator', N'pw')")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Detail (UserID, UserApplication) VALUES (N'op', N'2')")
+        ' The refusal ends the program (End) once its message is answered: the message box is left here by ending
+        ' the start instead, where End would run.
+        Dim refusal As New Timer With {.Interval = 50}
+        AddHandler refusal.Tick, Sub()
+                                     If messages.Contains("You do not have permission to use this program.") Then
+                                         refusal.Stop()
+                                         Threading.Thread.CurrentThread.Abort()
+                                     End If
+                                 End Sub
+        refusal.Start()
+        Try
+            form = DeviceScreen.Start("op", "pw")
+        Catch ex As Threading.ThreadAbortException
+            Threading.Thread.ResetAbort()
+        End Try
+
+        Assert.Equal({"You do not have permission to use this program."}, messages.ToArray())
+        Assert.Equal("Closed", DatabaseHelper.gDatabaseConnection.State.ToString())
+        DatabaseHelper.ConnectDatabase()
+        Assert.Empty(Rows("SELECT ConLog_ID FROM App_Connect_Log"))
+    End Sub
+
     ' Fills in a new controller of this type: name, network and an 8-character password.
     Private Sub EnterNewController(ByVal type As String, ByVal name As String)
         Click(form.btCoNew)
