@@ -272,4 +272,22 @@ Public Class DeviceScreenTests
         DatabaseHelper.ConnectDatabase()
         Assert.Equal({"admin|Login", "op|Logout"}, Rows("SELECT ConLog_ID, ConLog_ConType FROM App_Connect_Log ORDER BY ConLog_ConType"))
     End Sub
+
+    <Fact>
+    Public Sub TestsTheConnectionOfAReadersFingerprintDevice()
+        form = DeviceScreen.Start("admin", "admin")
+        SaveAnnex()
+        DeviceScreen.Pick(form, "Annex_Reader.01")
+        form.ceRdFingerprintDeviceEnable.Checked = True
+        form.cbeRdFingerprintModel.Text = "UC Fingerprint"
+        form.teRdFingerprintDeviceID.Text = "1"
+        form.teRdFingerprintPort.Text = "5005"
+
+        ' A UC terminal is tried by ping: this machine answers, a reserved address does not.
+        form.teRdFingerprintIPAddress.Text = "127.0.0.1"
+        Click(form.btRDFingerprintConnectTest)
+        form.teRdFingerprintIPAddress.Text = "240.0.0.1"
+        Click(form.btRDFingerprintConnectTest)
+        Assert.Equal({"The connection test succeeded.", "The connection test failed."}, messages.ToArray())
+    End Sub
 End Class
