@@ -290,4 +290,37 @@ Public Class DeviceScreenTests
         Click(form.btRDFingerprintConnectTest)
         Assert.Equal({"The connection test succeeded.", "The connection test failed."}, messages.ToArray())
     End Sub
+
+    <Fact>
+    Public Sub ManagesAreasAndFloorsFromEachTabAndReloadsTheLists()
+        form = DeviceScreen.Start("admin", "admin")
+        ' Each button opens the area or floor dialog; a new name is saved there and the dialog closed.
+        Dim buttons As New Dictionary(Of String, Control) From {
+            {"Area E", form.btEpAreaMngt}, {"Floor E", form.btEpFloorMngt}, {"Area D", form.btDrAreaMngt}, {"Floor D", form.btDrFloorMngt},
+            {"Area I", form.btInAreaMngt}, {"Floor I", form.btInFloorMngt}, {"Area O", form.btOuAreaMngt}, {"Floor O", form.btOuFloorMngt}}
+        For Each pair As KeyValuePair(Of String, Control) In buttons
+            Dim name As String = pair.Key
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.OfType(Of BasicInformation).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
+                                   If dialog Is Nothing Then Return
+                                   t.Stop()
+                                   CType(dialog.Controls.Find("btInfoNew", True)(0), Button).PerformClick()
+                                   dialog.Controls.Find("teInfoName", True)(0).Text = name
+                                   CType(dialog.Controls.Find("btInfoSave", True)(0), Button).PerformClick()
+                                   dialog.Close()
+                               End Sub
+            t.Start()
+            Click(pair.Value)
+        Next
+
+        Assert.Equal({"Area D", "Area E", "Area I", "Area O"}, Rows("SELECT AreaName FROM Data_Area ORDER BY AreaName"))
+        Assert.Equal({"Floor D", "Floor E", "Floor I", "Floor O"}, Rows("SELECT Floor FROM Data_AreaFloor ORDER BY Floor"))
+        For Each list As DevExpress.XtraEditors.ComboBoxEdit In {form.cbeEpArea, form.cbeDrArea, form.cbeInArea, form.cbeOuArea}
+            Assert.Equal({"None", "Area D", "Area E", "Area I", "Area O"}, CType(list, ComboBox).Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+        Next
+        For Each list As DevExpress.XtraEditors.ComboBoxEdit In {form.cbeEpFloor, form.cbeDrFloor, form.cbeInFloor, form.cbeOuFloor}
+            Assert.Equal({"None", "Floor D", "Floor E", "Floor I", "Floor O"}, CType(list, ComboBox).Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+        Next
+    End Sub
 End Class
