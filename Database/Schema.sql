@@ -745,3 +745,44 @@ CREATE TABLE Data_AccessRight_Master (
     AccessRightName nvarchar(100) NULL
 )
 GO
+
+-- 016_ZalmeVio (graphic map): the areas and floors a map is chosen by, and the saved maps (a floor plan with its
+-- size, icon size, size mode and enable flag; one detail row per placed icon)
+
+CREATE TABLE Data_Area (
+    AreaName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_AreaFloor (
+    Floor nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Map_Master (
+    IDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MapLocationArea nvarchar(100) NULL,
+    MapLocationFloor nvarchar(100) NULL,
+    MapImageWidth int NULL,
+    MapImageHeight int NULL,
+    MapIconSize int NULL,
+    MapSizeMode nvarchar(100) NULL,
+    MapEnable nvarchar(100) NULL,
+    MapImage image NULL
+)
+GO
+
+CREATE TABLE System_Map_Detail (
+    IDX int NULL,
+    MapLocationArea nvarchar(100) NULL,
+    MapLocationFloor nvarchar(100) NULL,
+    MapItemType nvarchar(100) NULL,
+    MapItemPositionX int NULL,
+    MapItemPositionY int NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ItemID nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL
+)
+GO

@@ -351,10 +351,10 @@ UpdateOutputStatusOnMap_Escape:
                                     Case "1"
                                         picControl.Image = New System.Drawing.Bitmap(Me.GetType, "INP_ON.png")
 
-                                    Case "0"
+                                    Case "2"
                                         picControl.Image = New System.Drawing.Bitmap(Me.GetType, "INP_CUT.png")
 
-                                    Case "1"
+                                    Case "3"
                                         picControl.Image = New System.Drawing.Bitmap(Me.GetType, "INP_SHRT.png")
 
                                     Case Else

@@ -143,6 +143,19 @@ Partial Public Class ZalmeVio
                     itmDisable = drLanguage("Disable").ToString.Trim
                     itmAll = drLanguage("All").ToString.Trim
                     itmSec = drLanguage("itmSec").ToString.Trim
+                ElseIf dtLanguage.TableName = "SetupFormItem" Then
+                    itm1003 = drLanguage("itm1003").ToString.Trim
+                    itm0031 = drLanguage("itm0031").ToString.Trim
+                    itm0032 = drLanguage("itm0032").ToString.Trim
+                    itm0033 = drLanguage("itm0033").ToString.Trim
+                    itm0034 = drLanguage("itm0034").ToString.Trim
+                    itm0035 = drLanguage("itm0035").ToString.Trim
+                    itm0036 = drLanguage("itm0036").ToString.Trim
+                    itm0037 = drLanguage("itm0037").ToString.Trim
+                    itm0038 = drLanguage("itm0038").ToString.Trim
+                    itm0051 = drLanguage("itm0051").ToString.Trim
+                    itm0052 = drLanguage("itm0052").ToString.Trim
+                    itm0053 = drLanguage("itm0053").ToString.Trim
                 ElseIf dtLanguage.TableName = "commonMessage" Then
                     msgUserPermissionDeny = drLanguage("msgUserPermissionDeny").ToString.Trim
                     msg0901 = drLanguage("msg0901").ToString.Trim
@@ -200,7 +213,7 @@ Partial Public Class ZalmeVio
     ''' <summary>
     ''' The logout log is written before the connection is closed.
     ''' </summary>
-    Private Sub ZalmeVio_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ZalmeVio_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SaveConnectionLog(gLoginID, lbMapViewTitle.Text, "Logout", "")
         DatabaseHelper.DisconnectDatabase()
     End Sub
@@ -211,7 +224,7 @@ Partial Public Class ZalmeVio
     ''' and the authority list must be loaded before the area list, because filling the area combo
     ''' starts the selection handlers that read gUserAuthAreaList.
     ''' </summary>
-    Private Sub ZENMELINMap_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub ZENMELINMap_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         DevExpress.UserSkins.BonusSkins.Register()
         Me.Text = "Graphic Map :: VantagePoint"
@@ -261,7 +274,7 @@ Partial Public Class ZalmeVio
         tmrEventStatus.Enabled = True
 
         tmrCommAndDeviceStatus.Enabled = True
-        tmrEventStatus.Enabled = True
+        tmrViewEventMngt.Enabled = True
 
         ' Taken before the window is maximized, so these hold the picture size at this point, not
         ' the maximized size.

@@ -216,9 +216,9 @@ Partial Public Class ZalmeVio
         ' reordering those combo items changes the meaning of rows already saved.
         tgEnable = cbeMapDefEnable.SelectedIndex
         tgIconSize = cbeMapDefIconSize.SelectedIndex
-        ' The size mode is always written as "0", which RetriveMapImageFROMDB turns into Stretch
-        ' on the next load, whatever mode the picture box had.
-        tgModeID = 0
+        ' The size mode is stored as the combo index too: RetriveMapImageFROMDB turns "0", "1" and
+        ' "2" back into Stretch, Zoom and Squeeze. With no choice made the picture keeps its Stretch.
+        tgModeID = Math.Max(cbeMapDefSizeMode.SelectedIndex, 0)
         ' The itmAll text is swapped for "ALL" before the quotes are doubled, so the comparison
         ' sees the combo text unchanged.
         If tgDBLoca = itmAll Then

@@ -229,16 +229,16 @@ Partial Public Class ZalmeVio
     ''' <summary>
     ''' ArrayList stores its items as Object, so each item read back has to be cast to its real
     ''' type, and a wrong cast fails only at run time. The Def lists serve the definition tab and
-    ''' the Mo lists the monitoring tab. All eight are Nothing until created.
+    ''' the Mo lists the monitoring tab.
     ''' </summary>
-    Private arMapDefDoorList As ArrayList
-    Private arMapDefDoorLockList As ArrayList
-    Private arMapDefOutputList As ArrayList
-    Private arMapDefInputList As ArrayList
-    Private arMapMoDoorList As ArrayList
-    Private arMapMoDoorLockList As ArrayList
-    Private arMapMoOutputList As ArrayList
-    Private arMapMoInputList As ArrayList
+    Private arMapDefDoorList As New ArrayList
+    Private arMapDefDoorLockList As New ArrayList
+    Private arMapDefOutputList As New ArrayList
+    Private arMapDefInputList As New ArrayList
+    Private arMapMoDoorList As New ArrayList
+    Private arMapMoDoorLockList As New ArrayList
+    Private arMapMoOutputList As New ArrayList
+    Private arMapMoInputList As New ArrayList
 
 #End Region
 
@@ -299,10 +299,9 @@ Partial Public Class ZalmeVio
     Private arLogExpREInput2Status2 As String(,)
 
     ''' <summary>
-    ''' Boolean fields start False, so this flag and PauseEventMonitoring are both False until code
-    ''' sets them.
+    ''' The first event poll reads by date from the start stamp; PauseEventMonitoring starts False.
     ''' </summary>
-    Private blnFirstEventStatus As Boolean
+    Private blnFirstEventStatus As Boolean = True
 
     Private PauseEventMonitoring As Boolean
     ''' <summary>
@@ -367,13 +366,12 @@ Partial Public Class ZalmeVio
 
 
     ''' <summary>
-    ''' These arrays are Nothing until filled, and indexing one before then throws
-    ''' NullReferenceException.
+    ''' The grid column captions from the language file, by position.
     ''' </summary>
-    Private grdColDoorStatus As String()
-    Private grdColDoorLockStatus As String()
-    Private grdColInputStatus As String()
-    Private grdColOutputStatus As String()
+    Private grdColDoorStatus(5) As String
+    Private grdColDoorLockStatus(4) As String
+    Private grdColInputStatus(4) As String
+    Private grdColOutputStatus(4) As String
 
     Private itm0150 As String
     Private itm0151 As String

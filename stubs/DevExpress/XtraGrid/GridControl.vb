@@ -28,6 +28,8 @@ Namespace DevExpress.XtraGrid
                 AddHandler grid.CellFormatting, AddressOf Grid_CellFormatting
             Next
             masterGrid.DataSource = masterSource
+            ' A double click in the rows is the grid control's own DoubleClick too.
+            AddHandler masterGrid.DoubleClick, Sub(s As Object, e As EventArgs) OnDoubleClick(e)
             detailGrid.DataSource = detailSource
             masterGrid.Dock = DockStyle.Fill
             detailGrid.Dock = DockStyle.Bottom
