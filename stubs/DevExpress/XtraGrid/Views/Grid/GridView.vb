@@ -1,9 +1,10 @@
 ' Stands in for DevExpress.XtraGrid.Views.Grid.GridView: columns, focused row and cell values, answered from the rows the grid control shows.
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridView
-        Inherits DevExpress.XtraGrid.Views.Base.BaseView
+        Inherits DevExpress.XtraGrid.Views.Base.ColumnView
 
         Public Event RowStyle As RowStyleEventHandler
+        Public Event RowCellStyle As RowCellStyleEventHandler
         ' A click in the view, after the clicked cell took the focus (FocusedRowHandle, FocusedColumn).
         Public Event Click As EventHandler
         Public Event FocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
@@ -13,14 +14,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ' The selected row handles while OptionsSelection.MultiSelect is on; the grid control shows them.
         Friend ReadOnly Property Selection As New SortedSet(Of Integer)
 
-        Public Sub New()
-            Columns = New DevExpress.XtraGrid.Columns.GridColumnCollection(Me)
-        End Sub
-
-        Public ReadOnly Property Columns As DevExpress.XtraGrid.Columns.GridColumnCollection
         Public ReadOnly Property Appearance As New GridViewAppearances
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsDetail As New GridOptionsDetail
+        Public ReadOnly Property OptionsFind As New GridOptionsFind
         Public ReadOnly Property OptionsPrint As New GridOptionsPrint
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
         Public ReadOnly Property OptionsView As New GridOptionsView
@@ -204,6 +201,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return sorted
         End Function
 
+        ' The stand-in's cells are not edited in place, so there is no open cell editor to close.
+        Public Sub CloseEditor()
+        End Sub
+
         Public Sub BeginDataUpdate()
             BeginUpdate()
         End Sub
@@ -226,6 +227,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ' The grid shows the detail rows of the focused row only, so there are none to collapse.
         Public Sub CollapseAllDetails()
         End Sub
+
+        ' The data row (or list item) a row handle shows.
+        Friend Function RowObject(ByVal rowHandle As Integer) As Object
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return Nothing
+            Return Source(rowHandle)
+        End Function
 
         ' A view of the detail rows of one master row, through its level's relation (Nothing when the row has none).
         Public Function GetDetailView(ByVal rowHandle As Integer, ByVal relationIndex As Integer) As DevExpress.XtraGrid.Views.Base.BaseView
