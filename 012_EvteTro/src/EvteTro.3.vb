@@ -149,10 +149,10 @@ Partial Public Class EvteTro
         If buffer.Length >= 46 Then
             ' A UInt16 has at most 5 digits (65535), so Right(..., 5) only pads and never cuts
             ' digits. m_HWVersion and m_FWVersion keep the undotted 5-digit form.
-            m_HardwareVersion = Right("00000" & Convert.ToString(data.ushortHardwareVersion), 5)
-            m_SoftwareVersion = Right("00000" & Convert.ToString(data.ushortSoftwareVersion), 5)
-            m_HWVersion = Right("00000" & Convert.ToString(data.ushortHardwareVersion), 5)
-            m_FWVersion = Right("00000" & Convert.ToString(data.ushortSoftwareVersion), 5)
+            m_HardwareVersion = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortHardwareVersion), 5)
+            m_SoftwareVersion = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortSoftwareVersion), 5)
+            m_HWVersion = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortHardwareVersion), 5)
+            m_FWVersion = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortSoftwareVersion), 5)
 
             ' Worked example: 1234 pads to "01234", the first Insert gives "0123.4", then Length -
             ' 4 = 2 gives "01.23.4". The second Insert depends on the length after the first, so
@@ -347,10 +347,10 @@ Partial Public Class EvteTro
             Next Cnt
             m_DevicePassword = _BytesMac(0) & _BytesMac(1) & _BytesMac(2) & _BytesMac(3) & _BytesMac(4) & _BytesMac(5) & _BytesMac(6) & _BytesMac(7)
 
-            m_HardwareVersion = Right("00000" & Convert.ToString(data.ushortHardwareVersion), 5)
-            m_SoftwareVersion = Right("00000" & Convert.ToString(data.ushortSoftwareVersion), 5)
-            m_HWVersion = Right("00000" & Convert.ToString(data.ushortHardwareVersion), 5)
-            m_FWVersion = Right("00000" & Convert.ToString(data.ushortSoftwareVersion), 5)
+            m_HardwareVersion = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortHardwareVersion), 5)
+            m_SoftwareVersion = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortSoftwareVersion), 5)
+            m_HWVersion = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortHardwareVersion), 5)
+            m_FWVersion = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortSoftwareVersion), 5)
 
             m_HardwareVersion = m_HardwareVersion.Insert(m_HardwareVersion.Length - 1, ".")
             m_HardwareVersion = m_HardwareVersion.Insert(m_HardwareVersion.Length - 4, ".")
@@ -392,8 +392,8 @@ Partial Public Class EvteTro
                     m_ExtBoardIndex(Cnt) = CUInt(data.ushortExtBoardIndex(Cnt))     'Set Extended Modules Index
                     m_ExtBoardAddr(Cnt) = CUInt(data.ushortExtBoardAddr(Cnt))       'Set Extended Modules ID
                     m_ExtBoardBaudRate(Cnt) = CStr(data.ushortExtBoardBaudRate(Cnt)) 'Set Extended Modules BaudRate
-                    m_ExtBoardHWVer(Cnt) = Right("00000" & Convert.ToString(data.ushortExtBoardHardwareVer(Cnt)), 5)    'Set Extended Modules HW Version
-                    m_ExtBoardFWVer(Cnt) = Right("00000" & Convert.ToString(data.ushortExtBoardFirmwareVer(Cnt)), 5)    'Set Extended Modules FW Version
+                    m_ExtBoardHWVer(Cnt) = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortExtBoardHardwareVer(Cnt)), 5)    'Set Extended Modules HW Version
+                    m_ExtBoardFWVer(Cnt) = Microsoft.VisualBasic.Right("00000" & Convert.ToString(data.ushortExtBoardFirmwareVer(Cnt)), 5)    'Set Extended Modules FW Version
                     m_ExtBoardHWVer(Cnt) = m_ExtBoardHWVer(Cnt).Insert(m_ExtBoardHWVer(Cnt).Length - 1, ".")
                     m_ExtBoardHWVer(Cnt) = m_ExtBoardHWVer(Cnt).Insert(m_ExtBoardHWVer(Cnt).Length - 4, ".")
                     m_ExtBoardFWVer(Cnt) = m_ExtBoardFWVer(Cnt).Insert(m_ExtBoardFWVer(Cnt).Length - 1, ".")

@@ -9,5 +9,8 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Properties As Repository.RepositoryItemCheckEdit
         Public Property StyleController As Object
+        Public Property MenuManager As Object
+        ' The check box keeps the size the designer gave it.
+        Public Property AutoSizeInLayoutControl As Boolean
     End Class
 End Namespace

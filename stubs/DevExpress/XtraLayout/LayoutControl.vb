@@ -16,6 +16,13 @@ Namespace DevExpress.XtraLayout
         Public Sub BestFit()
         End Sub
 
+        ' The controls keep the places the designer gave them, so there is no layout to hold back.
+        Public Sub BeginUpdate()
+        End Sub
+
+        Public Sub EndUpdate()
+        End Sub
+
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 

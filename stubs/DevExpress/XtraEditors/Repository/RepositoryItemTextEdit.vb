@@ -19,6 +19,15 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
 
+        Public Property PasswordChar As Char
+            Get
+                Return DirectCast(Owner, TextBox).PasswordChar
+            End Get
+            Set(ByVal value As Char)
+                DirectCast(Owner, TextBox).PasswordChar = value
+            End Set
+        End Property
+
         Public Overrides Property [ReadOnly] As Boolean
             Get
                 Return MyBase.ReadOnly

@@ -46,6 +46,22 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Set
         End Property
 
+        ' The DataSource index of the row shown at a row handle, and the row handle of a DataSource row (negative when none).
+        Public Function GetDataSourceRowIndex(ByVal rowHandle As Integer) As Integer
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return DevExpress.XtraGrid.GridControl.InvalidRowHandle
+            Return ListBindingHelper.GetList(GridControl.DataSource).IndexOf(Source(rowHandle))
+        End Function
+
+        Public Function GetRowHandle(ByVal dataSourceIndex As Integer) As Integer
+            Dim list As IList = If(Source Is Nothing, Nothing, ListBindingHelper.GetList(GridControl.DataSource))
+            If list Is Nothing OrElse dataSourceIndex < 0 OrElse dataSourceIndex >= list.Count Then Return DevExpress.XtraGrid.GridControl.InvalidRowHandle
+            Return Source.IndexOf(list(dataSourceIndex))
+        End Function
+
+        ' Without MultiSelect the focused row is the one selected row, and selecting another changes nothing.
+        Public Sub SelectRow(ByVal rowHandle As Integer)
+        End Sub
+
         Public Function GetRowCellValue(ByVal rowHandle As Integer, ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As Object
             If rowHandle < 0 OrElse rowHandle >= DataRowCount OrElse column Is Nothing Then Return Nothing
             Dim field As System.ComponentModel.PropertyDescriptor = Source.GetItemProperties(Nothing).Find(column.FieldName, True)
