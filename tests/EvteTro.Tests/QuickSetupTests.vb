@@ -98,7 +98,7 @@ Public Class QuickSetupTests
                                         other.Bind(New Net.IPEndPoint(Net.IPAddress.Any, 1973))
                                         Click(form.btnSearchDevice)
                                     End Using
-                                    Assert.Equal({"UDP port 1973 is in use by another program."}, messages.ToArray())
+                                    Assert.Equal({"The search port (UDP 1973) is in use by another program."}, messages.ToArray())
                                     Assert.True(form.btnSearchDevice.Enabled)
 
                                     ' Both probes are answered (the new GNI0 and the old text one); the search ends after its five seconds.
@@ -154,8 +154,8 @@ Public Class QuickSetupTests
             Assert.Equal("VC4", form.txtSetDeviceType.Text)
             Assert.Equal(Mac, form.txtSetMACAddress.Text)
             Assert.Equal("10.197.25.2", form.txtSetIPAddress.Text)
-            Assert.Equal({"4 doors, one reader each", "3 doors", "2 doors, entry and exit readers"}, CType(form.cbeDoorControlType, ComboBox).Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
-            Assert.Equal("4 doors, one reader each", form.cbeDoorControlType.Text)
+            Assert.Equal({"4 doors", "3 doors", "2 doors"}, CType(form.cbeDoorControlType, ComboBox).Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+            Assert.Equal("4 doors", form.cbeDoorControlType.Text)
 
             form.cbeDoorControlType.Text = "3 doors"
             form.txtSetIPAddress.Text = "10.197.25.7"
@@ -225,11 +225,11 @@ Public Class QuickSetupTests
         QuickSetup.NewDatabase(Enumerable.Range(1, modLicense.FREE_EDITION_DOOR_LIMIT).Select(Function(i) "INSERT INTO System_Device_Door (DeviceID, DoorID) VALUES (N'009', N'" & i & "')").ToArray())
         Using controller As New ControllerStandIn
             form = QuickSetup.Start("admin", "admin")
-            RegisterWithNetwork(controller, "2 doors, entry and exit readers", "10.197.25.2")
+            RegisterWithNetwork(controller, "2 doors", "10.197.25.2")
 
             Click(form.btSave)
 
-            Assert.Equal({"The free edition allows no more doors: no more controllers can be added."}, messages.ToArray())
+            Assert.Equal({"The free edition allows no more doors."}, messages.ToArray())
             Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device"))
             Assert.Equal(1, form.gvRegisted1.DataRowCount)
         End Using

@@ -12,5 +12,25 @@ Namespace DevExpress.XtraEditors
         Public Property MenuManager As Object
         ' The check box keeps the size the designer gave it.
         Public Property AutoSizeInLayoutControl As Boolean
+
+        Public Property EditValue As Object
+            Get
+                Return Checked
+            End Get
+            Set(ByVal value As Object)
+                Checked = CBool(value)
+            End Set
+        End Property
+
+        ' With EnterMoveNextControl, the Enter key moves the focus on to the next control.
+        Public Property EnterMoveNextControl As Boolean
+
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If EnterMoveNextControl AndAlso e.KeyCode = Keys.Enter AndAlso Parent IsNot Nothing Then
+                Parent.SelectNextControl(Me, True, True, True, True)
+                e.Handled = True
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
     End Class
 End Namespace

@@ -4,6 +4,7 @@ Namespace DevExpress.XtraEditors
         Inherits System.Windows.Forms.ComboBox
 
         Public Shadows Event SelectedValueChanged As EventHandler
+        Public Event EditValueChanged As EventHandler
 
         Public Sub New()
             Properties = New Repository.RepositoryItemComboBox(Me)
@@ -13,12 +14,33 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
         Public Property MenuManager As Object
 
+        ' With EnterMoveNextControl, the Enter key moves the focus on to the next control.
+        Public Property EnterMoveNextControl As Boolean
+
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If EnterMoveNextControl AndAlso e.KeyCode = Keys.Enter AndAlso Parent IsNot Nothing Then
+                Parent.SelectNextControl(Me, True, True, True, True)
+                e.Handled = True
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
+
         Public Property EditValue As Object
             Get
                 Return Text
             End Get
             Set(ByVal value As Object)
                 Text = If(value Is Nothing, "", value.ToString())
+            End Set
+        End Property
+
+        ' As the editor does, an index outside the list selects no item (the list control would throw).
+        Public Overrides Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(ByVal value As Integer)
+                MyBase.SelectedIndex = If(value < -1 OrElse value >= Items.Count, -1, value)
             End Set
         End Property
 
@@ -33,6 +55,11 @@ Namespace DevExpress.XtraEditors
                 If index < 0 Then MyBase.Text = value
             End Set
         End Property
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            RaiseEvent EditValueChanged(Me, e)
+        End Sub
 
         Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)

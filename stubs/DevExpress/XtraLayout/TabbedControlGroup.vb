@@ -1,7 +1,7 @@
 ' Stands in for DevExpress.XtraLayout.TabbedControlGroup: pages of layout items under a tab strip; only the selected page's controls show.
 Namespace DevExpress.XtraLayout
     Public Class TabbedControlGroup
-        Inherits BaseLayoutItem
+        Inherits TabbedGroup
         Implements System.ComponentModel.ISupportInitialize
 
         Private _selectedTabPage As LayoutControlGroup
@@ -10,6 +10,20 @@ Namespace DevExpress.XtraLayout
 
         Public ReadOnly Property TabPages As New LayoutGroupItemCollection
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
+        Public Property HeaderAutoFill As DevExpress.Utils.DefaultBoolean
+
+        Public ReadOnly Property SelectedTabPageName As String
+            Get
+                Return If(_selectedTabPage Is Nothing, "", _selectedTabPage.Name)
+            End Get
+        End Property
+
+        ' The controls keep the places the designer gave them, so there is no layout to hold back.
+        Public Sub BeginUpdate()
+        End Sub
+
+        Public Sub EndUpdate()
+        End Sub
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get
@@ -21,7 +35,7 @@ Namespace DevExpress.XtraLayout
             End Set
         End Property
 
-        Public Property SelectedTabPageIndex As Integer
+        Public Overrides Property SelectedTabPageIndex As Integer
             Get
                 Return TabPages.IndexOf(_selectedTabPage)
             End Get

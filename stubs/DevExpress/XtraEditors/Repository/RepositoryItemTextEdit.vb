@@ -9,15 +9,10 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public ReadOnly Property Mask As New DevExpress.XtraEditors.Mask.MaskProperties
         Public Property MaxLength As Integer
-
-        Public Property UseSystemPasswordChar As Boolean
-            Get
-                Return DirectCast(Owner, TextBox).UseSystemPasswordChar
-            End Get
-            Set(ByVal value As Boolean)
-                DirectCast(Owner, TextBox).UseSystemPasswordChar = value
-            End Set
-        End Property
+        Public Property AllowNullInput As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
+        Public Property ValidateOnEnterKey As Boolean
+        Public ReadOnly Property DisplayFormat As New DevExpress.Utils.FormatInfo
+        Public ReadOnly Property EditFormat As New DevExpress.Utils.FormatInfo
 
         Public Property PasswordChar As Char
             Get
@@ -25,6 +20,15 @@ Namespace DevExpress.XtraEditors.Repository
             End Get
             Set(ByVal value As Char)
                 DirectCast(Owner, TextBox).PasswordChar = value
+            End Set
+        End Property
+
+        Public Property UseSystemPasswordChar As Boolean
+            Get
+                Return DirectCast(Owner, TextBox).UseSystemPasswordChar
+            End Get
+            Set(ByVal value As Boolean)
+                DirectCast(Owner, TextBox).UseSystemPasswordChar = value
             End Set
         End Property
 
