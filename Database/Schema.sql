@@ -897,3 +897,34 @@ CREATE TABLE App_Cardholder_Mngt_Log (
     Cardholder_Mngt_UpdateDateTime nvarchar(8) NULL
 )
 GO
+
+-- 016_ZalmeVio (graphic map): the saved maps (a floor plan with its size, icon size, size mode and enable flag;
+-- one detail row per placed icon); its areas and floors are the reports' Data_Area and Data_AreaFloor
+
+CREATE TABLE System_Map_Master (
+    IDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MapLocationArea nvarchar(100) NULL,
+    MapLocationFloor nvarchar(100) NULL,
+    MapImageWidth int NULL,
+    MapImageHeight int NULL,
+    MapIconSize int NULL,
+    MapSizeMode nvarchar(100) NULL,
+    MapEnable nvarchar(100) NULL,
+    MapImage image NULL
+)
+GO
+
+CREATE TABLE System_Map_Detail (
+    IDX int NULL,
+    MapLocationArea nvarchar(100) NULL,
+    MapLocationFloor nvarchar(100) NULL,
+    MapItemType nvarchar(100) NULL,
+    MapItemPositionX int NULL,
+    MapItemPositionY int NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ItemID nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL
+)
+GO

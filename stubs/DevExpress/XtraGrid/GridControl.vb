@@ -28,6 +28,8 @@ Namespace DevExpress.XtraGrid
                 AddHandler grid.CellFormatting, AddressOf Grid_CellFormatting
             Next
             masterGrid.DataSource = masterSource
+            ' A double click in the rows is the grid control's own DoubleClick too.
+            AddHandler masterGrid.DoubleClick, Sub(s As Object, e As EventArgs) OnDoubleClick(e)
             detailGrid.DataSource = detailSource
             masterGrid.Dock = DockStyle.Fill
             detailGrid.Dock = DockStyle.Bottom
@@ -38,7 +40,6 @@ Namespace DevExpress.XtraGrid
                                              OnClick(e)
                                              If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseClick()
                                          End Sub
-            AddHandler masterGrid.DoubleClick, Sub(s As Object, e As EventArgs) OnDoubleClick(e)
             AddHandler masterGrid.CellMouseDown, AddressOf MasterGrid_CellMouseDown
             AddHandler masterGrid.SelectionChanged, Sub(s As Object, e As EventArgs) SelectionFromGrid()
             AddHandler masterSource.PositionChanged, Sub(s As Object, e As EventArgs)
