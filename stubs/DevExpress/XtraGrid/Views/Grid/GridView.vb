@@ -51,6 +51,18 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Set
         End Property
 
+        ' The DataSource index of the row shown at a row handle, and the row handle of a DataSource row (negative when none).
+        Public Function GetDataSourceRowIndex(ByVal rowHandle As Integer) As Integer
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return DevExpress.XtraGrid.GridControl.InvalidRowHandle
+            Return ListBindingHelper.GetList(GridControl.DataSource).IndexOf(Source(rowHandle))
+        End Function
+
+        Public Function GetRowHandle(ByVal dataSourceIndex As Integer) As Integer
+            Dim list As IList = If(Source Is Nothing, Nothing, ListBindingHelper.GetList(GridControl.DataSource))
+            If list Is Nothing OrElse dataSourceIndex < 0 OrElse dataSourceIndex >= list.Count Then Return DevExpress.XtraGrid.GridControl.InvalidRowHandle
+            Return Source.IndexOf(list(dataSourceIndex))
+        End Function
+
         Public Property FocusedColumn As DevExpress.XtraGrid.Columns.GridColumn
 
         Public Function GetFocusedRowCellValue(ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As Object
