@@ -36,8 +36,9 @@ Partial Public Class IxnoRio
     Dim arLogExpREInput2Status1 As String(,)
     Dim arLogExpREInput2Status2 As String(,)
 
-    Dim grdColCommunicationStatus As String()
-    Dim grdColDoorStatus As String()
+    Dim grdColCommunicationStatus(9) As String
+    Dim grdColDoorStatus(6) As String
+    Private mDeviceCount As Integer
 
 #Region "Load Cac Label - Item - Column tu Dictionary"
     Dim itm0150 As String
@@ -50,6 +51,8 @@ Partial Public Class IxnoRio
 
     Dim itmucom1 As String
     Dim itmucom2 As String
+    Dim itm0162, itm0163, itm0167, itm0168, itm0262, itm0263, itm1003, itm3001, itm3002, itmucim1 As String
+    Dim msg0001, msg0002, msg0601, msg0602, msg0603, msgUserPermissionDeny As String
 #End Region
 
     ''' <summary>
@@ -208,8 +211,7 @@ Partial Public Class IxnoRio
                 ' A first entry of "ALL" means every area is visible, and the rest of the list is
                 ' then ignored. An empty list makes this index throw.
                 If UserAdministrativeAuthority.gUserAuthAreaList(0) = "ALL" Then
-                    DoorMonitoringList.Add(New DoorStatusClass(DeviceTypeValue _
-                                                                       , paSystemWorkID _
+                    DoorMonitoringList.Add(New DoorStatusClass(paSystemWorkID _
                                                                        , paDeviceID _
                                                                        , paExpBoardType _
                                                                        , paExpBoardIndex _
@@ -234,8 +236,7 @@ Partial Public Class IxnoRio
                         ' row is added once for each matching entry, so a duplicated entry shows
                         ' the door twice.
                         If UserAdministrativeAuthority.gUserAuthAreaList(f) = paDoorLocationArea + " || " + paDoorLocationFloor Then
-                            DoorMonitoringList.Add(New DoorStatusClass(DeviceTypeValue _
-                                                                       , paSystemWorkID _
+                            DoorMonitoringList.Add(New DoorStatusClass(paSystemWorkID _
                                                                        , paDeviceID _
                                                                        , paExpBoardType _
                                                                        , paExpBoardIndex _
@@ -306,8 +307,7 @@ Partial Public Class IxnoRio
                 paExpBoardIndex = ""
 
                 If UserAdministrativeAuthority.gUserAuthAreaList(0) = "ALL" Then
-                    DoorMonitoringList.Add(New DoorStatusClass(DeviceTypeValue _
-                                                                        , paSystemWorkID _
+                    DoorMonitoringList.Add(New DoorStatusClass(paSystemWorkID _
                                                                         , paDeviceID _
                                                                         , paExpBoardType _
                                                                         , paExpBoardIndex _
@@ -327,8 +327,7 @@ Partial Public Class IxnoRio
                 Else
                     For f = 0 To UserAdministrativeAuthority.gUserAuthAreaList.Count - 1
                         If UserAdministrativeAuthority.gUserAuthAreaList(f) = paDoorLocationArea + " || " + paDoorLocationFloor Then
-                            DoorMonitoringList.Add(New DoorStatusClass(DeviceTypeValue _
-                                                                        , paSystemWorkID _
+                            DoorMonitoringList.Add(New DoorStatusClass(paSystemWorkID _
                                                                         , paDeviceID _
                                                                         , paExpBoardType _
                                                                         , paExpBoardIndex _
@@ -389,8 +388,7 @@ Partial Public Class IxnoRio
                 paDoorArmStatus = ""
 
                 If UserAdministrativeAuthority.gUserAuthAreaList(0) = "ALL" Then
-                    DoorMonitoringList.Add(New DoorStatusClass(DeviceTypeValue _
-                                                                        , paSystemWorkID _
+                    DoorMonitoringList.Add(New DoorStatusClass(paSystemWorkID _
                                                                         , paDeviceID _
                                                                         , paExpBoardType _
                                                                         , paExpBoardIndex _
@@ -411,8 +409,7 @@ Partial Public Class IxnoRio
 
                     For f = 0 To UserAdministrativeAuthority.gUserAuthAreaList.Count - 1
                         If UserAdministrativeAuthority.gUserAuthAreaList(f) = paDoorLocationArea + " || " + paDoorLocationFloor Then
-                            DoorMonitoringList.Add(New DoorStatusClass(DeviceTypeValue _
-                                                                        , paSystemWorkID _
+                            DoorMonitoringList.Add(New DoorStatusClass(paSystemWorkID _
                                                                         , paDeviceID _
                                                                         , paExpBoardType _
                                                                         , paExpBoardIndex _

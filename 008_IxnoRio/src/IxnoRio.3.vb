@@ -185,38 +185,38 @@ Partial Public Class IxnoRio
     End Sub
 
 #Region "Output Operation"
-    Private Sub btDoorUnlock_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btDoorUnlock_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btDoorUnlock.Click
         UploadOutputOperationCommandToDevice(gvDoorStatus, "OUTPUT_CONTROL", "1", "65535", "", "", True)
     End Sub
 
-    Private Sub btDoorUnlock5Sec_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btDoorUnlock5Sec_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btDoorUnlock5Sec.Click
         ' By the button names, this value counts tenths of a second: 50 gives 5 s and 600 gives 60
         ' s.
         UploadOutputOperationCommandToDevice(gvDoorStatus, "OUTPUT_CONTROL", "1", "50", "", "", True)
     End Sub
 
-    Private Sub btDoorUnlock1Min_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btDoorUnlock1Min_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btDoorUnlock1Min.Click
         UploadOutputOperationCommandToDevice(gvDoorStatus, "OUTPUT_CONTROL", "1", "600", "", "", True)
     End Sub
 
-    Private Sub btDoorLock_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btDoorLock_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btDoorLock.Click
         UploadOutputOperationCommandToDevice(gvDoorStatus, "OUTPUT_CONTROL", "0", "", "", "", True)
     End Sub
 
-    Private Sub btDoorLockNormal_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btDoorLockNormal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btDoorModeNormal.Click
         UploadOutputOperationCommandToDevice(gvDoorStatus, "OUTPUT_MODE", "0", "0", "", "", True)
     End Sub
 
-    Private Sub btDoorLockClosure_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btDoorLockClosure_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btDoorModeClosure.Click
         ' "2" is sent where btDoorLockNormal_Click sends "0" with a second value of "0".
         UploadOutputOperationCommandToDevice(gvDoorStatus, "OUTPUT_MODE", "2", "", "", "", True)
     End Sub
 
-    Private Sub btDoorArm_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btDoorArm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btDoorArm.Click
         UploadArmDisarmCommandToDevice(gvDoorStatus, "RDD4", "0")
     End Sub
 
-    Private Sub btDoorDisarm_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btDoorDisarm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btDoorDisarm.Click
         UploadArmDisarmCommandToDevice(gvDoorStatus, "RDD4", "1")
     End Sub
 

@@ -34,7 +34,7 @@ Partial Public Class IxnoRio
     ''' <summary>
     ''' Captions for the visible input columns, read by index from 0 to 4.
     ''' </summary>
-    Private grdColInputStatus() As String
+    Private grdColInputStatus(4) As String
 
     ' Const for Port status
     Private itm0250, itm0251, itm0252, itm0253, itm0259 As String

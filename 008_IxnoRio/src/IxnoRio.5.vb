@@ -6,7 +6,7 @@ Partial Public Class IxnoRio
 
     Private msg1503 As String
     Private msg1504 As String
-    Private grdColOutputStatus() As String
+    Private grdColOutputStatus(4) As String
     ''' <summary>
     ''' itm0160/itm0161 are the off/on texts for outputs whose OutputType equals itm0052.
     ''' itm0260/itm0261 are the off/on texts for every other output type.
@@ -307,33 +307,33 @@ Partial Public Class IxnoRio
         End Try
     End Sub
 
-    Private Sub btOutputOFF_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btOutputOFF_Click(sender As System.Object, e As System.EventArgs) Handles btOutputOFF.Click
         UploadOutputOperationCommandToDevice(gvOutputStatus, "OUTPUT_CONTROL", CStr(0), "", "", "", True)
     End Sub
 
-    Private Sub btOutputON_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btOutputON_Click(sender As System.Object, e As System.EventArgs) Handles btOutputON.Click
         UploadOutputOperationCommandToDevice(gvOutputStatus, "OUTPUT_CONTROL", CStr(1), "65535", "", "", True)
     End Sub
 
     ''' <summary>
     ''' Output mode 0 is normal and 2 is closure.
     ''' </summary>
-    Private Sub btOutputModeNormal_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btOutputModeNormal_Click(sender As System.Object, e As System.EventArgs) Handles btOutputModeNormal.Click
         UploadOutputOperationCommandToDevice(gvOutputStatus, "OUTPUT_MODE", CStr(0), "", "", "", True)
     End Sub
 
-    Private Sub btOutputModeClosure_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btOutputModeClosure_Click(sender As System.Object, e As System.EventArgs) Handles btOutputModeClosure.Click
         UploadOutputOperationCommandToDevice(gvOutputStatus, "OUTPUT_MODE", CStr(2), "", "", "", True)
     End Sub
 
     ''' <summary>
     ''' Input mode uses the opposite values from output mode: 2 is normal and 0 is closure.
     ''' </summary>
-    Private Sub btInputModeNormal_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btInputModeNormal_Click(sender As System.Object, e As System.EventArgs) Handles btInputModeNormal.Click
         UploadInputModeCommandToDevice(gvInputStatus, CStr(2), True)
     End Sub
 
-    Private Sub btInputModeClosure_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btInputModeClosure_Click(sender As System.Object, e As System.EventArgs) Handles btInputModeClosure.Click
         UploadInputModeCommandToDevice(gvInputStatus, CStr(0), True)
     End Sub
 End Class

@@ -19,6 +19,7 @@ Partial Public Class IxnoRio
     Dim itmuc20 As String
     Dim itmucom0 As String
     Dim itmSec As String
+    Private itmucim2 As String
 
     ''' <summary>
     ''' Sends an output-control or output-mode command for each selected row of grdType and records
@@ -154,9 +155,9 @@ Partial Public Class IxnoRio
                                     strUserEventCode = itmuc00
                                 Case 1
                                     strCommandCode = "01"
-                                    ' The door grid shows the whole ON time, e.g. "30" gives "
-                                    ' (30" & itmSec & ")". Zero adds no suffix.
-                                    strUserEventCode = itmuc01 & IIf(strBitONTime = "0", "", " (" & strBitONTime & itmSec & ")")
+                                    ' The ON time counts tenths of a second, as in the output branch: "50" gives
+                                    ' " (5" & itmSec & ")". "0" and "65535" (unlocked until locked) add no suffix.
+                                    strUserEventCode = itmuc01 & If(strBitONTime = "0" Or strBitONTime = "65535", "", " (" & Strings.Left(strBitONTime, strBitONTime.Length - 1) & itmSec & ")")
                                 Case "FIRE_RELEASE"
                                     strCommandCode = "20"
                                     strUserEventCode = itmuc20
@@ -597,4 +598,178 @@ Partial Public Class IxnoRio
         dtrReader = Nothing
     End Sub
 
+
+    ''' <summary>
+    ''' Queues an input-mode command for each selected input row. Main-unit inputs use IPM0, and
+    ''' expansion-board inputs use IPM1 with a KS X 3606 code.
+    ''' </summary>
+    Private Sub UploadInputModeCommandToDevice(ByVal grdType As DevExpress.XtraGrid.Views.Grid.GridView, ByVal paInputMode As String, ByVal blnShowUploadStatus As Boolean)
+        Dim vSelectedDeviceID As Object
+        Dim vSelectedSourceDeviceID, vSelectedDeviceIP, vSelectedDeviceName As String
+
+        Dim vSelectedlInputID As Object
+
+        Dim vSelectedDeviceType As String
+        Dim vSelectedBoardType, vSelectedBoardIndex As String
+
+        Dim vSelectedInputType, vSelectedInputStatusType, vSelectedInputName As String
+        Dim vSelectedDoorStatusType As String
+
+        Dim vSelectedSystemWorkID As Object
+
+        Dim vCurHostIPAddress As String = ""
+
+        Dim vCommTypeMessage As String
+
+        Dim vCommandMessage As String
+
+        Dim vMsgAreaCode As String
+
+        Dim vSelectedPointID As String
+        Dim vSelectedAreaID As String
+
+        Dim vInputMode, vInputLevelUse As String
+        Dim vCommand, vCode As String
+
+        Dim vEventCount As Integer
+
+
+        vInputMode = "2"
+
+        vSelectedDeviceName = ""
+        vMsgAreaCode = ""
+        vSelectedInputType = ""
+        vSelectedInputName = ""
+        vSelectedAreaID = ""
+        vSelectedPointID = ""
+
+        vSelectedDoorStatusType = ""
+        vCommTypeMessage = ""
+        vCommandMessage = ""
+
+        vEventCount = 0
+
+        ' ***************************************
+        ' Host IP Address Setting
+        ' ***************************************
+        Cursor.Current = Cursors.WaitCursor
+
+        Dim ipEntry As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName)
+
+        For k As Integer = 0 To ipEntry.AddressList.Length - 1
+            If ipEntry.AddressList(k).AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork Then
+                vCurHostIPAddress = ipEntry.AddressList(k).ToString
+                Exit For
+            End If
+        Next
+
+        Try
+            For i As Integer = 0 To grdType.DataRowCount - 1 Step 1
+                ' Master Row를 확장시킴
+                grdType.ExpandMasterRow(i)
+
+                If grdType.IsRowSelected(i) Then
+                    ' ***************************************
+                    ' Get Device Information
+                    ' ***************************************
+                    vSelectedSystemWorkID = grdType.GetRowCellValue(i, "SystemWorkID")
+                    vSelectedDeviceID = grdType.GetRowCellValue(i, "DeviceID")
+
+                    vSelectedBoardType = grdType.GetRowCellValue(i, "ExpBoardType")
+                    vSelectedBoardIndex = grdType.GetRowCellValue(i, "ExpBoardIndex")
+                    ' Only the board type decides the unit here, unlike the output upload, which
+                    ' tests type and index together. An empty type means main unit ("0"), and
+                    ' anything else means expansion board ("1").
+                    vSelectedDeviceType = IIf(vSelectedBoardType = "", "0", "1")
+
+                    vSelectedInputStatusType = grdType.GetRowCellValue(i, "InputStatusType")
+                    ' The level-use digit in the code is always "0".
+                    vInputLevelUse = "0"
+
+                    vSelectedlInputID = grdType.GetRowCellValue(i, "InputID")
+                    vSelectedDoorStatusType = "u"
+
+                    ' Mode 0 logs type "40" with itmucim0, and mode 2 logs "42" with itmucim2.
+                    Select Case paInputMode
+                        Case 0
+                            vCommTypeMessage = "40"
+                            vCommandMessage = itmucim0
+                        Case 2
+                            vCommTypeMessage = "42"
+                            vCommandMessage = itmucim2
+                    End Select
+
+                    vSelectedInputType = grdType.GetRowCellValue(i, "InputType")
+                    vSelectedInputName = grdType.GetRowCellValue(i, "InputName")
+
+                    vSelectedAreaID = grdType.GetRowCellValue(i, "InputLocationArea")
+                    vSelectedPointID = grdType.GetRowCellValue(i, "InputLocationFloor")
+
+                    ' Get grpid
+                    vSelectedSourceDeviceID = getFieldValue("SystemWorkID", "System_Device", "DeviceID", vSelectedDeviceID)
+
+                    vSelectedDeviceIP = getFieldValue("DeviceIP", "System_Device", "DeviceID", vSelectedDeviceID)
+                    vSelectedDeviceName = getFieldValue("DeviceName", "System_Device", "DeviceID", vSelectedDeviceID)
+
+                    ' ***************************************
+                    ' Reset Communcation Module of Selected Device
+                    ' ***************************************
+                    CommunicationModuleControl(vCurHostIPAddress, vSelectedDeviceIP, "RSTART", vSelectedSourceDeviceID, vSelectedDeviceID)
+
+                    ' As in the other methods, the restart has already run. Only rows with a
+                    ' non-empty InputID are counted and queued.
+                    If vSelectedlInputID <> "" Then
+                        vEventCount = vEventCount + 1
+
+                        ' The main unit receives the raw status type, the raw input ID and the
+                        ' mode in three separate fields.
+                        If vSelectedDeviceType = "0" Then
+                            vCommand = "IPM0"
+
+                            ' ***************************************
+                            ' MCT Unit INFO
+                            ' ***************************************
+                            InsertUploadDataToDevice(vSelectedSystemWorkID, vSelectedDeviceID, vCurHostIPAddress, vSelectedDeviceIP, vCommand, _
+                                                    vSelectedInputStatusType, vSelectedlInputID, paInputMode, "", "", "", "SW")
+                        Else
+                            vCommand = "IPM1"
+                            ' "10" maps to "0" and "20" maps to "1". Any other status type is sent
+                            ' as "10".
+                            Select Case vSelectedInputStatusType
+                                Case "10"
+                                    vSelectedInputStatusType = "0"
+                                Case "20"
+                                    vSelectedInputStatusType = "1"
+                                Case Else
+                                    vSelectedInputStatusType = "10"
+                            End Select
+
+                            ' Layout is device type "1", board type, board index, two-digit
+                            ' status, level use "0", two-digit input ID, then "00". For example,
+                            ' board type "2", index "1", status "20" and ID "7" give "1210100700".
+                            vCode = vSelectedDeviceType & vSelectedBoardType & vSelectedBoardIndex & Strings.Right("00" & vSelectedInputStatusType, 2) & _
+                                    vInputLevelUse & Strings.Right("00" & vSelectedlInputID, 2) & "00"
+
+                            ' For this command the mode goes in the field that carries the input
+                            ' ID in the IPM0 call.
+                            InsertUploadDataToDevice(vSelectedSystemWorkID, vSelectedDeviceID, vCurHostIPAddress, vSelectedDeviceIP, vCommand, _
+                                vCode, paInputMode, "", "", "", "", "SW")
+                        End If
+                    End If
+                End If
+            Next
+
+            Cursor.Current = Cursors.Default
+
+            If vEventCount <> 0 And blnShowUploadStatus = True Then
+                Dim dlg As New CommunicationStatus
+
+                dlg.gSenderIPAddress = vCurHostIPAddress
+                dlg.gCommunicationType = "DEVICE_CONTROL"
+                dlg.gCommunicationTypeName = lbViewTitle.Text
+                dlg.Show(Me)
+            End If
+        Catch
+        End Try
+    End Sub
 End Class

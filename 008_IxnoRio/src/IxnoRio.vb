@@ -211,7 +211,7 @@ Partial Public Class IxnoRio
     End Sub
 #End Region
 
-    Private Sub IxnoRio_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub IxnoRio_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SaveGridLayout()
         ' This Logout entry pairs with the Login entry written in CalvaLix_Load. The grid
         ' layout is saved and the log written before the database connection is dropped.
@@ -222,7 +222,7 @@ Partial Public Class IxnoRio
     '---------------------------------------------------------------
     'Form Load Method
     '---------------------------------------------------------------
-    Private Sub CalvaLix_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub CalvaLix_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         BonusSkins.Register() 'User Skin Control
         Me.Text = "Device Monitoring & Control :: VantagePoint"
@@ -293,7 +293,7 @@ Partial Public Class IxnoRio
 
     End Sub
 
-    Private Sub lkDataRefresh_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub lkDataRefresh_Click(sender As System.Object, e As System.EventArgs) Handles lkDataRefresh.Click
 
         ' Authority is reloaded before the lists are rebuilt, as in CalvaLix_Load.
         UserAccountAuthorityList(gLoginID)
@@ -340,7 +340,7 @@ Partial Public Class IxnoRio
 
     End Sub
 
-    Private Sub btFireRelease_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btFireRelease_Click(sender As System.Object, e As System.EventArgs) Handles btFireRelease.Click
         Dim newCommStatus As CommunicationStatus
         Dim strIP As String = ""
         Dim ipHost As System.Net.IPHostEntry
@@ -407,11 +407,11 @@ Partial Public Class IxnoRio
 
     End Sub
 
-    Private Sub btDrSelectAll_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btDrSelectAll_Click(sender As System.Object, e As System.EventArgs) Handles btDrSelectAll.Click
         gvDoorStatus.SelectAll()
     End Sub
 
-    Private Sub btOuSelectAll_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btOuSelectAll_Click(sender As System.Object, e As System.EventArgs) Handles btOuSelectAll.Click
         gvOutputStatus.SelectAll()
     End Sub
 
