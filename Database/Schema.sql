@@ -234,7 +234,13 @@ CREATE TABLE System_Device_Reader (
     ReaderName nvarchar(100) NULL,
     ReaderGlobalControllerID nvarchar(100) NULL,
     ReaderGlobalReaderID nvarchar(100) NULL,
-    ReaderNotification nvarchar(100) NULL
+    ReaderNotification nvarchar(100) NULL,
+    ReaderEnable nvarchar(100) NULL,
+    ReaderInOut nvarchar(100) NULL,
+    ReaderMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -269,7 +275,10 @@ CREATE TABLE System_Device_Reader_Function (
     ReaderCount nvarchar(100) NULL,
     ReaderTryOutAlarmEnable nvarchar(100) NULL,
     ReaderTryOutAlarmCount nvarchar(100) NULL,
-    ReaderTryOutAlarmResetTime nvarchar(100) NULL
+    ReaderTryOutAlarmResetTime nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -285,7 +294,11 @@ CREATE TABLE System_Device_Door (
     DoorExit nvarchar(100) NULL,
     DoorContact nvarchar(100) NULL,
     DoorRelay nvarchar(100) NULL,
-    DoorEnable nvarchar(100) NULL
+    DoorEnable nvarchar(100) NULL,
+    DoorMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -310,7 +323,11 @@ CREATE TABLE System_Device_Output (
     OutputLocationArea nvarchar(100) NULL,
     OutputLocationFloor nvarchar(100) NULL,
     OutputType nvarchar(100) NULL,
-    OutputEnable nvarchar(100) NULL
+    OutputEnable nvarchar(100) NULL,
+    OutputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -339,6 +356,7 @@ CREATE TABLE System_Device_Output_Group_Set_Up_List (
 GO
 
 CREATE TABLE System_Device_Event_Local_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     EventType nvarchar(100) NULL,
     EventID nvarchar(100) NULL,
@@ -352,6 +370,7 @@ CREATE TABLE System_Device_Event_Local_Output_Time (
 GO
 
 CREATE TABLE System_Device_Event_Global_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     EventType nvarchar(100) NULL,
     EventID nvarchar(100) NULL,
@@ -383,7 +402,12 @@ CREATE TABLE System_Device_Input (
     InputDoorForcedOpenAlarmDelayTime nvarchar(100) NULL,
     InputTimeschedule nvarchar(100) NULL,
     InputEnable nvarchar(100) NULL,
-    InputNotification nvarchar(100) NULL
+    InputNotification nvarchar(100) NULL,
+    InputDoorContactAlarmEnable nvarchar(100) NULL,
+    InputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -407,11 +431,17 @@ CREATE TABLE System_Device_Input_Exp (
     ExpBoardType nvarchar(100) NULL,
     ExpBoardIndex nvarchar(100) NULL,
     InputEnable nvarchar(100) NULL,
-    InputNotification nvarchar(100) NULL
+    InputNotification nvarchar(100) NULL,
+    InputDoorContactAlarmEnable nvarchar(100) NULL,
+    InputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
 CREATE TABLE System_Device_Event_Input_Local_Link_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     InputID nvarchar(100) NULL,
     InputStatusType nvarchar(100) NULL,
@@ -424,6 +454,7 @@ CREATE TABLE System_Device_Event_Input_Local_Link_Output_Time (
 GO
 
 CREATE TABLE System_Device_Event_Input_Global_Link_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     InputID nvarchar(100) NULL,
     InputStatusType nvarchar(100) NULL,
@@ -482,6 +513,7 @@ CREATE TABLE Data_AccessRight_Detail (
     SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     ReaderID nvarchar(100) NULL,
+    DoorID nvarchar(100) NULL,
     TimescheduleID nvarchar(100) NULL
 )
 GO
@@ -492,7 +524,17 @@ CREATE TABLE Data_Person (
     CompanyName nvarchar(100) NULL,
     DepartmentName nvarchar(100) NULL,
     TitleName nvarchar(100) NULL,
-    PersonPhoto image NULL
+    PersonPhoto image NULL,
+    PersonEmail nvarchar(100) NULL,
+    PersonOfficeNo nvarchar(100) NULL,
+    PersonHomeNo nvarchar(100) NULL,
+    PersonMobileNo nvarchar(100) NULL,
+    PersonSocialNo nvarchar(100) NULL,
+    PersonCarNo nvarchar(100) NULL,
+    PersonAddress nvarchar(400) NULL,
+    PersonRegistrationDate nvarchar(100) NULL,
+    LastAccessDateTime nvarchar(100) NULL,
+    LastAccessLocation nvarchar(100) NULL
 )
 GO
 
@@ -500,6 +542,7 @@ CREATE TABLE Data_Person_Cardholder (
     PersonID nvarchar(100) NULL,
     IDIndex nvarchar(100) NULL,
     IDRF nvarchar(100) NULL,
+    IDRFUSE nvarchar(100) NULL,
     IDPassword nvarchar(100) NULL,
     IDType nvarchar(100) NULL,
     IDStop nvarchar(100) NULL,
@@ -644,6 +687,41 @@ CREATE TABLE System_Device_Reader_Iris (
 )
 GO
 
+-- 010_ZalviRel (device information setup): a controller's expansion boards (AE16 inputs, RE16 relays), its
+-- global ID and reader types (deleted with the controller)
+
+CREATE TABLE System_Device_ExpBoard (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL,
+    ExpBoardAddress nvarchar(100) NULL,
+    ExpBoardBaudRate nvarchar(100) NULL,
+    ExpBoardName nvarchar(100) NULL,
+    ExpBoardLocationArea nvarchar(100) NULL,
+    ExpBoardLocationFloor nvarchar(100) NULL,
+    ExpBoardMemo nvarchar(max) NULL,
+    ExpBoardEnable nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Global_ID (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    DeviceGlobalID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Reader_Type (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL
+)
+GO
+
 -- 019 CalvaLix (event monitor): the expansion board outputs (its other columns stand in the tables above)
 
 CREATE TABLE System_Device_Output_Exp (
@@ -656,7 +734,13 @@ CREATE TABLE System_Device_Output_Exp (
     OutputLocationArea nvarchar(100) NULL,
     OutputLocationFloor nvarchar(100) NULL,
     OutputType nvarchar(100) NULL,
-    OutputEnable nvarchar(100) NULL
+    OutputEnable nvarchar(100) NULL,
+    OutputTimeschedule nvarchar(100) NULL,
+    OutputTimescheduleOption nvarchar(100) NULL,
+    OutputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -743,5 +827,104 @@ GO
 CREATE TABLE Data_AccessRight_Master (
     AccessRightID nvarchar(100) NOT NULL,
     AccessRightName nvarchar(100) NULL
+)
+GO
+
+-- 013_GalraLia (UC fingerprint comm server): the commands queued for the UC fingerprint terminals, the senders'
+-- start/stop control, and the persons' UC fingerprint data
+CREATE TABLE Comm_Send_Packet_Fingerprint_UC (
+    PacketIDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SenderIPAddress nvarchar(100) NULL,
+    TerminalID nvarchar(100) NULL,
+    PacketCommand nvarchar(100) NULL,
+    PacketData1 nvarchar(max) NULL,
+    PacketData2 nvarchar(max) NULL,
+    PacketData3 nvarchar(max) NULL,
+    PacketData4 nvarchar(max) NULL,
+    PacketData5 nvarchar(max) NULL,
+    PacketStatus nvarchar(100) NULL,
+    PacketResult nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Comm_Control_Fingerprint_UC (
+    SenderIPAddress nvarchar(100) NULL,
+    CommCommand nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_UC (
+    PersonID nvarchar(100) NULL,
+    IDRF nvarchar(100) NULL,
+    EnrollNo nvarchar(100) NULL,
+    Password nvarchar(100) NULL,
+    FingerprintUse bit NULL,
+    FingerprintTemplate nvarchar(max) NULL
+)
+GO
+
+-- 009_RenviTo (reports): the areas, floors and departments its filters list, and the card-holder management log it shows
+
+CREATE TABLE Data_Area (
+    AreaName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_AreaFloor (
+    Floor nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Department (
+    DepartmentID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    DepartmentName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE App_Cardholder_Mngt_Log (
+    Cardholder_Mngt_UserID nvarchar(50) NULL,
+    Cardholder_Mngt_UserName nvarchar(100) NULL,
+    Cardholder_Mngt_IPAddress nvarchar(50) NULL,
+    Cardholder_Mngt_DateTime nvarchar(20) NULL,
+    Cardholder_Mngt_Type nvarchar(50) NULL,
+    Cardholder_Mngt_Type_Name nvarchar(100) NULL,
+    Cardholder_Mngt_CardholderID nvarchar(100) NULL,
+    Cardholder_Mngt_Contents nvarchar(4000) NULL,
+    Cardholder_Mngt_Remark nvarchar(4000) NULL,
+    Cardholder_Mngt_UpdateDateTime nvarchar(8) NULL
+)
+GO
+
+-- 016_ZalmeVio (graphic map): the saved maps (a floor plan with its size, icon size, size mode and enable flag;
+-- one detail row per placed icon); its areas and floors are the reports' Data_Area and Data_AreaFloor
+
+CREATE TABLE System_Map_Master (
+    IDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MapLocationArea nvarchar(100) NULL,
+    MapLocationFloor nvarchar(100) NULL,
+    MapImageWidth int NULL,
+    MapImageHeight int NULL,
+    MapIconSize int NULL,
+    MapSizeMode nvarchar(100) NULL,
+    MapEnable nvarchar(100) NULL,
+    MapImage image NULL
+)
+GO
+
+CREATE TABLE System_Map_Detail (
+    IDX int NULL,
+    MapLocationArea nvarchar(100) NULL,
+    MapLocationFloor nvarchar(100) NULL,
+    MapItemType nvarchar(100) NULL,
+    MapItemPositionX int NULL,
+    MapItemPositionY int NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ItemID nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL
 )
 GO
