@@ -520,10 +520,29 @@ GO
 CREATE TABLE Data_Person (
     PersonID nvarchar(100) NULL,
     PersonLastName nvarchar(100) NULL,
+    PersonFirstName nvarchar(100) NULL,
+    CompanyID nvarchar(100) NULL,
     CompanyName nvarchar(100) NULL,
+    DepartmentID nvarchar(100) NULL,
     DepartmentName nvarchar(100) NULL,
+    TitleID nvarchar(100) NULL,
     TitleName nvarchar(100) NULL,
-    PersonPhoto image NULL
+    PersonEmail nvarchar(100) NULL,
+    PersonOfficeNo nvarchar(100) NULL,
+    PersonHomeNo nvarchar(100) NULL,
+    PersonMobileNo nvarchar(100) NULL,
+    PersonSocialNo nvarchar(100) NULL,
+    PersonCarNo nvarchar(100) NULL,
+    PersonNationality nvarchar(100) NULL,
+    PersonAddress nvarchar(200) NULL,
+    PersonETC nvarchar(200) NULL,
+    PersonMemo nvarchar(max) NULL,
+    PersonRegistrationDate nvarchar(8) NULL,
+    PersonExpirationDate nvarchar(8) NULL,
+    PersonPhoto image NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -561,7 +580,14 @@ CREATE TABLE Data_Person_Cardholder (
     IDAccessRightID7 nvarchar(100) NULL,
     IDAccessRightID8 nvarchar(100) NULL,
     IDAccessRightID9 nvarchar(100) NULL,
-    IDAccessRightID10 nvarchar(100) NULL
+    IDAccessRightID10 nvarchar(100) NULL,
+    IDRFUSE nvarchar(100) NULL,
+    IDModeEnable nvarchar(100) NULL,
+    IDMemo nvarchar(max) NULL,
+    IndiAccessRightUse nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -807,8 +833,11 @@ INSERT INTO App_EventOption (EvtType, EvtStatus, EvtMonitoring, EvtSave, EvtNoti
 GO
 
 CREATE TABLE Data_Company (
-    CompanyID nvarchar(100) NOT NULL,
-    CompanyName nvarchar(100) NULL
+    CompanyID int IDENTITY(1,1) NOT NULL,
+    CompanyName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -884,4 +913,106 @@ CREATE TABLE App_Cardholder_Mngt_Log (
     Cardholder_Mngt_Remark nvarchar(4000) NULL,
     Cardholder_Mngt_UpdateDateTime nvarchar(8) NULL
 )
+GO
+
+-- 003_ZenneVio (card holders): titles (numbered by the database), each card's individual rights, the attendance rows
+-- of a holder, the card rows staged for the controllers, holiday lists, output groups and the default time schedule
+CREATE TABLE Data_Title (
+    TitleID int IDENTITY(1,1) NOT NULL,
+    TitleName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Cardholder_Indi_AccessRight (
+    PersonID nvarchar(100) NULL,
+    IDIndex nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    DoorID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    TimescheduleID nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Cardholder_Attendance (
+    PersonID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Comm_Send_Packet_Cardholder (
+    PacketIDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SenderIPAddress nvarchar(100) NULL,
+    DestIPAddress nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    PacketCommand nvarchar(100) NULL,
+    PacketData1 nvarchar(max) NULL,
+    PacketData2 nvarchar(max) NULL,
+    PacketData3 nvarchar(max) NULL,
+    PacketData4 nvarchar(max) NULL,
+    PacketData5 nvarchar(max) NULL,
+    PacketStatus nvarchar(100) NULL,
+    PacketResult nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Holiday_Master (
+    HolidayID nvarchar(100) NULL,
+    HolidayName nvarchar(100) NULL,
+    HolidayMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Output_Group_Code (
+    OutputGroupCode nvarchar(100) NULL,
+    OutputGroupName nvarchar(100) NULL
+)
+GO
+
+-- The rows a new time schedule starts from: days 1-7 and holiday lists 8-10, every interval empty (9999).
+CREATE TABLE System_Timeschedule_Default (
+    IDX nvarchar(100) NULL,
+    TimescheduleWeekID nvarchar(100) NULL,
+    TimescheduleTime1S nvarchar(100) NULL,
+    TimescheduleTime1E nvarchar(100) NULL,
+    TimescheduleTime2S nvarchar(100) NULL,
+    TimescheduleTime2E nvarchar(100) NULL,
+    TimescheduleTime3S nvarchar(100) NULL,
+    TimescheduleTime3E nvarchar(100) NULL,
+    TimescheduleTime4S nvarchar(100) NULL,
+    TimescheduleTime4E nvarchar(100) NULL,
+    TimescheduleTime5S nvarchar(100) NULL,
+    TimescheduleTime5E nvarchar(100) NULL,
+    TimescheduleTime6S nvarchar(100) NULL,
+    TimescheduleTime6E nvarchar(100) NULL,
+    TimescheduleTime7S nvarchar(100) NULL,
+    TimescheduleTime7E nvarchar(100) NULL,
+    TimescheduleTime8S nvarchar(100) NULL,
+    TimescheduleTime8E nvarchar(100) NULL,
+    TimescheduleTime9S nvarchar(100) NULL,
+    TimescheduleTime9E nvarchar(100) NULL,
+    TimescheduleTime10S nvarchar(100) NULL,
+    TimescheduleTime10E nvarchar(100) NULL
+)
+GO
+
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'1', N'1', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'2', N'2', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'3', N'3', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'4', N'4', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'5', N'5', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'6', N'6', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'7', N'7', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'8', N'8', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'9', N'9', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'10', N'10', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
 GO

@@ -6,8 +6,6 @@ Imports System.Threading
 Partial Public Class FingerprintManagementBioStation2
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Const BS_MAX_TEMPLATE_PER_USER As Integer = 10
-
     ''' <summary>
     ''' Returns the terminal's device id, or 0 when the connection fails, so callers treat 0 as not
     ''' connected. A successful connect also stores the id in m_DeviceID for the other calls.

@@ -54,9 +54,6 @@ Partial Public Class FingerprintManagementBioStation2
                                                                 cbOnDeviceDisconnected)
     End Sub
 
-#Region "ResourceLanguage"
-    Public Const BS_MAX_TEMPLATE_PER_USER As Integer = 10
-#End Region
 
 #Region "Form Load"
 

@@ -4,6 +4,9 @@ Imports CyteTecon
 Partial Public Class FingerprintManagementTSG
     Inherits DevExpress.XtraEditors.XtraForm
 
+    ' The size of one fingerprint template of the terminal, in bytes (.3.vb reads 1416 per template).
+    Public Const FP_SIZE_COM As Integer = 1416
+
     ''' <summary>
     ''' Fields mirror one terminal enrolment record. Initialize must run before any array is
     ''' indexed, because a New structure leaves the three arrays as Nothing.

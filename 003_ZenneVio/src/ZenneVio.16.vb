@@ -20,14 +20,6 @@ Partial Public Class ZenneVio
 #Region "Save Person"
 
     ''' <summary>
-    ''' Single quotes are doubled so a value can sit inside an N'...' literal. For example, O'Neil
-    ''' becomes O''Neil. Values from getID and fixed strings are concatenated without this.
-    ''' </summary>
-    Private Function EscapeSqlText(ByVal value As String) As String
-        Return Replace(value, "'", "''")
-    End Function
-
-    ''' <summary>
     ''' Saves the person shown in the form together with card slots 1 to 3. A new person gets one
     ''' Data_Person row and three Data_Person_Cardholder rows with IDIndex 1, 2 and 3. An edit
     ''' updates those rows by the ID they had before this save. It returns True only after every

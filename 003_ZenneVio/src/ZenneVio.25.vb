@@ -11,7 +11,6 @@ Imports DevExpress.XtraLayout.Utils
 Imports DevExpress.XtraBars
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.DXErrorProvider
-Imports interop.UCBioBSPCOM
 
 
 Partial Public Class ZenneVio

@@ -122,10 +122,6 @@ Partial Public Class ZenneVio
 
     End Sub
 
-    Private Function SqlText(ByVal value As String) As String
-        Return Replace(value, "'", "''")
-    End Function
-
     Private Function SaveNewBasicInfoData(ByVal strInfoType As Integer, ByVal strInfoName As String) As Long
         Dim strSQL As String = ""
         Dim returnINFO As Long

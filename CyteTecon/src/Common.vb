@@ -71,6 +71,23 @@ Public Module Common
     End Function
 
     ''' <summary>
+    ''' This PC's address, written with the rows the programs change (LastUpdateIP).
+    ''' </summary>
+    Public gLocalIP As String = getLocalIPAddress()
+
+    ''' <summary>
+    ''' Texts of the card-holder program's language file that the shared code shows: the wait
+    ''' dialog's title and captions (msg0901-0906) and the card data being made (msg9701).
+    ''' </summary>
+    Public gMsg0901 As String = ""
+    Public gMsg0902 As String = ""
+    Public gMsg0903 As String = ""
+    Public gMsg0904 As String = ""
+    Public gMsg0905 As String = ""
+    Public gMsg0906 As String = ""
+    Public gMsg9701 As String = ""
+
+    ''' <summary>
     ''' The card number format of the card holders: "1" = hexadecimal, "" or "0" = decimal.
     ''' </summary>
     Public gAppOptHexaCardFormat As String = ""

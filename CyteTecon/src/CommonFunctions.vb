@@ -55,6 +55,88 @@ Public Module CommonFunctions
         Return FirstValue(cmd)
     End Function
 
+    ''' <summary>
+    ''' The name of the item of this kind with this ID (of the device strDeviceID when it is not ""); "" when none:
+    ''' getID's reverse. Area and Floor give the location of the door strID; Device the name of strDeviceID.
+    ''' </summary>
+    Public Function getName(ByVal strDeviceID As String, ByVal strID As String, ByVal strKind As String) As String
+        Dim strTable As String = ""
+        Dim strIDField As String = ""
+        Dim strNameField As String = ""
+
+        Select Case strKind
+            Case "Company" : strTable = "Data_Company" : strIDField = "CompanyID" : strNameField = "CompanyName"
+            Case "Department" : strTable = "Data_Department" : strIDField = "DepartmentID" : strNameField = "DepartmentName"
+            Case "Title" : strTable = "Data_Title" : strIDField = "TitleID" : strNameField = "TitleName"
+            Case "Holiday" : strTable = "System_Holiday_Master" : strIDField = "HolidayID" : strNameField = "HolidayName"
+            Case "Timeschedule" : strTable = "System_Timeschedule_Master" : strIDField = "TimescheduleID" : strNameField = "TimescheduleName"
+            Case "AccessRight" : strTable = "Data_AccessRight_Master" : strIDField = "AccessRightID" : strNameField = "AccessRightName"
+            Case "Device" : Return getFieldValue("DeviceName", "System_Device", "DeviceID", strDeviceID)
+            Case "Door" : strTable = "System_Device_Door" : strIDField = "DoorID" : strNameField = "DoorName"
+            Case "Area" : strTable = "System_Device_Door" : strIDField = "DoorID" : strNameField = "DoorLocationArea"
+            Case "Floor" : strTable = "System_Device_Door" : strIDField = "DoorID" : strNameField = "DoorLocationFloor"
+            Case "EntryReader" : strTable = "System_Device_Door" : strIDField = "DoorEntryReader" : strNameField = "DoorName"
+            Case "ExitReader" : strTable = "System_Device_Door" : strIDField = "DoorExitReader" : strNameField = "DoorName"
+            Case "Reader" : strTable = "System_Device_Reader" : strIDField = "ReaderID" : strNameField = "ReaderName"
+            Case "Input" : strTable = "System_Device_Input" : strIDField = "InputID" : strNameField = "InputName"
+            Case "Output" : strTable = "System_Device_Output" : strIDField = "OutputID" : strNameField = "OutputName"
+            Case Else : Return ""
+        End Select
+
+        Dim cmd As New OleDbCommand("SELECT " & strNameField & " FROM " & strTable & " WHERE " & strIDField & " = ?", gDatabaseConnection)
+        cmd.Parameters.AddWithValue("@ID", strID)
+        If strDeviceID <> "" Then
+            cmd.CommandText &= " AND DeviceID = ?"
+            cmd.Parameters.AddWithValue("@DeviceID", strDeviceID)
+        End If
+        Return FirstValue(cmd)
+    End Function
+
+    ''' <summary>
+    ''' The device (DeviceID) of the door, reader, input or output with this name; "" when none.
+    ''' </summary>
+    Public Function getDeviceID(ByVal strName As String, ByVal strKind As String) As String
+        Select Case strKind
+            Case "Door" : Return getFieldValue("DeviceID", "System_Device_Door", "DoorName", strName)
+            Case "Reader" : Return getFieldValue("DeviceID", "System_Device_Reader", "ReaderName", strName)
+            Case "Input" : Return getFieldValue("DeviceID", "System_Device_Input", "InputName", strName)
+            Case "Output" : Return getFieldValue("DeviceID", "System_Device_Output", "OutputName", strName)
+            Case "Device" : Return getFieldValue("DeviceID", "System_Device", "DeviceName", strName)
+            Case Else : Return ""
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Whether the card holder's BioStation fingerprint is in use: False only when its FingerprintUse1 is "False".
+    ''' </summary>
+    Public Function GetFingerUseOrNotBS(ByVal strPersonID As String) As Boolean
+        Return getFieldValue("FingerprintUse1", "Data_Person_Fingerprint_BS", "PersonID", strPersonID) <> "False"
+    End Function
+
+    ''' <summary>
+    ''' Whether every controller takes access groups: not when a VC4 or VC2 controller has firmware
+    ''' older than 02099 (the versions are compared as text, zero-padded).
+    ''' </summary>
+    Public Function CheckAccessGroupFuncEnable() As Boolean
+        Return CountOldFirmwareDevices() = 0
+    End Function
+
+    ''' <summary>
+    ''' The firmware of the VC4 and VC2 controllers: "NewDevices" when none is older than 02099, "D4XOLDFW"
+    ''' when all are, "D4XFWUPGRD" when old and new stand together (the old ones must be upgraded).
+    ''' </summary>
+    Public Function CheckNewVersionDevice() As String
+        Dim nOld As Integer = CountOldFirmwareDevices()
+        If nOld = 0 Then Return "NewDevices"
+        Dim cmd As New OleDbCommand("SELECT COUNT(*) FROM System_Device WHERE DeviceType IN ('VC4', 'VC2')", gDatabaseConnection)
+        Return If(CInt(cmd.ExecuteScalar()) = nOld, "D4XOLDFW", "D4XFWUPGRD")
+    End Function
+
+    Private Function CountOldFirmwareDevices() As Integer
+        Dim cmd As New OleDbCommand("SELECT COUNT(*) FROM System_Device WHERE DeviceType IN ('VC4', 'VC2') AND FirmwareVersion < '02099'", gDatabaseConnection)
+        Return CInt(cmd.ExecuteScalar())
+    End Function
+
     Private Function FirstValue(ByVal cmd As OleDbCommand) As String
         Try
             Dim obj As Object = cmd.ExecuteScalar()

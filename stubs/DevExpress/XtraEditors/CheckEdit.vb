@@ -11,6 +11,11 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
         Public Property MenuManager As Object
 
+        ' Between the designer's BeginInit and EndInit no change is raised, as DevExpress's editors raise none.
+        Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
+            If Not Properties.IsLoading Then MyBase.OnCheckedChanged(e)
+        End Sub
+
         Public Property EditValue As Object
             Get
                 Return Checked

@@ -61,6 +61,11 @@ Namespace DevExpress.XtraEditors
             RaiseEvent EditValueChanged(Me, e)
         End Sub
 
+        ' The editor is a text editor too: read as one, it gives its text.
+        Public Shared Widening Operator CType(ByVal edit As ComboBoxEdit) As TextEdit
+            Return New TextEdit With {.Text = edit.Text}
+        End Operator
+
         Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
             RaiseEvent SelectedValueChanged(Me, e)

@@ -1,5 +1,11 @@
 ' Stands in for DevExpress.XtraEditors.ListBoxControl: a Windows Forms list box showing its Appearance's font, sorted through SortOrder.
 Namespace DevExpress.XtraEditors
+    Public Enum HotTrackSelectMode
+        SelectItemOnHotTrack
+        SelectItemOnHotTrackEx
+        SelectItemOnClick
+    End Enum
+
     Public Class ListBoxControl
         Inherits System.Windows.Forms.ListBox
         Implements System.ComponentModel.ISupportInitialize
@@ -11,6 +17,13 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public Property StyleController As Object
         Public Property HighlightedItemStyle As HighlightStyle
+        Public Property HotTrackSelectMode As HotTrackSelectMode
+
+        Public ReadOnly Property ItemCount As Integer
+            Get
+                Return Items.Count
+            End Get
+        End Property
 
         Public Property SortOrder As SortOrder
             Get

@@ -15,6 +15,20 @@ Namespace DevExpress.XtraEditors
         Public Property MenuManager As Object
         Public Property StyleController As Object
 
+        ' The editor's value: its image (an image or the bytes of one).
+        Public Property EditValue As Object
+            Get
+                Return Image
+            End Get
+            Set(ByVal value As Object)
+                If TypeOf value Is Byte() Then
+                    Image = Drawing.Image.FromStream(New IO.MemoryStream(DirectCast(value, Byte())))
+                Else
+                    Image = TryCast(value, Drawing.Image)
+                End If
+            End Set
+        End Property
+
         Public Property ToolTip As String
             Get
                 Return _toolTip

@@ -35,7 +35,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
+            If Not Properties.IsLoading Then RaiseEvent EditValueChanged(Me, e)
         End Sub
     End Class
 End Namespace

@@ -11,6 +11,15 @@ Namespace DevExpress.XtraLayout
         Public Property CustomizationFormText As String
         Public Property Location As Point
         Public Property Size As Size
+
+        Public Property Width As Integer
+            Get
+                Return Size.Width
+            End Get
+            Set(ByVal value As Integer)
+                Size = New Size(value, Size.Height)
+            End Set
+        End Property
         Public Property MinSize As Size
         Public Property MaxSize As Size
         Public Property SizeConstraintsType As SizeConstraintsType
@@ -33,6 +42,21 @@ Namespace DevExpress.XtraLayout
 
         Protected Overridable Sub OnVisibilityChanged()
         End Sub
+
+        ' The group that holds the item (Nothing for a root group).
+        Friend Property Parent As BaseLayoutItem
+
+        ' False when the item sits on a tab page that is not the one its tab group shows.
+        Friend Function OnShownPage() As Boolean
+            Dim child As BaseLayoutItem = Me
+            Dim group As BaseLayoutItem = Parent
+            While group IsNot Nothing
+                If TypeOf group Is TabbedControlGroup AndAlso DirectCast(group, TabbedControlGroup).SelectedTabPage IsNot child Then Return False
+                child = group
+                group = group.Parent
+            End While
+            Return True
+        End Function
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub

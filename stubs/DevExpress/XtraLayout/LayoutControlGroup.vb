@@ -5,14 +5,29 @@ Namespace DevExpress.XtraLayout
 
         Public Event Click As EventHandler
 
-        Public ReadOnly Property Items As New LayoutGroupItemCollection
+        Public Sub New()
+            Items = New LayoutGroupItemCollection(Me)
+        End Sub
+
+        Public ReadOnly Property Items As LayoutGroupItemCollection
         Public Property GroupBordersVisible As Boolean = True
+        Public Property ExpandButtonVisible As Boolean
         Public Property EnableIndentsWithoutBorders As DevExpress.Utils.DefaultBoolean
         Public ReadOnly Property AppearanceGroup As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
         Public ReadOnly Property OptionsItemText As New OptionsItemText
 
         Private _enabled As Boolean = True
+        Private wasShown As Boolean
+
+        ' Raised the first time the group is shown (a tab page when it is first on screen).
+        Public Event Shown As EventHandler
+
+        Friend Sub OnShown()
+            If wasShown Then Return
+            wasShown = True
+            RaiseEvent Shown(Me, EventArgs.Empty)
+        End Sub
 
         ' Disabling a group disables the controls of its items.
         Public Property Enabled As Boolean
@@ -37,9 +52,9 @@ Namespace DevExpress.XtraLayout
             Next
         End Sub
 
-        ' Hiding a group hides the controls of its items.
+        ' Hiding a group hides the controls of its items; showing it shows them when its tab page is the one shown.
         Protected Overrides Sub OnVisibilityChanged()
-            ShowItems(Items, Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
+            ShowItems(Items, Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never AndAlso OnShownPage())
         End Sub
 
         Private Shared Sub ShowItems(ByVal items As IEnumerable(Of BaseLayoutItem), ByVal visible As Boolean)
@@ -49,6 +64,8 @@ Namespace DevExpress.XtraLayout
                     DirectCast(item, LayoutControlItem).Control.Visible = shown
                 ElseIf TypeOf item Is LayoutControlGroup Then
                     ShowItems(DirectCast(item, LayoutControlGroup).Items, shown)
+                ElseIf TypeOf item Is TabbedControlGroup Then
+                    DirectCast(item, TabbedControlGroup).SetShown(shown)
                 End If
             Next
         End Sub

@@ -16,7 +16,7 @@ Namespace DevExpress.XtraLayout
         End Property
 
         Protected Overrides Sub OnVisibilityChanged()
-            If _control IsNot Nothing Then _control.Visible = (Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always OrElse Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.OnlyInRuntime)
+            If _control IsNot Nothing Then _control.Visible = (Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always OrElse Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.OnlyInRuntime) AndAlso OnShownPage()
         End Sub
     End Class
 End Namespace

@@ -8,7 +8,13 @@ Namespace DevExpress.XtraLayout
         Private shown As Boolean = True
         Private header As TabStrip
 
-        Public ReadOnly Property TabPages As New LayoutGroupItemCollection
+        Public Event Click As EventHandler
+
+        Public Sub New()
+            TabPages = New LayoutGroupItemCollection(Me)
+        End Sub
+
+        Public ReadOnly Property TabPages As LayoutGroupItemCollection
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
 
         Public ReadOnly Property SelectedTabPageName As String
@@ -31,6 +37,7 @@ Namespace DevExpress.XtraLayout
             Set(ByVal value As LayoutControlGroup)
                 _selectedTabPage = value
                 SetShown(shown)
+                RaiseShown()
             End Set
         End Property
 
@@ -59,6 +66,7 @@ Namespace DevExpress.XtraLayout
                 header = New TabStrip(Me)
                 header.Bounds = New Rectangle(area.Left, area.Top - 26, area.Width, 24)
                 host.Controls.Add(header)
+                AddHandler header.VisibleChanged, Sub(s As Object, e As EventArgs) RaiseShown()
             End If
             SetShown(shown)
         End Sub
@@ -75,12 +83,24 @@ Namespace DevExpress.XtraLayout
             Next
         End Sub
 
+        Friend Sub RaiseClick(ByVal e As EventArgs)
+            RaiseEvent Click(Me, e)
+        End Sub
+
+        ' The selected page is shown once the tab strip is on screen.
+        Private Sub RaiseShown()
+            If _selectedTabPage IsNot Nothing AndAlso header IsNot Nothing AndAlso header.Visible AndAlso shown Then
+                Dim form As Form = header.FindForm()
+                If form IsNot Nothing AndAlso form.Visible Then _selectedTabPage.OnShown()
+            End If
+        End Sub
+
         Private Shared Sub ShowItem(ByVal item As BaseLayoutItem, ByVal visible As Boolean)
             If TypeOf item Is TabbedControlGroup Then
                 DirectCast(item, TabbedControlGroup).SetShown(visible)
             ElseIf TypeOf item Is LayoutControlGroup Then
                 For Each child As BaseLayoutItem In DirectCast(item, LayoutControlGroup).Items
-                    ShowItem(child, visible)
+                    ShowItem(child, visible AndAlso item.Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
                 Next
             ElseIf TypeOf item Is LayoutControlItem AndAlso DirectCast(item, LayoutControlItem).Control IsNot Nothing Then
                 DirectCast(item, LayoutControlItem).Control.Visible = visible AndAlso (item.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always OrElse item.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.OnlyInRuntime)
@@ -150,6 +170,7 @@ Namespace DevExpress.XtraLayout
                         End If
                     Next
                 End Using
+                group.RaiseClick(e)
             End Sub
         End Class
     End Class

@@ -13,5 +13,6 @@ Namespace DevExpress.XtraEditors.Mask
         Public Property EditMask As String
         Public Property MaskType As MaskType
         Public Property UseMaskAsDisplayFormat As Boolean
+        Public Property SaveLiteral As Boolean = True
     End Class
 End Namespace

@@ -15,10 +15,21 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Overridable Property [ReadOnly] As Boolean
 
+        Private loading As Integer
+
+        ' Between the designer's BeginInit and EndInit the editor raises no change events, as DevExpress's do not.
+        Public ReadOnly Property IsLoading As Boolean
+            Get
+                Return loading > 0
+            End Get
+        End Property
+
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+            loading += 1
         End Sub
 
         Public Overridable Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            loading = Math.Max(loading - 1, 0)
         End Sub
     End Class
 End Namespace

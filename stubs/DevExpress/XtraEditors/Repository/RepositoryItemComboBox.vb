@@ -20,6 +20,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property Buttons As New DevExpress.XtraEditors.Controls.EditorButtonCollection
         Public ReadOnly Property AppearanceDropDown As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property AppearanceDisabled As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceFocused As New DevExpress.Utils.AppearanceObject
 
         Public Property DropDownRows As Integer
             Get

@@ -7,6 +7,8 @@ Namespace DevExpress.XtraEditors.Repository
             MyBase.New(owner)
         End Sub
 
+        Public Property ShowTitle As Boolean
+
         Public Property Minimum As Integer
             Get
                 Return DirectCast(Owner, ProgressBar).Minimum

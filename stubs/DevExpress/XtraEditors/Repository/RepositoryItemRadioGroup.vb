@@ -11,6 +11,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public ReadOnly Property Items As DevExpress.XtraEditors.Controls.RadioGroupItemCollection
+        Public ReadOnly Property AppearanceFocused As New DevExpress.Utils.AppearanceObject
 
         Public Property Columns As Integer
             Get

@@ -7,12 +7,27 @@ Namespace DevExpress.XtraEditors.Repository
             MyBase.New(owner)
         End Sub
 
+        ' A grid column's editor: a text box of its own that is not shown.
+        Public Sub New()
+            Me.New(New TextBox)
+        End Sub
+
         Public ReadOnly Property Mask As New DevExpress.XtraEditors.Mask.MaskProperties
         Public Property MaxLength As Integer
         Public Property AllowNullInput As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
         Public Property ValidateOnEnterKey As Boolean
         Public ReadOnly Property DisplayFormat As New DevExpress.Utils.FormatInfo
         Public ReadOnly Property EditFormat As New DevExpress.Utils.FormatInfo
+        Public Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
+
+        Public Property CharacterCasing As CharacterCasing
+            Get
+                Return If(TypeOf Owner Is TextBox, DirectCast(Owner, TextBox).CharacterCasing, CharacterCasing.Normal)
+            End Get
+            Set(ByVal value As CharacterCasing)
+                If TypeOf Owner Is TextBox Then DirectCast(Owner, TextBox).CharacterCasing = value
+            End Set
+        End Property
 
         Public Property PasswordChar As Char
             Get

@@ -4,5 +4,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property AllowFilter As Boolean = True
         Public Property AllowSort As Boolean = True
         Public Property AllowColumnMoving As Boolean = True
+        Public Property AllowGroup As Boolean = True
     End Class
 End Namespace

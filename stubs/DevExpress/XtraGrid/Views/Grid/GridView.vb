@@ -8,6 +8,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ' A click in the view, after the clicked cell took the focus (FocusedRowHandle, FocusedColumn).
         Public Event Click As EventHandler
         Public Event FocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
+        Public Event DoubleClick As EventHandler
+        ' Raised by in-place cell editing, which the stand-in's grid does not offer.
+        Public Event CellValueChanging As DevExpress.XtraGrid.Views.Base.CellValueChangedEventHandler
+        Public Event ValidatingEditor As DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventHandler
 
         Private lastFocusedRowHandle As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
 
@@ -22,6 +26,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
+        Public ReadOnly Property OptionsMenu As New GridOptionsMenu
+        Public ReadOnly Property AppearancePrint As New GridViewAppearances
         Public Property FocusRectStyle As DrawFocusRectStyle
         Public ReadOnly Property OptionsLayout As New GridOptionsLayout
         Public ReadOnly Property SortInfo As New DevExpress.XtraGrid.Columns.GridColumnSortInfoCollection
@@ -59,6 +65,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Sub RaiseClick()
             RaiseEvent Click(Me, EventArgs.Empty)
+        End Sub
+
+        Friend Sub RaiseDoubleClick()
+            RaiseEvent DoubleClick(Me, EventArgs.Empty)
         End Sub
 
         Friend Sub RaiseFocusedRowChanged()

@@ -1,14 +1,16 @@
 ' Stands in for DevExpress.XtraGrid.Views.Grid.GridViewAppearances: the appearances of a grid view's parts, held only.
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridViewAppearances
+        Inherits DevExpress.XtraGrid.Views.Base.ColumnViewAppearances
+
+        Public ReadOnly Property BandPanel As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property BandPanelBackground As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property ColumnFilterButton As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property ColumnFilterButtonActive As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property CustomizationFormHint As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property DetailTip As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property Empty As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property EvenRow As New DevExpress.Utils.AppearanceObject
-        Public ReadOnly Property FilterCloseButton As New DevExpress.Utils.AppearanceObject
-        Public ReadOnly Property FilterPanel As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property FixedLine As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property FocusedCell As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property FocusedRow As New DevExpress.Utils.AppearanceObject
@@ -27,6 +29,5 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property SelectedRow As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property TopNewRow As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property VertLine As New DevExpress.Utils.AppearanceObject
-        Public ReadOnly Property ViewCaption As New DevExpress.Utils.AppearanceObject
     End Class
 End Namespace

@@ -17,6 +17,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property AlwaysVisible As Boolean
     End Class
 
+    Public Class GridOptionsMenu
+        Public Property EnableColumnMenu As Boolean = True
+    End Class
+
     Public Class GridOptionsPrint
         Public Property ExpandAllDetails As Boolean
         Public Property PrintDetails As Boolean
