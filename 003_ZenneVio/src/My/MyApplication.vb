@@ -1,0 +1,21 @@
+' Program start: 006 runs ZenneVio.exe "<id> <password>"; the form logs in from those arguments in its Load
+' (none: the Login dialog). The form is the default instance the other forms use (My.Forms.ZenneVio).
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        Public Sub New()
+            MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
+            Me.IsSingleInstance = False
+            Me.EnableVisualStyles = True
+            Me.SaveMySettingsOnExit = True
+            Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+        End Sub
+
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.ZenneVio.ZenneVio
+        End Sub
+
+    End Class
+
+End Namespace
