@@ -513,6 +513,7 @@ CREATE TABLE Data_AccessRight_Detail (
     SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     ReaderID nvarchar(100) NULL,
+    DoorID nvarchar(100) NULL,
     TimescheduleID nvarchar(100) NULL
 )
 GO
@@ -527,6 +528,7 @@ CREATE TABLE Data_Person (
     DepartmentName nvarchar(100) NULL,
     TitleID nvarchar(100) NULL,
     TitleName nvarchar(100) NULL,
+    PersonPhoto image NULL,
     PersonEmail nvarchar(100) NULL,
     PersonOfficeNo nvarchar(100) NULL,
     PersonHomeNo nvarchar(100) NULL,
@@ -543,6 +545,10 @@ CREATE TABLE Data_Person (
     LastUpdateDateTime nvarchar(20) NULL,
     LastUpdateLoginID nvarchar(100) NULL,
     LastUpdateIP nvarchar(100) NULL
+    PersonAddress nvarchar(400) NULL,
+    PersonRegistrationDate nvarchar(100) NULL,
+    LastAccessDateTime nvarchar(100) NULL,
+    LastAccessLocation nvarchar(100) NULL
 )
 GO
 
@@ -550,6 +556,7 @@ CREATE TABLE Data_Person_Cardholder (
     PersonID nvarchar(100) NULL,
     IDIndex nvarchar(100) NULL,
     IDRF nvarchar(100) NULL,
+    IDRFUSE nvarchar(100) NULL,
     IDPassword nvarchar(100) NULL,
     IDType nvarchar(100) NULL,
     IDStop nvarchar(100) NULL,
