@@ -536,19 +536,16 @@ CREATE TABLE Data_Person (
     PersonSocialNo nvarchar(100) NULL,
     PersonCarNo nvarchar(100) NULL,
     PersonNationality nvarchar(100) NULL,
-    PersonAddress nvarchar(200) NULL,
+    PersonAddress nvarchar(400) NULL,
     PersonETC nvarchar(200) NULL,
     PersonMemo nvarchar(max) NULL,
-    PersonRegistrationDate nvarchar(8) NULL,
+    PersonRegistrationDate nvarchar(100) NULL,
     PersonExpirationDate nvarchar(8) NULL,
-    PersonPhoto image NULL,
+    LastAccessDateTime nvarchar(100) NULL,
+    LastAccessLocation nvarchar(100) NULL,
     LastUpdateDateTime nvarchar(20) NULL,
     LastUpdateLoginID nvarchar(100) NULL,
     LastUpdateIP nvarchar(100) NULL
-    PersonAddress nvarchar(400) NULL,
-    PersonRegistrationDate nvarchar(100) NULL,
-    LastAccessDateTime nvarchar(100) NULL,
-    LastAccessLocation nvarchar(100) NULL
 )
 GO
 
@@ -588,7 +585,6 @@ CREATE TABLE Data_Person_Cardholder (
     IDAccessRightID8 nvarchar(100) NULL,
     IDAccessRightID9 nvarchar(100) NULL,
     IDAccessRightID10 nvarchar(100) NULL,
-    IDRFUSE nvarchar(100) NULL,
     IDModeEnable nvarchar(100) NULL,
     IDMemo nvarchar(max) NULL,
     IndiAccessRightUse nvarchar(100) NULL,
