@@ -63,6 +63,13 @@ Friend Module CardHolders
         Application.DoEvents()
     End Sub
 
+    ''' <summary>A double click on a grid's rows, as the user gives it.</summary>
+    Friend Sub DoubleClick(ByVal grid As DevExpress.XtraGrid.GridControl)
+        Dim rows As Control = grid.Controls.OfType(Of DataGridView)().First()
+        GetType(Control).GetMethod("OnDoubleClick", Hidden).Invoke(rows, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>A field or property of an object, whatever its access.</summary>
     Friend Function Field(Of T)(ByVal target As Object, ByVal name As String) As T
         Dim type As Type = target.GetType()
