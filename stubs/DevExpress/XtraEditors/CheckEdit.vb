@@ -10,6 +10,8 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Properties As Repository.RepositoryItemCheckEdit
         Public Property StyleController As Object
         Public Property MenuManager As Object
+        ' The check box keeps the size the designer gave it.
+        Public Property AutoSizeInLayoutControl As Boolean
 
         ' Between the designer's BeginInit and EndInit no change is raised, as DevExpress's editors raise none.
         Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
