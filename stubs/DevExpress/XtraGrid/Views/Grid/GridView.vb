@@ -234,13 +234,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return Source(rowHandle)
         End Function
 
-        ' A view of the detail rows of one master row, through its level's relation (Nothing when the row has none).
+        ' A view of the detail rows of one master row, through the row's relation of that index (Nothing when the row has none).
         Public Function GetDetailView(ByVal rowHandle As Integer, ByVal relationIndex As Integer) As DevExpress.XtraGrid.Views.Base.BaseView
-            If rowHandle < 0 OrElse rowHandle >= DataRowCount OrElse relationIndex >= GridControl.LevelTree.Nodes.Count Then Return Nothing
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return Nothing
             Dim row As DataRowView = TryCast(Source(rowHandle), DataRowView)
-            Dim relation As String = GridControl.LevelTree.Nodes(relationIndex).RelationName
-            If row Is Nothing OrElse Not row.DataView.Table.ChildRelations.Contains(relation) Then Return Nothing
-            Return New GridView With {.DetailRows = New BindingSource(row.CreateChildView(relation), Nothing)}
+            If row Is Nothing OrElse relationIndex >= row.DataView.Table.ChildRelations.Count Then Return Nothing
+            Return New GridView With {.DetailRows = New BindingSource(row.CreateChildView(row.DataView.Table.ChildRelations(relationIndex)), Nothing)}
         End Function
 
         ' Writes each column's field, caption, visibility, place, width and sort order to an XML file.
