@@ -8,6 +8,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ' A click in the view, after the clicked cell took the focus (FocusedRowHandle, FocusedColumn).
         Public Event Click As EventHandler
         Public Event FocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
+        Public Event DoubleClick As EventHandler
+        ' Raised by in-place cell editing, which the stand-in's grid does not offer.
+        Public Event CellValueChanging As DevExpress.XtraGrid.Views.Base.CellValueChangedEventHandler
+        Public Event ValidatingEditor As DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventHandler
 
         Private lastFocusedRowHandle As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
 
@@ -22,6 +26,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
+        Public ReadOnly Property OptionsMenu As New GridOptionsMenu
+        Public ReadOnly Property AppearancePrint As New GridViewAppearances
         Public Property FocusRectStyle As DrawFocusRectStyle
         Public ReadOnly Property OptionsLayout As New GridOptionsLayout
         Public ReadOnly Property SortInfo As New DevExpress.XtraGrid.Columns.GridColumnSortInfoCollection
@@ -71,6 +77,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Sub RaiseClick()
             RaiseEvent Click(Me, EventArgs.Empty)
+        End Sub
+
+        Friend Sub RaiseDoubleClick()
+            RaiseEvent DoubleClick(Me, EventArgs.Empty)
         End Sub
 
         Friend Sub RaiseFocusedRowChanged()
@@ -246,13 +256,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return Source(rowHandle)
         End Function
 
-        ' A view of the detail rows of one master row, through its level's relation (Nothing when the row has none).
+        ' A view of the detail rows of one master row, through the row's relation of that index (Nothing when the row has none).
         Public Function GetDetailView(ByVal rowHandle As Integer, ByVal relationIndex As Integer) As DevExpress.XtraGrid.Views.Base.BaseView
-            If rowHandle < 0 OrElse rowHandle >= DataRowCount OrElse relationIndex >= GridControl.LevelTree.Nodes.Count Then Return Nothing
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return Nothing
             Dim row As DataRowView = TryCast(Source(rowHandle), DataRowView)
-            Dim relation As String = GridControl.LevelTree.Nodes(relationIndex).RelationName
-            If row Is Nothing OrElse Not row.DataView.Table.ChildRelations.Contains(relation) Then Return Nothing
-            Return New GridView With {.DetailRows = New BindingSource(row.CreateChildView(relation), Nothing)}
+            If row Is Nothing OrElse relationIndex >= row.DataView.Table.ChildRelations.Count Then Return Nothing
+            Return New GridView With {.DetailRows = New BindingSource(row.CreateChildView(row.DataView.Table.ChildRelations(relationIndex)), Nothing)}
         End Function
 
         ' Writes each column's field, caption, visibility, place, width and sort order to an XML file.
