@@ -336,8 +336,9 @@ Partial Public Class ZenneVio
 
         'EM4102
         If strDatFormat = "1" Then '"0000000C1390"
+            ' Eight characters, then CR and LF: the ten bytes read.
             SerialPort1.Read(rfid1, 0, 10)
-            If rfid1(9) = 13 And rfid1(10) = 10 Then
+            If rfid1(8) = 13 And rfid1(9) = 10 Then
                 ' The first eight bytes are taken as characters, not as numbers, so leading zeros
                 ' and hex letters are kept as they arrive.
                 CardSerial = Chr(rfid1(0)) + Chr(rfid1(1)) + Chr(rfid1(2)) + Chr(rfid1(3)) + Chr(rfid1(4)) + Chr(rfid1(5)) + Chr(rfid1(6)) + Chr(rfid1(7))

@@ -116,6 +116,7 @@ Public Class CardHolderTests
         Click(form.btPersonNewNew)
         form.gvSearchList.FocusedRowHandle = 0
         CardHolders.DoubleClick(form.grSearchList)
+        Assert.Same(form.tabCardHolderMngtNew, form.tcgCardholderManagement.SelectedTabPage)
         Assert.Equal("2002", form.tbPersonIDNew.Text)
         Assert.Equal("Bob Annson", form.tbPersonNameNew.Text)
         Assert.Equal("87654321", form.tbPersonCardNo1New.Text)
@@ -149,5 +150,102 @@ Public Class CardHolderTests
         Assert.Empty(Rows("SELECT PersonID FROM Data_Person"))
         Assert.Empty(Rows("SELECT PersonID FROM Data_Person_Cardholder"))
         Assert.Equal({"IDD0|1|12345678"}, Rows("SELECT PacketCommand, PacketData1, PacketData2 FROM Comm_Send_Packet"))
+    End Sub
+
+    ' With a controller whose firmware takes no access groups the plain tabs show; a holder saved there has its
+    ' card rows staged for the controllers, and sending copies them to the queue.
+    <Fact>
+    Public Sub SavesOnThePlainTabsWithTheCardRowsStagedForTheControllers()
+        DatabaseHelper.ConnectDatabase()
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device SET FirmwareVersion = N'02000'")
+        form = CardHolders.Start("admin", "admin")
+        Assert.Equal(DevExpress.XtraLayout.Utils.LayoutVisibility.Always, form.tabCardHolderMngt.Visibility)
+        Assert.Equal(DevExpress.XtraLayout.Utils.LayoutVisibility.Never, form.tabCardHolderMngtNew.Visibility)
+
+        Click(form.btPersonNew)
+        form.tbPersonID.Text = "1001"
+        form.tbPersonName.Text = "Ann Lee"
+        form.tbPersonCardNo1.Text = "12345678"
+        form.tbPersonPassword1.Text = "1234"
+        Click(form.btPersonSave)
+
+        Assert.Equal({"The card holder is saved.", "Do you want to send the card holder to the controllers?"}, messages.ToArray())
+        Assert.Equal({"1001|Ann Lee"}, Rows("SELECT PersonID, PersonLastName FROM Data_Person"))
+        Assert.Equal({"10.197.12.2|1|IDR1|1001|12345678"}, Rows("SELECT DestIPAddress, DeviceID, PacketCommand, PacketData1, PacketData2 FROM Comm_Send_Packet_Cardholder"))
+        Assert.Equal({"10.197.12.2|IDR1|1001|12345678|SW"}, Rows("SELECT DestIPAddress, PacketCommand, PacketData1, PacketData2, PacketStatus FROM Comm_Send_Packet WHERE PacketCommand = 'IDR1'"))
+        Assert.Equal({"admin|1001|Save"}, Rows("SELECT Cardholder_Mngt_UserID, Cardholder_Mngt_CardholderID, Cardholder_Mngt_Type FROM App_Cardholder_Mngt_Log"))
+    End Sub
+
+    <Fact>
+    Public Sub AddsACompanyDepartmentAndTitleThatTheCombosThenOffer()
+        form = CardHolders.Start("admin", "admin")
+        Click(form.btPersonNewNew)
+        For Each button As Control In {form.btCompanyMngtNew, form.btDepartmentMngtNew, form.btTitleMngtNew}
+            CardHolders.WhenOpen(Of BasicInformation)(Sub(dialog)
+                                                          Dim find As Func(Of String, Control) = Function(name) dialog.Controls.Find(name, True)(0)
+                                                          Click(find("btInfoNew"))
+                                                          find("teInfoName").Text = "Acme " & find("lbSetupTitle").Text
+                                                          Click(find("btInfoSave"))
+                                                          dialog.Close()
+                                                      End Sub)
+            Click(button)
+        Next
+
+        Assert.Equal({"Saved.", "Saved.", "Saved."}, messages.ToArray())
+        Assert.Equal({"1|Acme Company"}, Rows("SELECT CompanyID, CompanyName FROM Data_Company"))
+        Assert.Equal({"Acme Department"}, Rows("SELECT DepartmentName FROM Data_Department"))
+        Assert.Equal({"Acme Title"}, Rows("SELECT TitleName FROM Data_Title"))
+        CardHolders.Focus(form.cbPersonCompanyNew)
+        CardHolders.Focus(form.cbPersonDepartmentNew)
+        CardHolders.Focus(form.cbPersonTitleNew)
+        Assert.Contains("Acme Company", form.cbPersonCompanyNew.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+        Assert.Contains("Acme Department", form.cbPersonDepartmentNew.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+        Assert.Contains("Acme Title", form.cbPersonTitleNew.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+    End Sub
+
+    ' Card 1 with individual rights (plain tabs): the holder is saved, then the dialog keeps a door with its schedule
+    ' for the door's entry and exit readers.
+    <Fact>
+    Public Sub SavesTheIndividualRightsOfCardOne()
+        DatabaseHelper.ConnectDatabase()
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device SET FirmwareVersion = N'02000'")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName, DoorLocationArea, DoorLocationFloor, DoorEntryReader, DoorExitReader, DoorEnable) VALUES (N'1', N'1', N'1', N'Front Door', N'Lobby', N'1F', N'1', N'2', N'1')")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Timeschedule_Master (TimescheduleID, TimescheduleName) VALUES (N'001', N'Day Shift')")
+        form = CardHolders.Start("admin", "admin")
+        Click(form.btPersonNew)
+        form.tbPersonID.Text = "1001"
+        form.tbPersonName.Text = "Ann Lee"
+        form.tbPersonCardNo1.Text = "12345678"
+        form.tbPersonPassword1.Text = "1234"
+        form.rgAccessRightType1.SelectedIndex = 1
+
+        CardHolders.WhenOpen(Of Global.ZenneVio.IndividualAccessRight)(
+            Sub(dialog)
+                dialog.gvDoorList.FocusedRowHandle = 0
+                dialog.gvDoorList.SelectRow(0)
+                Click(dialog.btAccessRightAdd)
+                dialog.gvAccessRightList.SetRowCellValue(0, dialog.gvAccessRightList.Columns(1), "Day Shift")
+                Click(dialog.btIndiAccessRightSave)
+                dialog.Close()
+            End Sub)
+        Click(form.btIndiAccessRight1)
+
+        Assert.Equal({"1001|1"}, Rows("SELECT PersonID, IDIndex FROM Data_Person_Cardholder WHERE IndiAccessRightUse = '1'"))
+        Assert.Equal({"1001|1|1|1|1|1|001", "1001|1|1|1|1|2|001"}, Rows("SELECT PersonID, IDIndex, SystemWorkID, DeviceID, DoorID, ReaderID, TimescheduleID FROM Data_Person_Cardholder_Indi_AccessRight ORDER BY ReaderID"))
+        Assert.Contains("Saved.", messages)
+    End Sub
+
+    <Fact>
+    Public Sub ReadsCardOneFromTheUsbReader()
+        form = CardHolders.Start("admin", "admin")
+        Click(form.btPersonNewNew)
+        UNIONCOMM.SDK.UCBioBSP.UCBioAPI.SmartCard.PresentCard(New Byte() {0, 0, &H30, &H39})
+        Try
+            Click(form.btReadCardByUSBUCNew)
+        Finally
+            UNIONCOMM.SDK.UCBioBSP.UCBioAPI.SmartCard.PresentCard(Nothing)
+        End Try
+        Assert.Equal("0000012345", form.tbPersonCardNo1New.Text)
+        Assert.Empty(messages)
     End Sub
 End Class

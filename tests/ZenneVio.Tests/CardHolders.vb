@@ -63,6 +63,12 @@ Friend Module CardHolders
         Application.DoEvents()
     End Sub
 
+    ''' <summary>The focus coming to a control, as a click in it gives it.</summary>
+    Friend Sub Focus(ByVal control As Control)
+        GetType(Control).GetMethod("OnGotFocus", Hidden).Invoke(control, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>A double click on a grid's rows, as the user gives it.</summary>
     Friend Sub DoubleClick(ByVal grid As DevExpress.XtraGrid.GridControl)
         Dim rows As Control = grid.Controls.OfType(Of DataGridView)().First()

@@ -42,15 +42,21 @@ Namespace DevExpress.XtraLayout
             End Set
         End Property
 
+        ' The index among the pages that have a tab (hidden pages have none).
         Public Overrides Property SelectedTabPageIndex As Integer
             Get
-                Return TabPages.IndexOf(_selectedTabPage)
+                Return VisibleTabPages().IndexOf(_selectedTabPage)
             End Get
             Set(ByVal value As Integer)
                 ' The designer may set the index before it adds the pages; the page it sets first stays.
-                If value >= 0 AndAlso value < TabPages.Count Then SelectedTabPage = TryCast(TabPages(value), LayoutControlGroup)
+                Dim pages As List(Of BaseLayoutItem) = VisibleTabPages()
+                If value >= 0 AndAlso value < pages.Count Then SelectedTabPage = TryCast(pages(value), LayoutControlGroup)
             End Set
         End Property
+
+        Private Function VisibleTabPages() As List(Of BaseLayoutItem)
+            Return TabPages.Where(Function(p) p.Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never).ToList()
+        End Function
 
         Public Shadows Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
