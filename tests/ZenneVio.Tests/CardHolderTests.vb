@@ -43,9 +43,13 @@ Public Class CardHolderTests
     Public Sub SavesANewHolderAndQueuesItsCardWhenAskedToSend()
         form = CardHolders.Start("admin", "admin")
         EnterNewHolder("1001", "Ann Lee", "12345678")
+        form.pbPersonPhotoNew.Image = New Bitmap(6, 8)
         Click(form.btPersonSaveNew)
 
         Assert.Equal({"The card holder is saved.", "Do you want to send the card holder to the controllers?"}, messages.ToArray())
+        Using photo As Image = Image.FromStream(New IO.MemoryStream(DirectCast(DatabaseHelper.cmdExcuteScalar("SELECT PersonPhoto FROM Data_Person"), Byte())))
+            Assert.Equal(New Size(6, 8), photo.Size)
+        End Using
         Assert.Equal({"1001|Ann Lee"}, Rows("SELECT PersonID, PersonLastName FROM Data_Person"))
         Assert.Equal({"1|12345678|1|000", "2||0|", "3||0|"}, Rows("SELECT IDIndex, IDRF, IDRFUSE, IDAccessRightID1 FROM Data_Person_Cardholder WHERE PersonID = '1001' ORDER BY IDIndex"))
         Assert.Equal({"IDR1|1|12345678|SW"}, Rows("SELECT PacketCommand, PacketData1, PacketData2, PacketStatus FROM Comm_Send_Packet WHERE DeviceID = '1'"))
