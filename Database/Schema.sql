@@ -237,6 +237,7 @@ CREATE TABLE System_Device_Reader (
     ReaderNotification nvarchar(100) NULL,
     ReaderEnable nvarchar(100) NULL,
     ReaderInOut nvarchar(100) NULL,
+    ReaderFuncType nvarchar(100) NULL,
     ReaderMemo nvarchar(max) NULL,
     LastUpdateDateTime nvarchar(100) NULL,
     LastUpdateLoginID nvarchar(100) NULL,
@@ -926,5 +927,20 @@ CREATE TABLE System_Map_Detail (
     ItemID nvarchar(100) NULL,
     ExpBoardType nvarchar(100) NULL,
     ExpBoardIndex nvarchar(100) NULL
+)
+GO
+
+-- 018_TelsaVan (meal management): each meal reader's meal types (0-5), with the unit price and the time window
+-- (HHmmss) in which its card events count as meals; its reader is marked with System_Device_Reader.ReaderFuncType 'M'
+
+CREATE TABLE Meal_Management_Info (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    MealType nvarchar(100) NULL,
+    MealTypeName nvarchar(100) NULL,
+    UnitPrice money NULL,
+    StartTime nvarchar(100) NULL,
+    EndTime nvarchar(100) NULL
 )
 GO

@@ -120,12 +120,12 @@ Partial Public Class TelsaVanForm
 
     End Sub
 #End Region
-    Private Sub TelsaVanForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub TelsaVanForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
         LogManagement.SaveConnectionLog(gLoginID, lbMealsTitle.Text, "Logout", "")
         DatabaseHelper.DisconnectDatabase()
     End Sub
 
-    Private Sub TelsaVan_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub TelsaVan_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         DevExpress.UserSkins.BonusSkins.Register()
 
@@ -368,7 +368,7 @@ Partial Public Class TelsaVanForm
 
         ' Checked companies are joined with OR; when none is checked no WHERE is added and every
         ' department is listed.
-        For index = 0 To clbMealCompany.ItemCount - 1
+        For index = 1 To clbMealCompany.ItemCount - 1
             If Me.clbMealCompany.Items(index).CheckState = CheckState.Checked Then
                 If blnOneSelected = False Then
                     strSQL += " WHERE"
@@ -433,7 +433,7 @@ Partial Public Class TelsaVanForm
         strSQL += " SELECT PersonLastName, PersonID FROM Data_Person"
 
         ' Checked departments are joined with OR; when none is checked, every person is listed.
-        For index = 0 To clbMealDepartment.ItemCount - 1
+        For index = 1 To clbMealDepartment.ItemCount - 1
             If Me.clbMealDepartment.Items(index).CheckState = CheckState.Checked Then
                 If blnOneSelected = False Then
                     strSQL += " WHERE"

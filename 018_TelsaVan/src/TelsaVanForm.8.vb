@@ -127,4 +127,43 @@ Partial Public Class TelsaVanForm
     End Sub
 #End Region
 
+#Region "base preview report function"
+    ' The print preview of a report grid, as the reports (009) have it: A4, a title header, page and date footer.
+    Private Sub PreviewReport(ByVal grdReport As GridControl, ByVal strTitle As String)
+        PrintableComponentLink.Component = grdReport
+
+        If grdReport.IsPrintingAvailable = False Then
+            MsgBox(msg0021, MsgBoxStyle.Exclamation, "VantagePoint")
+            Exit Sub
+        End If
+
+        Dim waitDialog As New WaitDialogForm(msg0902, msg0901, New Size(1200, 80))
+        Try
+            PrintableComponentLink.Margins.Top = 100
+            PrintableComponentLink.Margins.Bottom = 50
+            PrintableComponentLink.Margins.Left = 50
+            PrintableComponentLink.Margins.Right = 50
+            PrintableComponentLink.PaperKind = Drawing.Printing.PaperKind.A4
+
+            Dim objPageHeaderFooter As PageHeaderFooter = TryCast(PrintableComponentLink.PageHeaderFooter, PageHeaderFooter)
+
+            objPageHeaderFooter.Header.Content.Clear()
+            objPageHeaderFooter.Header.Content.AddRange(New String() {"", strTitle, ""})
+            objPageHeaderFooter.Header.Font = New Font(Me.Font.Name, 16, FontStyle.Bold)
+            objPageHeaderFooter.Header.LineAlignment = BrickAlignment.Center
+
+            objPageHeaderFooter.Footer.Content.Clear()
+            objPageHeaderFooter.Footer.Content.AddRange(New String() {"Pages: [Page # of Pages #]", "", "Date: [Date Printed]"})
+            objPageHeaderFooter.Footer.Font = New Font(Me.Font.Name, 8, FontStyle.Bold)
+            objPageHeaderFooter.Footer.LineAlignment = BrickAlignment.Far
+
+            PrintableComponentLink.CreateDocument()
+
+            PrintableComponentLink.ShowRibbonPreview(grdReport.LookAndFeel)
+        Finally
+            waitDialog.Dispose()
+        End Try
+    End Sub
+#End Region
+
 End Class

@@ -15,6 +15,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public ReadOnly Property AppearanceHeader As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property OptionsColumn As New OptionsColumn
         Public ReadOnly Property OptionsFilter As New OptionsColumnFilter
+        Public ReadOnly Property DisplayFormat As New DevExpress.Utils.FormatInfo
         Public Property ColumnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
         Friend Property View As DevExpress.XtraGrid.Views.Base.BaseView
 

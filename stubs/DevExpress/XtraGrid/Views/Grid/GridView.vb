@@ -23,6 +23,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
         Public Property FocusRectStyle As DrawFocusRectStyle
+        Public Property DetailHeight As Integer
+        Public Property VertScrollVisibility As DevExpress.XtraGrid.Views.Base.ScrollVisibility
         Public ReadOnly Property OptionsLayout As New GridOptionsLayout
         Public ReadOnly Property SortInfo As New DevExpress.XtraGrid.Columns.GridColumnSortInfoCollection
         Public Property GroupCount As Integer
