@@ -98,7 +98,7 @@ Partial Public Class EvteTro
         End If
     End Sub
 
-    Private Sub lstRegisteredDeviceList_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstRegisteredDeviceList_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstRegisteredDeviceList1.DoubleClick
         RemoveRegisteredDeviceItem()
     End Sub
 
