@@ -40,6 +40,18 @@ Public Class CardHolderTests
     End Sub
 
     <Fact>
+    Public Sub RefusesAUserWithoutTheCardHolderProgram()
+        DatabaseHelper.ConnectDatabase()
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Master (UserID, UserName, UserPassword, UserAdmin, UserType) VALUES (N'op', N'Operator', N'pw', N'0', N'1')")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Detail (UserID, UserApplication) VALUES (N'op', N'6')")
+        messages.Dispose()
+
+        Assert.Equal("You do not have permission to use this program.", CardHolders.StartUntilMessage("op", "pw"))
+        DatabaseHelper.ConnectDatabase()
+        Assert.Empty(Rows("SELECT ConLog_ID FROM App_Connect_Log"))
+    End Sub
+
+    <Fact>
     Public Sub SavesANewHolderAndQueuesItsCardWhenAskedToSend()
         form = CardHolders.Start("admin", "admin")
         EnterNewHolder("1001", "Ann Lee", "12345678")

@@ -125,6 +125,40 @@ Friend Module CardHolders
         End Sub
     End Class
 
+    ''' <summary>Raised out of a message box (ending the start that showed it), so that the End after it is not reached.</summary>
+    Friend Class StoppedAtMessage
+        Inherits Exception
+
+        Public Sub New(ByVal text As String)
+            MyBase.New(text)
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Starts the program, stopping it at the first message box it shows (the refusal before its End), and hands back
+    ''' that message's text.
+    ''' </summary>
+    Friend Function StartUntilMessage(ParamArray ByVal args() As String) As String
+        Dim text As String = Nothing
+        Dim poll As New Timer With {.Interval = 50}
+        AddHandler poll.Tick, Sub()
+                                  Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+                                  If box Is Nothing Then Return
+                                  poll.Stop()
+                                  text = CStr(box.GetType().GetField("msgbox_text", Hidden).GetValue(box))
+                                  Throw New StoppedAtMessage(text)
+                              End Sub
+        poll.Start()
+        Try
+            Start(args)
+        Catch ex As Exception
+        Finally
+            poll.Stop()
+        End Try
+        Close(Global.ZenneVio.My.MyProject.Forms.m_ZenneVio)
+        Return text
+    End Function
+
     ''' <summary>Runs the action once the modal window of this type is open, then lets the window go on.</summary>
     Friend Sub WhenOpen(Of T As Form)(ByVal action As Action(Of T))
         Dim poll As New Timer With {.Interval = 100}

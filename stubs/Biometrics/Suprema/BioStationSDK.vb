@@ -1,5 +1,5 @@
 ' Stands in for the BioStation (v1) terminal SDK wrapper: the BS_* calls and their structures, with no terminal
-' behind them (every call to a terminal answers BS_ERR_NOT_CONNECTED).
+' behind them (the SDK and the PC's UDP socket open; every call to a terminal answers BS_ERR_NOT_CONNECTED).
 Namespace ZenneVio
     Public Class BioStationSDK
         Public Const BS_SUCCESS As Integer = 0
@@ -101,8 +101,10 @@ Namespace ZenneVio
             Return BS_SUCCESS
         End Function
 
+        ' The PC's own UDP socket, for finding terminals: it opens.
         Public Shared Function BS_OpenInternalUDP(ByRef handle As Integer) As Integer
-            Return BS_ERR_NOT_CONNECTED
+            handle = 1
+            Return BS_SUCCESS
         End Function
 
         Public Shared Function BS_OpenSocket(ByVal ipAddr As String, ByVal port As Integer, ByRef handle As Integer) As Integer
