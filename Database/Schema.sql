@@ -885,3 +885,135 @@ CREATE TABLE App_Cardholder_Mngt_Log (
     Cardholder_Mngt_UpdateDateTime nvarchar(8) NULL
 )
 GO
+
+-- 011_BrabeLix (time and attendance): time rules, holiday groups, weekly schedules and their persons, work
+-- exceptions and their codes, and the work data generated from the scans
+CREATE TABLE Time_TimeRule (
+    TimeRuleID int NOT NULL,
+    TimeRuleName nvarchar(50) NULL,
+    TimeRuleType nvarchar(10) NULL,
+    TimeRuleInStartTime nvarchar(20) NULL,
+    TimeRuleInEndTime nvarchar(20) NULL,
+    TimeRuleOutStartTime nvarchar(20) NULL,
+    TimeRuleOutEndTime nvarchar(20) NULL,
+    TimeRuleBasicWorkTime nvarchar(20) NULL,
+    TimeRuleMinWorkTime nvarchar(20) NULL,
+    TimeRuleOneDayTime nvarchar(20) NULL,
+    TimeRuleOverStartTime nvarchar(20) NULL,
+    TimeRuleOverEndTime nvarchar(20) NULL,
+    TimeRuleOverMinTime nvarchar(20) NULL,
+    TimeRuleInOutException nvarchar(10) NULL,
+    TimeRuleWorkExceptionStartTime1 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime1 nvarchar(20) NULL,
+    TimeRuleWorkExceptionStartTime2 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime2 nvarchar(20) NULL,
+    TimeRuleWorkExceptionStartTime3 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime3 nvarchar(20) NULL,
+    TimeRuleWorkExceptionStartTime4 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime4 nvarchar(20) NULL,
+    TimeRuleWorkExceptionStartTime5 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime5 nvarchar(20) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_WorkOffDay (
+    TimeWorkOffID int NOT NULL,
+    TimeWorkOffName nvarchar(50) NULL,
+    TimeWorkOffDate nvarchar(20) NULL,
+    TimeWorkOffDateName nvarchar(50) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_WorkSch (
+    TimeWorkSchID int NOT NULL,
+    TimeWorkSchName nvarchar(50) NULL,
+    TimeRuleIDofMon int NULL,
+    TimeRuleIDofTue int NULL,
+    TimeRuleIDofWed int NULL,
+    TimeRuleIDofThr int NULL,
+    TimeRuleIDofFri int NULL,
+    TimeRuleIDofSat int NULL,
+    TimeRuleIDofSun int NULL,
+    TimeRuleIDofHol int NULL,
+    TimeWorkOffID int NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_PersonWorkSch (
+    TimeWorkSchID int NOT NULL,
+    PersonID nvarchar(100) NULL,
+    PersonLastName nvarchar(100) NULL,
+    CompanyName nvarchar(100) NULL,
+    DepartmentName nvarchar(100) NULL,
+    TitleName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_ExceptionWork (
+    ExceptionID int NOT NULL,
+    ExceptionName nvarchar(50) NULL,
+    PersonID nvarchar(100) NULL,
+    PersonLastName nvarchar(100) NULL,
+    CompanyName nvarchar(100) NULL,
+    DepartmentName nvarchar(100) NULL,
+    TitleName nvarchar(100) NULL,
+    ExceptionStartDate nvarchar(20) NULL,
+    ExceptionWorkID int NULL,
+    ExceptionCodeName nvarchar(50) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_ExceptionCode (
+    ExceptionWorkID int NOT NULL,
+    ExceptionCodeName nvarchar(50) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_WorkDayResult (
+    WorkingDate nvarchar(20) NULL,
+    WorkingDateString nvarchar(8) NULL,
+    PersonID nvarchar(100) NULL,
+    WorkPersonName nvarchar(100) NULL,
+    WorkCompanyName nvarchar(100) NULL,
+    WorkDepartmentName nvarchar(100) NULL,
+    WorkTitleName nvarchar(100) NULL,
+    WorkInDateTime nvarchar(30) NULL,
+    WorkOutDateTime nvarchar(30) NULL,
+    WorkEarlyTime nvarchar(10) NULL,
+    WorkLateTime nvarchar(10) NULL,
+    WorkEarlyLeaveTime nvarchar(10) NULL,
+    WorkLateLeaveTime nvarchar(10) NULL,
+    WorkOverTime nvarchar(10) NULL,
+    WorkExceptionTime nvarchar(10) NULL,
+    WorkTotalTime nvarchar(10) NULL,
+    WorkResult nvarchar(50) NULL,
+    WorkResultLate nvarchar(1) NULL,
+    WorkResultEarlyIn nvarchar(1) NULL,
+    WorkResultEarlyOut nvarchar(1) NULL,
+    WorkResultNormalOut nvarchar(1) NULL,
+    WorkResultLateOut nvarchar(1) NULL,
+    WorkResultDayWorkOK nvarchar(1) NULL,
+    WorkResultNightWorkOK nvarchar(1) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO

@@ -292,6 +292,7 @@ Partial Public Class BrabeLix
                         msg0019 = drLanguageData.Item("msg0019").ToString.Trim
                         msg0020 = drLanguageData.Item("msg0020").ToString.Trim
                         msg0021 = drLanguageData.Item("msg0021").ToString.Trim
+                        msg0022 = drLanguageData.Item("msg0022").ToString.Trim
 
                         msg0101 = drLanguageData.Item("msg0101").ToString.Trim
                         msg0102 = drLanguageData.Item("msg0102").ToString.Trim
@@ -350,7 +351,7 @@ Partial Public Class BrabeLix
 
     ' FORM : BrabeLix_FormClosing
     ' DATE : 2011.06.10
-    Private Sub BrabeLix_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub BrabeLix_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         '------------------------------------------
         ' Save GridView Layout
@@ -372,7 +373,7 @@ Partial Public Class BrabeLix
 
     ' FORM : BrabeLix_Load
     ' DATE : 2011.07.12
-    Private Sub BrabeLix_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BrabeLix_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '----------------------------------------------------------------
         ' SET SKIN STYLE
@@ -532,7 +533,7 @@ Partial Public Class BrabeLix
 
     ' FORM : BrabeLix_FormClosed
     ' DATE : 2011.07.12
-    Private Sub BrabeLix_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub BrabeLix_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
     End Sub
 

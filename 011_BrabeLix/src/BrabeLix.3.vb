@@ -438,7 +438,7 @@ Partial Public Class BrabeLix
                 TabbedControlGroup1.SelectedTabPageIndex = 3
                 modWeekWorkTimeRule.ShowDataInControl(strObjectName)
             Case "WE"
-                TabbedControlGroup1.SelectedTabPageIndex = 4
+                TabbedControlGroup1.SelectedTabPageIndex = 6
                 modWorkException.ShowDataInControl(strObjectName)
         End Select
     End Sub

@@ -787,9 +787,9 @@ Module modWorkDataGeneration
         End If
 
         If Not sDeviceInfoTA(0) = "" Then
-            strQuery += ") ORDER BY LogDate, LogTime DESC"
+            strQuery += ") ORDER BY LogDate DESC, LogTime DESC"
         Else
-            strQuery += " ORDER BY LogDate, LogTime DESC"
+            strQuery += " ORDER BY LogDate DESC, LogTime DESC"
         End If
 
         readerLastTime = DatabaseHelper.cmdExcuteReader(strQuery)

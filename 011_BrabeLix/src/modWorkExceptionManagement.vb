@@ -112,7 +112,7 @@ Module modWorkExceptionManagement
         gWorkExceptionCodeGlobalName = workexceptioncode.strExceptionCodeName
         gWorkExceptionCodeGlobalID = workexceptioncode.ID
 
-        bWorkExceptionNew = False
+        bWorkExceptionCodeNew = False
 
         Return True
 
@@ -139,7 +139,7 @@ Module modWorkExceptionManagement
         gWorkExceptionCodeGlobalName = workexceptioncode.strExceptionCodeName
         gWorkExceptionCodeGlobalID = workexceptioncode.ID
 
-        bWorkExceptionNew = False
+        bWorkExceptionCodeNew = False
         Return True
 
     End Function

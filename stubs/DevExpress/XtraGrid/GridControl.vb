@@ -38,6 +38,9 @@ Namespace DevExpress.XtraGrid
                                              OnClick(e)
                                              If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseClick()
                                          End Sub
+            AddHandler masterGrid.DoubleClick, Sub(s As Object, e As EventArgs)
+                                                   If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseDoubleClick()
+                                               End Sub
             AddHandler masterGrid.CellMouseDown, AddressOf MasterGrid_CellMouseDown
             AddHandler masterGrid.SelectionChanged, Sub(s As Object, e As EventArgs) SelectionFromGrid()
             AddHandler masterSource.PositionChanged, Sub(s As Object, e As EventArgs)

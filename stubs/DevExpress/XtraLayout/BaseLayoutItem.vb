@@ -37,7 +37,9 @@ Namespace DevExpress.XtraLayout
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 
+        ' A hidden item (a group the designer hid before giving it its items) hides its controls once they are all there.
         Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            If _visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never Then OnVisibilityChanged()
         End Sub
     End Class
 End Namespace

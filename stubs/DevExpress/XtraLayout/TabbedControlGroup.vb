@@ -8,6 +8,8 @@ Namespace DevExpress.XtraLayout
         Private shown As Boolean = True
         Private header As TabStrip
 
+        Public Event Click As EventHandler
+
         Public ReadOnly Property TabPages As New LayoutGroupItemCollection
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
         Public Property HeaderAutoFill As DevExpress.Utils.DefaultBoolean
@@ -74,6 +76,10 @@ Namespace DevExpress.XtraLayout
             For Each page As BaseLayoutItem In TabPages
                 ShowItem(page, visible AndAlso page Is _selectedTabPage)
             Next
+        End Sub
+
+        Friend Sub RaiseClick(ByVal e As EventArgs)
+            RaiseEvent Click(Me, e)
         End Sub
 
         Private Shared Sub ShowItem(ByVal item As BaseLayoutItem, ByVal visible As Boolean)
@@ -151,6 +157,7 @@ Namespace DevExpress.XtraLayout
                         End If
                     Next
                 End Using
+                group.RaiseClick(e)
             End Sub
         End Class
     End Class

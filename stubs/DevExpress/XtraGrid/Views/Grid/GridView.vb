@@ -8,6 +8,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ' A click in the view, after the clicked cell took the focus (FocusedRowHandle, FocusedColumn).
         Public Event Click As EventHandler
         Public Event FocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
+        Public Event DoubleClick As EventHandler
 
         Private lastFocusedRowHandle As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
 
@@ -61,6 +62,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseEvent Click(Me, EventArgs.Empty)
         End Sub
 
+        Friend Sub RaiseDoubleClick()
+            RaiseEvent DoubleClick(Me, EventArgs.Empty)
+        End Sub
+
         Friend Sub RaiseFocusedRowChanged()
             Dim focused As Integer = FocusedRowHandle
             If focused = lastFocusedRowHandle Then Return
@@ -106,6 +111,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ' The stand-in filters no column, so there is no column filter to clear.
         Public Sub ClearColumnsFilter()
+        End Sub
+
+        ' Sets the find panel's text; the stand-in's grid shows every row whatever the text.
+        Public Sub ApplyFindFilter(ByVal text As String)
+            FindFilterText = text
         End Sub
 
         Public Function GetRowCellValue(ByVal rowHandle As Integer, ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As Object
