@@ -80,6 +80,8 @@ Namespace DevExpress.XtraGrid
             Set(ByVal value As Object)
                 _dataSource = value
                 If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).Selection.Clear()
+                ' The same list given again (changed meanwhile, which a list tells no one) is read afresh.
+                If value IsNot Nothing AndAlso value Is masterSource.DataSource Then masterSource.DataSource = Nothing
                 masterSource.DataSource = value
                 ' A view without columns makes one for each field of the data (DevExpress's AutoPopulateColumns).
                 Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
