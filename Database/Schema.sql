@@ -1027,6 +1027,9 @@ CREATE TABLE Time_WorkDayResult (
     LastUpdateDateTime nvarchar(20) NULL,
     LastUpdateLoginID nvarchar(50) NULL,
     LastUpdateIP nvarchar(50) NULL
+)
+GO
+
 -- 016_ZalmeVio (graphic map): the saved maps (a floor plan with its size, icon size, size mode and enable flag;
 -- one detail row per placed icon); its areas and floors are the reports' Data_Area and Data_AreaFloor
 
