@@ -13,6 +13,11 @@ Namespace DevExpress.XtraEditors
         ' The check box keeps the size the designer gave it.
         Public Property AutoSizeInLayoutControl As Boolean
 
+        ' Between the designer's BeginInit and EndInit no change is raised, as DevExpress's editors raise none.
+        Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
+            If Not Properties.IsLoading Then MyBase.OnCheckedChanged(e)
+        End Sub
+
         Public Property EditValue As Object
             Get
                 Return Checked
