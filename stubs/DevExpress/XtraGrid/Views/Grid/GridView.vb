@@ -29,6 +29,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsMenu As New GridOptionsMenu
         Public ReadOnly Property AppearancePrint As New GridViewAppearances
         Public Property FocusRectStyle As DrawFocusRectStyle
+        Public Property DetailHeight As Integer
+        Public Property VertScrollVisibility As DevExpress.XtraGrid.Views.Base.ScrollVisibility
         Public ReadOnly Property OptionsLayout As New GridOptionsLayout
         Public ReadOnly Property SortInfo As New DevExpress.XtraGrid.Columns.GridColumnSortInfoCollection
         Public Property GroupCount As Integer
