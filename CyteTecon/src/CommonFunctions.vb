@@ -25,34 +25,9 @@ Public Module CommonFunctions
     ''' EntryReader and ExitReader give the door's entry and exit reader.
     ''' </summary>
     Public Function getID(ByVal strDeviceID As String, ByVal strName As String, ByVal strKind As String) As String
-        Dim strTable As String = ""
-        Dim strIDField As String = ""
-        Dim strNameField As String = ""
-
-        Select Case strKind
-            Case "Company" : strTable = "Data_Company" : strIDField = "CompanyID" : strNameField = "CompanyName"
-            Case "Department" : strTable = "Data_Department" : strIDField = "DepartmentID" : strNameField = "DepartmentName"
-            Case "Title" : strTable = "Data_Title" : strIDField = "TitleID" : strNameField = "TitleName"
-            Case "Holiday" : strTable = "System_Holiday_Master" : strIDField = "HolidayID" : strNameField = "HolidayName"
-            Case "Timeschedule" : strTable = "System_Timeschedule_Master" : strIDField = "TimescheduleID" : strNameField = "TimescheduleName"
-            Case "AccessRight" : strTable = "Data_AccessRight_Master" : strIDField = "AccessRightID" : strNameField = "AccessRightName"
-            Case "Device" : strTable = "System_Device" : strIDField = "DeviceID" : strNameField = "DeviceName"
-            Case "Door" : strTable = "System_Device_Door" : strIDField = "DoorID" : strNameField = "DoorName"
-            Case "EntryReader" : strTable = "System_Device_Door" : strIDField = "DoorEntryReader" : strNameField = "DoorName"
-            Case "ExitReader" : strTable = "System_Device_Door" : strIDField = "DoorExitReader" : strNameField = "DoorName"
-            Case "Reader" : strTable = "System_Device_Reader" : strIDField = "ReaderID" : strNameField = "ReaderName"
-            Case "Input" : strTable = "System_Device_Input" : strIDField = "InputID" : strNameField = "InputName"
-            Case "Output" : strTable = "System_Device_Output" : strIDField = "OutputID" : strNameField = "OutputName"
-            Case Else : Return ""
-        End Select
-
-        Dim cmd As New OleDbCommand("SELECT " & strIDField & " FROM " & strTable & " WHERE " & strNameField & " = ?", gDatabaseConnection)
-        cmd.Parameters.AddWithValue("@Name", strName)
-        If strDeviceID <> "" Then
-            cmd.CommandText &= " AND DeviceID = ?"
-            cmd.Parameters.AddWithValue("@DeviceID", strDeviceID)
-        End If
-        Return FirstValue(cmd)
+        Dim fields() As String = ItemFields(strKind)
+        If fields Is Nothing Then Return ""
+        Return ItemValue(fields(0), fields(1), fields(2), strName, strDeviceID)
     End Function
 
     ''' <summary>
@@ -60,31 +35,40 @@ Public Module CommonFunctions
     ''' getID's reverse. Area and Floor give the location of the door strID; Device the name of strDeviceID.
     ''' </summary>
     Public Function getName(ByVal strDeviceID As String, ByVal strID As String, ByVal strKind As String) As String
-        Dim strTable As String = ""
-        Dim strIDField As String = ""
-        Dim strNameField As String = ""
-
         Select Case strKind
-            Case "Company" : strTable = "Data_Company" : strIDField = "CompanyID" : strNameField = "CompanyName"
-            Case "Department" : strTable = "Data_Department" : strIDField = "DepartmentID" : strNameField = "DepartmentName"
-            Case "Title" : strTable = "Data_Title" : strIDField = "TitleID" : strNameField = "TitleName"
-            Case "Holiday" : strTable = "System_Holiday_Master" : strIDField = "HolidayID" : strNameField = "HolidayName"
-            Case "Timeschedule" : strTable = "System_Timeschedule_Master" : strIDField = "TimescheduleID" : strNameField = "TimescheduleName"
-            Case "AccessRight" : strTable = "Data_AccessRight_Master" : strIDField = "AccessRightID" : strNameField = "AccessRightName"
             Case "Device" : Return getFieldValue("DeviceName", "System_Device", "DeviceID", strDeviceID)
-            Case "Door" : strTable = "System_Device_Door" : strIDField = "DoorID" : strNameField = "DoorName"
-            Case "Area" : strTable = "System_Device_Door" : strIDField = "DoorID" : strNameField = "DoorLocationArea"
-            Case "Floor" : strTable = "System_Device_Door" : strIDField = "DoorID" : strNameField = "DoorLocationFloor"
-            Case "EntryReader" : strTable = "System_Device_Door" : strIDField = "DoorEntryReader" : strNameField = "DoorName"
-            Case "ExitReader" : strTable = "System_Device_Door" : strIDField = "DoorExitReader" : strNameField = "DoorName"
-            Case "Reader" : strTable = "System_Device_Reader" : strIDField = "ReaderID" : strNameField = "ReaderName"
-            Case "Input" : strTable = "System_Device_Input" : strIDField = "InputID" : strNameField = "InputName"
-            Case "Output" : strTable = "System_Device_Output" : strIDField = "OutputID" : strNameField = "OutputName"
-            Case Else : Return ""
+            Case "Area" : Return ItemValue("System_Device_Door", "DoorLocationArea", "DoorID", strID, strDeviceID)
+            Case "Floor" : Return ItemValue("System_Device_Door", "DoorLocationFloor", "DoorID", strID, strDeviceID)
         End Select
+        Dim fields() As String = ItemFields(strKind)
+        If fields Is Nothing Then Return ""
+        Return ItemValue(fields(0), fields(2), fields(1), strID, strDeviceID)
+    End Function
 
-        Dim cmd As New OleDbCommand("SELECT " & strNameField & " FROM " & strTable & " WHERE " & strIDField & " = ?", gDatabaseConnection)
-        cmd.Parameters.AddWithValue("@ID", strID)
+    ' The table of the items of a kind, their ID field and their name field (Nothing for a kind the programs don't name).
+    Private Function ItemFields(ByVal strKind As String) As String()
+        Select Case strKind
+            Case "Company" : Return {"Data_Company", "CompanyID", "CompanyName"}
+            Case "Department" : Return {"Data_Department", "DepartmentID", "DepartmentName"}
+            Case "Title" : Return {"Data_Title", "TitleID", "TitleName"}
+            Case "Holiday" : Return {"System_Holiday_Master", "HolidayID", "HolidayName"}
+            Case "Timeschedule" : Return {"System_Timeschedule_Master", "TimescheduleID", "TimescheduleName"}
+            Case "AccessRight" : Return {"Data_AccessRight_Master", "AccessRightID", "AccessRightName"}
+            Case "Device" : Return {"System_Device", "DeviceID", "DeviceName"}
+            Case "Door" : Return {"System_Device_Door", "DoorID", "DoorName"}
+            Case "EntryReader" : Return {"System_Device_Door", "DoorEntryReader", "DoorName"}
+            Case "ExitReader" : Return {"System_Device_Door", "DoorExitReader", "DoorName"}
+            Case "Reader" : Return {"System_Device_Reader", "ReaderID", "ReaderName"}
+            Case "Input" : Return {"System_Device_Input", "InputID", "InputName"}
+            Case "Output" : Return {"System_Device_Output", "OutputID", "OutputName"}
+            Case Else : Return Nothing
+        End Select
+    End Function
+
+    ' strField of the first row of strTable whose strKeyField is strKeyValue (and whose DeviceID is strDeviceID when it is not "").
+    Private Function ItemValue(ByVal strTable As String, ByVal strField As String, ByVal strKeyField As String, ByVal strKeyValue As String, ByVal strDeviceID As String) As String
+        Dim cmd As New OleDbCommand("SELECT " & strField & " FROM " & strTable & " WHERE " & strKeyField & " = ?", gDatabaseConnection)
+        cmd.Parameters.AddWithValue("@Key", strKeyValue)
         If strDeviceID <> "" Then
             cmd.CommandText &= " AND DeviceID = ?"
             cmd.Parameters.AddWithValue("@DeviceID", strDeviceID)
