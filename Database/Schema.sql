@@ -1019,6 +1019,152 @@ INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTi
 INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'9', N'9', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
 INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'10', N'10', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
 GO
+-- 003_ZenneVio (card holders, fingerprint and iris enrolment): each holder's templates for the TSG and BioStation
+-- readers, the BioStation 2 users (user ids are the 32-byte zero-padded enroll numbers; the view adds the id as text
+-- and the counts of cards, fingers and faces) and the iris codes and images (right/left; eye 1 right, 2 left, 3 both)
+CREATE TABLE Data_Person_Fingerprint_TSG (
+    PersonID nvarchar(100) NULL,
+    IDIndex nvarchar(100) NULL,
+    IDRF nvarchar(100) NULL,
+    EnrollNo int NULL,
+    FingerprintUse1 bit NULL,
+    FingerTemplate1 nvarchar(max) NULL,
+    FingerprintUse2 bit NULL,
+    FingerTemplate2 nvarchar(max) NULL,
+    FingerMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS (
+    PersonID nvarchar(100) NULL,
+    IDRF nvarchar(100) NULL,
+    EnrollNo int NULL,
+    Password nvarchar(100) NULL,
+    FingerprintUse1 bit NULL,
+    FingerprintTemplateCheckSum1 int NULL,
+    FingerprintUse2 bit NULL,
+    FingerprintTemplateCheckSum2 int NULL,
+    FingerprintTemplate nvarchar(max) NULL,
+    FingerMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2User (
+    Id varbinary(32) NOT NULL,
+    PersonID nvarchar(100) NULL,
+    formatVersion int NULL,
+    flag int NULL,
+    version int NULL,
+    fingerChecksum bigint NULL,
+    faceChecksum bigint NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2UserSetting (
+    userID varbinary(32) NULL,
+    startTime bigint NULL,
+    endTime bigint NULL,
+    fingerAuthMode int NULL,
+    cardAuthMode int NULL,
+    idAuthMode int NULL,
+    securityLevel int NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2UserName (
+    userID varbinary(32) NULL,
+    userName varbinary(192) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2UserPhoto (
+    userID varbinary(32) NULL,
+    size bigint NULL,
+    data varbinary(max) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2PinCode (
+    userID varbinary(32) NULL,
+    hash varbinary(32) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2CSNCard (
+    userID varbinary(32) NULL,
+    type int NULL,
+    size int NULL,
+    data varbinary(32) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2Fingerprint (
+    userID varbinary(32) NULL,
+    fingerIndex int NULL,
+    flag int NULL,
+    data varbinary(max) NULL,
+    templateFormat int NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2Face (
+    userID varbinary(32) NULL,
+    faceIndex int NULL,
+    numOfTemplate int NULL,
+    flag int NULL,
+    imageLen int NULL,
+    imageData varbinary(max) NULL,
+    templateData varbinary(max) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2Job (
+    userID varbinary(32) NULL,
+    code bigint NULL,
+    label varbinary(48) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2UserPhrase (
+    userID varbinary(32) NULL,
+    userPhrase varbinary(128) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_BS2UserAccessGroup (
+    userID varbinary(32) NULL,
+    accessGroupId bigint NULL
+)
+GO
+
+CREATE VIEW Data_Person_Fingerprint_BS2UserView AS
+SELECT CAST(u.Id AS varchar(32)) AS userID, u.PersonID, u.formatVersion, u.flag, u.version, u.fingerChecksum, u.faceChecksum,
+    (SELECT COUNT(*) FROM Data_Person_Fingerprint_BS2CSNCard c WHERE c.userID = u.Id) AS numCards,
+    (SELECT COUNT(*) FROM Data_Person_Fingerprint_BS2Fingerprint f WHERE f.userID = u.Id) AS numFingers,
+    (SELECT COUNT(*) FROM Data_Person_Fingerprint_BS2Face a WHERE a.userID = u.Id) AS numFaces
+FROM Data_Person_Fingerprint_BS2User u
+GO
+
+CREATE TABLE Data_Person_Iris (
+    PersonID nvarchar(100) NULL,
+    IDRF nvarchar(100) NULL,
+    IrisUse nvarchar(100) NULL,
+    IrisEnrollType int NULL,
+    IrisWhichEye int NULL,
+    IrisRightEyeCode nvarchar(max) NULL,
+    IrisLeftEyeCode nvarchar(max) NULL,
+    IrisRightEyeImg varbinary(max) NULL,
+    IrisLeftEyeImg varbinary(max) NULL,
+    IrisRightEyePer int NULL,
+    IrisLeftEyePer int NULL
+)
+GO
 -- 016_ZalmeVio (graphic map): the saved maps (a floor plan with its size, icon size, size mode and enable flag;
 -- one detail row per placed icon); its areas and floors are the reports' Data_Area and Data_AreaFloor
 

@@ -28,7 +28,7 @@ Friend Class BioStation2SDK_DBHandler
 
    ''' <summary>
    ''' Deletes the user row whose id equals the 32-byte zero-padded form of userID, the form
-   ''' AddUserBlob stores. Returns False when no row matched.
+   ''' AddUserBlob stores, and the rows AddUserBlob adds with it. Returns False when no user row matched.
    ''' </summary>
    Public Function RemoveUser(ByVal userID As String) As Boolean
 
@@ -46,6 +46,11 @@ Friend Class BioStation2SDK_DBHandler
        If cmd.ExecuteNonQuery() < 1 Then
            Return False
        End If
+
+       For Each strTable As String In {"UserSetting", "UserName", "UserPhoto", "PinCode", "CSNCard", "Fingerprint", "Face"}
+           cmd.CommandText = "DELETE FROM Data_Person_Fingerprint_BS2" & strTable & " WHERE userID = ?"
+           cmd.ExecuteNonQuery()
+       Next
 
        Return True
    End Function

@@ -302,7 +302,7 @@ Public Class FingerprintManagementBioMini_Enroll
     Private Sub lbScannerList_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         GetCurrentScannerSettings()
     End Sub
-    Private Sub cbTimeout_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbTimeout_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTimeout.SelectedIndexChanged
         Dim Scanner As Suprema.UFScanner = Nothing
         If Not (GetCurrentScanner(Scanner)) Then
             Return
@@ -310,21 +310,21 @@ Public Class FingerprintManagementBioMini_Enroll
         ' Index 5 ("5*") becomes 5000 ms.
         Scanner.Timeout = cbTimeout.SelectedIndex * 1000
     End Sub
-    Private Sub nudBrightness_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudBrightness_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudBrightness.SelectedIndexChanged
         Dim Scanner As Suprema.UFScanner = Nothing
         If Not (GetCurrentScanner(Scanner)) Then
             Return
         End If
         Scanner.Brightness = nudBrightness.SelectedIndex
     End Sub
-    Private Sub nudSensitivity_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudSensitivity_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudSensitivity.SelectedIndexChanged
         Dim Scanner As Suprema.UFScanner = Nothing
         If Not (GetCurrentScanner(Scanner)) Then
             Return
         End If
         Scanner.Sensitivity = nudSensitivity.SelectedIndex
     End Sub
-    Private Sub cbDetectCore_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbDetectCore_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbDetectCore.CheckedChanged
         Dim Scanner As Suprema.UFScanner = Nothing
         If Not (GetCurrentScanner(Scanner)) Then
             Return
@@ -332,7 +332,7 @@ Public Class FingerprintManagementBioMini_Enroll
         Scanner.DetectCore = cbDetectCore.Checked
     End Sub
 
-    Private Sub cbQuality_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbQuality_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbQuality.SelectedIndexChanged
         ' The list order drives this formula. Index 0 ("90") gives 100 - 1*10 = 90, index 5
         ' ("40*") gives 40, and index 9 ("None") gives 0. MAX_USERID_SIZE supplies the step of 10,
         ' so changing that constant or reordering the items shifts every threshold.
@@ -626,13 +626,18 @@ Public Class FingerprintManagementBioMini_Enroll
             ' it. A row count below 1 rolls the insert back.
             Dim tra As OleDb.OleDbTransaction = CyteTecon.DatabaseHelper.gDatabaseConnection.BeginTransaction()
             Dim cmd As New OleDb.OleDbCommand("INSERT INTO Data_Person_Fingerprint_BS2Fingerprint (userID, fingerIndex, flag, data, templateFormat) VALUES (?, ?, ?, ?, ?)", CyteTecon.DatabaseHelper.gDatabaseConnection, tra)
-            cmd.Parameters.AddWithValue("@userID", paEnrollNo)
-            ' Every template is stored under finger index 0, with flag and format both 0.
-            cmd.Parameters.AddWithValue("@fingerIndex", 0)
-            cmd.Parameters.AddWithValue("@flag", 0)
-            cmd.Parameters.AddWithValue("@data", I1)
-            cmd.Parameters.AddWithValue("@templateFormat", 0)
-            If cmd.ExecuteNonQuery() < 1 Then
+            ' Finger 1 under index 0 and, when scanned, finger 2 under index 1, with flag and format both 0.
+            Dim nRows As Integer = 0
+            For Each fingerData As Byte() In If(m_template_size2(0) > 0, {I1, I2}, {I1})
+                cmd.Parameters.Clear()
+                cmd.Parameters.AddWithValue("@userID", paEnrollNo)
+                cmd.Parameters.AddWithValue("@fingerIndex", nRows)
+                cmd.Parameters.AddWithValue("@flag", 0)
+                cmd.Parameters.AddWithValue("@data", fingerData)
+                cmd.Parameters.AddWithValue("@templateFormat", 0)
+                nRows += cmd.ExecuteNonQuery()
+            Next
+            If nRows < 1 Then
                 tra.Rollback()
             Else
                 tra.Commit()

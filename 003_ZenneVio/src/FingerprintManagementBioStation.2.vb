@@ -81,6 +81,8 @@ Partial Public Class FingerprintManagementBioStation
                     msg9103 = dtr("msg9103").ToString.Trim
                     msg9104 = dtr("msg9104").ToString.Trim
                     msg9105 = dtr("msg9105").ToString.Trim
+                    msg9111 = dtr("msg9111").ToString.Trim
+                    msg9112 = dtr("msg9112").ToString.Trim
                     msg9501 = dtr("msg9501").ToString.Trim
                     msg9502 = dtr("msg9502").ToString.Trim
                     msg9503 = dtr("msg9503").ToString.Trim

@@ -400,7 +400,7 @@ Partial Public Class FingerprintManagementBioStation
 
                     Call DisconnectDevice()
                     If ConnectDevice(mDeviceInfo.sIPAddress, mDeviceInfo.sPort, mDeviceInfo.sDeviceID, mDeviceInfo.sDeviceType) Then
-                        mResult = BioStationSDK.BS_DeleteAllUser(m_Handle) <> 0 ' Unregister BioStation Device Data
+                        mResult = BioStationSDK.BS_DeleteAllUser(m_Handle) = 0 ' Unregister BioStation Device Data
                         If Not mResult Then
                             MsgBox(msg1705 + vbCr + vbCr + mDeviceName, MsgBoxStyle.Exclamation, "VantagePoint")
                             mFinalResult = False

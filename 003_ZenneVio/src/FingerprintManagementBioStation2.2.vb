@@ -84,6 +84,8 @@ Partial Public Class FingerprintManagementBioStation2
                     msg9103 = drItem("msg9103").ToString().Trim()
                     msg9104 = drItem("msg9104").ToString().Trim()
                     msg9105 = drItem("msg9105").ToString().Trim()
+                    msg9111 = drItem("msg9111").ToString().Trim()
+                    msg9112 = drItem("msg9112").ToString().Trim()
                     msg9501 = drItem("msg9501").ToString().Trim()
                     msg9502 = drItem("msg9502").ToString().Trim()
                     msg9503 = drItem("msg9503").ToString().Trim()

@@ -8,10 +8,9 @@ Partial Public Class FingerprintManagementTSG
 
     Public EnrollData As EnrollDataType
     ''' <summary>
-    ''' Must hold at least 716 elements (6 header, 2 card and 2 × 354 template Integers), since both
-    ''' transfers index up to element 715.
+    ''' 716 elements (6 header, 2 card and 2 × 354 template Integers): both transfers index up to element 715.
     ''' </summary>
-    Private EnrollDataArray() As Integer
+    Private EnrollDataArray(715) As Integer
 
     Private msg1612 As String
     Private msg1701 As String

@@ -207,7 +207,7 @@ Partial Public Class FingerprintManagementTSG
     ''' The order matters here. Language strings load first, so every itm and msg field is set
     ''' before device loading and enroll-number lookup run.
     ''' </summary>
-    Private Sub FingerprintEnrollUser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FingerprintEnrollUser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = "Fingerprint Management :: VantagePoint"
         LoadLanguageXml(Common.gLanguage)

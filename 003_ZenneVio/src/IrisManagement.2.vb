@@ -17,7 +17,7 @@ Partial Public Class IrisManagement
     ''' </summary>
     Public m_ConnectionList As Dictionary(Of String, DeviceDetails)
 
-    Dim m_UserRoles As String
+    Dim m_UserRoles As String = ""
     Dim m_UserRoleId As Integer
     Dim DeviceDetails As DeviceDetails
 
@@ -34,7 +34,7 @@ Partial Public Class IrisManagement
     Dim msg8011, msg8012 As String
     Dim itmAll As String
 
-    Private Sub IRISManagement_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IRISManagement_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Only "Register" and "Unregister" start an action; any other g_AutoMode value leaves the
         ' form idle.
         If g_AutoMode = "Register" Then
@@ -201,8 +201,7 @@ Partial Public Class IrisManagement
 
         Try
             Dim lUserRoleID As String = m_UserRoleId.ToString()
-            ' ToString on a Nothing m_UserRoles throws, and the exception is rethrown to the
-            ' caller, so roles must be set before connecting.
+            ' m_UserRoles stays empty while no roles are set.
             Dim lUserRoles As String = m_UserRoles.ToString()
 
             FilterUserRoles(lUserRoleID, lUserOptions, lLogOptions)
@@ -395,7 +394,7 @@ Partial Public Class IrisManagement
                         If File.Exists(strImagePath) = True Then
                             File.Delete(strImagePath)
                         End If
-                        LeftIrisImage.Image.Save(strImagePath)
+                        SaveIrisImage(LeftIrisImage.Image, strImagePath)
                     End If
                 End If
                 If RIrisImage IsNot Nothing Then
@@ -406,7 +405,7 @@ Partial Public Class IrisManagement
                         If File.Exists(strImagePath) = True Then
                             File.Delete(strImagePath)
                         End If
-                        RightIrisImage.Image.Save(strImagePath)
+                        SaveIrisImage(RightIrisImage.Image, strImagePath)
                     End If
                 End If
                 teLeftIrisCode.Text = ""
@@ -482,7 +481,7 @@ Partial Public Class IrisManagement
                         If File.Exists(strImagePath) = True Then
                             File.Delete(strImagePath)
                         End If
-                        LeftIrisImage.Image.Save(strImagePath)
+                        SaveIrisImage(LeftIrisImage.Image, strImagePath)
                     End If
                 End If
 
@@ -512,7 +511,7 @@ Partial Public Class IrisManagement
                         If File.Exists(strImagePath) = True Then
                             File.Delete(strImagePath)
                         End If
-                        RightIrisImage.Image.Save(strImagePath)
+                        SaveIrisImage(RightIrisImage.Image, strImagePath)
                     End If
                 End If
                 teLeftIrisCode.Text = ""

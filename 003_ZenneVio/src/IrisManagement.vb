@@ -232,14 +232,14 @@ Partial Public Class IrisManagement
 
 #End Region
 
-    Private Sub IRISManagement_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub IRISManagement_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         ' Once the form is closed, o_DeviceControl is Nothing. Any later use of it must check for
         ' Nothing or set it again.
         o_DeviceControl = Nothing
     End Sub
 
-    Private Sub frmIRISManagement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmIRISManagement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Title Form
         Me.Text = "Iris Management :: VantagePoint"
 

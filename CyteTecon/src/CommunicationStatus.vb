@@ -11,11 +11,15 @@ Public Class CommunicationStatus
 
     Private mFirstPacketIDX As Integer = -1
 
+    ' The queue followed and the columns shown (the UC fingerprint terminals have a queue of their own).
+    Protected PacketTable As String = "Comm_Send_Packet"
+    Protected PacketColumns As String = "SystemWorkID, DeviceID, DestIPAddress, PacketCommand, PacketData1, PacketStatus, PacketResult"
+
     Private Sub CommunicationStatus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Text = gCommunicationTypeName
         lbTitle.Text = gCommunicationTypeName
 
-        Dim cmd As New OleDbCommand("SELECT MIN(PacketIDX) FROM Comm_Send_Packet WHERE SenderIPAddress = ? AND PacketStatus = N'SW'", gDatabaseConnection)
+        Dim cmd As New OleDbCommand("SELECT MIN(PacketIDX) FROM " & PacketTable & " WHERE SenderIPAddress = ? AND PacketStatus = N'SW'", gDatabaseConnection)
         cmd.Parameters.AddWithValue("@SenderIPAddress", gSenderIPAddress)
         Try
             Dim obj As Object = cmd.ExecuteScalar()
@@ -41,8 +45,8 @@ Public Class CommunicationStatus
         Dim dt As New DataTable
         If mFirstPacketIDX >= 0 Then
             Try
-                Dim da As New OleDbDataAdapter("SELECT SystemWorkID, DeviceID, DestIPAddress, PacketCommand, PacketData1, PacketStatus, PacketResult" & _
-                                               " FROM Comm_Send_Packet WHERE SenderIPAddress = ? AND PacketIDX >= ? ORDER BY PacketIDX", gDatabaseConnection)
+                Dim da As New OleDbDataAdapter("SELECT " & PacketColumns & _
+                                               " FROM " & PacketTable & " WHERE SenderIPAddress = ? AND PacketIDX >= ? ORDER BY PacketIDX", gDatabaseConnection)
                 da.SelectCommand.Parameters.AddWithValue("@SenderIPAddress", gSenderIPAddress)
                 da.SelectCommand.Parameters.AddWithValue("@PacketIDX", mFirstPacketIDX)
                 da.Fill(dt)

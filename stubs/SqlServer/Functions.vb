@@ -142,6 +142,10 @@ Namespace SqlServer
                 Dim s As String
                 If style >= 0 AndAlso Not (TypeOf value Is Long) AndAlso ParseDate(value, d) Then
                     s = d.ToString(StyleFormat(style), CultureInfo.InvariantCulture)
+                ElseIf TypeOf value Is Byte() Then
+                    ' binary as characters, a byte each, as SQL Server converts it; the zero padding of a fixed-size
+                    ' value goes, as SQL Server's comparisons pass it over
+                    s = Text.Encoding.GetEncoding(28591).GetString(CType(value, Byte())).TrimEnd(ChrW(0))
                 Else
                     s = Convert.ToString(value, CultureInfo.InvariantCulture)
                 End If

@@ -1,5 +1,10 @@
-' Stands in for the BioStation 2 terminal SDK wrapper: the BS2_* calls, their callbacks, enums and structures,
-' with no terminal behind them (every call to a terminal answers BS_SDK_ERROR_CANNOT_CONNECT_SOCKET).
+' Stands in for the BioStation 2 terminal SDK wrapper: the BS2_* calls, their callbacks, enums and structures, on the
+' terminal at the address BS2_ConnectDeviceViaIP is given (Biometrics.Reader; the device ID it answers names the
+' connection). A user goes in as its blob (ID, name, PIN, CSN cards, fingerprints); a card or finger scan takes what
+' is presented to the terminal (a card: its 32 data bytes; a finger: one template, BS2Fingerprint.data holds two).
+' The error codes are the SDK's as the callers name them; a missing device is BS_SDK_ERROR_CANNOT_CONNECT_SOCKET.
+Imports Biometrics
+
 Namespace ZenneVio
     Public Class BioStation2SDK
         Public Delegate Sub OnDeviceFound(ByVal deviceID As UInteger)
@@ -8,7 +13,12 @@ Namespace ZenneVio
         Public Delegate Sub OnDeviceDisconnected(ByVal deviceID As UInteger)
         Public Delegate Sub OnReadyToScan(ByVal deviceID As UInteger, ByVal sequence As UInteger)
 
+        Private Const Success As Integer = BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_SUCCESS
         Private Const NotConnected As Integer = BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_ERROR_CANNOT_CONNECT_SOCKET
+        Private Const TemplateSize As Integer = 384
+
+        ' The terminals by the device ID each answers (numbered in the order first reached).
+        Private Shared ReadOnly devices As New List(Of Reader)
 
         Public Shared Function BS2_Version() As IntPtr
             Return IntPtr.Zero
@@ -19,7 +29,7 @@ Namespace ZenneVio
         End Function
 
         Public Shared Function BS2_Initialize(ByVal context As IntPtr) As Integer
-            Return BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_SUCCESS
+            Return Success
         End Function
 
         Public Shared Sub BS2_ReleaseContext(ByVal context As IntPtr)
@@ -27,39 +37,74 @@ Namespace ZenneVio
         End Sub
 
         Public Shared Function BS2_SetDeviceEventListener(ByVal context As IntPtr, ByVal cbOnDeviceFound As OnDeviceFound, ByVal cbOnDeviceAccepted As OnDeviceAccepted, ByVal cbOnDeviceConnected As OnDeviceConnected, ByVal cbOnDeviceDisconnected As OnDeviceDisconnected) As Integer
-            Return BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_SUCCESS
+            Return Success
         End Function
 
         Public Shared Function BS2_ConnectDeviceViaIP(ByVal context As IntPtr, ByVal deviceAddress As String, ByVal devicePort As UShort, ByRef deviceID As UInteger) As Integer
-            Return NotConnected
+            Dim terminal As Reader = Reader.At(deviceAddress, devicePort)
+            If Not terminal.Connect() Then Return NotConnected
+            SyncLock devices
+                If Not devices.Contains(terminal) Then devices.Add(terminal)
+                deviceID = CUInt(devices.IndexOf(terminal) + 1)
+            End SyncLock
+            Return Success
         End Function
 
         Public Shared Function BS2_DisconnectDevice(ByVal context As IntPtr, ByVal deviceID As UInteger) As Integer
-            Return NotConnected
+            Dim terminal As Reader = Device(deviceID)
+            If terminal Is Nothing Then Return NotConnected
+            terminal.Disconnect()
+            Return Success
         End Function
 
+        ' A terminal with names, PINs, CSN cards and fingerprints (no photos, no faces).
         Public Shared Function BS2_GetDeviceInfo(ByVal context As IntPtr, ByVal deviceID As UInteger, ByRef deviceInfo As BS2SimpleDeviceInfo) As Integer
-            Return NotConnected
+            Dim terminal As Reader = Device(deviceID)
+            If terminal Is Nothing Then Return NotConnected
+            deviceInfo.id = deviceID
+            deviceInfo.port = CUShort(terminal.Port)
+            deviceInfo.userNameSupported = 1
+            deviceInfo.pinSupported = 1
+            deviceInfo.cardSupported = 1
+            deviceInfo.fingerSupported = 1
+            Return Success
         End Function
 
         Public Shared Function BS2_SetDeviceTime(ByVal context As IntPtr, ByVal deviceID As UInteger, ByVal gmtTime As UInteger) As Integer
-            Return NotConnected
+            Return If(Device(deviceID) Is Nothing, NotConnected, Success)
         End Function
 
         Public Shared Function BS2_GetFingerprintConfig(ByVal context As IntPtr, ByVal deviceID As UInteger, ByRef config As BS2FingerprintConfig) As Integer
-            Return NotConnected
+            If Device(deviceID) Is Nothing Then Return NotConnected
+            config.templateFormat = BioStation2SDK_Enum.BS2FingerprintTemplateFormatEnum.FORMAT_SUPREMA
+            Return Success
         End Function
 
+        ' A CSN card (type 1, 32 data bytes) in the card's union.
         Public Shared Function BS2_ScanCard(ByVal context As IntPtr, ByVal deviceID As UInteger, ByRef card As BS2Card, ByVal cbReadyToScan As OnReadyToScan) As Integer
-            Return NotConnected
+            Dim data As Byte() = Nothing
+            Dim ret As Integer = Scan(deviceID, cbReadyToScan, data)
+            If ret <> Success Then Return ret
+            card.isSmartCard = 0
+            If card.cardUnion Is Nothing Then card.cardUnion = New Byte(1655) {}
+            card.cardUnion(0) = 1
+            card.cardUnion(1) = 32
+            Array.Copy(data, 0, card.cardUnion, 2, Math.Min(data.Length, 32))
+            Return Success
         End Function
 
         Public Shared Function BS2_ScanFingerprintEx(ByVal context As IntPtr, ByVal deviceID As UInteger, ByRef finger As BS2Fingerprint, ByVal templateIndex As UInteger, ByVal quality As UInteger, ByVal templateFormat As BioStation2SDK_Enum.BS2FingerprintTemplateFormatEnum, ByRef outquality As UInteger, ByVal cbReadyToScan As OnReadyToScan) As Integer
-            Return NotConnected
+            Dim data As Byte() = Nothing
+            Dim ret As Integer = Scan(deviceID, cbReadyToScan, data)
+            If ret <> Success Then Return ret
+            If finger.data Is Nothing Then finger.data = New Byte(2 * TemplateSize - 1) {}
+            Array.Copy(data, 0, finger.data, CInt(templateIndex) * TemplateSize, Math.Min(data.Length, TemplateSize))
+            outquality = quality
+            Return Success
         End Function
 
         Public Shared Function BS2_VerifyFingerprint(ByVal context As IntPtr, ByVal deviceID As UInteger, ByRef finger As BS2Fingerprint) As Integer
-            Return NotConnected
+            Return If(Device(deviceID) Is Nothing, NotConnected, Success)
         End Function
 
         ' The PIN's 32-byte hash, made here as the SDK makes it without a terminal.
@@ -68,19 +113,65 @@ Namespace ZenneVio
                 Dim hash As Byte() = sha.ComputeHash(System.Text.Encoding.UTF8.GetBytes(If(plainText, "")))
                 Marshal.Copy(hash, 0, cipherText, 32)
             End Using
-            Return BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_SUCCESS
+            Return Success
         End Function
 
+        ' The users of the blobs, each with its name, PIN (as its hash), cards (the number in the last four data
+        ' bytes) and fingerprints by index.
         Public Shared Function BS2_EnrolUser(ByVal context As IntPtr, ByVal deviceID As UInteger, ByVal userBlob As BS2UserBlob(), ByVal userCount As UInteger, ByVal overwrite As Byte) As Integer
-            Return NotConnected
+            Dim terminal As Reader = Device(deviceID)
+            If terminal Is Nothing Then Return NotConnected
+            For n As Integer = 0 To CInt(userCount) - 1
+                Dim blob As BS2UserBlob = userBlob(n)
+                Dim u As ReaderUser = terminal.User(Reader.FieldText(blob.user.userID, Text.Encoding.UTF8))
+                u.Name = Reader.FieldText(blob.name, Text.Encoding.UTF8)
+                u.Pin = BitConverter.ToString(blob.pin).Replace("-", "")
+                u.Card = ""
+                For i As Integer = 0 To blob.user.numCards - 1
+                    Dim card As BS2CSNCard = CType(Marshal.PtrToStructure(blob.cardObjs + i * Marshal.SizeOf(GetType(BS2CSNCard)), GetType(BS2CSNCard)), BS2CSNCard)
+                    u.Card = CStr((CUInt(card.data(28)) << 24) Or (CUInt(card.data(29)) << 16) Or (CUInt(card.data(30)) << 8) Or card.data(31))
+                Next
+                u.Templates.Clear()
+                For i As Integer = 0 To blob.user.numFingers - 1
+                    Dim finger As BS2Fingerprint = CType(Marshal.PtrToStructure(blob.fingerObjs + i * Marshal.SizeOf(GetType(BS2Fingerprint)), GetType(BS2Fingerprint)), BS2Fingerprint)
+                    u.Templates(finger.index) = finger.data
+                Next
+            Next
+            Return Success
         End Function
 
         Public Shared Function BS2_RemoveUser(ByVal context As IntPtr, ByVal deviceID As UInteger, ByVal uids As IntPtr, ByVal uidCount As UInteger) As Integer
-            Return NotConnected
+            Dim terminal As Reader = Device(deviceID)
+            If terminal Is Nothing Then Return NotConnected
+            For i As Integer = 0 To CInt(uidCount) - 1
+                Dim id(31) As Byte
+                Marshal.Copy(uids + i * 32, id, 0, 32)
+                terminal.Users.Remove(Reader.FieldText(id, Text.Encoding.UTF8))
+            Next
+            Return Success
         End Function
 
         Public Shared Function BS2_RemoveAllUser(ByVal context As IntPtr, ByVal deviceID As UInteger) As Integer
-            Return NotConnected
+            Dim terminal As Reader = Device(deviceID)
+            If terminal Is Nothing Then Return NotConnected
+            terminal.Users.Clear()
+            Return Success
+        End Function
+
+        Private Shared Function Device(ByVal deviceID As UInteger) As Reader
+            SyncLock devices
+                If deviceID < 1 OrElse deviceID > devices.Count Then Return Nothing
+                Dim terminal As Reader = devices(CInt(deviceID) - 1)
+                Return If(terminal.Connected, terminal, Nothing)
+            End SyncLock
+        End Function
+
+        Private Shared Function Scan(ByVal deviceID As UInteger, ByVal cbReadyToScan As OnReadyToScan, ByRef data As Byte()) As Integer
+            Dim terminal As Reader = Device(deviceID)
+            If terminal Is Nothing Then Return NotConnected
+            If cbReadyToScan IsNot Nothing Then cbReadyToScan(deviceID, 0)
+            data = terminal.Scan()
+            Return If(data Is Nothing, BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_ERROR_CAPTURE_TIMEOUT, Success)
         End Function
     End Class
 
@@ -88,6 +179,7 @@ Namespace ZenneVio
         Public Enum BS2ErrorCode
             BS_SDK_SUCCESS = 1
             BS_SDK_ERROR_CANNOT_CONNECT_SOCKET = -201
+            BS_SDK_ERROR_CAPTURE_TIMEOUT = -601
             BS_SDK_ERROR_CAPTURE_LOW_QUALITY = -703
             BS_SDK_ERROR_EXTRACTION_LOW_QUALITY = -704
             BS_SDK_ERROR_NOT_SAME_FINGERPRINT = -705
