@@ -85,7 +85,7 @@ Friend Module QuickSetup
     Private Function XQueryTree(ByVal display As IntPtr, ByVal w As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef count As Integer) As Integer
     End Function
     <DllImport("libX11")>
-    Private Function XFetchName(ByVal display As IntPtr, ByVal w As IntPtr, ByRef name As IntPtr) As Integer
+    Private Function XGetWindowAttributes(ByVal display As IntPtr, ByVal w As IntPtr, ByVal attributes As Byte()) As Integer
     End Function
     <DllImport("libX11")>
     Private Function XFree(ByVal data As IntPtr) As Integer
@@ -94,22 +94,21 @@ Friend Module QuickSetup
     Private Function XCloseDisplay(ByVal display As IntPtr) As Integer
     End Function
 
-    ''' <summary>True when a window of the display (of any program) has this title.</summary>
-    Friend Function WindowShown(ByVal title As String) As Boolean
+    ''' <summary>The windows of the display (of any program) that are shown now.</summary>
+    Friend Function WindowsShown() As List(Of IntPtr)
+        Dim shown As New List(Of IntPtr)
         Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
         Try
             Dim root, parent, children As IntPtr, count As Integer
-            If XQueryTree(display, XDefaultRootWindow(display), root, parent, children, count) = 0 Then Return False
-            Dim found As Boolean = False
+            If XQueryTree(display, XDefaultRootWindow(display), root, parent, children, count) = 0 Then Return shown
+            Dim attributes(255) As Byte
             For i As Integer = 0 To count - 1
-                Dim name As IntPtr
-                If XFetchName(display, Marshal.ReadIntPtr(children, i * IntPtr.Size), name) <> 0 AndAlso name <> IntPtr.Zero Then
-                    found = found OrElse Marshal.PtrToStringAnsi(name) = title
-                    XFree(name)
-                End If
+                Dim w As IntPtr = Marshal.ReadIntPtr(children, i * IntPtr.Size)
+                ' XWindowAttributes.map_state (x86_64 layout): 2 is IsViewable.
+                If XGetWindowAttributes(display, w, attributes) <> 0 AndAlso BitConverter.ToInt32(attributes, 92) = 2 Then shown.Add(w)
             Next
             XFree(children)
-            Return found
+            Return shown
         Finally
             XCloseDisplay(display)
         End Try

@@ -73,9 +73,12 @@ Public Class QuickSetupTests
         QuickSetup.NewDatabase("INSERT INTO Security_User_Master (UserID, UserName, UserPassword, UserAdmin, UserType) VALUES (N'op', N'Operator', N'pw', N'0', N'1')",
                                "INSERT INTO Security_User_Detail (UserID, UserApplication, UserApplicationName) VALUES (N'op', N'6', N'6')")
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "EvteTro.Tests")
+        Dim before As List(Of IntPtr) = WindowsShown()
         Using program As Process = QuickSetup.StartProgram(folder, "op pw")
             Try
-                Assert.True(WaitFor(Function() WindowShown("VantagePoint") OrElse program.HasExited, 30))
+                ' Its message box: a window of its own that stays (the Login it makes and hides at once doesn't).
+                Dim shown As Func(Of Boolean) = Function() WindowsShown().Except(before).Any()
+                Assert.True(WaitFor(Function() program.HasExited OrElse (shown() AndAlso Not WaitFor(Function() Not shown(), 1)), 30))
                 Assert.False(program.HasExited)
                 DatabaseHelper.ConnectDatabase()
                 Assert.Equal("0", Scalar("SELECT COUNT(*) FROM App_Connect_Log"))
