@@ -132,6 +132,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub ClearColumnsFilter()
         End Sub
 
+        ' Sets the find panel's text; the stand-in's grid shows every row whatever the text.
+        Public Sub ApplyFindFilter(ByVal text As String)
+            FindFilterText = text
+        End Sub
+
         Public Function GetRowCellValue(ByVal rowHandle As Integer, ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As Object
             If rowHandle < 0 OrElse rowHandle >= DataRowCount OrElse column Is Nothing Then Return Nothing
             Dim field As System.ComponentModel.PropertyDescriptor = Source.GetItemProperties(Nothing).Find(column.FieldName, True)
