@@ -210,6 +210,7 @@ Namespace SqlServer
             DateColumns = DateItems(t)
             Dim view As String = ViewTriggers(t)
             Functions(t)
+            Comparisons(t)
             Top(t)
             Concatenation(t)
             If t.Count > 1 AndAlso t(0).Is_("CREATE", "ALTER") Then Definition(t)
@@ -413,6 +414,44 @@ Namespace SqlServer
                 sb.Append(t(j).Text)
             Next
             Return sb.ToString().ToLowerInvariant().Replace("'", "")
+        End Function
+
+        ''' <summary>
+        ''' A text column compared with a number is converted to the number's type, as SQL Server does ('' is 0);
+        ''' SQLite would compare them as text. The assignments of an UPDATE's SET stay.
+        ''' </summary>
+        Private Sub Comparisons(ByVal t As List(Of Token))
+            Dim depth As Integer = 0
+            Dim inSet As Boolean = False
+            Dim i As Integer = 0
+            While i < t.Count - 1
+                i += 1
+                If t(i).Is_("(") Then depth += 1
+                If t(i).Is_(")") Then depth -= 1
+                If depth = 0 AndAlso t(i).Is_("SET", "WHERE", "FROM") Then inSet = t(i).Is_("SET") AndAlso t(0).Is_("UPDATE")
+                If (inSet AndAlso depth = 0) OrElse t(i).Kind <> TokenKind.Symbol OrElse Not t(i).Is_("=", "<>", "!=", "<", ">", "<=", ">=") Then Continue While
+                Dim first, last, number As Integer
+                If IsNumber(t(i + 1)) Then
+                    number = i + 1
+                    last = i - 1
+                    first = If(last >= 2 AndAlso t(last - 1).Is_("."), last - 2, last)
+                ElseIf IsNumber(t(i - 1)) Then
+                    number = i - 1
+                    first = i + 1
+                    last = If(first + 2 < t.Count AndAlso t(first + 1).Is_("."), first + 2, first)
+                Else
+                    Continue While
+                End If
+                If (t(last).Kind <> TokenKind.Word AndAlso t(last).Kind <> TokenKind.Quoted) OrElse Not IsTextColumn(t(last).Text) Then Continue While
+                Dim typeName As String = If(t(number).Text.Contains("."), "'float'", "'int'")
+                t.Insert(last + 1, New Token(TokenKind.Symbol, ")"))
+                t.InsertRange(first, {New Token(TokenKind.Word, "T_CONVERT"), New Token(TokenKind.Symbol, "("), New Token(TokenKind.Text, typeName), New Token(TokenKind.Symbol, ",")})
+                If number > i Then i += 5
+            End While
+        End Sub
+
+        Private Shared Function IsNumber(ByVal k As Token) As Boolean
+            Return k.Kind = TokenKind.Number AndAlso Not k.Text.StartsWith("x'")
         End Function
 
         ''' <summary>SELECT [DISTINCT] TOP n ... becomes SELECT [DISTINCT] ... LIMIT n at the end of that query.</summary>
