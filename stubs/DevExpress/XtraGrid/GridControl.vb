@@ -58,6 +58,9 @@ Namespace DevExpress.XtraGrid
             End Get
             Set(ByVal value As Object)
                 _dataSource = value
+                ' Mono's DataGridView moves to the old position while it takes the new rows (out of range when they
+                ' are fewer): the first row, where new rows start anyway.
+                masterSource.Position = 0
                 masterSource.DataSource = value
                 ' A view without columns makes one for each field of the data (DevExpress's AutoPopulateColumns).
                 Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
