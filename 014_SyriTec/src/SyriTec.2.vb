@@ -137,8 +137,6 @@ Partial Public Class SyriTec
 
         SaveUserAccountData()
 
-        m_bUserAccountNew = False
-
         Cursor.Current = Cursors.Default
     End Sub
 

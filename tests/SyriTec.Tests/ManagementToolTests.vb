@@ -146,6 +146,12 @@ Public Class ManagementToolTests
         Assert.Equal({"This user ID is already in use."}, messages.ToArray())
         Assert.Equal({"admin|Administrator"}, Rows("SELECT UserID, UserName FROM Security_User_Master"))
         Assert.Equal("11", Scalar("SELECT COUNT(*) FROM Security_User_Detail WHERE UserID = 'admin'"))
+
+        ' The ID corrected, the save adds the new user and changes no other.
+        form.teUserID.Text = "op2"
+        Click(form.btUserSave)
+        Assert.Equal({"admin|Administrator|admin", "op2|Operator admin|pw2"}, Rows("SELECT UserID, UserName, UserPassword FROM Security_User_Master ORDER BY UserID"))
+        Assert.Equal("11", Scalar("SELECT COUNT(*) FROM Security_User_Detail WHERE UserID = 'admin'"))
     End Sub
 
     <Fact>
@@ -155,6 +161,10 @@ Public Class ManagementToolTests
         Click(form.btUserSave)
         messages.Clear()
 
+        ' the last user of the list, opened from it
+        form.gvUserList.FocusedRowHandle = 1
+        Click(form.grdUserList)
+        Assert.Equal("op3", form.teUserID.Text)
         Click(form.btUserDelete)
 
         Assert.Equal({"Do you want to delete this user account?", "The user account has been deleted."}, messages.ToArray())
