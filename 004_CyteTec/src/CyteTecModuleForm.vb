@@ -133,12 +133,10 @@ Public Class CyteTecModuleForm
         Next
         UpdateCommDeviceStatus("1", "1", "1")
 
-        ' A read left waiting for events took the first reply, and the last command's own read waits on
-        ' in its place: the next frame it gets is an event.
-        If blnReceiving Then
-            receiveDone.Reset()
-            byteResponse = New Byte() {}
-        End If
+        ' The read left waiting for events took the first reply, and an event among the commands may have been
+        ' taken for a reply: the read for events starts again (Receive starts none while one still waits).
+        blnReceiving = False
+        ReceiveEventData()
     End Sub
 
     ''' <summary>

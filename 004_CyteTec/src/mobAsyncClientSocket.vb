@@ -25,6 +25,10 @@ Module mobAsyncClientSocket
     Public gDevicePassword As String
 
     Public bReceiveOK As Boolean = False
+    ''' <summary>
+    ''' The socket a read is waiting on: one read at a time, since every read fills byteResponse and sets receiveDone.
+    ''' </summary>
+    Public readingSocket As Socket
 
     ''' <summary>
     ''' Per-read state handed to BeginReceive and passed back to ReceiveCallback.
@@ -108,7 +112,10 @@ Module mobAsyncClientSocket
     ''' a disconnect.
     ''' </summary>
     Public Sub Receive(ByVal client As Socket)
+        ' A read still waiting takes the next frame, as a second one would.
+        If readingSocket IsNot Nothing AndAlso readingSocket Is client Then Exit Sub
         Try
+            readingSocket = client
             ' Create the state object.
             Dim state As New StateObject()
             state.workSocket = client
@@ -120,6 +127,7 @@ Module mobAsyncClientSocket
             SaveCommLog(gSystemWorkID & "-" & gDeviceID & " " & gIP & ":" & gPort, ex.ToString)
             ' An empty array (length 0) tells the caller that no reply is available.
             ReDim byteResponse(-1)
+            readingSocket = Nothing
         End Try
     End Sub
     Public Sub ReceiveCallback(ByVal ar As IAsyncResult)
@@ -131,6 +139,8 @@ Module mobAsyncClientSocket
 
             ' Read data from the remote device.
             Dim bytesRead As Integer = client.EndReceive(ar)
+            ' This read is over before its data is seen: the next Receive starts another.
+            If readingSocket Is client Then readingSocket = Nothing
 
             If bytesRead > 0 Then
                 ReDim byteResponse(bytesRead - 1)
@@ -146,6 +156,7 @@ Module mobAsyncClientSocket
                     receiveDone.Set()
                 Else
                     ' Get the rest of the data.
+                    readingSocket = client
                     client.BeginReceive(state.buffer, 0, StateObject.BufferSize, 0, New AsyncCallback(AddressOf ReceiveCallback), state)
                 End If
 
@@ -157,6 +168,7 @@ Module mobAsyncClientSocket
         Catch ex As Exception
             SaveCommLog(gSystemWorkID & "-" & gDeviceID & " " & gIP & ":" & gPort, ex.ToString)
             ReDim byteResponse(-1)
+            If readingSocket Is CType(ar.AsyncState, StateObject).workSocket Then readingSocket = Nothing
         End Try
     End Sub
     Public Sub SendByte(ByVal client As Socket, ByVal data As Byte())

@@ -99,8 +99,56 @@ Public Class CommModuleTests
         ReceiveUntil("SELECT COUNT(*) FROM Fire_Alarm_Relation_Device_Log WHERE FireAlarmCode = 'F1'")
         F.Control("input 1 0 0 1")
         ReceiveUntil("SELECT COUNT(*) FROM Input_Relation_Output_Device_Log WHERE InputRelationCode = 'R1'")
-        Assert.Equal("2", CommModuleFixture.Value("SELECT COUNT(*) FROM Log_Device_Normal_View WHERE LogType = '1'"))
+        Assert.Equal("2", CommModuleFixture.Value("SELECT COUNT(*) FROM Log_Device_Normal_View WHERE LogType = '1' AND LogInputID IN ('1', '2')"))
         Assert.NotEqual("", CommModuleFixture.Value("SELECT Log4Status FROM Comm_Device_Status WHERE DeviceID = '1'"))
+    End Sub
+
+    <Fact>
+    Public Sub EventsAfterAnEventAmongQueuedCommandsAreStoredEachOnce()
+        For i As Integer = 1 To 6
+            Queue("HOL0", "2")
+        Next
+        F.Form.ReceiveEventData()
+        ' a card event while the commands go out: it may be taken as a command's reply
+        Dim during As Task = Task.Run(Sub()
+                                          Threading.Thread.Sleep(250)
+                                          F.Control("card 87654321 0 0")
+                                      End Sub)
+        F.Form.MakeSendData()
+        during.Wait()
+
+        F.Control("card 11223344 0 0")
+        ReceiveUntil("SELECT COUNT(*) FROM Log_Device_Normal WHERE LogRFID = '11223344'")
+        F.Control("input 5 0 0 1")
+        ReceiveUntil("SELECT COUNT(*) FROM Log_Device_Normal_View WHERE LogType = '1' AND LogInputID = '6'")
+        Assert.Equal("1", CommModuleFixture.Value("SELECT COUNT(*) FROM Log_Device_Normal WHERE LogRFID = '11223344'"))
+        Assert.Equal("1", CommModuleFixture.Value("SELECT COUNT(*) FROM Log_Device_Normal WHERE LogInputID = '6'"))
+        Assert.InRange(CInt(CommModuleFixture.Value("SELECT COUNT(*) FROM Log_Device_Normal WHERE LogRFID = '87654321'")), 0, 1)
+    End Sub
+
+    <Fact>
+    Public Sub FireAndRelationInputsOpenTheirOutputsThroughTheMainWindowsTimers()
+        CommModuleFixture.Seed("Fire_Alarm_Door_Group_Code", "FireAlarmCode=F7", "SystemWorkID=1", "DeviceID=1", "InputID=7", "InputStatusType=0")
+        CommModuleFixture.Seed("Fire_Alarm_Door_Group_List", "FireAlarmCode=F7", "SystemWorkID=1", "DeviceID=1", "OutputID=3")
+        CommModuleFixture.Seed("Input_Relation_Output_Group_Code", "InputRelationOutputGroupCode=R8", "SystemWorkID=1", "DeviceID=1", "InputID=8", "InputStatusType=0")
+        CommModuleFixture.Seed("Input_Relation_Output_Group_List", "InputRelationOutputGroupCode=R8", "SystemWorkID=1", "DeviceID=1", "OutputID=4", "OutputMode=2", "OutputONTime=5", "OutputOFFTime=5", "OutputOperationCount=3")
+        F.Control("input 6 0 0 1")
+        ReceiveUntil("SELECT COUNT(*) FROM Fire_Alarm_Relation_Device_Log WHERE FireAlarmCode = 'F7'")
+        F.Control("input 7 0 0 1")
+        ReceiveUntil("SELECT COUNT(*) FROM Input_Relation_Output_Device_Log WHERE InputRelationCode = 'R8'")
+
+        ' the main window's fire-unlock and input-relation timers queue the outputs, the module sends them
+        Dim intSent As Integer = F.Received("OPC0").Length
+        Dim window As New Global.DrameZa.DrameZa
+        For Each strTick As String In {"tmrFireUnlock_Tick", "tmrInputRelationOP_Tick"}
+            GetType(Global.DrameZa.DrameZa).GetMethod(strTick, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(window, {window, EventArgs.Empty})
+        Next
+        F.Form.MakeSendData()
+
+        ' fire door: output 3 (index 2) on hold (65535); relation: output 4, mode 2, 0.5 s on and off, 3 times
+        Assert.Equal({"OPC0 count=1 size=8 data=0201FFFF00000000", "OPC0 count=1 size=8 data=0302050005000300"}, F.Received("OPC0").Skip(intSent))
+        Assert.Equal("1", CommModuleFixture.Value("SELECT Confirmed FROM Fire_Alarm_Relation_Device_Log WHERE FireAlarmCode = 'F7'"))
+        Assert.Equal("1", CommModuleFixture.Value("SELECT Confirmed FROM Input_Relation_Output_Device_Log WHERE InputRelationCode = 'R8'"))
     End Sub
 
     Private Sub ReceiveUntil(ByVal strCountSql As String)
