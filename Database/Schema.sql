@@ -95,7 +95,16 @@ CREATE TABLE System_Device (
     DeviceVersion nvarchar(100) NULL,
     FirmwareVersion nvarchar(100) NULL,
     DeviceEventOverwrite nvarchar(100) NULL,
-    DeviceGlobalID nvarchar(100) NULL
+    DeviceGlobalID nvarchar(100) NULL,
+    DeviceEnable nvarchar(100) NULL,
+    DevicePassword nvarchar(100) NULL,
+    DeviceLocalID nvarchar(100) NULL,
+    DeviceDoorControlType nvarchar(100) NULL,
+    ExpansionBoardUse nvarchar(100) NULL,
+    DeviceMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -225,7 +234,14 @@ CREATE TABLE System_Device_Reader (
     ReaderName nvarchar(100) NULL,
     ReaderGlobalControllerID nvarchar(100) NULL,
     ReaderGlobalReaderID nvarchar(100) NULL,
-    ReaderNotification nvarchar(100) NULL
+    ReaderNotification nvarchar(100) NULL,
+    ReaderEnable nvarchar(100) NULL,
+    ReaderInOut nvarchar(100) NULL,
+    ReaderFuncType nvarchar(100) NULL,
+    ReaderMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -260,7 +276,10 @@ CREATE TABLE System_Device_Reader_Function (
     ReaderCount nvarchar(100) NULL,
     ReaderTryOutAlarmEnable nvarchar(100) NULL,
     ReaderTryOutAlarmCount nvarchar(100) NULL,
-    ReaderTryOutAlarmResetTime nvarchar(100) NULL
+    ReaderTryOutAlarmResetTime nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -276,7 +295,11 @@ CREATE TABLE System_Device_Door (
     DoorExit nvarchar(100) NULL,
     DoorContact nvarchar(100) NULL,
     DoorRelay nvarchar(100) NULL,
-    DoorEnable nvarchar(100) NULL
+    DoorEnable nvarchar(100) NULL,
+    DoorMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -301,7 +324,11 @@ CREATE TABLE System_Device_Output (
     OutputLocationArea nvarchar(100) NULL,
     OutputLocationFloor nvarchar(100) NULL,
     OutputType nvarchar(100) NULL,
-    OutputEnable nvarchar(100) NULL
+    OutputEnable nvarchar(100) NULL,
+    OutputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -330,6 +357,7 @@ CREATE TABLE System_Device_Output_Group_Set_Up_List (
 GO
 
 CREATE TABLE System_Device_Event_Local_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     EventType nvarchar(100) NULL,
     EventID nvarchar(100) NULL,
@@ -343,6 +371,7 @@ CREATE TABLE System_Device_Event_Local_Output_Time (
 GO
 
 CREATE TABLE System_Device_Event_Global_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     EventType nvarchar(100) NULL,
     EventID nvarchar(100) NULL,
@@ -374,7 +403,12 @@ CREATE TABLE System_Device_Input (
     InputDoorForcedOpenAlarmDelayTime nvarchar(100) NULL,
     InputTimeschedule nvarchar(100) NULL,
     InputEnable nvarchar(100) NULL,
-    InputNotification nvarchar(100) NULL
+    InputNotification nvarchar(100) NULL,
+    InputDoorContactAlarmEnable nvarchar(100) NULL,
+    InputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -398,11 +432,17 @@ CREATE TABLE System_Device_Input_Exp (
     ExpBoardType nvarchar(100) NULL,
     ExpBoardIndex nvarchar(100) NULL,
     InputEnable nvarchar(100) NULL,
-    InputNotification nvarchar(100) NULL
+    InputNotification nvarchar(100) NULL,
+    InputDoorContactAlarmEnable nvarchar(100) NULL,
+    InputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
 CREATE TABLE System_Device_Event_Input_Local_Link_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     InputID nvarchar(100) NULL,
     InputStatusType nvarchar(100) NULL,
@@ -415,6 +455,7 @@ CREATE TABLE System_Device_Event_Input_Local_Link_Output_Time (
 GO
 
 CREATE TABLE System_Device_Event_Input_Global_Link_Output_Time (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     InputID nvarchar(100) NULL,
     InputStatusType nvarchar(100) NULL,
@@ -473,6 +514,7 @@ CREATE TABLE Data_AccessRight_Detail (
     SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     ReaderID nvarchar(100) NULL,
+    DoorID nvarchar(100) NULL,
     TimescheduleID nvarchar(100) NULL
 )
 GO
@@ -480,10 +522,31 @@ GO
 CREATE TABLE Data_Person (
     PersonID nvarchar(100) NULL,
     PersonLastName nvarchar(100) NULL,
+    PersonFirstName nvarchar(100) NULL,
+    CompanyID nvarchar(100) NULL,
     CompanyName nvarchar(100) NULL,
+    DepartmentID nvarchar(100) NULL,
     DepartmentName nvarchar(100) NULL,
+    TitleID nvarchar(100) NULL,
     TitleName nvarchar(100) NULL,
-    PersonPhoto image NULL
+    PersonPhoto image NULL,
+    PersonEmail nvarchar(100) NULL,
+    PersonOfficeNo nvarchar(100) NULL,
+    PersonHomeNo nvarchar(100) NULL,
+    PersonMobileNo nvarchar(100) NULL,
+    PersonSocialNo nvarchar(100) NULL,
+    PersonCarNo nvarchar(100) NULL,
+    PersonNationality nvarchar(100) NULL,
+    PersonAddress nvarchar(400) NULL,
+    PersonETC nvarchar(200) NULL,
+    PersonMemo nvarchar(max) NULL,
+    PersonRegistrationDate nvarchar(100) NULL,
+    PersonExpirationDate nvarchar(8) NULL,
+    LastAccessDateTime nvarchar(100) NULL,
+    LastAccessLocation nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -491,6 +554,7 @@ CREATE TABLE Data_Person_Cardholder (
     PersonID nvarchar(100) NULL,
     IDIndex nvarchar(100) NULL,
     IDRF nvarchar(100) NULL,
+    IDRFUSE nvarchar(100) NULL,
     IDPassword nvarchar(100) NULL,
     IDType nvarchar(100) NULL,
     IDStop nvarchar(100) NULL,
@@ -521,7 +585,13 @@ CREATE TABLE Data_Person_Cardholder (
     IDAccessRightID7 nvarchar(100) NULL,
     IDAccessRightID8 nvarchar(100) NULL,
     IDAccessRightID9 nvarchar(100) NULL,
-    IDAccessRightID10 nvarchar(100) NULL
+    IDAccessRightID10 nvarchar(100) NULL,
+    IDModeEnable nvarchar(100) NULL,
+    IDMemo nvarchar(max) NULL,
+    IndiAccessRightUse nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -635,6 +705,41 @@ CREATE TABLE System_Device_Reader_Iris (
 )
 GO
 
+-- 010_ZalviRel (device information setup): a controller's expansion boards (AE16 inputs, RE16 relays), its
+-- global ID and reader types (deleted with the controller)
+
+CREATE TABLE System_Device_ExpBoard (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL,
+    ExpBoardAddress nvarchar(100) NULL,
+    ExpBoardBaudRate nvarchar(100) NULL,
+    ExpBoardName nvarchar(100) NULL,
+    ExpBoardLocationArea nvarchar(100) NULL,
+    ExpBoardLocationFloor nvarchar(100) NULL,
+    ExpBoardMemo nvarchar(max) NULL,
+    ExpBoardEnable nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Global_ID (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    DeviceGlobalID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Reader_Type (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL
+)
+GO
+
 -- 019 CalvaLix (event monitor): the expansion board outputs (its other columns stand in the tables above)
 
 CREATE TABLE System_Device_Output_Exp (
@@ -647,7 +752,13 @@ CREATE TABLE System_Device_Output_Exp (
     OutputLocationArea nvarchar(100) NULL,
     OutputLocationFloor nvarchar(100) NULL,
     OutputType nvarchar(100) NULL,
-    OutputEnable nvarchar(100) NULL
+    OutputEnable nvarchar(100) NULL,
+    OutputTimeschedule nvarchar(100) NULL,
+    OutputTimescheduleOption nvarchar(100) NULL,
+    OutputMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -726,13 +837,363 @@ INSERT INTO App_EventOption (EvtType, EvtStatus, EvtMonitoring, EvtSave, EvtNoti
 GO
 
 CREATE TABLE Data_Company (
-    CompanyID nvarchar(100) NOT NULL,
-    CompanyName nvarchar(100) NULL
+    CompanyID int IDENTITY(1,1) NOT NULL,
+    CompanyName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
 CREATE TABLE Data_AccessRight_Master (
     AccessRightID nvarchar(100) NOT NULL,
     AccessRightName nvarchar(100) NULL
+)
+GO
+
+-- 013_GalraLia (UC fingerprint comm server): the commands queued for the UC fingerprint terminals, the senders'
+-- start/stop control, and the persons' UC fingerprint data
+CREATE TABLE Comm_Send_Packet_Fingerprint_UC (
+    PacketIDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SenderIPAddress nvarchar(100) NULL,
+    TerminalID nvarchar(100) NULL,
+    PacketCommand nvarchar(100) NULL,
+    PacketData1 nvarchar(max) NULL,
+    PacketData2 nvarchar(max) NULL,
+    PacketData3 nvarchar(max) NULL,
+    PacketData4 nvarchar(max) NULL,
+    PacketData5 nvarchar(max) NULL,
+    PacketStatus nvarchar(100) NULL,
+    PacketResult nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Comm_Control_Fingerprint_UC (
+    SenderIPAddress nvarchar(100) NULL,
+    CommCommand nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Fingerprint_UC (
+    PersonID nvarchar(100) NULL,
+    IDRF nvarchar(100) NULL,
+    EnrollNo nvarchar(100) NULL,
+    Password nvarchar(100) NULL,
+    FingerprintUse bit NULL,
+    FingerprintTemplate nvarchar(max) NULL
+)
+GO
+
+-- 009_RenviTo (reports): the areas, floors and departments its filters list, and the card-holder management log it shows
+
+CREATE TABLE Data_Area (
+    AreaName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_AreaFloor (
+    Floor nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Department (
+    DepartmentID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    DepartmentName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE App_Cardholder_Mngt_Log (
+    Cardholder_Mngt_UserID nvarchar(50) NULL,
+    Cardholder_Mngt_UserName nvarchar(100) NULL,
+    Cardholder_Mngt_IPAddress nvarchar(50) NULL,
+    Cardholder_Mngt_DateTime nvarchar(20) NULL,
+    Cardholder_Mngt_Type nvarchar(50) NULL,
+    Cardholder_Mngt_Type_Name nvarchar(100) NULL,
+    Cardholder_Mngt_CardholderID nvarchar(100) NULL,
+    Cardholder_Mngt_Contents nvarchar(4000) NULL,
+    Cardholder_Mngt_Remark nvarchar(4000) NULL,
+    Cardholder_Mngt_UpdateDateTime nvarchar(8) NULL
+)
+GO
+
+-- 011_BrabeLix (time and attendance): time rules, holiday groups, weekly schedules and their persons, work
+-- exceptions and their codes, and the work data generated from the scans
+CREATE TABLE Time_TimeRule (
+    TimeRuleID int NOT NULL,
+    TimeRuleName nvarchar(50) NULL,
+    TimeRuleType nvarchar(10) NULL,
+    TimeRuleInStartTime nvarchar(20) NULL,
+    TimeRuleInEndTime nvarchar(20) NULL,
+    TimeRuleOutStartTime nvarchar(20) NULL,
+    TimeRuleOutEndTime nvarchar(20) NULL,
+    TimeRuleBasicWorkTime nvarchar(20) NULL,
+    TimeRuleMinWorkTime nvarchar(20) NULL,
+    TimeRuleOneDayTime nvarchar(20) NULL,
+    TimeRuleOverStartTime nvarchar(20) NULL,
+    TimeRuleOverEndTime nvarchar(20) NULL,
+    TimeRuleOverMinTime nvarchar(20) NULL,
+    TimeRuleInOutException nvarchar(10) NULL,
+    TimeRuleWorkExceptionStartTime1 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime1 nvarchar(20) NULL,
+    TimeRuleWorkExceptionStartTime2 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime2 nvarchar(20) NULL,
+    TimeRuleWorkExceptionStartTime3 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime3 nvarchar(20) NULL,
+    TimeRuleWorkExceptionStartTime4 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime4 nvarchar(20) NULL,
+    TimeRuleWorkExceptionStartTime5 nvarchar(20) NULL,
+    TimeRuleWorkExceptionEndTime5 nvarchar(20) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_WorkOffDay (
+    TimeWorkOffID int NOT NULL,
+    TimeWorkOffName nvarchar(50) NULL,
+    TimeWorkOffDate nvarchar(20) NULL,
+    TimeWorkOffDateName nvarchar(50) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_WorkSch (
+    TimeWorkSchID int NOT NULL,
+    TimeWorkSchName nvarchar(50) NULL,
+    TimeRuleIDofMon int NULL,
+    TimeRuleIDofTue int NULL,
+    TimeRuleIDofWed int NULL,
+    TimeRuleIDofThr int NULL,
+    TimeRuleIDofFri int NULL,
+    TimeRuleIDofSat int NULL,
+    TimeRuleIDofSun int NULL,
+    TimeRuleIDofHol int NULL,
+    TimeWorkOffID int NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_PersonWorkSch (
+    TimeWorkSchID int NOT NULL,
+    PersonID nvarchar(100) NULL,
+    PersonLastName nvarchar(100) NULL,
+    CompanyName nvarchar(100) NULL,
+    DepartmentName nvarchar(100) NULL,
+    TitleName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_ExceptionWork (
+    ExceptionID int NOT NULL,
+    ExceptionName nvarchar(50) NULL,
+    PersonID nvarchar(100) NULL,
+    PersonLastName nvarchar(100) NULL,
+    CompanyName nvarchar(100) NULL,
+    DepartmentName nvarchar(100) NULL,
+    TitleName nvarchar(100) NULL,
+    ExceptionStartDate nvarchar(20) NULL,
+    ExceptionWorkID int NULL,
+    ExceptionCodeName nvarchar(50) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_ExceptionCode (
+    ExceptionWorkID int NOT NULL,
+    ExceptionCodeName nvarchar(50) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE Time_WorkDayResult (
+    WorkingDate nvarchar(20) NULL,
+    WorkingDateString nvarchar(8) NULL,
+    PersonID nvarchar(100) NULL,
+    WorkPersonName nvarchar(100) NULL,
+    WorkCompanyName nvarchar(100) NULL,
+    WorkDepartmentName nvarchar(100) NULL,
+    WorkTitleName nvarchar(100) NULL,
+    WorkInDateTime nvarchar(30) NULL,
+    WorkOutDateTime nvarchar(30) NULL,
+    WorkEarlyTime nvarchar(10) NULL,
+    WorkLateTime nvarchar(10) NULL,
+    WorkEarlyLeaveTime nvarchar(10) NULL,
+    WorkLateLeaveTime nvarchar(10) NULL,
+    WorkOverTime nvarchar(10) NULL,
+    WorkExceptionTime nvarchar(10) NULL,
+    WorkTotalTime nvarchar(10) NULL,
+    WorkResult nvarchar(50) NULL,
+    WorkResultLate nvarchar(1) NULL,
+    WorkResultEarlyIn nvarchar(1) NULL,
+    WorkResultEarlyOut nvarchar(1) NULL,
+    WorkResultNormalOut nvarchar(1) NULL,
+    WorkResultLateOut nvarchar(1) NULL,
+    WorkResultDayWorkOK nvarchar(1) NULL,
+    WorkResultNightWorkOK nvarchar(1) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(50) NULL,
+    LastUpdateIP nvarchar(50) NULL
+)
+GO
+
+-- 003_ZenneVio (card holders): titles (numbered by the database), each card's individual rights, the attendance rows
+-- of a holder, the card rows staged for the controllers, holiday lists, output groups and the default time schedule
+CREATE TABLE Data_Title (
+    TitleID int IDENTITY(1,1) NOT NULL,
+    TitleName nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Cardholder_Indi_AccessRight (
+    PersonID nvarchar(100) NULL,
+    IDIndex nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    DoorID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    TimescheduleID nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Data_Person_Cardholder_Attendance (
+    PersonID nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE Comm_Send_Packet_Cardholder (
+    PacketIDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SenderIPAddress nvarchar(100) NULL,
+    DestIPAddress nvarchar(100) NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    PacketCommand nvarchar(100) NULL,
+    PacketData1 nvarchar(max) NULL,
+    PacketData2 nvarchar(max) NULL,
+    PacketData3 nvarchar(max) NULL,
+    PacketData4 nvarchar(max) NULL,
+    PacketData5 nvarchar(max) NULL,
+    PacketStatus nvarchar(100) NULL,
+    PacketResult nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Holiday_Master (
+    HolidayID nvarchar(100) NULL,
+    HolidayName nvarchar(100) NULL,
+    HolidayMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Output_Group_Code (
+    OutputGroupCode nvarchar(100) NULL,
+    OutputGroupName nvarchar(100) NULL
+)
+GO
+
+-- The rows a new time schedule starts from: days 1-7 and holiday lists 8-10, every interval empty (9999).
+CREATE TABLE System_Timeschedule_Default (
+    IDX nvarchar(100) NULL,
+    TimescheduleWeekID nvarchar(100) NULL,
+    TimescheduleTime1S nvarchar(100) NULL,
+    TimescheduleTime1E nvarchar(100) NULL,
+    TimescheduleTime2S nvarchar(100) NULL,
+    TimescheduleTime2E nvarchar(100) NULL,
+    TimescheduleTime3S nvarchar(100) NULL,
+    TimescheduleTime3E nvarchar(100) NULL,
+    TimescheduleTime4S nvarchar(100) NULL,
+    TimescheduleTime4E nvarchar(100) NULL,
+    TimescheduleTime5S nvarchar(100) NULL,
+    TimescheduleTime5E nvarchar(100) NULL,
+    TimescheduleTime6S nvarchar(100) NULL,
+    TimescheduleTime6E nvarchar(100) NULL,
+    TimescheduleTime7S nvarchar(100) NULL,
+    TimescheduleTime7E nvarchar(100) NULL,
+    TimescheduleTime8S nvarchar(100) NULL,
+    TimescheduleTime8E nvarchar(100) NULL,
+    TimescheduleTime9S nvarchar(100) NULL,
+    TimescheduleTime9E nvarchar(100) NULL,
+    TimescheduleTime10S nvarchar(100) NULL,
+    TimescheduleTime10E nvarchar(100) NULL
+)
+GO
+
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'1', N'1', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'2', N'2', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'3', N'3', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'4', N'4', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'5', N'5', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'6', N'6', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'7', N'7', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'8', N'8', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'9', N'9', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+INSERT INTO System_Timeschedule_Default (IDX, TimescheduleWeekID, TimescheduleTime1S, TimescheduleTime1E, TimescheduleTime2S, TimescheduleTime2E, TimescheduleTime3S, TimescheduleTime3E, TimescheduleTime4S, TimescheduleTime4E, TimescheduleTime5S, TimescheduleTime5E, TimescheduleTime6S, TimescheduleTime6E, TimescheduleTime7S, TimescheduleTime7E, TimescheduleTime8S, TimescheduleTime8E, TimescheduleTime9S, TimescheduleTime9E, TimescheduleTime10S, TimescheduleTime10E) VALUES (N'10', N'10', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999', N'9999')
+GO
+-- 016_ZalmeVio (graphic map): the saved maps (a floor plan with its size, icon size, size mode and enable flag;
+-- one detail row per placed icon); its areas and floors are the reports' Data_Area and Data_AreaFloor
+
+CREATE TABLE System_Map_Master (
+    IDX int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MapLocationArea nvarchar(100) NULL,
+    MapLocationFloor nvarchar(100) NULL,
+    MapImageWidth int NULL,
+    MapImageHeight int NULL,
+    MapIconSize int NULL,
+    MapSizeMode nvarchar(100) NULL,
+    MapEnable nvarchar(100) NULL,
+    MapImage image NULL
+)
+GO
+
+CREATE TABLE System_Map_Detail (
+    IDX int NULL,
+    MapLocationArea nvarchar(100) NULL,
+    MapLocationFloor nvarchar(100) NULL,
+    MapItemType nvarchar(100) NULL,
+    MapItemPositionX int NULL,
+    MapItemPositionY int NULL,
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ItemID nvarchar(100) NULL,
+    ExpBoardType nvarchar(100) NULL,
+    ExpBoardIndex nvarchar(100) NULL
+)
+GO
+
+-- 018_TelsaVan (meal management): each meal reader's meal types (0-5), with the unit price and the time window
+-- (HHmmss) in which its card events count as meals; its reader is marked with System_Device_Reader.ReaderFuncType 'M'
+
+CREATE TABLE Meal_Management_Info (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    MealType nvarchar(100) NULL,
+    MealTypeName nvarchar(100) NULL,
+    UnitPrice money NULL,
+    StartTime nvarchar(100) NULL,
+    EndTime nvarchar(100) NULL
 )
 GO

@@ -13,6 +13,8 @@ Namespace DevExpress.XtraGrid
         Private _mainView As Views.Base.BaseView
         Private detailView As Views.Base.BaseView
         Private _dataSource As Object
+        ' Set while the grid's rows or their selection are remade from the main view, whose selection stays as it is.
+        Private showingSelection As Boolean
 
         Public Sub New()
             For Each grid As DataGridView In {masterGrid, detailGrid}
@@ -26,13 +28,26 @@ Namespace DevExpress.XtraGrid
                 AddHandler grid.CellFormatting, AddressOf Grid_CellFormatting
             Next
             masterGrid.DataSource = masterSource
+            ' A double click in the rows is the grid control's own DoubleClick too.
+            AddHandler masterGrid.DoubleClick, Sub(s As Object, e As EventArgs) OnDoubleClick(e)
             detailGrid.DataSource = detailSource
             masterGrid.Dock = DockStyle.Fill
             detailGrid.Dock = DockStyle.Bottom
             detailGrid.Visible = False
             Controls.Add(masterGrid)
             Controls.Add(detailGrid)
-            AddHandler masterGrid.Click, Sub(s As Object, e As EventArgs) OnClick(e)
+            AddHandler masterGrid.Click, Sub(s As Object, e As EventArgs)
+                                             OnClick(e)
+                                             If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseClick()
+                                         End Sub
+            AddHandler masterGrid.DoubleClick, Sub(s As Object, e As EventArgs)
+                                                   If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseDoubleClick()
+                                               End Sub
+            AddHandler masterGrid.CellMouseDown, AddressOf MasterGrid_CellMouseDown
+            AddHandler masterGrid.SelectionChanged, Sub(s As Object, e As EventArgs) SelectionFromGrid()
+            AddHandler masterSource.PositionChanged, Sub(s As Object, e As EventArgs)
+                                                         If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseFocusedRowChanged()
+                                                     End Sub
             AddHandler masterSource.CurrentChanged, Sub(s As Object, e As EventArgs) ShowDetail()
         End Sub
 
@@ -40,6 +55,14 @@ Namespace DevExpress.XtraGrid
         Public ReadOnly Property RepositoryItems As New DevExpress.XtraEditors.Repository.RepositoryItemCollection
         Public ReadOnly Property LevelTree As New GridLevelNode
         Public ReadOnly Property ViewCollection As New ViewRepositoryCollection
+        Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
+
+        ' A grid prints through DevExpress.XtraPrinting.PrintableComponentLink.
+        Public ReadOnly Property IsPrintingAvailable As Boolean
+            Get
+                Return True
+            End Get
+        End Property
 
         Public Property MainView As Views.Base.BaseView
             Get
@@ -58,9 +81,12 @@ Namespace DevExpress.XtraGrid
             End Get
             Set(ByVal value As Object)
                 _dataSource = value
+                If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).Selection.Clear()
                 ' Mono's DataGridView moves to the old position while it takes the new rows (out of range when they
                 ' are fewer): the first row, where new rows start anyway.
                 masterSource.Position = 0
+                ' The same list given again (changed meanwhile, which a list tells no one) is read afresh.
+                If value IsNot Nothing AndAlso value Is masterSource.DataSource Then masterSource.DataSource = Nothing
                 masterSource.DataSource = value
                 ' A view without columns makes one for each field of the data (DevExpress's AutoPopulateColumns).
                 Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
@@ -99,6 +125,7 @@ Namespace DevExpress.XtraGrid
             Dim gridView As Views.Grid.GridView = TryCast(view, Views.Grid.GridView)
             If grid Is Nothing OrElse gridView Is Nothing Then Return
             grid.Columns.Clear()
+            grid.MultiSelect = gridView.OptionsSelection.MultiSelect
             Dim shown As New List(Of Columns.GridColumn)
             For Each column As Columns.GridColumn In gridView.Columns
                 If column.Visible Then shown.Add(column)
@@ -148,7 +175,12 @@ Namespace DevExpress.XtraGrid
         Friend Sub RefreshView(ByVal view As Views.Base.BaseView)
             If view Is _mainView Then ShowRows()
             Dim source As BindingSource = SourceOf(view)
-            If source IsNot Nothing AndAlso Not TypeOf source.List Is System.ComponentModel.IBindingList Then source.ResetBindings(False)
+            If source IsNot Nothing AndAlso Not TypeOf source.List Is System.ComponentModel.IBindingList Then
+                showingSelection = (view Is _mainView)
+                source.ResetBindings(False)
+                showingSelection = False
+                If view Is _mainView Then ShowSelection(view)
+            End If
             If view Is _mainView Then ShowDetail()
             Dim grid As DataGridView = GridOf(view)
             If grid IsNot Nothing Then grid.Invalidate()
@@ -156,20 +188,14 @@ Namespace DevExpress.XtraGrid
 
         ' Shows the rows related to the focused row through the first level's relation, when the data has that relation.
         Private Sub ShowDetail()
-            Dim template As Views.Base.BaseView = Nothing
-            Dim relation As String = Nothing
-            For Each node As GridLevelNode In LevelTree.Nodes
-                If node.LevelTemplate IsNot Nothing Then
-                    template = node.LevelTemplate
-                    relation = node.RelationName
-                    Exit For
-                End If
-            Next
+            Dim row As DataRowView = If(masterSource.Count > 0, TryCast(masterSource.Current, DataRowView), Nothing)
+            Dim level As GridLevelNode = DetailLevel(row)
+            Dim template As Views.Base.BaseView = If(level Is Nothing, Nothing, level.LevelTemplate)
+            Dim relation As String = If(level Is Nothing, Nothing, level.RelationName)
             If template IsNot detailView Then
                 detailView = template
                 SyncColumns(template)
             End If
-            Dim row As DataRowView = If(masterSource.Count > 0, TryCast(masterSource.Current, DataRowView), Nothing)
             If template IsNot Nothing AndAlso row IsNot Nothing AndAlso row.DataView.Table.ChildRelations.Contains(relation) Then
                 detailSource.DataSource = row.CreateChildView(relation)
                 detailGrid.Height = Math.Max(Height \ 3, 60)
@@ -178,6 +204,46 @@ Namespace DevExpress.XtraGrid
                 detailSource.DataSource = Nothing
                 detailGrid.Visible = False
             End If
+        End Sub
+
+        ' The level that shows a master row's details: the first whose relation the row's table has (else the first with a view).
+        Friend Function DetailLevel(ByVal row As Object) As GridLevelNode
+            Dim first As GridLevelNode = Nothing
+            Dim rowView As DataRowView = TryCast(row, DataRowView)
+            For Each node As GridLevelNode In LevelTree.Nodes
+                If node.LevelTemplate Is Nothing Then Continue For
+                If rowView IsNot Nothing AndAlso rowView.DataView.Table.ChildRelations.Contains(node.RelationName) Then Return node
+                If first Is Nothing Then first = node
+            Next
+            Return first
+        End Function
+
+        ' A click focuses the clicked cell: its row (the grid moves the position) and its column.
+        Private Sub MasterGrid_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
+            Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
+            If view Is Nothing OrElse e.ColumnIndex < 0 Then Return
+            view.FocusedColumn = view.Columns(masterGrid.Columns(e.ColumnIndex).DataPropertyName)
+        End Sub
+
+        ' The rows the user selected in the grid become the main view's selection.
+        Private Sub SelectionFromGrid()
+            Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
+            If view Is Nothing OrElse showingSelection Then Return
+            view.Selection.Clear()
+            For Each row As DataGridViewRow In masterGrid.SelectedRows
+                view.Selection.Add(row.Index)
+            Next
+        End Sub
+
+        ' Shows the main view's selection in the grid.
+        Friend Sub ShowSelection(ByVal view As Views.Base.BaseView)
+            Dim gridView As Views.Grid.GridView = TryCast(view, Views.Grid.GridView)
+            If view IsNot _mainView OrElse gridView Is Nothing OrElse Not gridView.OptionsSelection.MultiSelect Then Return
+            showingSelection = True
+            For Each row As DataGridViewRow In masterGrid.Rows
+                row.Selected = gridView.Selection.Contains(row.Index)
+            Next
+            showingSelection = False
         End Sub
 
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)

@@ -1,15 +1,35 @@
 ' Stands in for DevExpress.XtraLayout.TabbedControlGroup: pages of layout items under a tab strip; only the selected page's controls show.
 Namespace DevExpress.XtraLayout
     Public Class TabbedControlGroup
-        Inherits BaseLayoutItem
+        Inherits TabbedGroup
         Implements System.ComponentModel.ISupportInitialize
 
         Private _selectedTabPage As LayoutControlGroup
         Private shown As Boolean = True
         Private header As TabStrip
 
-        Public ReadOnly Property TabPages As New LayoutGroupItemCollection
+        Public Event Click As EventHandler
+
+        Public Sub New()
+            TabPages = New LayoutGroupItemCollection(Me)
+        End Sub
+
+        Public ReadOnly Property TabPages As LayoutGroupItemCollection
         Public ReadOnly Property AppearanceTabPage As New DevExpress.XtraTab.PageAppearance
+        Public Property HeaderAutoFill As DevExpress.Utils.DefaultBoolean
+
+        Public ReadOnly Property SelectedTabPageName As String
+            Get
+                Return If(_selectedTabPage Is Nothing, "", _selectedTabPage.Name)
+            End Get
+        End Property
+
+        ' The controls keep the places the designer gave them, so there is no layout to hold back.
+        Public Sub BeginUpdate()
+        End Sub
+
+        Public Sub EndUpdate()
+        End Sub
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get
@@ -18,18 +38,25 @@ Namespace DevExpress.XtraLayout
             Set(ByVal value As LayoutControlGroup)
                 _selectedTabPage = value
                 SetShown(shown)
+                RaiseShown()
             End Set
         End Property
 
-        Public Property SelectedTabPageIndex As Integer
+        ' The index among the pages that have a tab (hidden pages have none).
+        Public Overrides Property SelectedTabPageIndex As Integer
             Get
-                Return TabPages.IndexOf(_selectedTabPage)
+                Return VisibleTabPages().IndexOf(_selectedTabPage)
             End Get
             Set(ByVal value As Integer)
                 ' The designer may set the index before it adds the pages; the page it sets first stays.
-                If value >= 0 AndAlso value < TabPages.Count Then SelectedTabPage = TryCast(TabPages(value), LayoutControlGroup)
+                Dim pages As List(Of BaseLayoutItem) = VisibleTabPages()
+                If value >= 0 AndAlso value < pages.Count Then SelectedTabPage = TryCast(pages(value), LayoutControlGroup)
             End Set
         End Property
+
+        Private Function VisibleTabPages() As List(Of BaseLayoutItem)
+            Return TabPages.Where(Function(p) p.Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never).ToList()
+        End Function
 
         Public Shadows Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
@@ -46,6 +73,7 @@ Namespace DevExpress.XtraLayout
                 header = New TabStrip(Me)
                 header.Bounds = New Rectangle(area.Left, area.Top - 26, area.Width, 24)
                 host.Controls.Add(header)
+                AddHandler header.VisibleChanged, Sub(s As Object, e As EventArgs) RaiseShown()
             End If
             SetShown(shown)
         End Sub
@@ -62,12 +90,24 @@ Namespace DevExpress.XtraLayout
             Next
         End Sub
 
+        Friend Sub RaiseClick(ByVal e As EventArgs)
+            RaiseEvent Click(Me, e)
+        End Sub
+
+        ' The selected page is shown once the tab strip is on screen.
+        Private Sub RaiseShown()
+            If _selectedTabPage IsNot Nothing AndAlso header IsNot Nothing AndAlso header.Visible AndAlso shown Then
+                Dim form As Form = header.FindForm()
+                If form IsNot Nothing AndAlso form.Visible Then _selectedTabPage.OnShown()
+            End If
+        End Sub
+
         Private Shared Sub ShowItem(ByVal item As BaseLayoutItem, ByVal visible As Boolean)
             If TypeOf item Is TabbedControlGroup Then
                 DirectCast(item, TabbedControlGroup).SetShown(visible)
             ElseIf TypeOf item Is LayoutControlGroup Then
                 For Each child As BaseLayoutItem In DirectCast(item, LayoutControlGroup).Items
-                    ShowItem(child, visible)
+                    ShowItem(child, visible AndAlso item.Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never)
                 Next
             ElseIf TypeOf item Is LayoutControlItem AndAlso DirectCast(item, LayoutControlItem).Control IsNot Nothing Then
                 DirectCast(item, LayoutControlItem).Control.Visible = visible AndAlso (item.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always OrElse item.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.OnlyInRuntime)
@@ -137,6 +177,7 @@ Namespace DevExpress.XtraLayout
                         End If
                     Next
                 End Using
+                group.RaiseClick(e)
             End Sub
         End Class
     End Class

@@ -12,7 +12,11 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property Name As String
         Public Property FieldName As String = ""
         Public ReadOnly Property AppearanceCell As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceHeader As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property OptionsColumn As New OptionsColumn
+        Public ReadOnly Property OptionsFilter As New OptionsColumnFilter
+        Public ReadOnly Property DisplayFormat As New DevExpress.Utils.FormatInfo
+        Public Property ShowButtonMode As DevExpress.XtraGrid.Views.Base.ShowButtonModeEnum
         Public Property ColumnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
         Friend Property View As DevExpress.XtraGrid.Views.Base.BaseView
 

@@ -1,23 +1,36 @@
 ' Stands in for DevExpress.XtraGrid.Views.Grid.GridView: columns, focused row and cell values, answered from the rows the grid control shows.
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridView
-        Inherits DevExpress.XtraGrid.Views.Base.BaseView
+        Inherits DevExpress.XtraGrid.Views.Base.ColumnView
 
         Public Event RowStyle As RowStyleEventHandler
+        Public Event RowCellStyle As RowCellStyleEventHandler
+        ' A click in the view, after the clicked cell took the focus (FocusedRowHandle, FocusedColumn).
+        Public Event Click As EventHandler
+        Public Event FocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
+        Public Event DoubleClick As EventHandler
+        ' Raised by in-place cell editing, which the stand-in's grid does not offer.
+        Public Event CellValueChanging As DevExpress.XtraGrid.Views.Base.CellValueChangedEventHandler
+        Public Event ValidatingEditor As DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventHandler
 
-        Public Sub New()
-            Columns = New DevExpress.XtraGrid.Columns.GridColumnCollection(Me)
-        End Sub
+        Private lastFocusedRowHandle As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
 
-        Public ReadOnly Property Columns As DevExpress.XtraGrid.Columns.GridColumnCollection
+        ' The selected row handles while OptionsSelection.MultiSelect is on; the grid control shows them.
+        Friend ReadOnly Property Selection As New SortedSet(Of Integer)
+
         Public ReadOnly Property Appearance As New GridViewAppearances
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsDetail As New GridOptionsDetail
+        Public ReadOnly Property OptionsFind As New GridOptionsFind
         Public ReadOnly Property OptionsPrint As New GridOptionsPrint
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
+        Public ReadOnly Property OptionsMenu As New GridOptionsMenu
+        Public ReadOnly Property AppearancePrint As New GridViewAppearances
         Public Property FocusRectStyle As DrawFocusRectStyle
+        Public Property DetailHeight As Integer
+        Public Property VertScrollVisibility As DevExpress.XtraGrid.Views.Base.ScrollVisibility
         Public ReadOnly Property OptionsLayout As New GridOptionsLayout
         Public ReadOnly Property SortInfo As New DevExpress.XtraGrid.Columns.GridColumnSortInfoCollection
         Public Property GroupCount As Integer
@@ -45,6 +58,84 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If value >= 0 AndAlso value < DataRowCount Then Source.Position = value
             End Set
         End Property
+
+        ' The DataSource index of the row shown at a row handle, and the row handle of a DataSource row (negative when none).
+        Public Function GetDataSourceRowIndex(ByVal rowHandle As Integer) As Integer
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return DevExpress.XtraGrid.GridControl.InvalidRowHandle
+            Return ListBindingHelper.GetList(GridControl.DataSource).IndexOf(Source(rowHandle))
+        End Function
+
+        Public Function GetRowHandle(ByVal dataSourceIndex As Integer) As Integer
+            Dim list As IList = If(Source Is Nothing, Nothing, ListBindingHelper.GetList(GridControl.DataSource))
+            If list Is Nothing OrElse dataSourceIndex < 0 OrElse dataSourceIndex >= list.Count Then Return DevExpress.XtraGrid.GridControl.InvalidRowHandle
+            Return Source.IndexOf(list(dataSourceIndex))
+        End Function
+
+        Public Property FocusedColumn As DevExpress.XtraGrid.Columns.GridColumn
+
+        Public Function GetFocusedRowCellValue(ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As Object
+            Return GetRowCellValue(FocusedRowHandle, column)
+        End Function
+
+        Friend Sub RaiseClick()
+            RaiseEvent Click(Me, EventArgs.Empty)
+        End Sub
+
+        Friend Sub RaiseDoubleClick()
+            RaiseEvent DoubleClick(Me, EventArgs.Empty)
+        End Sub
+
+        Friend Sub RaiseFocusedRowChanged()
+            Dim focused As Integer = FocusedRowHandle
+            If focused = lastFocusedRowHandle Then Return
+            Dim e As New DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs(lastFocusedRowHandle, focused)
+            lastFocusedRowHandle = focused
+            RaiseEvent FocusedRowChanged(Me, e)
+        End Sub
+
+        ' Without MultiSelect the focused row is the one selected row, and the selection calls change nothing.
+        Public Function IsRowSelected(ByVal rowHandle As Integer) As Boolean
+            If Not OptionsSelection.MultiSelect Then Return rowHandle >= 0 AndAlso rowHandle = FocusedRowHandle
+            Return rowHandle < DataRowCount AndAlso Selection.Contains(rowHandle)
+        End Function
+
+        Public Function GetSelectedRows() As Integer()
+            If Not OptionsSelection.MultiSelect Then Return If(FocusedRowHandle >= 0, New Integer() {FocusedRowHandle}, New Integer() {})
+            Return Selection.Where(Function(h) h < DataRowCount).ToArray()
+        End Function
+
+        Public ReadOnly Property SelectedRowsCount As Integer
+            Get
+                Return GetSelectedRows().Length
+            End Get
+        End Property
+
+        Public Sub SelectRow(ByVal rowHandle As Integer)
+            If Not OptionsSelection.MultiSelect OrElse rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return
+            Selection.Add(rowHandle)
+            If GridControl IsNot Nothing Then GridControl.ShowSelection(Me)
+        End Sub
+
+        Public Sub SelectAll()
+            If Not OptionsSelection.MultiSelect Then Return
+            Selection.UnionWith(Enumerable.Range(0, DataRowCount))
+            If GridControl IsNot Nothing Then GridControl.ShowSelection(Me)
+        End Sub
+
+        Public Sub ClearSelection()
+            If Not OptionsSelection.MultiSelect Then Return
+            Selection.Clear()
+            If GridControl IsNot Nothing Then GridControl.ShowSelection(Me)
+        End Sub
+
+        ' The stand-in filters no column, so there is no column filter to clear.
+        Public Sub ClearColumnsFilter()
+        End Sub
+
+        ' Sets the find panel's text; the stand-in's grid shows every row whatever the text.
+        Public Sub ApplyFindFilter(ByVal text As String)
+            FindFilterText = text
+        End Sub
 
         Public Function GetRowCellValue(ByVal rowHandle As Integer, ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As Object
             If rowHandle < 0 OrElse rowHandle >= DataRowCount OrElse column Is Nothing Then Return Nothing
@@ -139,6 +230,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return sorted
         End Function
 
+        ' The stand-in's cells are not edited in place, so there is no open cell editor to close.
+        Public Sub CloseEditor()
+        End Sub
+
         Public Sub BeginDataUpdate()
             BeginUpdate()
         End Sub
@@ -155,17 +250,25 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub ExpandMasterRow(ByVal rowHandle As Integer, ByVal relationIndex As Integer)
         End Sub
 
+        Public Sub ExpandMasterRow(ByVal rowHandle As Integer)
+        End Sub
+
         ' The grid shows the detail rows of the focused row only, so there are none to collapse.
         Public Sub CollapseAllDetails()
         End Sub
 
-        ' A view of the detail rows of one master row, through its level's relation (Nothing when the row has none).
+        ' The data row (or list item) a row handle shows.
+        Friend Function RowObject(ByVal rowHandle As Integer) As Object
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return Nothing
+            Return Source(rowHandle)
+        End Function
+
+        ' A view of the detail rows of one master row, through the row's relation of that index (Nothing when the row has none).
         Public Function GetDetailView(ByVal rowHandle As Integer, ByVal relationIndex As Integer) As DevExpress.XtraGrid.Views.Base.BaseView
-            If rowHandle < 0 OrElse rowHandle >= DataRowCount OrElse relationIndex >= GridControl.LevelTree.Nodes.Count Then Return Nothing
+            If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return Nothing
             Dim row As DataRowView = TryCast(Source(rowHandle), DataRowView)
-            Dim relation As String = GridControl.LevelTree.Nodes(relationIndex).RelationName
-            If row Is Nothing OrElse Not row.DataView.Table.ChildRelations.Contains(relation) Then Return Nothing
-            Return New GridView With {.DetailRows = New BindingSource(row.CreateChildView(relation), Nothing)}
+            If row Is Nothing OrElse relationIndex >= row.DataView.Table.ChildRelations.Count Then Return Nothing
+            Return New GridView With {.DetailRows = New BindingSource(row.CreateChildView(row.DataView.Table.ChildRelations(relationIndex)), Nothing)}
         End Function
 
         ' Writes each column's field, caption, visibility, place, width and sort order to an XML file.
