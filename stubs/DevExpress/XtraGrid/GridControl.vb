@@ -82,11 +82,10 @@ Namespace DevExpress.XtraGrid
             Set(ByVal value As Object)
                 _dataSource = value
                 If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).Selection.Clear()
-                ' Mono's DataGridView moves to the old position while it takes the new rows (out of range when they
-                ' are fewer): the first row, where new rows start anyway.
-                masterSource.Position = 0
-                ' The same list given again (changed meanwhile, which a list tells no one) is read afresh.
-                If value IsNot Nothing AndAlso value Is masterSource.DataSource Then masterSource.DataSource = Nothing
+                ' The old rows go first: the same list given again (changed meanwhile, which a list tells no one) is
+                ' read afresh, and Mono's DataGridView, which moves to the old position while it takes new rows, finds
+                ' no position past their end.
+                If value IsNot Nothing AndAlso masterSource.DataSource IsNot Nothing Then masterSource.DataSource = Nothing
                 masterSource.DataSource = value
                 ' A view without columns makes one for each field of the data (DevExpress's AutoPopulateColumns).
                 Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
