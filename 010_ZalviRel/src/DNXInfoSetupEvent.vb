@@ -394,13 +394,10 @@ Partial Public Class DNXInfoSetupEvent
     Dim itm1005 As String 'Locked/Unlocked
 
     'Reader Type Array
-    Dim itmre() As String
-    ''' <summary>
-    ''' Arrays declared with () and no bound are Nothing until they are assigned or ReDim'd. Reading
-    ''' Length or any element before then throws.
-    ''' </summary>
-    Dim itmie4() As String
-    Dim itmie2() As String
+    Dim itmre(49) As String
+    ' Sized to what LoadLanguageXml fills: reader events 0-49, input events 0-7 (four-state) and 0-1 (two-state).
+    Dim itmie4(7) As String
+    Dim itmie2(1) As String
 
     'Event item ArrayList
     Dim arSystemEventList As ArrayList

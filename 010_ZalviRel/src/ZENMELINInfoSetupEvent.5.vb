@@ -111,7 +111,7 @@ Partial Public Class DNXInfoSetupEvent
     ''' <summary>
     ''' Bonus skins are registered before any skinned control is drawn.
     ''' </summary>
-    Private Sub ZENMELINInfoSetupEvent_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ZENMELINInfoSetupEvent_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DevExpress.UserSkins.BonusSkins.Register()
 
         Me.Text = "Device Event Operating Management :: VantagePoint"
