@@ -155,6 +155,20 @@ Public Class DeviceScreenTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RefusesANewControllerOnceTheFreeEditionsDoorsAreUsed()
+        DatabaseHelper.ConnectDatabase()
+        For i As Integer = 1 To modLicense.FREE_EDITION_DOOR_LIMIT
+            DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName) VALUES (N'1', N'001', N'" & i & "', N'Door " & i & "')")
+        Next
+        form = DeviceScreen.Start("admin", "admin")
+
+        EnterNewController("VC2", "Annex")
+        Click(form.btCoSave)
+        Assert.Equal({"The free edition allows no more doors."}, messages.ToArray())
+        Assert.Equal({"Lobby"}, Rows("SELECT DeviceName FROM System_Device"))
+    End Sub
+
     ' A new VC4 controller "Annex" saved through the form, with its AE16 board in use.
     Private Sub SaveAnnex()
         EnterNewController("VC4", "Annex")
