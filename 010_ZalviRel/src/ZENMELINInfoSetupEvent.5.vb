@@ -144,7 +144,7 @@ Partial Public Class DNXInfoSetupEvent
         gResult = MsgBox(m_DeviceName + "-" + msg0101, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "VantagePoint")
         If gResult = MsgBoxResult.No Then Exit Sub
         If m_DeviceID = "" Then
-            MsgBox(msg0102, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "VantagePoint")
+            If MsgBox(msg0102, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "VantagePoint") = MsgBoxResult.No Then Exit Sub
         End If
 
         Dim gSystemWorkID As String
@@ -324,7 +324,7 @@ Partial Public Class DNXInfoSetupEvent
         gNewValue = ""
         gOutputID = cbeInGlobalOutput.Text
 
-        gCommand = m_InputStautsType + 1
+        gCommand = InputEventType()
         geventID = m_InputID
         gInputOpType = gvInputEventType.GetRowCellValue(gvInputEventType.FocusedRowHandle, _
                                                        gvInputEventType.Columns(0)).ToString
@@ -337,7 +337,7 @@ Partial Public Class DNXInfoSetupEvent
         gCycle = IIf(gCycle = "601", "65535", gCycle)
 
         ' For inputs, the argument slots shift compared with the controller and reader calls: the
-        ' output text goes in the fourth slot, the status type plus one in the board-type slot,
+        ' output text goes in the fourth slot, the input's event type in the board-type slot,
         ' and m_InputID in the board-id slot. This is the same pairing the selection handler uses
         ' when it reads the stored row back.
         Call ApplyEventGlobalOutput(gIsNew, gDeviceID, gNewValue, gOutputID, gCommand, geventID, gInputOpType, _
@@ -365,7 +365,7 @@ Partial Public Class DNXInfoSetupEvent
         gNewValue = ""
         gOutputID = cbeInGlobalOutput.Text
 
-        gCommand = m_InputStautsType + 1
+        gCommand = InputEventType()
         geventID = m_InputID
         gInputOpType = gvInputEventType.GetRowCellValue(gvInputEventType.FocusedRowHandle, _
                                                        gvInputEventType.Columns(0)).ToString
@@ -632,15 +632,23 @@ Partial Public Class DNXInfoSetupEvent
         gBoardName = Trim(cbeCoBoardType.Text)
         gCommand = cbeInGlobalOutput.Text
 
-        ' Board type is status type + 1 here, matching the apply and remove handlers, so the
-        ' lookup finds the row they wrote.
-        gBoardType = m_InputStautsType + 1
+        ' Board type is the input's event type, as the apply and remove handlers and the list use it,
+        ' so the lookup finds the row they wrote.
+        gBoardType = InputEventType()
         gBoardID = m_InputID
         gEventType = gvInputEventType.GetRowCellValue(gvInputEventType.FocusedRowHandle, _
                                                        gvInputEventType.Columns(0)).ToString
 
         Call DisplaySelectedGlobalOutputData(gNewValue, gDeviceID, gBoardType, gBoardID, gEventType, gCommand, "INPUT")
     End Sub
+
+    ''' <summary>
+    ''' The event type the input's global outputs are stored and listed under: 1 for an input of status type 0 (the
+    ''' Input4 lists), else 2 (the Input2 lists), as gvInputEventType_Click chooses the list.
+    ''' </summary>
+    Private Function InputEventType() As String
+        Return If(getFieldValue("InputStatusType", "System_Device_Input", "InputName", Trim(teInputName.Text)) = "0", "1", "2")
+    End Function
 
     Private Sub cbeInGlobalLinkOutput_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbeInGlobalLinkOutput.SelectedIndexChanged
         Dim gDeviceID As String
