@@ -15,6 +15,8 @@ Namespace DevExpress.XtraGrid
         Private _dataSource As Object
         ' Set while the grid's rows or their selection are remade from the main view, whose selection stays as it is.
         Private showingSelection As Boolean
+        ' Set while the old rows are dropped before new ones come: the focus passes through no row then.
+        Private droppingRows As Boolean
 
         Public Sub New()
             For Each grid As DataGridView In {masterGrid, detailGrid}
@@ -46,7 +48,7 @@ Namespace DevExpress.XtraGrid
             AddHandler masterGrid.CellMouseDown, AddressOf MasterGrid_CellMouseDown
             AddHandler masterGrid.SelectionChanged, Sub(s As Object, e As EventArgs) SelectionFromGrid()
             AddHandler masterSource.PositionChanged, Sub(s As Object, e As EventArgs)
-                                                         If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseFocusedRowChanged()
+                                                         If Not droppingRows AndAlso TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseFocusedRowChanged()
                                                      End Sub
             AddHandler masterSource.CurrentChanged, Sub(s As Object, e As EventArgs) ShowDetail()
         End Sub
@@ -85,11 +87,16 @@ Namespace DevExpress.XtraGrid
                 ' The old rows go first: the same list given again (changed meanwhile, which a list tells no one) is
                 ' read afresh, and Mono's DataGridView, which moves to the old position while it takes new rows, finds
                 ' no position past their end.
-                If value IsNot Nothing AndAlso masterSource.DataSource IsNot Nothing Then masterSource.DataSource = Nothing
-                masterSource.DataSource = value
-                ' A view without columns makes one for each field of the data (DevExpress's AutoPopulateColumns).
+                If value IsNot Nothing AndAlso masterSource.DataSource IsNot Nothing Then
+                    droppingRows = True
+                    masterSource.DataSource = Nothing
+                    droppingRows = False
+                End If
+                ' A view without columns makes one for each field of the data (DevExpress's AutoPopulateColumns), before
+                ' the first row takes the focus (FocusedRowChanged reads them).
                 Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
                 If view IsNot Nothing AndAlso view.Columns.Count = 0 AndAlso value IsNot Nothing Then view.PopulateColumns(value)
+                masterSource.DataSource = value
                 ShowRows()
                 ' Columns made before the data came are bound again, or they stay empty.
                 SyncColumns(_mainView)

@@ -87,7 +87,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Sub RaiseFocusedRowChanged()
             Dim focused As Integer = FocusedRowHandle
-            If focused = lastFocusedRowHandle Then Return
+            ' A view with rows always has one focused: no row (-1) is a passing state of the binding as rows come.
+            If focused = lastFocusedRowHandle OrElse (focused < 0 AndAlso DataRowCount > 0) Then Return
             Dim e As New DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs(lastFocusedRowHandle, focused)
             lastFocusedRowHandle = focused
             RaiseEvent FocusedRowChanged(Me, e)
