@@ -37,7 +37,7 @@ Public Class FingerprintManagementUC
     Private itmAll, itm2021, msg1702, msg1703, msg8011, msg8012 As String
 
     Public Sub New()
-        Text = "Fingerprint Management (UC) :: VantagePoint"
+        Text = "Fingerprint Management (UC)"
         Size = New Size(480, 420)
         PanelControl1.Dock = DockStyle.Top
         PanelControl1.Height = 54
@@ -231,14 +231,14 @@ Public Class FingerprintManagementUC
     End Sub
 
     Private Sub btSetAllEnrollData_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btSetAllEnrollData.Click
-        If MsgBox(msg8012, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "VantagePoint") = MsgBoxResult.Yes AndAlso SetAllEnrollData() Then
-            MsgBox(msg1702, MsgBoxStyle.Information, "VantagePoint")
+        If MsgBox(msg8012, MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text) = MsgBoxResult.Yes AndAlso SetAllEnrollData() Then
+            MsgBox(msg1702, MsgBoxStyle.Information, Me.Text)
         End If
     End Sub
 
     Private Sub btDeleteAllEnrollData_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btDeleteAllEnrollData.Click
-        If MsgBox(msg8011, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "VantagePoint") = MsgBoxResult.Yes AndAlso DeleteAllEnrollData() Then
-            MsgBox(msg1703, MsgBoxStyle.Information, "VantagePoint")
+        If MsgBox(msg8011, MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text) = MsgBoxResult.Yes AndAlso DeleteAllEnrollData() Then
+            MsgBox(msg1703, MsgBoxStyle.Information, Me.Text)
         End If
     End Sub
 

@@ -133,7 +133,7 @@ Partial Public Class TelsaVanForm
         PrintableComponentLink.Component = grdReport
 
         If grdReport.IsPrintingAvailable = False Then
-            MsgBox(msg0021, MsgBoxStyle.Exclamation, "VantagePoint")
+            MsgBox(msg0021, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
         End If
 

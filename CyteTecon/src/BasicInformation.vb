@@ -86,11 +86,11 @@ Public Class BasicInformation
     Private Sub btInfoSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btInfoSave.Click
         Dim strName As String = teInfoName.Text.Trim
         If strName = "" Then
-            MsgBox(msg0001, MsgBoxStyle.Exclamation, "VantagePoint")
+            MsgBox(msg0001, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
         End If
         If strName <> strGInfoName AndAlso cbInfo.Items.Contains(strName) Then
-            MsgBox(msg0002, MsgBoxStyle.Exclamation, "VantagePoint")
+            MsgBox(msg0002, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
         End If
 
@@ -115,12 +115,12 @@ Public Class BasicInformation
 
         setInfoList()
         cbInfo.SelectedIndex = cbInfo.Items.IndexOf(strName)
-        MsgBox(msg0003, MsgBoxStyle.Information, "VantagePoint")
+        MsgBox(msg0003, MsgBoxStyle.Information, Me.Text)
     End Sub
 
     Private Sub btInfoDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btInfoDelete.Click
         If bInfoNew Then Exit Sub
-        If MsgBox(msg0004, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "VantagePoint") <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox(msg0004, MsgBoxStyle.YesNo + MsgBoxStyle.Question, Me.Text) <> MsgBoxResult.Yes Then Exit Sub
 
         Dim cmd As New OleDbCommand("DELETE FROM " & InfoTable & " WHERE " & InfoNameField & " = ?", gDatabaseConnection)
         cmd.Parameters.AddWithValue("@Name", strGInfoName)

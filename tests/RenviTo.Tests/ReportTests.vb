@@ -243,7 +243,7 @@ Public Class ReportTests
                 Dim closed As Boolean = False
                 While Not closed AndAlso Now < until AndAlso Not program.HasExited
                     Threading.Thread.Sleep(200)
-                    closed = Reports.CloseWindowTitled("VantagePoint")
+                    closed = Reports.CloseShownWindow()
                 End While
                 Assert.True(closed)
                 ' (Under Mono, End leaves through an exception of the windowing driver: the exit code says nothing.)

@@ -172,7 +172,7 @@ Friend Module Reports
     End Function
     <DllImport("libX11")> Private Function XQueryTree(ByVal display As IntPtr, ByVal window As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef count As Integer) As Integer
     End Function
-    <DllImport("libX11")> Private Function XFetchName(ByVal display As IntPtr, ByVal window As IntPtr, ByRef name As IntPtr) As Integer
+    <DllImport("libX11")> Private Function XGetWindowAttributes(ByVal display As IntPtr, ByVal window As IntPtr, ByVal attributes As Byte()) As Integer
     End Function
     <DllImport("libX11")> Private Function XInternAtom(ByVal display As IntPtr, ByVal name As String, ByVal onlyIfExists As Boolean) As IntPtr
     End Function
@@ -193,19 +193,24 @@ Friend Module Reports
     End Structure
 
     ''' <summary>
-    ''' Closes the top-level window of this title on the display, as its close box does (WM_DELETE_WINDOW); False when
-    ''' there is none.
+    ''' Closes the top-level window shown on the display (the program's message box: one that stays a second; the
+    ''' Login that a silent login makes and hides at once doesn't), as its close box does (WM_DELETE_WINDOW); False
+    ''' when there is none.
     ''' </summary>
-    Friend Function CloseWindowTitled(ByVal title As String) As Boolean
+    Friend Function CloseShownWindow() As Boolean
         Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
         Try
             Dim root, parent, children As IntPtr
             Dim count As Integer
+            Dim attributes(255) As Byte
+            ' XWindowAttributes.map_state (x86_64 layout): 2 is IsViewable.
+            Dim shown As Func(Of IntPtr, Boolean) = Function(w) XGetWindowAttributes(display, w, attributes) <> 0 AndAlso BitConverter.ToInt32(attributes, 92) = 2
             XQueryTree(display, XDefaultRootWindow(display), root, parent, children, count)
             For i As Integer = 0 To count - 1
                 Dim window As IntPtr = Marshal.ReadIntPtr(children, i * IntPtr.Size)
-                Dim name As IntPtr
-                If XFetchName(display, window, name) = 0 OrElse Marshal.PtrToStringAnsi(name) <> title Then Continue For
+                If Not shown(window) Then Continue For
+                Threading.Thread.Sleep(1000)
+                If Not shown(window) Then Continue For
                 Dim e As New ClientMessage With {.Type = 33, .Window = window, .MessageType = XInternAtom(display, "WM_PROTOCOLS", False), .Format = 32, .Data0 = XInternAtom(display, "WM_DELETE_WINDOW", False)}
                 XSendEvent(display, window, False, IntPtr.Zero, e)
                 XFlush(display)

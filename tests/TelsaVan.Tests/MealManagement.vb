@@ -85,10 +85,10 @@ Friend Module MealManagement
             Return found
         End Function
 
-        ''' <summary>Waits until the call has been entered (its traced entry is among the calls).</summary>
+        ''' <summary>Waits until the call has been entered (a traced entry that begins so is among the calls).</summary>
         Friend Sub WaitForCall(ByVal entry As String)
             Dim until As Date = Now.AddSeconds(30)
-            Do Until Calls().Contains(entry)
+            Do Until Calls().Any(Function(c) c.StartsWith(entry))
                 Assert.True(Now < until AndAlso Not Process.HasExited, "no call " & entry & " in: " & String.Join(" | ", Calls()))
                 Threading.Thread.Sleep(100)
             Loop

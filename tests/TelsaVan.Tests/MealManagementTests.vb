@@ -2,24 +2,31 @@
 ' database made from Database/Schema.sql. The suite runs as the free edition: every start ends at the licence
 ' check with the permission-denied message, and what stands behind it is not reached.
 Public Class MealManagementTests
-    Private Const Denied As String = "MsgBox(You do not have permission to use this program., VantagePoint)"
+    ' The refusal's message box, as its traced call begins (its title follows, as the second argument).
+    Private Const Denied As String = "MsgBox(You do not have permission to use this program., "
     Private Const LoginRows As String = "SELECT COUNT(*) FROM App_Connect_Log WHERE ConLog_ConType = N'Login'"
 
     ' Closes the refusal's message box; the program then ends by itself, at its End. (Mono may still report a
     ' fault as it ends: its finalizers dispose forms after the X connection has closed, so the exit code is not read.)
     Private Sub EndsAfterTheMessage(ByVal program As MealManagement.Program)
         program.WaitForCall(Denied)
-        MealManagement.CloseWindow("VantagePoint")
+        Dim shown As String = program.Calls().First(Function(c) c.StartsWith(Denied))
+        MealManagement.CloseWindow(shown.Substring(Denied.Length, shown.Length - Denied.Length - 1))
         Assert.True(program.Process.WaitForExit(30000))
         Assert.Equal("EndApp()", program.Calls().Last())
     End Sub
+
+    ' The calls of a refused start, the message box's named by its text alone.
+    Private Function Refusal(ByVal program As MealManagement.Program) As IEnumerable(Of String)
+        Return program.Calls().Where(Function(c) Not c.StartsWith("ShowDialog")).Select(Function(c) If(c.StartsWith(Denied), Denied, c))
+    End Function
 
     <Fact>
     Public Sub TheLoginAndPermissionPassThenTheFreeEditionEndsTheStart()
         MealManagement.NewDatabase()
         Using program As New MealManagement.Program("admin", "admin")
             EndsAfterTheMessage(program)
-            Assert.Equal({"AutoLogin(CyteTecon.Login, admin, admin)", "AutoLogin = 1", "CheckUserAccountPermissioin(admin, 10)", "CheckUserAccountPermissioin = 1", Denied, "MsgBox = 2", "EndApp()"}, program.Calls().Where(Function(c) Not c.StartsWith("ShowDialog")))
+            Assert.Equal({"AutoLogin(CyteTecon.Login, admin, admin)", "AutoLogin = 1", "CheckUserAccountPermissioin(admin, 10)", "CheckUserAccountPermissioin = 1", Denied, "MsgBox = 2", "EndApp()"}, Refusal(program))
         End Using
         Assert.Equal(0, MealManagement.Count(LoginRows))
         Assert.Equal(0, MealManagement.Count("SELECT COUNT(*) FROM Meal_Management_Info"))
@@ -31,11 +38,11 @@ Public Class MealManagementTests
         MealManagement.NewDatabase("DELETE FROM Security_User_Detail WHERE UserApplication = N'10'")
         Using program As New MealManagement.Program("admin", "wrong")
             EndsAfterTheMessage(program)
-            Assert.Equal({"AutoLogin(CyteTecon.Login, admin, wrong)", "AutoLogin = 0", Denied, "MsgBox = 2", "EndApp()"}, program.Calls().Where(Function(c) Not c.StartsWith("ShowDialog")))
+            Assert.Equal({"AutoLogin(CyteTecon.Login, admin, wrong)", "AutoLogin = 0", Denied, "MsgBox = 2", "EndApp()"}, Refusal(program))
         End Using
         Using program As New MealManagement.Program("admin", "admin")
             EndsAfterTheMessage(program)
-            Assert.Equal({"AutoLogin(CyteTecon.Login, admin, admin)", "AutoLogin = 1", "CheckUserAccountPermissioin(admin, 10)", "CheckUserAccountPermissioin = 0", Denied, "MsgBox = 2", "EndApp()"}, program.Calls().Where(Function(c) Not c.StartsWith("ShowDialog")))
+            Assert.Equal({"AutoLogin(CyteTecon.Login, admin, admin)", "AutoLogin = 1", "CheckUserAccountPermissioin(admin, 10)", "CheckUserAccountPermissioin = 0", Denied, "MsgBox = 2", "EndApp()"}, Refusal(program))
         End Using
         Assert.Equal(0, MealManagement.Count(LoginRows))
     End Sub
