@@ -696,8 +696,7 @@ Public Class CyteTecModuleFormBioMetrics
                     ' get user setting
                     blnResult = GetFingerUseOrNotTSG(paPersonID)
 
-                    ' On this path the flag passed is always "Reg".
-                    rtnString = .SetEnrollData(paDeviceIP, paPersonID, paPersonName, "1", paCardNo, strEnrollNo, paPassword, paRegUnreg)
+                    rtnString = .SetEnrollData(paDeviceIP, paPersonID, paPersonName, "1", paCardNo, strEnrollNo, paPassword, blnResult)
                 End If
             End If
         End With
@@ -799,7 +798,7 @@ Public Class CyteTecModuleFormBioMetrics
                 fMngmt.SetIrisUserData(paPersonID, paCardNo, paPersonName)
                 ' register
                 If paRegUnreg = "Reg" Then
-                    rtnString = fMngmt.RegisterUser(paDeviceIP)
+                    rtnString = fMngmt.RegisterUserAt(paDeviceIP)
                 Else
                     ' unregister
                     rtnString = fMngmt.UnregisterUser(paDeviceIP)

@@ -19,17 +19,33 @@ Public Module DatabaseHelper
     ''' </summary>
     Public Sub ConnectDatabase()
         Try
-            If gDatabaseConnection.State <> ConnectionState.Closed Then
-                gDatabaseConnection.Close()
-            End If
-
-            gDatabaseConnection.ConnectionString = "Provider=SQLOLEDB.1;Password=" & gDatabaseLoginPassword & _
-                ";Persist Security Info=True;User ID=" & gDatabaseLoginID & _
-                ";Initial Catalog=" & gDatabaseName & ";Data Source=" & gDatabaseServer
-            gDatabaseConnection.Open()
+            OpenDatabase()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Application.ProductName)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' ConnectDatabase without its message box, for a program that runs unattended (the biometric comm module):
+    ''' a failure leaves the connection closed.
+    ''' </summary>
+    Public Sub ConnectDatabaseNoMsg()
+        Try
+            OpenDatabase()
+        Catch ex As Exception
+            Console.Error.WriteLine("ConnectDatabaseNoMsg: " & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub OpenDatabase()
+        If gDatabaseConnection.State <> ConnectionState.Closed Then
+            gDatabaseConnection.Close()
+        End If
+
+        gDatabaseConnection.ConnectionString = "Provider=SQLOLEDB.1;Password=" & gDatabaseLoginPassword & _
+            ";Persist Security Info=True;User ID=" & gDatabaseLoginID & _
+            ";Initial Catalog=" & gDatabaseName & ";Data Source=" & gDatabaseServer
+        gDatabaseConnection.Open()
     End Sub
 
     Public Sub DisconnectDatabase()
