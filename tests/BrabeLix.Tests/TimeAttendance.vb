@@ -120,6 +120,80 @@ Friend Module TimeAttendance
     End Function
 
     ''' <summary>
+    ''' Runs BrabeLix.exe as its own process (its refusal ends the process), from a folder of links to bin/ with a
+    ''' Setup.xml naming the tests' database. Remove the folder with RemoveProgramFolder.
+    ''' </summary>
+    Friend Function RunProgram(ParamArray ByVal args() As String) As Process
+        Dim folder As String = ProgramFolder()
+        If Not IO.Directory.Exists(folder) Then
+            IO.Directory.CreateDirectory(folder)
+            For Each f As String In IO.Directory.GetFileSystemEntries(OutputFolder()).Where(Function(e) IO.Path.GetFileName(e) <> "Setup.xml")
+                symlink(f, IO.Path.Combine(folder, IO.Path.GetFileName(f)))
+            Next
+            IO.File.WriteAllText(IO.Path.Combine(folder, "Setup.xml"), IO.File.ReadAllText(OutputFolder() & "/Setup.xml").Replace("<name>AccessControl</name>", "<name>" & DatabaseName & "</name>"))
+        End If
+        Return Process.Start(New ProcessStartInfo("mono", """" & folder & "/BrabeLix.exe"" " & String.Join(" ", args)) With {.UseShellExecute = False, .WorkingDirectory = folder})
+    End Function
+
+    Private Function ProgramFolder() As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), "brabelix-" & Process.GetCurrentProcess().Id)
+    End Function
+
+    Friend Sub RemoveProgramFolder()
+        Process.Start("rm", "-rf """ & ProgramFolder() & """").WaitForExit()
+    End Sub
+
+    <DllImport("libc")> Private Function symlink(ByVal target As String, ByVal link As String) As Integer
+    End Function
+    <DllImport("libX11")> Private Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
+    End Function
+    <DllImport("libX11")> Private Function XDefaultRootWindow(ByVal display As IntPtr) As IntPtr
+    End Function
+    <DllImport("libX11")> Private Function XQueryTree(ByVal display As IntPtr, ByVal window As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef count As Integer) As Integer
+    End Function
+    <DllImport("libX11")> Private Function XFetchName(ByVal display As IntPtr, ByVal window As IntPtr, ByRef name As IntPtr) As Integer
+    End Function
+    <DllImport("libX11")> Private Function XInternAtom(ByVal display As IntPtr, ByVal name As String, ByVal onlyIfExists As Boolean) As IntPtr
+    End Function
+    <DllImport("libX11")> Private Function XSendEvent(ByVal display As IntPtr, ByVal window As IntPtr, ByVal propagate As Boolean, ByVal mask As IntPtr, ByRef e As ClientMessage) As Integer
+    End Function
+    <DllImport("libX11")> Private Function XFlush(ByVal display As IntPtr) As Integer
+    End Function
+    <DllImport("libX11")> Private Function XCloseDisplay(ByVal display As IntPtr) As Integer
+    End Function
+
+    <StructLayout(LayoutKind.Explicit, Size:=192)>
+    Private Structure ClientMessage
+        <FieldOffset(0)> Public Type As Integer
+        <FieldOffset(32)> Public Window As IntPtr
+        <FieldOffset(40)> Public MessageType As IntPtr
+        <FieldOffset(48)> Public Format As Integer
+        <FieldOffset(56)> Public Data0 As IntPtr
+    End Structure
+
+    ''' <summary>Asks a top-level window of another process, by its title, to close (as its close box does); True if one had it.</summary>
+    Friend Function CloseWindowTitled(ByVal title As String) As Boolean
+        Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
+        Try
+            Dim root, parent, children As IntPtr
+            Dim count As Integer
+            XQueryTree(display, XDefaultRootWindow(display), root, parent, children, count)
+            For i As Integer = 0 To count - 1
+                Dim window As IntPtr = Marshal.ReadIntPtr(children, i * IntPtr.Size)
+                Dim name As IntPtr
+                If XFetchName(display, window, name) = 0 OrElse Marshal.PtrToStringAnsi(name) <> title Then Continue For
+                Dim e As New ClientMessage With {.Type = 33, .Window = window, .MessageType = XInternAtom(display, "WM_PROTOCOLS", False), .Format = 32, .Data0 = XInternAtom(display, "WM_DELETE_WINDOW", False)}
+                XSendEvent(display, window, False, IntPtr.Zero, e)
+                XFlush(display)
+                Return True
+            Next
+            Return False
+        Finally
+            XCloseDisplay(display)
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Collects the text of each message box shown from now on (Mono's MessageBoxForm) and answers it:
     ''' Yes to a question unless told otherwise, OK to a message. Stop it with Dispose.
     ''' </summary>

@@ -52,6 +52,32 @@ Public Class TimeAttendanceTests
         Assert.Equal({"admin|Login"}, Rows("SELECT ConLog_ID, ConLog_ConType FROM App_Connect_Log"))
     End Sub
 
+    ' Job 1: a user without the time and attendance permission (9) is refused at the start: the message, then the end.
+    <Fact>
+    Public Sub RefusesAUserWithoutTheTimeAndAttendancePermission()
+        Global.SqlServer.Database.RunScript(DatabaseName, "INSERT INTO Security_User_Master (UserID, UserName, UserPassword, UserAdmin, UserType) VALUES (N'op', N'Operator', N'pw', N'0', N'0')" & vbLf &
+            "INSERT INTO Security_User_Detail (UserID, UserApplication, UserApplicationName) VALUES (N'op', N'5', N'5')", Console.Error)
+        Using program As Process = TimeAttendance.RunProgram("op", "pw")
+            Try
+                ' The refusal's message box is closed as soon as it shows; then the program ends.
+                Dim until As Date = Now.AddSeconds(60)
+                Dim closed As Boolean = False
+                While Not closed AndAlso Now < until AndAlso Not program.HasExited
+                    Threading.Thread.Sleep(200)
+                    closed = TimeAttendance.CloseWindowTitled("VantagePoint")
+                End While
+                Assert.True(closed)
+                Assert.True(program.WaitForExit(20000))
+            Finally
+                If Not program.HasExited Then program.Kill()
+                TimeAttendance.RemoveProgramFolder()
+            End Try
+        End Using
+        DatabaseHelper.ConnectDatabase()
+        Assert.Empty(Rows("SELECT ConLog_ID FROM App_Connect_Log"))
+        Assert.Empty(Rows("SELECT ExceptionWorkID FROM Time_ExceptionCode"))
+    End Sub
+
     ' Job 2: a search by type and keyword; a double-click opens the hit on its own tab.
     <Fact>
     Public Sub SearchesByTypeAndKeywordAndOpensAHitOnItsTab()
