@@ -195,6 +195,10 @@ Public Class EventOutputTests
                        Assert.Equal({"1|001|3|0|2|4|0|0|0|0"}, Rows("SELECT SystemWorkID, DeviceID, InputID, InputStatusType, GlobalDeviceID, GlobalOutputID, GlobalOutputMode, GlobalOutputONTime, GlobalOutputOFFTime, GlobalOutputOperationCount FROM System_Device_Event_Input_Global_Link_Output_Time"))
                        Assert.Equal({"Lobby_Output.03_DoorLock|Blink|1 sec.|1 sec.|9 times"}, Shown(dialog.grdInLocalLinkOP))
                        Assert.Equal({"Annex_Output.04_DoorLock|Off|0 sec.|0 sec.|0 times"}, Shown(dialog.grdInGlobalLinkOP))
+                       ClickRow(dialog.grdInGlobalLinkOP, 0)
+                       Click(dialog.btInGlobalLinkOPRemove)
+                       Assert.Empty(Rows("SELECT InputID FROM System_Device_Event_Input_Global_Link_Output_Time"))
+                       Assert.Empty(Shown(dialog.grdInGlobalLinkOP))
 
                        ' Back on event 2, its global output is listed and found again.
                        ClickRow(dialog.grdInputEventType, 2)
