@@ -306,11 +306,17 @@ GO
 CREATE TABLE System_Device_Global_AntiPassback (
     SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
+    DoorID nvarchar(100) NULL,
     ReaderID nvarchar(100) NULL,
     APBSystemWorkID nvarchar(100) NULL,
     APBDeviceID nvarchar(100) NULL,
+    APBGlobalDeviceID nvarchar(100) NULL,
+    APBDoorID nvarchar(100) NULL,
     APBReaderID nvarchar(100) NULL,
-    APBPermitDeny nvarchar(100) NULL
+    APBPermitDeny nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -344,10 +350,12 @@ CREATE TABLE System_Device_Output_Group_List (
 GO
 
 CREATE TABLE System_Device_Output_Group_Set_Up_List (
+    SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     OutputGroupSetUpID nvarchar(100) NULL,
     OutputGroupSetUpLocalGlobal nvarchar(100) NULL,
     OutputID nvarchar(100) NULL,
+    OutputSystemWorkID nvarchar(100) NULL,
     OutputDeviceID nvarchar(100) NULL,
     OutputMode nvarchar(100) NULL,
     OutputONTime nvarchar(100) NULL,
@@ -614,6 +622,7 @@ GO
 
 CREATE TABLE Fire_Alarm_Door_Group_Code (
     FireAlarmCode nvarchar(100) NULL,
+    FireAlarmName nvarchar(100) NULL,
     SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     InputID nvarchar(100) NULL,
@@ -640,6 +649,7 @@ GO
 
 CREATE TABLE Input_Relation_Output_Group_Code (
     InputRelationOutputGroupCode nvarchar(100) NULL,
+    InputRelationOutputGroupName nvarchar(100) NULL,
     SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     InputID nvarchar(100) NULL,
@@ -737,6 +747,39 @@ CREATE TABLE System_Device_Reader_Type (
     SystemWorkID nvarchar(100) NULL,
     DeviceID nvarchar(100) NULL,
     ReaderID nvarchar(100) NULL
+)
+GO
+
+-- 010_ZalviRel (device information setup), its functions dialog: the output set-ups of a controller (their outputs
+-- stand in System_Device_Output_Group_Set_Up_List), the global arm/disarm groups and the readers each reader arms
+
+CREATE TABLE System_Device_Output_Group_Set_Up_Code (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    OutputGroupSetUpID nvarchar(100) NULL,
+    OutputGroupSetUpName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Global_ArmDisarm_Group (
+    GlobalArmDisarmGroupIDX nvarchar(100) NULL,
+    GlobalArmDisarmGroupName nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE System_Device_Global_Arm_Disarm (
+    SystemWorkID nvarchar(100) NULL,
+    DeviceID nvarchar(100) NULL,
+    DoorID nvarchar(100) NULL,
+    ReaderID nvarchar(100) NULL,
+    RelatedSystemWorkID nvarchar(100) NULL,
+    RelatedDeviceID nvarchar(100) NULL,
+    RelatedGlobalDeviceID nvarchar(100) NULL,
+    RelatedDoorID nvarchar(100) NULL,
+    RelatedReaderID nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(100) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 

@@ -497,32 +497,30 @@ Partial Public Class DNXInfoSetupFunc
     Private m_LocalIPAddress As String
 
     ''' <summary>
-    ''' These lists stay Nothing until something assigns a New ArrayList, so an Add, a Count or a
-    ''' loop before that throws NullReferenceException. An ArrayList holds Object: every read needs
-    ''' a cast to the element type, and a wrong cast only fails at run time with
+    ''' An ArrayList holds Object: every read needs a cast to the element type, and a wrong cast only fails at run time with
     ''' InvalidCastException. Contains, IndexOf and Remove match items with Equals, so a second
     ''' instance carrying the same values is not found unless its type overrides Equals. Remove
     ''' drops only the first match, so a duplicate entry stays in the list.
     ''' </summary>
-    Private myFireDoorLockGroupDoorLockList As System.Collections.ArrayList
-    Private myFireDoorLockList As System.Collections.ArrayList
-    Private myInputRelationOutputGroupOutputList As System.Collections.ArrayList
-    Private myInputRelationOutputList As System.Collections.ArrayList
-    Private myGAPBReaderList As System.Collections.ArrayList
-    Private myGAPBPermitReaderList As System.Collections.ArrayList
-    Private myGAPBDenyReaderList As System.Collections.ArrayList
-    Private alGADAReaderList As System.Collections.ArrayList
-    Private alGADAArmReaderList As System.Collections.ArrayList
+    Private myFireDoorLockGroupDoorLockList As New System.Collections.ArrayList
+    Private myFireDoorLockList As New System.Collections.ArrayList
+    Private myInputRelationOutputGroupOutputList As New System.Collections.ArrayList
+    Private myInputRelationOutputList As New System.Collections.ArrayList
+    Private myGAPBReaderList As New System.Collections.ArrayList
+    Private myGAPBPermitReaderList As New System.Collections.ArrayList
+    Private myGAPBDenyReaderList As New System.Collections.ArrayList
+    Private alGADAReaderList As New System.Collections.ArrayList
+    Private alGADAArmReaderList As New System.Collections.ArrayList
     ''' <summary>
     ''' The output setup, local and global lists are three separate lists. An item added to one does
     ''' not appear in the other two unless it is added to each.
     ''' </summary>
-    Private myOutputListOfOutputSetUp As System.Collections.ArrayList
-    Private myLocalOutputListOfOutputSetUp As System.Collections.ArrayList
-    Private myGlobalOutputListOfOutputSetUp As System.Collections.ArrayList
-    Private myReaderListOfOutputGroupList As System.Collections.ArrayList
-    Private myOutputSetUpListOfOutputGroup As System.Collections.ArrayList
-    Private myOutputGroupList As System.Collections.ArrayList
+    Private myOutputListOfOutputSetUp As New System.Collections.ArrayList
+    Private myLocalOutputListOfOutputSetUp As New System.Collections.ArrayList
+    Private myGlobalOutputListOfOutputSetUp As New System.Collections.ArrayList
+    Private myReaderListOfOutputGroupList As New System.Collections.ArrayList
+    Private myOutputSetUpListOfOutputGroup As New System.Collections.ArrayList
+    Private myOutputGroupList As New System.Collections.ArrayList
 
     ''' <summary>
     ''' The msg, cit and itm fields are Strings that start as Nothing in each form instance. Using

@@ -352,7 +352,7 @@ Partial Public Class DNXInfoSetupFunc
     ''' runs before the grid setup, which copies text from fields such as grdColOutput and itm0061.
     ''' Grids are configured before the tree lists are loaded.
     ''' </summary>
-    Private Sub ZENMELINInfoSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ZENMELINInfoSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DevExpress.UserSkins.BonusSkins.Register()
 
         Me.Text = "Device Information Management :: VantagePoint"
