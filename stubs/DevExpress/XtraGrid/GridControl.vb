@@ -26,7 +26,10 @@ Namespace DevExpress.XtraGrid
                 grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
                 grid.RowHeadersWidth = 24
                 AddHandler grid.CellFormatting, AddressOf Grid_CellFormatting
+                ' A cell whose value its combo editor does not list shows the value as it is.
+                AddHandler grid.DataError, Sub(s As Object, e As DataGridViewDataErrorEventArgs) e.ThrowException = False
             Next
+            AddHandler masterGrid.EditingControlShowing, AddressOf MasterGrid_EditingControlShowing
             masterGrid.DataSource = masterSource
             ' A double click in the rows is the grid control's own DoubleClick too.
             AddHandler masterGrid.DoubleClick, Sub(s As Object, e As EventArgs) OnDoubleClick(e)
@@ -125,12 +128,24 @@ Namespace DevExpress.XtraGrid
             If grid Is Nothing OrElse gridView Is Nothing Then Return
             grid.Columns.Clear()
             grid.MultiSelect = gridView.OptionsSelection.MultiSelect
+            ' In an editable view the cells of a column with a combo editor are picked in place; the others stay read-only.
+            grid.ReadOnly = Not gridView.OptionsBehavior.Editable
             Dim shown As New List(Of Columns.GridColumn)
             For Each column As Columns.GridColumn In gridView.Columns
                 If column.Visible Then shown.Add(column)
             Next
             For Each column As Columns.GridColumn In shown.OrderBy(Function(c) If(c.VisibleIndex < 0, Integer.MaxValue, c.VisibleIndex))
-                Dim gridColumn As New DataGridViewTextBoxColumn
+                Dim combo As DevExpress.XtraEditors.Repository.RepositoryItemComboBox = TryCast(column.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemComboBox)
+                Dim gridColumn As DataGridViewColumn
+                If combo Is Nothing Then
+                    gridColumn = New DataGridViewTextBoxColumn With {.ReadOnly = True}
+                Else
+                    Dim comboColumn As New DataGridViewComboBoxColumn With {.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing}
+                    For Each item As Object In combo.ItemList
+                        comboColumn.Items.Add(item)
+                    Next
+                    gridColumn = comboColumn
+                End If
                 gridColumn.Name = If(String.IsNullOrEmpty(column.Name), column.FieldName, column.Name)
                 gridColumn.DataPropertyName = column.FieldName
                 gridColumn.HeaderText = column.Caption
@@ -217,6 +232,36 @@ Namespace DevExpress.XtraGrid
             Return first
         End Function
 
+        ' The combo editor of a cell: a pick of another item writes it to the row, raises the column editor's SelectedIndexChanged
+        ' and ends the edit.
+        Private editingCombo As ComboBox
+
+        Private Sub MasterGrid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
+            If editingCombo IsNot Nothing Then RemoveHandler editingCombo.SelectedIndexChanged, AddressOf EditingCombo_SelectedIndexChanged
+            editingCombo = TryCast(e.Control, ComboBox)
+            If editingCombo IsNot Nothing Then AddHandler editingCombo.SelectedIndexChanged, AddressOf EditingCombo_SelectedIndexChanged
+        End Sub
+
+        Private Sub EditingCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+            Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
+            Dim cell As DataGridViewCell = masterGrid.CurrentCell
+            If view Is Nothing OrElse cell Is Nothing OrElse editingCombo.SelectedItem Is Nothing Then Return
+            Dim column As Columns.GridColumn = view.Columns(masterGrid.Columns(cell.ColumnIndex).DataPropertyName)
+            Dim combo As DevExpress.XtraEditors.Repository.RepositoryItemComboBox = TryCast(If(column Is Nothing, Nothing, column.ColumnEdit), DevExpress.XtraEditors.Repository.RepositoryItemComboBox)
+            ' The editor opens showing the cell's value; only another item is a pick.
+            If combo Is Nothing OrElse Equals(editingCombo.SelectedItem.ToString(), view.GetRowCellDisplayText(cell.RowIndex, column)) Then Return
+            view.SetRowCellValue(cell.RowIndex, column, editingCombo.SelectedItem.ToString())
+            combo.RaiseSelectedIndexChanged(editingCombo, e)
+            ' The pick is the edit: the editor closes, so no open edit holds on to rows the program may replace.
+            If masterGrid.IsCurrentCellInEditMode Then masterGrid.EndEdit()
+        End Sub
+
+        ' Ends the cell editing of a view (GridView.CloseEditor): the value picked stays in its row.
+        Friend Sub CloseEditor(ByVal view As Views.Base.BaseView)
+            Dim grid As DataGridView = GridOf(view)
+            If grid IsNot Nothing AndAlso grid.IsCurrentCellInEditMode Then grid.EndEdit()
+        End Sub
+
         ' A click focuses the clicked cell: its row (the grid moves the position) and its column.
         Private Sub MasterGrid_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
             Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
@@ -251,6 +296,9 @@ Namespace DevExpress.XtraGrid
             Dim row As DevExpress.Utils.AppearanceObject = view.RowAppearance(e.RowIndex)
             Dim cell As Columns.GridColumn = view.Columns(DirectCast(sender, DataGridView).Columns(e.ColumnIndex).DataPropertyName)
             If cell IsNot Nothing Then
+                Dim style As DevExpress.Utils.AppearanceObject = view.CellAppearance(e.RowIndex, cell)
+                If Not style.ForeColor.IsEmpty AndAlso style.ForeColor.A > 0 Then e.CellStyle.ForeColor = style.ForeColor
+                If Not style.BackColor.IsEmpty AndAlso style.BackColor.A > 0 Then e.CellStyle.BackColor = style.BackColor
                 If Not cell.AppearanceCell.ForeColor.IsEmpty AndAlso cell.AppearanceCell.ForeColor.A > 0 Then e.CellStyle.ForeColor = cell.AppearanceCell.ForeColor
                 If Not cell.AppearanceCell.BackColor.IsEmpty AndAlso cell.AppearanceCell.BackColor.A > 0 Then e.CellStyle.BackColor = cell.AppearanceCell.BackColor
             End If

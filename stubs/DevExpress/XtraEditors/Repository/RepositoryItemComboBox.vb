@@ -11,6 +11,17 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Event SelectedIndexChanged As EventHandler
 
+        ' As a grid column's editor: the items its cells offer, and the pick made in a cell.
+        Friend ReadOnly Property ItemList As ComboBox.ObjectCollection
+            Get
+                Return DirectCast(Owner, ComboBox).Items
+            End Get
+        End Property
+
+        Friend Sub RaiseSelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent SelectedIndexChanged(sender, e)
+        End Sub
+
         ' A grid column's editor: its items are held in a combo box of its own that is not shown.
         Public Sub New()
             Me.New(New ComboBox)

@@ -9,7 +9,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event Click As EventHandler
         Public Event FocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
         Public Event DoubleClick As EventHandler
-        ' Raised by in-place cell editing, which the stand-in's grid does not offer.
+        ' Raised by in-place cell editing, which the stand-in's grid offers only as picks in combo cells (their editor's SelectedIndexChanged).
         Public Event CellValueChanging As DevExpress.XtraGrid.Views.Base.CellValueChangedEventHandler
         Public Event ValidatingEditor As DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventHandler
 
@@ -202,6 +202,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return RowAppearance(rowHandle).ForeColor
         End Function
 
+        ' The appearance the RowCellStyle handlers give a cell.
+        Friend Function CellAppearance(ByVal rowHandle As Integer, ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As DevExpress.Utils.AppearanceObject
+            Dim e As New RowCellStyleEventArgs(rowHandle, column)
+            RaiseEvent RowCellStyle(Me, e)
+            Return e.Appearance
+        End Function
+
         ' The appearance the RowStyle handlers give a row.
         Friend Function RowAppearance(ByVal rowHandle As Integer) As DevExpress.Utils.AppearanceObject
             Dim e As New RowStyleEventArgs(rowHandle)
@@ -230,8 +237,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return sorted
         End Function
 
-        ' The stand-in's cells are not edited in place, so there is no open cell editor to close.
+        ' Ends the editing of a cell (a combo editor's pick stays in its row).
         Public Sub CloseEditor()
+            If GridControl IsNot Nothing Then GridControl.CloseEditor(Me)
         End Sub
 
         Public Sub BeginDataUpdate()
