@@ -423,7 +423,9 @@ Partial Public Class DNXInfoSetupFunc
     End Sub
 
     Private Sub btFuGADASave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFuGADANew.Click
-
+        If Me.cbeFuGADAGroup.Text <> "" Then
+            SaveGlobalArmDisarmReaders(Me.cbeFuGADAGroup.Text)
+        End If
     End Sub
 
     Private Sub btFuGAPBDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGlobalAPBDelete.Click
@@ -441,7 +443,12 @@ Partial Public Class DNXInfoSetupFunc
     End Sub
 
     Private Sub btFuGADADelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFuGADAUnregister.Click
-
+        If Me.cbeFuGADAGroup.Text <> "" Then
+            If MsgBox(msg0601, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "VantagePoint") = vbNo Then
+                Exit Sub
+            End If
+            DeleteGlobalArmDisarmReaders(Me.cbeFuGADAGroup.Text)
+        End If
     End Sub
 
     Private Sub btFuGAPBPermitReaderAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFuGAPBPermitReaderAdd.Click

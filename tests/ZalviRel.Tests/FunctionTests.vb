@@ -80,7 +80,20 @@ Public Class FunctionTests
 
     <Fact>
     Public Sub OpensWithItsTextsListsAndTrees()
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Fire_Alarm_Door_Group_Code (FireAlarmCode, FireAlarmName, SystemWorkID, DeviceID, InputID, InputStatusType) VALUES (N'9', N'East', N'', N'', N'', N'')")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Fire_Alarm_Door_Group_List (FireAlarmCode, SystemWorkID, DeviceID, OutputID) VALUES (N'9', N'1', N'002', N'2')")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Output_Group_Code (OutputGroupCode, OutputGroupName) VALUES (N'4', N'Gate')")
         InDialog(Sub(f)
+                     Assert.Equal("Device Information Management", f.lbSetupTitle.Text)
+                     Assert.Equal({"Door Unlock on Fire", "Outputs on Input Event", "Global Anti-passback", "Output Groups"},
+                                  f.TabbedControlGroup3.TabPages.Where(Function(p) p.Visibility <> DevExpress.XtraLayout.Utils.LayoutVisibility.Never).Select(Function(p) p.Text).ToArray())
+                     Assert.Equal("Disable Fire Output Operation", f.btDisableFireOutputOP.Text)
+                     Assert.Equal(255, CType(f.cmbFireGroupCode, ComboBox).Items.Count)
+                     Assert.Equal({"", "Annex", "Lobby"}, CType(f.cmbFuOutputSetUpController, ComboBox).Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+                     Assert.Equal(6, f.gvFuDoorLockListInFireDoorGroupSetting.DataRowCount)
+                     Assert.Equal({"9 :: East :: "}, Texts(f.tvwFuFireDoorLockGroupList.Nodes))
+                     Assert.Equal({"Annex_Output.02_DoorLock -  - "}, Texts(f.tvwFuFireDoorLockGroupList.Nodes(0).Nodes))
+                     Assert.Equal({"4 :: Gate"}, Texts(f.tvwFuOutputGroupList.Nodes))
                      Assert.Empty(messages)
                  End Sub)
     End Sub
@@ -164,6 +177,181 @@ Public Class FunctionTests
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Input_Relation_Output_Group_Code"))
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Input_Relation_Output_Group_List"))
                      Assert.Empty(f.tvwFuInputRelationOutputGroupList.Nodes)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FireOutputOperationIsDisabledAndEnabledOnEveryControllerAndQueued()
+        ' The comm module of each controller runs already (the main window started it).
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, CommActivated) VALUES (N'1', N'001', N'1'), (N'1', N'002', N'1')")
+        InDialog(Sub(f)
+                     DeviceScreen.Click(f.btDisableFireOutputOP)
+                     Assert.Equal({"Saving data..."}, messages.ToArray())
+                     Assert.Equal({"001|16|3|0", "002|16|3|0"}, Rows("SELECT DeviceID, COUNT(*), MIN(LocalOutputMode), MAX(LocalOutputONTime) FROM System_Device_Event_Local_Output_Time WHERE EventType = N'3' GROUP BY DeviceID ORDER BY DeviceID"))
+                     ' Each controller: its clock, its event outputs (modules 0 and 1) and its inputs.
+                     Assert.Equal({"001|CTR4|1", "001|FLW0|2", "001|IOD0|2", "001|ITO0|8", "002|CTR4|1", "002|FLW0|2", "002|IOD0|2", "002|ITO0|4"},
+                                  Rows("SELECT DeviceID, PacketCommand, COUNT(*) FROM Comm_Send_Packet WHERE PacketStatus = N'SW' GROUP BY DeviceID, PacketCommand ORDER BY DeviceID, PacketCommand"))
+                     Assert.Single(Application.OpenForms.OfType(Of CommunicationStatus))
+
+                     DeviceScreen.Click(f.btEnableFireOutputOP)
+                     Assert.Equal({"001|16|1|65535", "002|16|1|65535"}, Rows("SELECT DeviceID, COUNT(*), MIN(LocalOutputMode), MAX(LocalOutputONTime) FROM System_Device_Event_Local_Output_Time WHERE EventType = N'3' GROUP BY DeviceID ORDER BY DeviceID"))
+                     Assert.Equal("44", Scalar("SELECT COUNT(*) FROM Comm_Send_Packet"))
+                     Assert.Equal(2, Application.OpenForms.OfType(Of CommunicationStatus).Count())
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GlobalAntipassbackKeepsAReadersPermittedAndDeniedReadersAndDeletesThemWhenConfirmed()
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device_Reader_Function SET ReaderAntipassbackEnable = N'1'")
+        InDialog(Sub(f)
+                     f.TabbedControlGroup3.SelectedTabPage = f.tabGlobalAntipassback
+                     f.cbeFuGAPBReader.Text = "Lobby_Reader.01"
+                     Assert.Equal(6, f.gvFuGAPBReaders.DataRowCount)
+                     ' Two permitted readers, one taken back; one denied reader.
+                     SelectRows(f.gvFuGAPBReaders, 0, 1)
+                     DeviceScreen.Click(f.btFuGAPBPermitReaderAdd)
+                     SelectRows(f.gvFuGAPBPermitReaders, 1)
+                     DeviceScreen.Click(f.btFuGAPBPermitReaderRemove)
+                     SelectRows(f.gvFuGAPBReaders, 1)
+                     DeviceScreen.Click(f.btFuGAPBDenyReaderAdd)
+                     Assert.Equal({"Annex_Reader.01"}, Column(f.gvFuGAPBPermitReaders, 1))
+                     Assert.Equal({"Lobby_Reader.02"}, Column(f.gvFuGAPBDenyReaders, 1))
+
+                     DeviceScreen.Click(f.btGlobalAPBSave)
+                     Assert.Equal({"The data has been saved."}, messages.ToArray())
+                     Assert.Equal({"1|001|1|1|1|002|2|1|1|P|admin", "1|001|1|1|1|001|1|2|2|D|admin"},
+                                  Rows("SELECT SystemWorkID, DeviceID, DoorID, ReaderID, APBSystemWorkID, APBDeviceID, APBGlobalDeviceID, APBDoorID, APBReaderID, APBPermitDeny, LastUpdateLoginID FROM System_Device_Global_AntiPassback ORDER BY APBPermitDeny DESC"))
+                     Assert.Equal({"Lobby_Door.01 :: Lobby_Reader.01 ::  :: "}, Texts(f.tvwFuGAPBReaderList.Nodes))
+                     Assert.Equal({"(Permit) Annex_Door.01 - Annex_Reader.01 -  - ", "(Deny) Lobby_Door.02 - Lobby_Reader.02 -  - "}, Texts(f.tvwFuGAPBReaderList.Nodes(0).Nodes))
+
+                     ' Picked again in the tree; the deletion waits for the confirmation.
+                     f.cbeFuGAPBReader.Text = "Annex_Reader.02"
+                     f.tvwFuGAPBReaderList.SelectedNode = f.tvwFuGAPBReaderList.Nodes(0)
+                     Assert.Equal("Lobby_Reader.01", f.cbeFuGAPBReader.Text)
+                     Assert.Equal({"Annex_Reader.01"}, Column(f.gvFuGAPBPermitReaders, 1))
+                     messages.Answer = DialogResult.No
+                     DeviceScreen.Click(f.btGlobalAPBDelete)
+                     Assert.Equal("2", Scalar("SELECT COUNT(*) FROM System_Device_Global_AntiPassback"))
+                     messages.Answer = DialogResult.Yes
+                     DeviceScreen.Click(f.btGlobalAPBDelete)
+                     Assert.Equal({"The data has been saved.", "Do you want to delete it?", "Do you want to delete it?", "The data has been deleted."}, messages.ToArray())
+                     Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Global_AntiPassback"))
+                     Assert.Empty(f.tvwFuGAPBReaderList.Nodes)
+                     Assert.Empty(Column(f.gvFuGAPBPermitReaders, 1))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OutputSetUpKeepsTheControllersOutputsAndGlobalOutputsWithTheirModes()
+        InDialog(Sub(f)
+                     f.TabbedControlGroup3.SelectedTabPage = f.tabOutputGroup
+                     f.cmbFuOutputSetUpController.Text = "Lobby"
+                     f.cmbFuOutputSetUpCode.Text = "3"
+                     f.txtFuOutputSetUpName.Text = "Night"
+                     Assert.Equal({"Lobby_Output.01_DoorLock", "Lobby_Output.02_DoorLock", "Lobby_Output.03_DoorLock", "Lobby_Output.04_DoorLock"}, Column(f.gvFuOutputSetUpOutputListOfOutputSetUpLocal, 0))
+                     Assert.Equal({"Annex_Output.01_DoorLock", "Annex_Output.02_DoorLock"}, Column(f.gvFuOutputSetUpOutputList, 0))
+                     SelectRows(f.gvFuOutputSetUpOutputList, 1)
+                     DeviceScreen.Click(f.btFuOutputSetUpOutputAdd)
+                     Assert.Equal({"Annex_Output.02_DoorLock"}, Column(f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal, 0))
+                     PickInCell(f.grdFuOutputSetUpOutputListOfOutputSetUpLocal, 0, "OutputMode", "Pulse")
+                     PickInCell(f.grdFuOutputSetUpOutputListOfOutputSetUpLocal, 0, "OutputONTime", "5sec.")
+                     PickInCell(f.grdFuOutputSetUpOutputListOfOutputSetUpGlobal, 0, "OutputMode", "Blink")
+                     Assert.Equal({"Blink", "0sec.", "0sec.", "0time(s)"}, Enumerable.Range(3, 4).Select(Function(c) f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal.GetRowCellDisplayText(0, f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal.Columns(c))).ToArray())
+
+                     DeviceScreen.Click(f.btnFuOutputSetUpSave)
+                     Assert.Equal({"The data has been saved."}, messages.ToArray())
+                     Assert.Equal({"1|001|3|Night"}, Rows("SELECT SystemWorkID, DeviceID, OutputGroupSetUpID, OutputGroupSetUpName FROM System_Device_Output_Group_Set_Up_Code"))
+                     Assert.Equal({"G|002|2|2|0|0|0", "L|001|1|1|5|0|0", "L|001|2|3|0|0|0", "L|001|3|3|0|0|0", "L|001|4|3|0|0|0"},
+                                  Rows("SELECT OutputGroupSetUpLocalGlobal, OutputDeviceID, OutputID, OutputMode, OutputONTime, OutputOFFTime, OutputOperationCount FROM System_Device_Output_Group_Set_Up_List WHERE DeviceID = N'001' AND OutputGroupSetUpID = N'3' ORDER BY OutputGroupSetUpLocalGlobal, OutputDeviceID, OutputID"))
+                     Assert.Equal({"Lobby :: 3 :: Night"}, Texts(f.tvwFuOutputSetUpList.Nodes))
+                     Assert.Equal("", f.cmbFuOutputSetUpController.Text)
+
+                     ' Picked again in the tree: its outputs and modes come back; then it is deleted.
+                     f.tvwFuOutputSetUpList.SelectedNode = f.tvwFuOutputSetUpList.Nodes(0)
+                     Assert.Equal({"Lobby", "3", "Night"}, {f.cmbFuOutputSetUpController.Text, f.cmbFuOutputSetUpCode.Text, f.txtFuOutputSetUpName.Text})
+                     Assert.Equal({"Pulse", "Normal", "Normal", "Normal"}, Column(f.gvFuOutputSetUpOutputListOfOutputSetUpLocal, 3))
+                     Assert.Equal({"Annex_Output.02_DoorLock"}, Column(f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal, 0))
+                     Assert.Equal({"Annex_Output.01_DoorLock"}, Column(f.gvFuOutputSetUpOutputList, 0))
+                     DeviceScreen.Click(f.btnFuOutputSetUpDelete)
+                     Assert.Equal("The data has been deleted.", messages.Last())
+                     Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Output_Group_Set_Up_Code"))
+                     Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Output_Group_Set_Up_List"))
+                     Assert.Empty(f.tvwFuOutputSetUpList.Nodes)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OutputGroupPairsReadersWithTheSetUpsOfTheirControllers()
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Output_Group_Set_Up_Code (SystemWorkID, DeviceID, OutputGroupSetUpID, OutputGroupSetUpName) VALUES (N'1', N'001', N'3', N'Night'), (N'1', N'001', N'4', N'Day'), (N'1', N'002', N'1', N'Annex all')")
+        InDialog(Sub(f)
+                     f.TabbedControlGroup3.SelectedTabPage = f.tabOutputGroup
+                     f.TabbedControlGroup2.SelectedTabPage = f.tabFuOutputGroup
+                     f.cmbFuOutputGroupCode.Text = "7"
+                     f.txtFuOutputGroupName.Text = "Front"
+                     Assert.Equal({"Annex_Reader.01", "Annex_Reader.02", "Lobby_Reader.01", "Lobby_Reader.02", "Lobby_Reader.03", "Lobby_Reader.04"}, Column(f.gvFuOutputGroupReaderList, 3))
+                     ' A click on a reader lists the set-ups of its controller.
+                     f.gvFuOutputGroupReaderList.FocusedRowHandle = 2
+                     DeviceScreen.Click(f.grdFuOutputGroupReaderList.Controls.OfType(Of DataGridView)().First())
+                     Assert.Equal({"Day", "Night"}, Column(f.gvFuOutputGroupOutputSetUpList, 3))
+                     f.gvFuOutputGroupOutputSetUpList.FocusedRowHandle = 1
+                     SelectRows(f.gvFuOutputGroupReaderList, 2, 3)
+                     DeviceScreen.Click(f.btFuOutputGroupOutputSetUpAdd)
+                     Assert.Equal({"Lobby_Reader.01", "Lobby_Reader.02"}, Column(f.gvFuOutputGroupList, 3))
+                     Assert.Equal(4, f.gvFuOutputGroupReaderList.DataRowCount)
+                     ' One reader taken back out with a double click.
+                     SelectRows(f.gvFuOutputGroupList, 1)
+                     DoubleClick(f.grdFuOutputGroupList)
+                     Assert.Equal({"Lobby_Reader.01"}, Column(f.gvFuOutputGroupList, 3))
+
+                     DeviceScreen.Click(f.btnFuOutputGroupSave)
+                     Assert.Equal({"The data has been saved."}, messages.ToArray())
+                     Assert.Equal({"7|Front"}, Rows("SELECT OutputGroupCode, OutputGroupName FROM System_Device_Output_Group_Code"))
+                     Assert.Equal({"7|1|001|1|1|001|3"}, Rows("SELECT OutputGroupCode, SystemWorkID, DeviceID, ReaderID, OutputGroupSystemWorkID, OutputGroupDeviceID, OutputSetUpID FROM System_Device_Output_Group_List"))
+                     Assert.Equal({"7 :: Front"}, Texts(f.tvwFuOutputGroupList.Nodes))
+                     Assert.Equal({"Lobby_Reader.01 ::  ::  - Night"}, Texts(f.tvwFuOutputGroupList.Nodes(0).Nodes))
+
+                     f.tvwFuOutputGroupList.SelectedNode = f.tvwFuOutputGroupList.Nodes(0)
+                     Assert.Equal("Front", f.txtFuOutputGroupName.Text)
+                     Assert.Equal({"Night"}, Column(f.gvFuOutputGroupList, 9))
+                     DeviceScreen.Click(f.btnFuOutputGroupDelete)
+                     Assert.Equal("The data has been deleted.", messages.Last())
+                     Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Output_Group_Code"))
+                     Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Output_Group_List"))
+                     Assert.Empty(f.tvwFuOutputGroupList.Nodes)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LogoutShowsTheLoginDialogAndExitClosesTheDialog()
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Master (UserID, UserName, UserPassword) VALUES (N'op', N'Operator', N'pw')")
+        InDialog(Sub(f)
+                     DeviceScreen.LogInWhenAsked("op", "pw")
+                     DeviceScreen.Click(f.lkLogout)
+                     Assert.Equal({"Do you want to log out?"}, messages.ToArray())
+                     Assert.Equal("op", Common.gLoginID)
+                     DeviceScreen.Click(f.lkExit)
+                     Assert.False(f.Visible)
+                 End Sub)
+    End Sub
+
+    ' The arm/disarm tab is never shown (its group list is never filled): its two buttons' handlers, on a reader named there.
+    <Fact>
+    Public Sub ArmDisarmButtonsReplaceAndDeleteTheLinksOfTheNamedReader()
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Global_Arm_Disarm (SystemWorkID, DeviceID, DoorID, ReaderID, RelatedSystemWorkID, RelatedDeviceID, RelatedDoorID, RelatedReaderID) " &
+                                         "VALUES (N'1', N'001', N'1', N'1', N'1', N'002', N'1', N'1'), (N'1', N'001', N'2', N'2', N'1', N'002', N'2', N'2')")
+        InDialog(Sub(f)
+                     f.cbeFuGADAGroup.Text = "Lobby_Reader.01"
+                     messages.Answer = DialogResult.No
+                     DeviceScreen.Click(f.btFuGADAUnregister)
+                     Assert.Equal("2", Scalar("SELECT COUNT(*) FROM System_Device_Global_Arm_Disarm"))
+                     messages.Answer = DialogResult.Yes
+                     DeviceScreen.Click(f.btFuGADAUnregister)
+                     Assert.Equal({"2"}, Rows("SELECT ReaderID FROM System_Device_Global_Arm_Disarm"))
+                     ' Saved with no related readers in its list, the reader keeps no links.
+                     f.cbeFuGADAGroup.Text = "Lobby_Reader.02"
+                     DeviceScreen.Click(f.btFuGADANew)
+                     Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Global_Arm_Disarm"))
+                     Assert.Equal({"Do you want to delete it?", "Do you want to delete it?", "The data has been deleted.", "The data has been saved."}, messages.ToArray())
                  End Sub)
     End Sub
 End Class

@@ -3,7 +3,12 @@ Namespace DevExpress.XtraLayout
     Public Class LayoutControlGroup
         Inherits BaseLayoutItem
 
+        ' Raised when the group is clicked: a tab page when its tab is clicked.
         Public Event Click As EventHandler
+
+        Friend Sub RaiseClick(ByVal e As EventArgs)
+            RaiseEvent Click(Me, e)
+        End Sub
 
         Public Sub New()
             Items = New LayoutGroupItemCollection(Me)

@@ -174,6 +174,7 @@ Namespace DevExpress.XtraLayout
                     For i As Integer = 0 To tabs.Count - 1
                         If tabs(i).Contains(e.Location) AndAlso TypeOf group.TabPages(i) Is LayoutControlGroup Then
                             group.SelectedTabPage = DirectCast(group.TabPages(i), LayoutControlGroup)
+                            group.SelectedTabPage.RaiseClick(e)
                         End If
                     Next
                 End Using
