@@ -20,6 +20,10 @@ Public Class FunctionTests
             screen.Close()
             screen.Dispose()
         End If
+        ' The status windows the uploads opened.
+        For Each status As Form In Application.OpenForms.OfType(Of CommunicationStatus).ToList()
+            status.Close()
+        Next
         messages.Dispose()
         DatabaseHelper.DisconnectDatabase()
     End Sub
