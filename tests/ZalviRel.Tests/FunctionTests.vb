@@ -162,7 +162,7 @@ Public Class FunctionTests
 
                      ' Picking a mode sets the times it takes.
                      PickInCell(f.grdFuInputRelationOutputListOfOutputGroup, 1, "OutputMode", "Blink")
-                     Assert.Equal({"Blink", "0sec.", "0sec.", "0time(s)"}, Enumerable.Range(3, 4).Select(Function(c) f.gvFuInputRelationOutputListOfOutputGroup.GetRowCellDisplayText(1, f.gvFuInputRelationOutputListOfOutputGroup.Columns(c))).ToArray())
+                     Assert.Equal({"Blink", "0sec.", "0sec.", "0times"}, Enumerable.Range(3, 4).Select(Function(c) f.gvFuInputRelationOutputListOfOutputGroup.GetRowCellDisplayText(1, f.gvFuInputRelationOutputListOfOutputGroup.Columns(c))).ToArray())
                      PickInCell(f.grdFuInputRelationOutputListOfOutputGroup, 0, "OutputMode", "Off")
                      Assert.Equal({"Off", "", "", ""}, Enumerable.Range(3, 4).Select(Function(c) f.gvFuInputRelationOutputListOfOutputGroup.GetRowCellDisplayText(0, f.gvFuInputRelationOutputListOfOutputGroup.Columns(c))).ToArray())
                      PickInCell(f.grdFuInputRelationOutputListOfOutputGroup, 1, "OutputONTime", "7sec.")
@@ -260,7 +260,7 @@ Public Class FunctionTests
                      PickInCell(f.grdFuOutputSetUpOutputListOfOutputSetUpLocal, 0, "OutputMode", "Pulse")
                      PickInCell(f.grdFuOutputSetUpOutputListOfOutputSetUpLocal, 0, "OutputONTime", "5sec.")
                      PickInCell(f.grdFuOutputSetUpOutputListOfOutputSetUpGlobal, 0, "OutputMode", "Blink")
-                     Assert.Equal({"Blink", "0sec.", "0sec.", "0time(s)"}, Enumerable.Range(3, 4).Select(Function(c) f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal.GetRowCellDisplayText(0, f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal.Columns(c))).ToArray())
+                     Assert.Equal({"Blink", "0sec.", "0sec.", "0times"}, Enumerable.Range(3, 4).Select(Function(c) f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal.GetRowCellDisplayText(0, f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal.Columns(c))).ToArray())
 
                      DeviceScreen.Click(f.btnFuOutputSetUpSave)
                      Assert.Equal({"The data has been saved."}, messages.ToArray())
