@@ -133,4 +133,21 @@ Public Class CommModuleTests
         Assert.Empty(iris.Users)
     End Sub
 
+    ' The TSG and iris readers at the address take no connection: each row is an error naming its reader.
+    <Fact>
+    Public Sub NamesTheTsgAndIrisReadersThatDoNotAnswer()
+        AddReader("TSG Fingerprint 1", 1)
+        listeners(0).Stop()
+        Dim irisListener As TcpListener = Listen("127.0.23.1")
+        iCAM70003SDKCLib.iCAM70003SDKC.ServerPort = PortOf(irisListener)
+        irisListener.Stop()
+        Insert("INSERT INTO System_Device_Reader_Iris (SystemWorkID, DeviceID, ReaderID, ReaderEnable, ReaderName, IrisModel, IrisIP, IrisSecurityID, IrisUserID, IrisPassword) VALUES (N'1', N'1', N'1', N'1', N'Iris 1', N'iCAM7000', N'127.0.23.1', N'1', N'admin', N'admin')")
+        Insert("INSERT INTO Data_Person_Iris (PersonID, IDRF, IrisUse, IrisEnrollType, IrisWhichEye, IrisRightEyeCode, IrisLeftEyeCode) VALUES (N'1001', N'12345678', N'1', 1, 3, N'" & Digits("001", 512) & "', N'" & Digits("002", 512) & "')")
+        form = CommModule.Start("TSG Fingerprint 1", "1", "127.0.23.1", "")
+
+        Queue("127.0.23.1", "IDRTSG", "1001", "12345678", "Ann Lee", "1234", "Reg")
+        Queue("127.0.23.1", "IDRIRID", "1001", "12345678", "Ann Lee", "", "Reg")
+        Assert.Equal({"IDRTSG|SE|Reader 1 - The reader does not answer.", "IDRIRID|SE|Iris 1 - The reader does not answer."}, Results())
+    End Sub
+
 End Class
