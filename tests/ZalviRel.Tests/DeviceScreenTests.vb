@@ -1,8 +1,13 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports Biometrics
+
 ' The device screen's jobs, through the form as ZalviRel.exe creates it, on a database made from Database/Schema.sql.
 Public Class DeviceScreenTests
     Implements IDisposable
 
     Private ReadOnly messages As New DeviceScreen.MessageBoxes
+    Private ReadOnly listeners As New List(Of TcpListener)
     Private form As Global.ZalviRel.DNXInfoSetup
 
     Public Sub New()
@@ -15,6 +20,10 @@ Public Class DeviceScreenTests
             form.Dispose()
         End If
         messages.Dispose()
+        For Each l As TcpListener In listeners
+            l.Stop()
+        Next
+        Reader.Reset()
         DatabaseHelper.DisconnectDatabase()
     End Sub
 
@@ -302,6 +311,58 @@ Public Class DeviceScreenTests
         Click(form.btRDFingerprintConnectTest)
         form.teRdFingerprintIPAddress.Text = "240.0.0.1"
         Click(form.btRDFingerprintConnectTest)
+        Assert.Equal({"The connection test succeeded.", "The connection test failed."}, messages.ToArray())
+    End Sub
+
+    ' A device at 127.0.15.1 taking TCP connections, as the biometric stand-ins reach it; its port. The same port of
+    ' 127.0.15.2 takes none.
+    Private Function Listening() As Integer
+        Dim listener As New TcpListener(IPAddress.Parse("127.0.15.1"), 0)
+        listener.Start()
+        listeners.Add(listener)
+        Return CType(listener.LocalEndpoint, IPEndPoint).Port
+    End Function
+
+    ' A TSG, BioStation or BioStation 2 terminal is reached through its SDK: at the device's address the test succeeds,
+    ' at an address where nothing answers it fails. The BioStation 2 test shows the ID the terminal answers, or none.
+    <Theory>
+    <InlineData("TSG Fingerprint 2", "7", "7")>
+    <InlineData("BioStation T2", "7", "7")>
+    <InlineData("BioStation 2", "1", "")>
+    Public Sub TestsTheConnectionOfAReadersFingerprintTerminal(ByVal model As String, ByVal idAfterSuccess As String, ByVal idAfterFailure As String)
+        form = DeviceScreen.Start("admin", "admin")
+        SaveAnnex()
+        DeviceScreen.Pick(form, "Annex_Reader.01")
+        form.ceRdFingerprintDeviceEnable.Checked = True
+        form.cbeRdFingerprintModel.Text = model
+        form.teRdFingerprintDeviceID.Text = "7"
+        form.teRdFingerprintPort.Text = CStr(Listening())
+
+        form.teRdFingerprintIPAddress.Text = "127.0.15.1"
+        Click(form.btRDFingerprintConnectTest)
+        Assert.Equal(idAfterSuccess, form.teRdFingerprintDeviceID.Text)
+        form.teRdFingerprintIPAddress.Text = "127.0.15.2"
+        Click(form.btRDFingerprintConnectTest)
+        Assert.Equal(idAfterFailure, form.teRdFingerprintDeviceID.Text)
+        Assert.Equal({"The connection test succeeded.", "The connection test failed."}, messages.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TestsTheConnectionOfAReadersIrisDevice()
+        iCAM70003SDKCLib.iCAM70003SDKC.ServerPort = Listening()
+        form = DeviceScreen.Start("admin", "admin")
+        SaveAnnex()
+        DeviceScreen.Pick(form, "Annex_Reader.01")
+        form.ceRdIrisDeviceEnable.Checked = True
+        form.cbeRdIrisModel.Text = "iCAM7000 Series"
+        form.teRdIrisSecurityID.Text = "1"
+        form.teRdIrisUserID.Text = "admin"
+        form.teRdIrisPassword.Text = "admin"
+
+        form.teRdIrisIPAddress.Text = "127.0.15.1"
+        Click(form.btRDIrisConnectTest)
+        form.teRdIrisIPAddress.Text = "127.0.15.2"
+        Click(form.btRDIrisConnectTest)
         Assert.Equal({"The connection test succeeded.", "The connection test failed."}, messages.ToArray())
     End Sub
 
