@@ -128,7 +128,7 @@ Public Class WorkExceptionManagement
 
         ' A new name must not be taken; an unchanged name is the code's own.
         If modWorkExceptionManagement.bWorkExceptionCodeNew OrElse modWorkExceptionManagement.gWorkExceptionCodeGlobalName <> codeInfo.strExceptionCodeName Then
-            If modWorkExceptionManagement.CheckNameDuplicate(codeInfo.strExceptionCodeName) Then MsgBox(msg0022, MsgBoxStyle.Information, "VantagePoint") : Return
+            If modWorkExceptionManagement.CheckNameDuplicate(codeInfo.strExceptionCodeName) Then MsgBox(msg0022, MsgBoxStyle.Information, Me.Text) : Return
         End If
 
         If modWorkExceptionManagement.bWorkExceptionCodeNew Then
@@ -136,7 +136,7 @@ Public Class WorkExceptionManagement
         Else
             modWorkExceptionManagement.SaveData(codeInfo)
         End If
-        MsgBox(msg0008, MsgBoxStyle.Information, "VantagePoint")
+        MsgBox(msg0008, MsgBoxStyle.Information, Me.Text)
 
         ' The list shows the change; the saved code stays open.
         modWorkExceptionManagement.InitControl()
@@ -148,7 +148,7 @@ Public Class WorkExceptionManagement
         If modWorkExceptionManagement.bWorkExceptionCodeNew Then Return
 
         modWorkExceptionManagement.DeleteData(modWorkExceptionManagement.gWorkExceptionCodeGlobalID)
-        MsgBox(msg0009, MsgBoxStyle.Information, "VantagePoint")
+        MsgBox(msg0009, MsgBoxStyle.Information, Me.Text)
 
         modWorkExceptionManagement.bWorkExceptionCodeNew = True
         modWorkExceptionManagement.InitControl()

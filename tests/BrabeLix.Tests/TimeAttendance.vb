@@ -151,7 +151,7 @@ Friend Module TimeAttendance
     End Function
     <DllImport("libX11")> Private Function XQueryTree(ByVal display As IntPtr, ByVal window As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef count As Integer) As Integer
     End Function
-    <DllImport("libX11")> Private Function XFetchName(ByVal display As IntPtr, ByVal window As IntPtr, ByRef name As IntPtr) As Integer
+    <DllImport("libX11")> Private Function XGetWindowAttributes(ByVal display As IntPtr, ByVal window As IntPtr, ByVal attributes As Byte()) As Integer
     End Function
     <DllImport("libX11")> Private Function XInternAtom(ByVal display As IntPtr, ByVal name As String, ByVal onlyIfExists As Boolean) As IntPtr
     End Function
@@ -171,17 +171,25 @@ Friend Module TimeAttendance
         <FieldOffset(56)> Public Data0 As IntPtr
     End Structure
 
-    ''' <summary>Asks a top-level window of another process, by its title, to close (as its close box does); True if one had it.</summary>
-    Friend Function CloseWindowTitled(ByVal title As String) As Boolean
+    ''' <summary>
+    ''' Asks the top-level window shown on the display (another process's message box: one that stays a second; the
+    ''' Login that a silent login makes and hides at once doesn't) to close, as its close box does (WM_DELETE_WINDOW);
+    ''' False when there is none.
+    ''' </summary>
+    Friend Function CloseShownWindow() As Boolean
         Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
         Try
             Dim root, parent, children As IntPtr
             Dim count As Integer
+            Dim attributes(255) As Byte
+            ' XWindowAttributes.map_state (x86_64 layout): 2 is IsViewable.
+            Dim shown As Func(Of IntPtr, Boolean) = Function(w) XGetWindowAttributes(display, w, attributes) <> 0 AndAlso BitConverter.ToInt32(attributes, 92) = 2
             XQueryTree(display, XDefaultRootWindow(display), root, parent, children, count)
             For i As Integer = 0 To count - 1
                 Dim window As IntPtr = Marshal.ReadIntPtr(children, i * IntPtr.Size)
-                Dim name As IntPtr
-                If XFetchName(display, window, name) = 0 OrElse Marshal.PtrToStringAnsi(name) <> title Then Continue For
+                If Not shown(window) Then Continue For
+                Threading.Thread.Sleep(1000)
+                If Not shown(window) Then Continue For
                 Dim e As New ClientMessage With {.Type = 33, .Window = window, .MessageType = XInternAtom(display, "WM_PROTOCOLS", False), .Format = 32, .Data0 = XInternAtom(display, "WM_DELETE_WINDOW", False)}
                 XSendEvent(display, window, False, IntPtr.Zero, e)
                 XFlush(display)

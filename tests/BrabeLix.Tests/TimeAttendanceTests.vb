@@ -64,7 +64,7 @@ Public Class TimeAttendanceTests
                 Dim closed As Boolean = False
                 While Not closed AndAlso Now < until AndAlso Not program.HasExited
                     Threading.Thread.Sleep(200)
-                    closed = TimeAttendance.CloseWindowTitled("VantagePoint")
+                    closed = TimeAttendance.CloseShownWindow()
                 End While
                 Assert.True(closed)
                 Assert.True(program.WaitForExit(20000))
