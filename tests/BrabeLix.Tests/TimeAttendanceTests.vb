@@ -220,7 +220,18 @@ Public Class TimeAttendanceTests
         form.tbPersonName.Text = "Lee"
         Click(form.btAddItem)
         Assert.True(chosen())
-        form.tbPersonName.Text = "Kim"
+        ' The person search of an empty name lists every card holder; the one chosen fills the name.
+        form.tbPersonName.Text = ""
+        Dim listed As Integer
+        Dim picked As Func(Of Boolean) = WhenOpen(Of Global.BrabeLix.PersonSearch)(Sub(search)
+                                                                                      listed = search.gvPersonList.DataRowCount
+                                                                                      search.gvPersonList.FocusedRowHandle = 0
+                                                                                      Click(search.btOK)
+                                                                                  End Sub)
+        Click(form.btPersonSearch)
+        Assert.True(picked())
+        Assert.Equal(3, listed)
+        Assert.Equal("Kim", form.tbPersonName.Text)
         form.cbWorkExceptionCode.Text = ""
         Click(form.btAddItem)
         form.cbWorkExceptionCode.Text = "Sick Leave"
@@ -245,6 +256,9 @@ Public Class TimeAttendanceTests
 
         Dim done As Func(Of Boolean) = WhenOpen(Of Global.BrabeLix.WorkExceptionManagement)(
             Sub(codes)
+                codes.tbWorkExceptionCodeName.Text = "Train"
+                Click(codes.btWorkExceptionCodeSave)
+                ' A code just added is renamed by the next save, not added again.
                 codes.tbWorkExceptionCodeName.Text = "Training"
                 Click(codes.btWorkExceptionCodeSave)
                 Click(codes.btWorkExceptionCodeNew)
@@ -260,7 +274,7 @@ Public Class TimeAttendanceTests
         Click(form.btWorkExceptionCode)
 
         Assert.True(done())
-        Assert.Equal({"The data has been saved.", "This name is already in use.", "The data has been saved.", "The data has been deleted."}, messages.Take())
+        Assert.Equal({"The data has been saved.", "The data has been saved.", "This name is already in use.", "The data has been saved.", "The data has been deleted."}, messages.Take())
         Assert.Equal({"2|Late", "3|Absent", "4|Early Leave", "5|Annual Leave", "6|Sick Day", "7|Business Trip", "8|Training"},
                      Rows("SELECT ExceptionWorkID, ExceptionCodeName FROM Time_ExceptionCode ORDER BY ExceptionWorkID"))
         Assert.Equal({"Absent", "Annual Leave", "Business Trip", "Early Leave", "Late", "Sick Day", "Training"},
