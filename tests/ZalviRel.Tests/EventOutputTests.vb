@@ -24,6 +24,10 @@ Public Class EventOutputTests
             form.Close()
             form.Dispose()
         End If
+        ' The status window the upload opened.
+        For Each status As Form In Application.OpenForms.OfType(Of CommunicationStatus).ToList()
+            status.Close()
+        Next
         messages.Dispose()
         DatabaseHelper.DisconnectDatabase()
     End Sub
