@@ -19,6 +19,10 @@ Public Class DeviceScreenTests
             form.Close()
             form.Dispose()
         End If
+        ' The status windows the uploads opened.
+        For Each status As Form In Application.OpenForms.OfType(Of CommunicationStatus).ToList()
+            status.Close()
+        Next
         messages.Dispose()
         For Each l As TcpListener In listeners
             l.Stop()
