@@ -473,7 +473,11 @@ CREATE TABLE System_Timeschedule_Master (
     TimescheduleName nvarchar(100) NULL,
     HolidayID_1 nvarchar(100) NULL,
     HolidayID_2 nvarchar(100) NULL,
-    HolidayID_3 nvarchar(100) NULL
+    HolidayID_3 nvarchar(100) NULL,
+    TimescheduleMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -499,13 +503,19 @@ CREATE TABLE System_Timeschedule_Detail (
     TimescheduleTime9S nvarchar(100) NULL,
     TimescheduleTime9E nvarchar(100) NULL,
     TimescheduleTime10S nvarchar(100) NULL,
-    TimescheduleTime10E nvarchar(100) NULL
+    TimescheduleTime10E nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
 CREATE TABLE System_Holiday_Detail (
     HolidayID nvarchar(100) NULL,
-    HolidayDate nvarchar(100) NULL
+    HolidayDate nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -515,7 +525,10 @@ CREATE TABLE Data_AccessRight_Detail (
     DeviceID nvarchar(100) NULL,
     ReaderID nvarchar(100) NULL,
     DoorID nvarchar(100) NULL,
-    TimescheduleID nvarchar(100) NULL
+    TimescheduleID nvarchar(100) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 
@@ -847,7 +860,11 @@ GO
 
 CREATE TABLE Data_AccessRight_Master (
     AccessRightID nvarchar(100) NOT NULL,
-    AccessRightName nvarchar(100) NULL
+    AccessRightName nvarchar(100) NULL,
+    AccessRightMemo nvarchar(max) NULL,
+    LastUpdateDateTime nvarchar(20) NULL,
+    LastUpdateLoginID nvarchar(100) NULL,
+    LastUpdateIP nvarchar(100) NULL
 )
 GO
 

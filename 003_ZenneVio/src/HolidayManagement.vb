@@ -185,7 +185,7 @@ Public Class HolidayManagement
         ValidCheckInput()
     End Sub
 
-    Private Sub teHolidayName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub teHolidayName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles teHolidayName.KeyPress
         If e.KeyChar = vbCr Then
             SaveInfoData()
         End If

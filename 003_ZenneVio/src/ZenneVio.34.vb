@@ -594,25 +594,26 @@ Partial Public Class ZenneVio
             Do While rsCardHolderData.Read
                 intLoop = intLoop + 1
                 strPersonID = rsCardHolderData("PersonID").ToString
-                ' The file name is the PersonID exactly as stored, joined to the folder with "\".
+                ' The file name is the PersonID exactly as stored, joined to the folder (Path.Combine:
+                ' the image is opened by its path outside .NET's file calls too).
                 ' IDs with characters a file name cannot hold have no matching file.
                 strFilename = strPersonID & ".jpg"
 
                 ' All three extensions are checked. A holder with several image files has each one
                 ' passed in turn, in the order jpg, png, bmp.
-                If File.Exists(strPhotoFolder & "\" & strFilename) Then
-                    Call SaveImageFileToDB(strPersonID, strPhotoFolder & "\" & strFilename, "jpg")
+                If File.Exists(Path.Combine(strPhotoFolder, strFilename)) Then
+                    Call SaveImageFileToDB(strPersonID, Path.Combine(strPhotoFolder, strFilename), "jpg")
                 End If
 
                 strFilename = strPersonID & ".png"
 
-                If File.Exists(strPhotoFolder & "\" & strFilename) Then
-                    Call SaveImageFileToDB(strPersonID, strPhotoFolder & "\" & strFilename, "png")
+                If File.Exists(Path.Combine(strPhotoFolder, strFilename)) Then
+                    Call SaveImageFileToDB(strPersonID, Path.Combine(strPhotoFolder, strFilename), "png")
                 End If
 
                 strFilename = strPersonID & ".bmp"
-                If File.Exists(strPhotoFolder & "\" & strFilename) Then
-                    Call SaveImageFileToDB(strPersonID, strPhotoFolder & "\" & strFilename, "bmp")
+                If File.Exists(Path.Combine(strPhotoFolder, strFilename)) Then
+                    Call SaveImageFileToDB(strPersonID, Path.Combine(strPhotoFolder, strFilename), "bmp")
                 End If
 
                 ' CInt rounds half to even, so 25 of 200 persons shows 12%.

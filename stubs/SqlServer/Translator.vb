@@ -212,6 +212,7 @@ Namespace SqlServer
             Functions(t)
             Top(t)
             NestedJoins(t)
+            OrderByOutputNames(t)
             Concatenation(t)
             If t.Count > 1 AndAlso t(0).Is_("CREATE", "ALTER") Then Definition(t)
             Return Join(t) & view
@@ -334,6 +335,35 @@ Namespace SqlServer
             For Each mark As Tuple(Of Integer, String) In wraps.Select(Function(w) Tuple.Create(w.Item1, "(")).Concat(wraps.Select(Function(w) Tuple.Create(w.Item2, ")"))).OrderByDescending(Function(x) x.Item1)
                 t.Insert(mark.Item1, New Token(TokenKind.Symbol, mark.Item2))
             Next
+        End Sub
+
+        ''' <summary>
+        ''' ORDER BY name takes the SELECT list's column of that name first, as SQL Server does; SQLite looks in the joined
+        ''' tables first, where two may hold the name (ambiguous). A name that a listed table.column stands for gets its table.
+        ''' </summary>
+        Private Shared Sub OrderByOutputNames(ByVal t As List(Of Token))
+            If t.Count = 0 OrElse Not t(0).Is_("SELECT") Then Return
+            Dim from As Integer = FindAtDepth(t, 0, "FROM")
+            Dim order As Integer = FindAtDepth(t, 0, "ORDER")
+            If from < 0 OrElse order < 0 OrElse order + 2 >= t.Count Then Return
+            Dim tables As New Dictionary(Of String, Token)(StringComparer.OrdinalIgnoreCase)
+            Dim start As Integer = If(t(1).Is_("DISTINCT", "ALL"), 2, 1)
+            Dim depth As Integer = 0
+            For j As Integer = start To from
+                If t(j).Is_("(") Then depth += 1
+                If t(j).Is_(")") Then depth -= 1
+                If depth <> 0 OrElse Not (j = from OrElse t(j).Is_(",")) Then Continue For
+                If j - start = 3 AndAlso t(start + 1).Is_(".") AndAlso t(start + 2).Kind <> TokenKind.Symbol Then tables(t(start + 2).Text) = t(start)
+                start = j + 1
+            Next
+            Dim i As Integer = order + 2
+            While i < t.Count
+                If t(i).Kind <> TokenKind.Symbol AndAlso t(i - 1).Is_(",", "BY") AndAlso (i + 1 = t.Count OrElse t(i + 1).Is_(",", "ASC", "DESC")) AndAlso tables.ContainsKey(t(i).Text) Then
+                    t.InsertRange(i, {New Token(tables(t(i).Text).Kind, tables(t(i).Text).Text), New Token(TokenKind.Symbol, ".")})
+                    i += 2
+                End If
+                i += 1
+            End While
         End Sub
 
         ''' <summary>The parenthesis depth at position m, counted from position j.</summary>

@@ -1,4 +1,5 @@
 ' Stands in for DevExpress.XtraGrid.GridControl: shows its main view's rows from the DataSource in a DataGridView, and the detail rows of the focused row below it.
+' The cells of an editable view are edited in place (ValidatingEditor when a cell is left); a button editor's cell is a button raising its Click.
 Namespace DevExpress.XtraGrid
     Public Class GridControl
         Inherits System.Windows.Forms.Control
@@ -44,6 +45,9 @@ Namespace DevExpress.XtraGrid
                                                    If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseDoubleClick()
                                                End Sub
             AddHandler masterGrid.CellMouseDown, AddressOf MasterGrid_CellMouseDown
+            AddHandler masterGrid.CellValidating, AddressOf MasterGrid_CellValidating
+            AddHandler masterGrid.CellValueChanged, AddressOf MasterGrid_CellValueChanged
+            AddHandler masterGrid.CellClick, AddressOf MasterGrid_CellClick
             AddHandler masterGrid.SelectionChanged, Sub(s As Object, e As EventArgs) SelectionFromGrid()
             AddHandler masterSource.PositionChanged, Sub(s As Object, e As EventArgs)
                                                          If TypeOf _mainView Is Views.Grid.GridView Then DirectCast(_mainView, Views.Grid.GridView).RaiseFocusedRowChanged()
@@ -121,12 +125,16 @@ Namespace DevExpress.XtraGrid
             If grid Is Nothing OrElse gridView Is Nothing Then Return
             grid.Columns.Clear()
             grid.MultiSelect = gridView.OptionsSelection.MultiSelect
+            grid.ReadOnly = (grid Is detailGrid) OrElse Not gridView.OptionsBehavior.Editable OrElse gridView.OptionsBehavior.ReadOnly
             Dim shown As New List(Of Columns.GridColumn)
             For Each column As Columns.GridColumn In gridView.Columns
                 If column.Visible Then shown.Add(column)
             Next
             For Each column As Columns.GridColumn In shown.OrderBy(Function(c) If(c.VisibleIndex < 0, Integer.MaxValue, c.VisibleIndex))
-                Dim gridColumn As New DataGridViewTextBoxColumn
+                Dim button As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit = TryCast(column.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit)
+                Dim gridColumn As DataGridViewColumn = If(button Is Nothing, New DataGridViewTextBoxColumn, New DataGridViewButtonColumn With {.Text = button.NullText, .UseColumnTextForButtonValue = String.IsNullOrEmpty(column.FieldName)})
+                gridColumn.Tag = column
+                If Not grid.ReadOnly Then gridColumn.ReadOnly = Not column.OptionsColumn.AllowEdit OrElse column.OptionsColumn.ReadOnly
                 gridColumn.Name = If(String.IsNullOrEmpty(column.Name), column.FieldName, column.Name)
                 gridColumn.DataPropertyName = column.FieldName
                 gridColumn.HeaderText = column.Caption
@@ -241,9 +249,58 @@ Namespace DevExpress.XtraGrid
             showingSelection = False
         End Sub
 
+        ' The grid column a DataGridView column shows, and the editor behind it.
+        Private Shared Function ColumnOf(ByVal grid As DataGridView, ByVal columnIndex As Integer) As Columns.GridColumn
+            Return If(columnIndex < 0, Nothing, TryCast(grid.Columns(columnIndex).Tag, Columns.GridColumn))
+        End Function
+
+        Private Shared Function TextEditorOf(ByVal column As Columns.GridColumn) As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+            Return If(column Is Nothing, Nothing, TryCast(column.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemTextEdit))
+        End Function
+
+        ' A cell's editor is left: the view's ValidatingEditor may refuse the typed value, which keeps the cell in its editor.
+        Private Sub MasterGrid_CellValidating(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs)
+            Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
+            Dim column As Columns.GridColumn = ColumnOf(masterGrid, e.ColumnIndex)
+            If view Is Nothing OrElse column Is Nothing OrElse Not masterGrid.IsCurrentCellInEditMode Then Return
+            Dim text As String = If(e.FormattedValue, "").ToString()
+            Dim editor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit = TextEditorOf(column)
+            Dim value As Object = If(editor Is Nothing, text, editor.Mask.Value(text))
+            Dim errorText As String = ""
+            e.Cancel = Not view.ValidateEditor(column, value, errorText)
+            masterGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = If(e.Cancel, errorText, "")
+            If e.Cancel Then Return
+            view.RaiseCellValueChanging(e.RowIndex, column, value)
+        End Sub
+
+        ' An edited cell keeps its value as its mask saves it (without the literals).
+        Private Sub MasterGrid_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+            Dim editor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit = TextEditorOf(ColumnOf(masterGrid, e.ColumnIndex))
+            If editor Is Nothing OrElse e.RowIndex < 0 Then Return
+            Dim cell As DataGridViewCell = masterGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
+            Dim text As String = If(cell.Value, "").ToString()
+            If editor.Mask.Value(text) <> text Then cell.Value = editor.Mask.Value(text)
+        End Sub
+
+        ' A click on a button editor's cell focuses its row and column, then raises the editor's Click.
+        Private Sub MasterGrid_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+            Dim view As Views.Grid.GridView = TryCast(_mainView, Views.Grid.GridView)
+            Dim column As Columns.GridColumn = ColumnOf(masterGrid, e.ColumnIndex)
+            Dim button As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit = If(column Is Nothing, Nothing, TryCast(column.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit))
+            If view Is Nothing OrElse button Is Nothing OrElse e.RowIndex < 0 Then Return
+            view.FocusedRowHandle = e.RowIndex
+            view.FocusedColumn = column
+            button.PerformClick()
+        End Sub
+
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
             Dim view As Views.Grid.GridView = TryCast(If(sender Is masterGrid, _mainView, detailView), Views.Grid.GridView)
             If view Is Nothing OrElse e.RowIndex < 0 Then Return
+            Dim editor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit = TextEditorOf(ColumnOf(DirectCast(sender, DataGridView), e.ColumnIndex))
+            If editor IsNot Nothing AndAlso editor.Mask.Display(e.Value) <> If(e.Value, "").ToString() Then
+                e.Value = editor.Mask.Display(e.Value)
+                e.FormattingApplied = True
+            End If
             Dim row As DevExpress.Utils.AppearanceObject = view.RowAppearance(e.RowIndex)
             Dim cell As Columns.GridColumn = view.Columns(DirectCast(sender, DataGridView).Columns(e.ColumnIndex).DataPropertyName)
             If cell IsNot Nothing Then

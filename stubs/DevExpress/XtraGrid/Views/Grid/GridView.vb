@@ -9,7 +9,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event Click As EventHandler
         Public Event FocusedRowChanged As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
         Public Event DoubleClick As EventHandler
-        ' Raised by in-place cell editing, which the stand-in's grid does not offer.
+        ' Raised by in-place cell editing: a value typed in a cell, when the cell is left (refused unless Valid) and once it is taken.
         Public Event CellValueChanging As DevExpress.XtraGrid.Views.Base.CellValueChangedEventHandler
         Public Event ValidatingEditor As DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventHandler
 
@@ -81,6 +81,19 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseEvent Click(Me, EventArgs.Empty)
         End Sub
 
+        ' An edited cell's value as its editor leaves it: False when a ValidatingEditor handler refuses it (with its ErrorText).
+        Friend Function ValidateEditor(ByVal column As DevExpress.XtraGrid.Columns.GridColumn, ByVal value As Object, ByRef errorText As String) As Boolean
+            FocusedColumn = column
+            Dim e As New DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs(value)
+            RaiseEvent ValidatingEditor(Me, e)
+            errorText = e.ErrorText
+            Return e.Valid
+        End Function
+
+        Friend Sub RaiseCellValueChanging(ByVal rowHandle As Integer, ByVal column As DevExpress.XtraGrid.Columns.GridColumn, ByVal value As Object)
+            RaiseEvent CellValueChanging(Me, New DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs(rowHandle, column, value))
+        End Sub
+
         Friend Sub RaiseDoubleClick()
             RaiseEvent DoubleClick(Me, EventArgs.Empty)
         End Sub
@@ -141,6 +154,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Public Function GetRowCellDisplayText(ByVal rowHandle As Integer, ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As String
             Dim value As Object = GetRowCellValue(rowHandle, column)
+            Dim editor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit = If(column Is Nothing, Nothing, TryCast(column.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemTextEdit))
+            If editor IsNot Nothing Then Return editor.Mask.Display(value)
             Return If(value Is Nothing OrElse TypeOf value Is DBNull, "", value.ToString())
         End Function
 
@@ -148,7 +163,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If rowHandle < 0 OrElse rowHandle >= DataRowCount OrElse column Is Nothing Then Return
             Dim row As Object = Source(rowHandle)
             If TypeOf row Is DataRowView Then
-                DirectCast(row, DataRowView).Row(column.FieldName) = If(value, DBNull.Value)
+                ' A column bound to no field of the row (an unbound button column) keeps no value.
+                If DirectCast(row, DataRowView).Row.Table.Columns.Contains(column.FieldName) Then DirectCast(row, DataRowView).Row(column.FieldName) = If(value, DBNull.Value)
             Else
                 Dim field As System.ComponentModel.PropertyDescriptor = Source.GetItemProperties(Nothing).Find(column.FieldName, True)
                 If field IsNot Nothing Then field.SetValue(row, value)
