@@ -315,6 +315,9 @@ Public Class ScheduleAndBatchTests
         Assert.Equal({"1 4001 Eve Park Acme Sales  66666666  4321 All Doors temp ", "2 4002 Finn Holt    77777777  0000 All Doors  "}, {ImportRow(0), ImportRow(1)})
         Assert.Empty(messages)
 
+        ' Mono's file dialog keeps its last answer (OK) and may close at once when shown again: the next file in a new start.
+        CardHolders.Close(form)
+        StartOnTab(Function(f) f.tabBatchProcess)
         Dim notABook As String = IO.Path.Combine(IO.Path.GetTempPath(), "h13-notabook.xlsx")
         IO.File.WriteAllText(notABook, "ID,Name")
         ImportFile(notABook)
