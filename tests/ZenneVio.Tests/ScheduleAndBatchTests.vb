@@ -210,6 +210,24 @@ Public Class ScheduleAndBatchTests
         Assert.Empty(Rows("SELECT AccessRightID FROM Data_AccessRight_Detail"))
     End Sub
 
+    ' With a controller whose firmware takes no access groups the plain tab shows: a group saved there is stored only.
+    <Fact>
+    Public Sub SavesAnAccessGroupOnThePlainTab()
+        Seed("INSERT INTO System_Timeschedule_Master (TimescheduleID, TimescheduleName) VALUES (N'001', N'Office')", "UPDATE System_Device SET FirmwareVersion = N'02000'")
+        StartOnTab(Function(f) f.tabAccessRightMngt)
+        Click(form.btAccessRightNew)
+        form.tbAccessRightName.Text = "Staff"
+        ClickRow(form.grdAccessRightTimezoneList, 1)
+        ClickRow(form.grdAccessRightDoorList, 0)
+        Click(form.btAccessRightAdd)
+        Click(form.btAccessRightSave)
+
+        Assert.Equal({"The access right is saved."}, messages.ToArray())
+        Assert.Equal({"001|Staff"}, Rows("SELECT AccessRightID, AccessRightName FROM Data_AccessRight_Master WHERE AccessRightID <> '000'"))
+        Assert.Equal({"1|2|3|001"}, Rows("SELECT DeviceID, DoorID, ReaderID, TimescheduleID FROM Data_AccessRight_Detail"))
+        Assert.Empty(Rows("SELECT PacketCommand FROM Comm_Send_Packet"))
+    End Sub
+
     <Fact>
     Public Sub KeepsTheDoorsOfGroup000()
         Seed("INSERT INTO Data_AccessRight_Detail (AccessRightID, SystemWorkID, DeviceID, DoorID, ReaderID, TimescheduleID) VALUES (N'000', N'1', N'1', N'1', N'1', N'0')")
