@@ -100,7 +100,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Sub RaiseFocusedRowChanged()
             Dim focused As Integer = FocusedRowHandle
-            If focused = lastFocusedRowHandle Then Return
+            ' A view with rows always has one focused: no row (-1) is a passing state of the binding as rows come.
+            If focused = lastFocusedRowHandle OrElse (focused < 0 AndAlso DataRowCount > 0) Then Return
             Dim e As New DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs(lastFocusedRowHandle, focused)
             lastFocusedRowHandle = focused
             RaiseEvent FocusedRowChanged(Me, e)
@@ -218,6 +219,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return RowAppearance(rowHandle).ForeColor
         End Function
 
+        ' The appearance the RowCellStyle handlers give a cell.
+        Friend Function CellAppearance(ByVal rowHandle As Integer, ByVal column As DevExpress.XtraGrid.Columns.GridColumn) As DevExpress.Utils.AppearanceObject
+            Dim e As New RowCellStyleEventArgs(rowHandle, column)
+            RaiseEvent RowCellStyle(Me, e)
+            Return e.Appearance
+        End Function
+
         ' The appearance the RowStyle handlers give a row.
         Friend Function RowAppearance(ByVal rowHandle As Integer) As DevExpress.Utils.AppearanceObject
             Dim e As New RowStyleEventArgs(rowHandle)
@@ -246,8 +254,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return sorted
         End Function
 
-        ' The stand-in's cells are not edited in place, so there is no open cell editor to close.
+        ' Ends the editing of a cell (a combo editor's pick stays in its row).
         Public Sub CloseEditor()
+            If GridControl IsNot Nothing Then GridControl.CloseEditor(Me)
         End Sub
 
         Public Sub BeginDataUpdate()
