@@ -444,7 +444,7 @@ Partial Public Class DNXInfoSetupFunc
 
     Private Sub btFuGADADelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFuGADAUnregister.Click
         If Me.cbeFuGADAGroup.Text <> "" Then
-            If MsgBox(msg0601, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "VantagePoint") = vbNo Then
+            If MsgBox(msg0601, MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text) = vbNo Then
                 Exit Sub
             End If
             DeleteGlobalArmDisarmReaders(Me.cbeFuGADAGroup.Text)
