@@ -6,7 +6,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Public Class TimeAttendanceTests
     Implements IDisposable
 
-    Private ReadOnly messages As New TimeAttendance.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private form As Global.BrabeLix.BrabeLix
 
     Public Sub New()
@@ -44,7 +44,7 @@ Public Class TimeAttendanceTests
 
     <Fact>
     Public Sub StartsThroughTheLoginDialogWithoutArguments()
-        Dim asked As Func(Of Boolean) = TimeAttendance.LogInWhenAsked("admin", "admin")
+        Dim asked As Func(Of Boolean) = LogInWhenAsked("admin", "admin")
         form = TimeAttendance.Start()
 
         Assert.True(asked())
@@ -57,20 +57,20 @@ Public Class TimeAttendanceTests
     Public Sub RefusesAUserWithoutTheTimeAndAttendancePermission()
         Global.SqlServer.Database.RunScript(DatabaseName, "INSERT INTO Security_User_Master (UserID, UserName, UserPassword, UserAdmin, UserType) VALUES (N'op', N'Operator', N'pw', N'0', N'0')" & vbLf &
             "INSERT INTO Security_User_Detail (UserID, UserApplication, UserApplicationName) VALUES (N'op', N'5', N'5')", Console.Error)
-        Using program As Process = TimeAttendance.RunProgram("op", "pw")
+        Using program As Process = RunProgram("BrabeLix", DatabaseName, "op", "pw")
             Try
                 ' The refusal's message box is closed as soon as it shows; then the program ends.
                 Dim until As Date = Now.AddSeconds(60)
                 Dim closed As Boolean = False
                 While Not closed AndAlso Now < until AndAlso Not program.HasExited
                     Threading.Thread.Sleep(200)
-                    closed = TimeAttendance.CloseShownWindow()
+                    closed = CloseShownWindow()
                 End While
                 Assert.True(closed)
                 Assert.True(program.WaitForExit(20000))
             Finally
                 If Not program.HasExited Then program.Kill()
-                TimeAttendance.RemoveProgramFolder()
+                RemoveProgramFolder()
             End Try
         End Using
         DatabaseHelper.ConnectDatabase()
@@ -362,7 +362,7 @@ Public Class TimeAttendanceTests
     <Fact>
     Public Sub LogsOutThroughTheLoginDialogAndExitsSavingTheReportLayout()
         form = TimeAttendance.Start("admin", "admin")
-        Dim asked As Func(Of Boolean) = TimeAttendance.LogInWhenAsked("admin", "admin")
+        Dim asked As Func(Of Boolean) = LogInWhenAsked("admin", "admin")
         Click(form.lkLogout)
         Assert.True(asked())
 

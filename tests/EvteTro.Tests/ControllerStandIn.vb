@@ -45,7 +45,7 @@ Friend Class ControllerStandIn
     End Function
 
     Private Shared Function Run(ByVal args As String) As Integer
-        Dim script As String = Path.Combine(QuickSetup.OutputFolder(), "..", "stubs", "Controller", "netns.sh")
+        Dim script As String = Path.Combine(OutputFolder(), "..", "stubs", "Controller", "netns.sh")
         Using p As Process = Process.Start(New ProcessStartInfo("bash", script & " " & args) With {.UseShellExecute = False})
             p.WaitForExit()
             Return p.ExitCode

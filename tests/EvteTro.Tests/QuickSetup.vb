@@ -8,10 +8,6 @@ Friend Module QuickSetup
     Private Const Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
     Friend Const DatabaseName As String = "EvteTroTests"
 
-    <DllImport("__Internal")>
-    Private Function mono_runtime_set_main_args(ByVal argc As Integer, ByVal argv As String()) As Integer
-    End Function
-
     ''' <summary>The settings a program reads from Setup.xml, on a new database of the tests' own.</summary>
     Friend Sub NewDatabase(ParamArray ByVal rows() As String)
         DatabaseHelper.DisconnectDatabase()
@@ -25,10 +21,6 @@ Friend Module QuickSetup
         Dim schema As String = IO.File.ReadAllText(IO.Path.Combine(OutputFolder(), "..", "Database", "Schema.sql"))
         Assert.Equal(0, Global.SqlServer.Database.RunScript(DatabaseName, schema & vbLf & String.Join(vbLf, rows), Console.Error))
     End Sub
-
-    Friend Function OutputFolder() As String
-        Return IO.Path.GetDirectoryName(New Uri(GetType(QuickSetup).Assembly.CodeBase).LocalPath)
-    End Function
 
     ''' <summary>
     ''' Starts the form as EvteTro.exe "id password" does: this process made to look started as bin/EvteTro.exe
@@ -114,12 +106,6 @@ Friend Module QuickSetup
         End Try
     End Function
 
-    ''' <summary>A click (or double-click) on a control, as the user gives it.</summary>
-    Friend Sub Click(ByVal control As Control, Optional ByVal handler As String = "OnClick")
-        GetType(Control).GetMethod(handler, Hidden).Invoke(control, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Lets the form work (its timers, the rows its receiving thread hands it) until the condition holds.</summary>
     Friend Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
         Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
@@ -141,58 +127,5 @@ Friend Module QuickSetup
     Friend Function Cell(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal row As Integer, ByVal field As String) As String
         Return CStr(view.GetRowCellValue(row, field))
     End Function
-
-    Friend Function Scalar(ByVal strSQL As String) As String
-        Return Convert.ToString(DatabaseHelper.cmdExcuteScalar(strSQL))
-    End Function
-
-    Friend Function Rows(ByVal strSQL As String) As String()
-        Return DatabaseHelper.cmdGetDataTable(strSQL).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
-    End Function
-
-    ''' <summary>
-    ''' Collects the text of each message box shown from now on (Mono's MessageBoxForm) and answers it:
-    ''' Yes to a question unless told otherwise, OK to a message. Stop it with Dispose.
-    ''' </summary>
-    Friend Class MessageBoxes
-        Inherits List(Of String)
-        Implements IDisposable
-
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-        Public Property Answer As DialogResult = DialogResult.Yes
-
-        Public Sub New()
-            AddHandler timer.Tick, AddressOf Tick
-            timer.Start()
-        End Sub
-
-        Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
-                    Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
-                    Dim isQuestion As Boolean = (CType(f.GetType().GetField("msgbox_buttons", Hidden).GetValue(f), MessageBoxButtons) = MessageBoxButtons.YesNo)
-                    f.DialogResult = If(isQuestion, Answer, DialogResult.OK)
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Stop()
-        End Sub
-    End Class
-
-    ''' <summary>Fills in the Login dialog when it opens and presses OK.</summary>
-    Friend Sub LogInWhenAsked(ByVal id As String, ByVal password As String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim frmLogin As Form = Application.OpenForms.OfType(Of Login).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
-                               If frmLogin Is Nothing Then Return
-                               t.Stop()
-                               frmLogin.Controls.Find("teUserID", True)(0).Text = id
-                               frmLogin.Controls.Find("tePassword", True)(0).Text = password
-                               CType(frmLogin.Controls.Find("btOK", True)(0), Button).PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
 
 End Module

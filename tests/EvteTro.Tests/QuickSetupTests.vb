@@ -7,7 +7,7 @@ Public Class QuickSetupTests
     Implements IDisposable
 
     Private Const Mac As String = "02-00-00-00-00-01"
-    Private ReadOnly messages As New QuickSetup.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private form As Global.EvteTro.EvteTro
 
     Public Sub New()
@@ -240,11 +240,11 @@ Public Class QuickSetupTests
 
     <Fact>
     Public Sub StartsWithTheLoginDialogLogsOutAndExits()
-        QuickSetup.LogInWhenAsked("admin", "admin")
+        LogInWhenAsked("admin", "admin")
         form = QuickSetup.Start()
         Assert.Equal("admin", Common.gLoginID)
 
-        QuickSetup.LogInWhenAsked("admin", "admin")
+        LogInWhenAsked("admin", "admin")
         Click(form.lkLogout)
         Assert.Equal({"Do you want to log out?"}, messages.ToArray())
         Assert.True(form.Visible)

@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Runtime.InteropServices
 Imports Microsoft.VisualBasic.ApplicationServices
 
 ' Test helpers: the UC fingerprint comm server started as GalraLia.exe starts, on a database of the tests' own
@@ -8,14 +7,6 @@ Friend Module CommServer
     Private Const Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
     Friend Const DatabaseName As String = "GalraLiaTests"
     Friend Const Port As Integer = 9870
-
-    <DllImport("__Internal")>
-    Private Function mono_runtime_set_main_args(ByVal argc As Integer, ByVal argv As String()) As Integer
-    End Function
-
-    Friend Function OutputFolder() As String
-        Return IO.Path.GetDirectoryName(New Uri(GetType(CommServer).Assembly.CodeBase).LocalPath)
-    End Function
 
     ''' <summary>A new database from Database/Schema.sql with these rows.</summary>
     Friend Sub NewDatabase(ParamArray ByVal rows() As String)
@@ -79,17 +70,8 @@ Friend Module CommServer
         End Try
     End Function
 
-    Friend Sub Click(ByVal control As Control)
-        GetType(Control).GetMethod("OnClick", Hidden).Invoke(control, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     Friend Function Items(ByVal list As ListBox) As String()
         Return list.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray()
-    End Function
-
-    Friend Function Rows(ByVal strSQL As String) As String()
-        Return DatabaseHelper.cmdGetDataTable(strSQL).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
     End Function
 
     ''' <summary>A terminal: connects to the server, sends its ID, and keeps the lines it is sent.</summary>

@@ -1,7 +1,6 @@
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Reflection
-Imports System.Runtime.InteropServices
 Imports Microsoft.VisualBasic.ApplicationServices
 
 ' Test helpers: the biometric comm module started as GalviVo.exe "<model>" "<device ID>" "<IP>" "<port>" starts, from a
@@ -10,14 +9,6 @@ Imports Microsoft.VisualBasic.ApplicationServices
 Friend Module CommModule
     Private Const Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
     Friend Const DatabaseName As String = "GalviVoTests"
-
-    <DllImport("__Internal")>
-    Private Function mono_runtime_set_main_args(ByVal argc As Integer, ByVal argv As String()) As Integer
-    End Function
-
-    Friend Function OutputFolder() As String
-        Return IO.Path.GetDirectoryName(New Uri(GetType(CommModule).Assembly.CodeBase).LocalPath)
-    End Function
 
     ''' <summary>A new database from Database/Schema.sql with these rows.</summary>
     Friend Sub NewDatabase(ParamArray ByVal rows() As String)
@@ -80,10 +71,6 @@ Friend Module CommModule
             Threading.Thread.Sleep(20)
         Loop While DateTime.Now < until AndAlso CInt(DatabaseHelper.cmdExcuteScalar("SELECT COUNT(*) FROM Comm_Send_Packet WHERE PacketStatus = N'SW'")) > 0
         Return Rows("SELECT PacketCommand, PacketStatus, PacketResult FROM Comm_Send_Packet ORDER BY PacketIDX")
-    End Function
-
-    Friend Function Rows(ByVal strSQL As String) As String()
-        Return DatabaseHelper.cmdGetDataTable(strSQL).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
     End Function
 
 End Module

@@ -6,7 +6,7 @@ Imports DevExpress.XtraLayout.Utils
 Public Class ReportTests
     Implements IDisposable
 
-    Private ReadOnly messages As New Reports.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private form As Global.RenviTo.RenviTo
 
     Public Sub New()
@@ -49,7 +49,7 @@ Public Class ReportTests
 
     <Fact>
     Public Sub StartsThroughTheLoginDialogWithoutArguments()
-        Dim asked As Func(Of Boolean) = Reports.LogInWhenAsked("admin", "admin")
+        Dim asked As Func(Of Boolean) = LogInWhenAsked("admin", "admin")
         form = Reports.Start()
 
         Assert.True(asked())
@@ -211,7 +211,7 @@ Public Class ReportTests
         Global.SqlServer.Database.RunScript(DatabaseName, LogEvent(0, "080000", "0", "Front", "Kim"), Console.Error)
         form = Reports.Start("admin", "admin")
 
-        Dim asked As Func(Of Boolean) = Reports.LogInWhenAsked("admin", "admin")
+        Dim asked As Func(Of Boolean) = LogInWhenAsked("admin", "admin")
         Click(form.lkLogout)
         Assert.True(asked())
         Assert.Equal("Do you want to log out?", messages.Last())
@@ -222,7 +222,7 @@ Public Class ReportTests
         Click(form.lkExit)
         Assert.Equal("Do you want to close the reports?", messages.Last())
         Assert.True(form.IsDisposed)
-        Assert.True(IO.File.Exists(Reports.OutputFolder() & "/GridLayout/RenviTo_grdEventReport.xml"))
+        Assert.True(IO.File.Exists(OutputFolder() & "/GridLayout/RenviTo_grdEventReport.xml"))
         Assert.Equal({"Login", "Logout"}, Rows("SELECT ConLog_ConType FROM App_Connect_Log ORDER BY ConLog_ConType"))
 
         form = Reports.Start("admin", "admin")
@@ -236,21 +236,21 @@ Public Class ReportTests
     Public Sub RefusesAUserWithoutTheReportsPermission()
         Global.SqlServer.Database.RunScript(DatabaseName, "INSERT INTO Security_User_Master (UserID, UserName, UserPassword, UserAdmin, UserType) VALUES (N'op', N'Operator', N'pw', N'0', N'0')" & vbLf &
             "INSERT INTO Security_User_Detail (UserID, UserApplication, UserApplicationName) VALUES (N'op', N'3', N'3')", Console.Error)
-        Using program As Process = Reports.RunProgram("op", "pw")
+        Using program As Process = RunProgram("RenviTo", DatabaseName, "op", "pw")
             Try
                 ' The refusal's message box is closed as soon as it shows; then the program ends.
                 Dim until As Date = Now.AddSeconds(60)
                 Dim closed As Boolean = False
                 While Not closed AndAlso Now < until AndAlso Not program.HasExited
                     Threading.Thread.Sleep(200)
-                    closed = Reports.CloseShownWindow()
+                    closed = CloseShownWindow()
                 End While
                 Assert.True(closed)
                 ' (Under Mono, End leaves through an exception of the windowing driver: the exit code says nothing.)
                 Assert.True(program.WaitForExit(20000))
             Finally
                 If Not program.HasExited Then program.Kill()
-                Reports.RemoveProgramFolder()
+                RemoveProgramFolder()
             End Try
         End Using
         Assert.Empty(Rows("SELECT ConLog_ID FROM App_Connect_Log"))

@@ -3,7 +3,7 @@
 Public Class ManagementToolTests
     Implements IDisposable
 
-    Private ReadOnly messages As New ManagementTool.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private form As Global.SyriTec.SyriTec
 
     Public Sub New()
@@ -66,7 +66,7 @@ Public Class ManagementToolTests
 
     <Fact>
     Public Sub StartsWithTheLoginDialogWithoutArguments()
-        ManagementTool.LogInWhenAsked("admin", "admin")
+        LogInWhenAsked("admin", "admin")
         form = ManagementTool.Start()
 
         Assert.Equal("admin", Common.gLoginID)
@@ -207,7 +207,7 @@ Public Class ManagementToolTests
     Public Sub LogsOutToTheLoginDialogAndExits()
         form = ManagementTool.Start("admin", "admin")
 
-        ManagementTool.LogInWhenAsked("admin", "admin")
+        LogInWhenAsked("admin", "admin")
         Click(form.lkLogout)
         Assert.Equal({"Do you want to log out?"}, messages.ToArray())
         Assert.False(Application.OpenForms.OfType(Of Login).Any(Function(f) f.Visible))

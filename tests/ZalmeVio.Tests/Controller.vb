@@ -52,7 +52,7 @@ Public Class Controller
     End Function
 
     Private Shared Sub Script(ByVal ParamArray args As String())
-        Dim psi As New ProcessStartInfo("bash", """" & Map.OutputFolder() & "/../stubs/Controller/netns.sh"" " & String.Join(" ", args))
+        Dim psi As New ProcessStartInfo("bash", """" & OutputFolder() & "/../stubs/Controller/netns.sh"" " & String.Join(" ", args))
         psi.UseShellExecute = False
         Using p As Process = Process.Start(psi)
             p.WaitForExit()

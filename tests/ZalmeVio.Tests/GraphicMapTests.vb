@@ -92,7 +92,7 @@ Public Class GraphicMapTests
         form.cbeMapDefIconSize.SelectedIndex = 3
         form.cbeMapDefSizeMode.SelectedIndex = 1
         Assert.Equal(New Size(46, 46), door.Size)
-        Using messages As New Map.MessageBoxes
+        Using messages As New MessageBoxes
             form.btMapDefSave.PerformClick()
             Assert.Equal({"The map was saved."}, messages.ToArray())
         End Using
@@ -209,7 +209,7 @@ Public Class GraphicMapTests
             ' A click on the door lock's status cell, confirmed, unlocks it until it is locked again.
             form.tabMapMoDevice.SelectedTabPageIndex = 1
             Application.DoEvents()
-            Using messages As New Map.MessageBoxes
+            Using messages As New MessageBoxes
                 Map.ClickCell(form.grdMapMoDoorLock, 0, "OutputStatus")
                 Assert.Equal({"Gate Lock - Unlock?"}, messages.ToArray())
             End Using
@@ -238,7 +238,7 @@ Public Class GraphicMapTests
                           f.Controls.Find("tePassword", True)(0).Text = "admin"
                           DirectCast(f.Controls.Find("btOK", True)(0), Button).PerformClick()
                       End Sub)
-        Using messages As New Map.MessageBoxes
+        Using messages As New MessageBoxes
             Map.Raise(form, "lkLogout_Click", form.lkLogout, EventArgs.Empty)
             Assert.True(asked)
             Map.Raise(form, "lkExit_Click", form.lkExit, EventArgs.Empty)

@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Runtime.InteropServices
 Imports Microsoft.VisualBasic.ApplicationServices
 
 ' Test helpers: a database of the tests' own, the graphic map started as 006 starts it, what its user does with
@@ -8,14 +7,6 @@ Friend Module Map
 
     Friend Const Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
     Friend Const DatabaseName As String = "ZalmeVioTests"
-
-    <DllImport("__Internal")>
-    Private Function mono_runtime_set_main_args(ByVal argc As Integer, ByVal argv As String()) As Integer
-    End Function
-
-    Friend Function OutputFolder() As String
-        Return IO.Path.GetDirectoryName(New Uri(GetType(Map).Assembly.CodeBase).LocalPath)
-    End Function
 
     ''' <summary>
     ''' A new database from Database/Schema.sql and the given rows, and the settings a program reads from Setup.xml
@@ -187,37 +178,6 @@ Friend Module Map
         DirectCast(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dialog), ComboBox).Text = path
         GetType(FileDialog).GetMethod("OnClickOpenSaveButton", Hidden).Invoke(dialog, New Object() {Nothing, EventArgs.Empty})
     End Sub
-
-    ''' <summary>
-    ''' Collects the text of each message box shown from now on (Mono's MessageBoxForm) and answers it: Yes to a
-    ''' question unless told otherwise, OK to a message. Stop it with Dispose.
-    ''' </summary>
-    Friend Class MessageBoxes
-        Inherits List(Of String)
-        Implements IDisposable
-
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-        Public Property Answer As DialogResult = DialogResult.Yes
-
-        Public Sub New()
-            AddHandler timer.Tick, AddressOf Tick
-            timer.Start()
-        End Sub
-
-        Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
-                    Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
-                    Dim isQuestion As Boolean = (CType(f.GetType().GetField("msgbox_buttons", Hidden).GetValue(f), MessageBoxButtons) = MessageBoxButtons.YesNo)
-                    f.DialogResult = If(isQuestion, Answer, DialogResult.OK)
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Stop()
-        End Sub
-    End Class
 
     ''' <summary>
     ''' Waits until the condition holds, pumping the form's messages (and so its timers) meanwhile.

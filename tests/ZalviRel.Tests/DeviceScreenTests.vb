@@ -6,7 +6,7 @@ Imports Biometrics
 Public Class DeviceScreenTests
     Implements IDisposable
 
-    Private ReadOnly messages As New DeviceScreen.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private ReadOnly listeners As New List(Of TcpListener)
     Private form As Global.ZalviRel.DNXInfoSetup
 
@@ -45,7 +45,7 @@ Public Class DeviceScreenTests
 
     <Fact>
     Public Sub StartsWithTheLoginDialogWithoutArguments()
-        DeviceScreen.LogInWhenAsked("admin", "admin")
+        LogInWhenAsked("admin", "admin")
         form = DeviceScreen.Start()
 
         Assert.Equal("admin", Common.gLoginID)
@@ -288,7 +288,7 @@ Public Class DeviceScreenTests
 
         ' Logout shows the Login dialog; another user logs in there.
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Master (UserID, UserName, UserPassword) VALUES (N'op', N'Operator', N'pw')")
-        DeviceScreen.LogInWhenAsked("op", "pw")
+        LogInWhenAsked("op", "pw")
         Click(form.lkLogout)
         Assert.Equal({"Do you want to log out?"}, messages.ToArray())
         Assert.Equal("op", Common.gLoginID)

@@ -9,7 +9,7 @@ Public Class EventOutputTests
     Private Const LocalRows As String = "SELECT SystemWorkID, DeviceID, EventType, EventID, EventNo, LocalOutputID, LocalOutputMode, LocalOutputONTime, LocalOutputOFFTime, LocalOutputOperationCount FROM "
     Private Const GlobalRows As String = "SELECT SystemWorkID, DeviceID, EventType, EventID, EventNo, GlobalDeviceID, GlobalOutputID, GlobalOutputMode, GlobalOutputONTime, GlobalOutputOFFTime, GlobalOutputOperationCount FROM "
 
-    Private ReadOnly messages As New DeviceScreen.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private ReadOnly form As Global.ZalviRel.DNXInfoSetup
 
     Public Sub New()
@@ -242,7 +242,7 @@ Public Class EventOutputTests
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Master (UserID, UserName, UserPassword) VALUES (N'op', N'Operator', N'pw')")
         WithDialog(Sub(dialog)
                        ' Logout shows the Login dialog; another user logs in there, and the dialog stays open.
-                       DeviceScreen.LogInWhenAsked("op", "pw")
+                       LogInWhenAsked("op", "pw")
                        Click(dialog.lkLogout)
                        Assert.Equal({"Do you want to log out?"}, messages.ToArray())
                        Assert.Equal("op", Common.gLoginID)

@@ -3,7 +3,7 @@
 Public Class FunctionTests
     Implements IDisposable
 
-    Private ReadOnly messages As New DeviceScreen.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private screen As Global.ZalviRel.DNXInfoSetup
 
     Public Sub New()
@@ -45,7 +45,7 @@ Public Class FunctionTests
                                dialog.Close()
                            End Sub
         t.Start()
-        DeviceScreen.Click(screen.btFunction)
+        Click(screen.btFunction)
         t.Stop()
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
@@ -110,7 +110,7 @@ Public Class FunctionTests
                      Assert.Equal({"(No fire input)", "Lobby_Input.07_ExitButton"}, CType(f.cmbFireInputDevice, ComboBox).Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
                      ' A new group without a name: the name box is marked and nothing is stored.
                      f.cmbFireGroupCode.SelectedIndex = 4
-                     DeviceScreen.Click(f.btnFireDoorLockGroupSave)
+                     Click(f.btnFireDoorLockGroupSave)
                      Assert.Equal(" ", f.ErrorProvider.GetError(f.txtFireDoorLockGroupName))
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Fire_Alarm_Door_Group_Code"))
 
@@ -118,15 +118,15 @@ Public Class FunctionTests
                      f.cmbFireInputDevice.Text = "Lobby_Input.07_ExitButton"
                      ' Three locks go in (button and double click), one comes back out.
                      SelectRows(f.gvFuDoorLockListInFireDoorGroupSetting, 0, 4)
-                     DeviceScreen.Click(f.btFireDoorLockAdd)
+                     Click(f.btFireDoorLockAdd)
                      SelectRows(f.gvFuDoorLockListInFireDoorGroupSetting, 0)
                      DoubleClick(f.grdFuDoorLockListInFireDoorGroupSetting)
                      SelectRows(f.gvFuDoorLockListOfFireDoorGroup, 2)
-                     DeviceScreen.Click(f.btFireDoorLockRemove)
+                     Click(f.btFireDoorLockRemove)
                      Assert.Equal({"Lobby_Output.01_DoorLock", "Annex_Output.01_DoorLock"}, Column(f.gvFuDoorLockListOfFireDoorGroup, 0))
                      Assert.Equal(4, f.gvFuDoorLockListInFireDoorGroupSetting.DataRowCount)
 
-                     DeviceScreen.Click(f.btnFireDoorLockGroupSave)
+                     Click(f.btnFireDoorLockGroupSave)
                      Assert.Equal({"The data has been saved."}, messages.ToArray())
                      Assert.Equal({"5|North|1|001|7|0"}, Rows("SELECT FireAlarmCode, FireAlarmName, SystemWorkID, DeviceID, InputID, InputStatusType FROM Fire_Alarm_Door_Group_Code"))
                      Assert.Equal({"5|001|1", "5|002|1"}, Rows("SELECT FireAlarmCode, DeviceID, OutputID FROM Fire_Alarm_Door_Group_List ORDER BY DeviceID"))
@@ -140,7 +140,7 @@ Public Class FunctionTests
                      Assert.Equal("North", f.txtFireDoorLockGroupName.Text)
                      Assert.Equal("Lobby_Input.07_ExitButton", f.cmbFireInputDevice.Text)
                      Assert.Equal(2, f.gvFuDoorLockListOfFireDoorGroup.DataRowCount)
-                     DeviceScreen.Click(f.btnFireDoorLockGroupDelete)
+                     Click(f.btnFireDoorLockGroupDelete)
                      Assert.Equal("The data has been deleted.", messages.Last())
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Fire_Alarm_Door_Group_Code"))
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Fire_Alarm_Door_Group_List"))
@@ -156,7 +156,7 @@ Public Class FunctionTests
                      f.txtInputRelationOutputGroupName.Text = "Alarm"
                      f.cmbInputRelationOutputGroupInputDevice.Text = "Annex_Input.02_DoorContact"
                      SelectRows(f.gvFuInputRelationOutputList, 0, 1)
-                     DeviceScreen.Click(f.btInputRelationOutputAdd)
+                     Click(f.btInputRelationOutputAdd)
                      Assert.Equal({"Pulse", "Pulse"}, Column(f.gvFuInputRelationOutputListOfOutputGroup, 3))
                      Assert.Equal({"1sec.", "1sec."}, Column(f.gvFuInputRelationOutputListOfOutputGroup, 4))
 
@@ -167,7 +167,7 @@ Public Class FunctionTests
                      Assert.Equal({"Off", "", "", ""}, Enumerable.Range(3, 4).Select(Function(c) f.gvFuInputRelationOutputListOfOutputGroup.GetRowCellDisplayText(0, f.gvFuInputRelationOutputListOfOutputGroup.Columns(c))).ToArray())
                      PickInCell(f.grdFuInputRelationOutputListOfOutputGroup, 1, "OutputONTime", "7sec.")
 
-                     DeviceScreen.Click(f.btnInputRelationOutputGroupSave)
+                     Click(f.btnInputRelationOutputGroupSave)
                      Assert.Equal({"The data has been saved."}, messages.ToArray())
                      Assert.Equal({"2|Alarm|1|002|2|0"}, Rows("SELECT InputRelationOutputGroupCode, InputRelationOutputGroupName, SystemWorkID, DeviceID, InputID, InputStatusType FROM Input_Relation_Output_Group_Code"))
                      Assert.Equal({"002|1|0|0|0|0", "002|2|2|7|0|0"}, Rows("SELECT DeviceID, OutputID, OutputMode, OutputONTime, OutputOFFTime, OutputOperationCount FROM Input_Relation_Output_Group_List ORDER BY OutputID"))
@@ -177,7 +177,7 @@ Public Class FunctionTests
                      f.tvwFuInputRelationOutputGroupList.SelectedNode = f.tvwFuInputRelationOutputGroupList.Nodes(0)
                      Assert.Equal("Alarm", f.txtInputRelationOutputGroupName.Text)
                      Assert.Equal({"Off", "Blink"}, Column(f.gvFuInputRelationOutputListOfOutputGroup, 3))
-                     DeviceScreen.Click(f.btnInputRelationOutputGroupDelete)
+                     Click(f.btnInputRelationOutputGroupDelete)
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Input_Relation_Output_Group_Code"))
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Input_Relation_Output_Group_List"))
                      Assert.Empty(f.tvwFuInputRelationOutputGroupList.Nodes)
@@ -189,7 +189,7 @@ Public Class FunctionTests
         ' The comm module of each controller runs already (the main window started it).
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, CommActivated) VALUES (N'1', N'001', N'1'), (N'1', N'002', N'1')")
         InDialog(Sub(f)
-                     DeviceScreen.Click(f.btDisableFireOutputOP)
+                     Click(f.btDisableFireOutputOP)
                      Assert.Equal({"Saving data..."}, messages.ToArray())
                      Assert.Equal({"001|16|3|0", "002|16|3|0"}, Rows("SELECT DeviceID, COUNT(*), MIN(LocalOutputMode), MAX(LocalOutputONTime) FROM System_Device_Event_Local_Output_Time WHERE EventType = N'3' GROUP BY DeviceID ORDER BY DeviceID"))
                      ' Each controller: its clock, its event outputs (modules 0 and 1) and its inputs.
@@ -197,7 +197,7 @@ Public Class FunctionTests
                                   Rows("SELECT DeviceID, PacketCommand, COUNT(*) FROM Comm_Send_Packet WHERE PacketStatus = N'SW' GROUP BY DeviceID, PacketCommand ORDER BY DeviceID, PacketCommand"))
                      Assert.Single(Application.OpenForms.OfType(Of CommunicationStatus))
 
-                     DeviceScreen.Click(f.btEnableFireOutputOP)
+                     Click(f.btEnableFireOutputOP)
                      Assert.Equal({"001|16|1|65535", "002|16|1|65535"}, Rows("SELECT DeviceID, COUNT(*), MIN(LocalOutputMode), MAX(LocalOutputONTime) FROM System_Device_Event_Local_Output_Time WHERE EventType = N'3' GROUP BY DeviceID ORDER BY DeviceID"))
                      Assert.Equal("44", Scalar("SELECT COUNT(*) FROM Comm_Send_Packet"))
                      Assert.Equal(2, Application.OpenForms.OfType(Of CommunicationStatus).Count())
@@ -213,15 +213,15 @@ Public Class FunctionTests
                      Assert.Equal(6, f.gvFuGAPBReaders.DataRowCount)
                      ' Two permitted readers, one taken back; one denied reader.
                      SelectRows(f.gvFuGAPBReaders, 0, 1)
-                     DeviceScreen.Click(f.btFuGAPBPermitReaderAdd)
+                     Click(f.btFuGAPBPermitReaderAdd)
                      SelectRows(f.gvFuGAPBPermitReaders, 1)
-                     DeviceScreen.Click(f.btFuGAPBPermitReaderRemove)
+                     Click(f.btFuGAPBPermitReaderRemove)
                      SelectRows(f.gvFuGAPBReaders, 1)
-                     DeviceScreen.Click(f.btFuGAPBDenyReaderAdd)
+                     Click(f.btFuGAPBDenyReaderAdd)
                      Assert.Equal({"Annex_Reader.01"}, Column(f.gvFuGAPBPermitReaders, 1))
                      Assert.Equal({"Lobby_Reader.02"}, Column(f.gvFuGAPBDenyReaders, 1))
 
-                     DeviceScreen.Click(f.btGlobalAPBSave)
+                     Click(f.btGlobalAPBSave)
                      Assert.Equal({"The data has been saved."}, messages.ToArray())
                      Assert.Equal({"1|001|1|1|1|002|2|1|1|P|admin", "1|001|1|1|1|001|1|2|2|D|admin"},
                                   Rows("SELECT SystemWorkID, DeviceID, DoorID, ReaderID, APBSystemWorkID, APBDeviceID, APBGlobalDeviceID, APBDoorID, APBReaderID, APBPermitDeny, LastUpdateLoginID FROM System_Device_Global_AntiPassback ORDER BY APBPermitDeny DESC"))
@@ -234,10 +234,10 @@ Public Class FunctionTests
                      Assert.Equal("Lobby_Reader.01", f.cbeFuGAPBReader.Text)
                      Assert.Equal({"Annex_Reader.01"}, Column(f.gvFuGAPBPermitReaders, 1))
                      messages.Answer = DialogResult.No
-                     DeviceScreen.Click(f.btGlobalAPBDelete)
+                     Click(f.btGlobalAPBDelete)
                      Assert.Equal("2", Scalar("SELECT COUNT(*) FROM System_Device_Global_AntiPassback"))
                      messages.Answer = DialogResult.Yes
-                     DeviceScreen.Click(f.btGlobalAPBDelete)
+                     Click(f.btGlobalAPBDelete)
                      Assert.Equal({"The data has been saved.", "Do you want to delete it?", "Do you want to delete it?", "The data has been deleted."}, messages.ToArray())
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Global_AntiPassback"))
                      Assert.Empty(f.tvwFuGAPBReaderList.Nodes)
@@ -255,14 +255,14 @@ Public Class FunctionTests
                      Assert.Equal({"Lobby_Output.01_DoorLock", "Lobby_Output.02_DoorLock", "Lobby_Output.03_DoorLock", "Lobby_Output.04_DoorLock"}, Column(f.gvFuOutputSetUpOutputListOfOutputSetUpLocal, 0))
                      Assert.Equal({"Annex_Output.01_DoorLock", "Annex_Output.02_DoorLock"}, Column(f.gvFuOutputSetUpOutputList, 0))
                      SelectRows(f.gvFuOutputSetUpOutputList, 1)
-                     DeviceScreen.Click(f.btFuOutputSetUpOutputAdd)
+                     Click(f.btFuOutputSetUpOutputAdd)
                      Assert.Equal({"Annex_Output.02_DoorLock"}, Column(f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal, 0))
                      PickInCell(f.grdFuOutputSetUpOutputListOfOutputSetUpLocal, 0, "OutputMode", "Pulse")
                      PickInCell(f.grdFuOutputSetUpOutputListOfOutputSetUpLocal, 0, "OutputONTime", "5sec.")
                      PickInCell(f.grdFuOutputSetUpOutputListOfOutputSetUpGlobal, 0, "OutputMode", "Blink")
                      Assert.Equal({"Blink", "0sec.", "0sec.", "0times"}, Enumerable.Range(3, 4).Select(Function(c) f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal.GetRowCellDisplayText(0, f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal.Columns(c))).ToArray())
 
-                     DeviceScreen.Click(f.btnFuOutputSetUpSave)
+                     Click(f.btnFuOutputSetUpSave)
                      Assert.Equal({"The data has been saved."}, messages.ToArray())
                      Assert.Equal({"1|001|3|Night"}, Rows("SELECT SystemWorkID, DeviceID, OutputGroupSetUpID, OutputGroupSetUpName FROM System_Device_Output_Group_Set_Up_Code"))
                      Assert.Equal({"G|002|2|2|0|0|0", "L|001|1|1|5|0|0", "L|001|2|3|0|0|0", "L|001|3|3|0|0|0", "L|001|4|3|0|0|0"},
@@ -276,7 +276,7 @@ Public Class FunctionTests
                      Assert.Equal({"Pulse", "Normal", "Normal", "Normal"}, Column(f.gvFuOutputSetUpOutputListOfOutputSetUpLocal, 3))
                      Assert.Equal({"Annex_Output.02_DoorLock"}, Column(f.gvFuOutputSetUpOutputListOfOutputSetUpGlobal, 0))
                      Assert.Equal({"Annex_Output.01_DoorLock"}, Column(f.gvFuOutputSetUpOutputList, 0))
-                     DeviceScreen.Click(f.btnFuOutputSetUpDelete)
+                     Click(f.btnFuOutputSetUpDelete)
                      Assert.Equal("The data has been deleted.", messages.Last())
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Output_Group_Set_Up_Code"))
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Output_Group_Set_Up_List"))
@@ -295,11 +295,11 @@ Public Class FunctionTests
                      Assert.Equal({"Annex_Reader.01", "Annex_Reader.02", "Lobby_Reader.01", "Lobby_Reader.02", "Lobby_Reader.03", "Lobby_Reader.04"}, Column(f.gvFuOutputGroupReaderList, 3))
                      ' A click on a reader lists the set-ups of its controller.
                      f.gvFuOutputGroupReaderList.FocusedRowHandle = 2
-                     DeviceScreen.Click(f.grdFuOutputGroupReaderList.Controls.OfType(Of DataGridView)().First())
+                     Click(f.grdFuOutputGroupReaderList.Controls.OfType(Of DataGridView)().First())
                      Assert.Equal({"Day", "Night"}, Column(f.gvFuOutputGroupOutputSetUpList, 3))
                      f.gvFuOutputGroupOutputSetUpList.FocusedRowHandle = 1
                      SelectRows(f.gvFuOutputGroupReaderList, 2, 3)
-                     DeviceScreen.Click(f.btFuOutputGroupOutputSetUpAdd)
+                     Click(f.btFuOutputGroupOutputSetUpAdd)
                      Assert.Equal({"Lobby_Reader.01", "Lobby_Reader.02"}, Column(f.gvFuOutputGroupList, 3))
                      Assert.Equal(4, f.gvFuOutputGroupReaderList.DataRowCount)
                      ' One reader taken back out with a double click.
@@ -307,7 +307,7 @@ Public Class FunctionTests
                      DoubleClick(f.grdFuOutputGroupList)
                      Assert.Equal({"Lobby_Reader.01"}, Column(f.gvFuOutputGroupList, 3))
 
-                     DeviceScreen.Click(f.btnFuOutputGroupSave)
+                     Click(f.btnFuOutputGroupSave)
                      Assert.Equal({"The data has been saved."}, messages.ToArray())
                      Assert.Equal({"7|Front"}, Rows("SELECT OutputGroupCode, OutputGroupName FROM System_Device_Output_Group_Code"))
                      Assert.Equal({"7|1|001|1|1|001|3"}, Rows("SELECT OutputGroupCode, SystemWorkID, DeviceID, ReaderID, OutputGroupSystemWorkID, OutputGroupDeviceID, OutputSetUpID FROM System_Device_Output_Group_List"))
@@ -317,7 +317,7 @@ Public Class FunctionTests
                      f.tvwFuOutputGroupList.SelectedNode = f.tvwFuOutputGroupList.Nodes(0)
                      Assert.Equal("Front", f.txtFuOutputGroupName.Text)
                      Assert.Equal({"Night"}, Column(f.gvFuOutputGroupList, 9))
-                     DeviceScreen.Click(f.btnFuOutputGroupDelete)
+                     Click(f.btnFuOutputGroupDelete)
                      Assert.Equal("The data has been deleted.", messages.Last())
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Output_Group_Code"))
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Output_Group_List"))
@@ -329,11 +329,11 @@ Public Class FunctionTests
     Public Sub LogoutShowsTheLoginDialogAndExitClosesTheDialog()
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Master (UserID, UserName, UserPassword) VALUES (N'op', N'Operator', N'pw')")
         InDialog(Sub(f)
-                     DeviceScreen.LogInWhenAsked("op", "pw")
-                     DeviceScreen.Click(f.lkLogout)
+                     LogInWhenAsked("op", "pw")
+                     Click(f.lkLogout)
                      Assert.Equal({"Do you want to log out?"}, messages.ToArray())
                      Assert.Equal("op", Common.gLoginID)
-                     DeviceScreen.Click(f.lkExit)
+                     Click(f.lkExit)
                      Assert.False(f.Visible)
                  End Sub)
     End Sub
@@ -346,14 +346,14 @@ Public Class FunctionTests
         InDialog(Sub(f)
                      f.cbeFuGADAGroup.Text = "Lobby_Reader.01"
                      messages.Answer = DialogResult.No
-                     DeviceScreen.Click(f.btFuGADAUnregister)
+                     Click(f.btFuGADAUnregister)
                      Assert.Equal("2", Scalar("SELECT COUNT(*) FROM System_Device_Global_Arm_Disarm"))
                      messages.Answer = DialogResult.Yes
-                     DeviceScreen.Click(f.btFuGADAUnregister)
+                     Click(f.btFuGADAUnregister)
                      Assert.Equal({"2"}, Rows("SELECT ReaderID FROM System_Device_Global_Arm_Disarm"))
                      ' Saved with no related readers in its list, the reader keeps no links.
                      f.cbeFuGADAGroup.Text = "Lobby_Reader.02"
-                     DeviceScreen.Click(f.btFuGADANew)
+                     Click(f.btFuGADANew)
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM System_Device_Global_Arm_Disarm"))
                      Assert.Equal({"Do you want to delete it?", "Do you want to delete it?", "The data has been deleted.", "The data has been saved."}, messages.ToArray())
                  End Sub)

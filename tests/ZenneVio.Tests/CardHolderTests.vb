@@ -4,7 +4,7 @@
 Public Class CardHolderTests
     Implements IDisposable
 
-    Private ReadOnly messages As New CardHolders.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private form As Global.ZenneVio.ZenneVio
 
     Public Sub New()
@@ -81,17 +81,17 @@ Public Class CardHolderTests
 
     <Fact>
     Public Sub StartsWithTheLoginDialogWithoutArgumentsAndLogsOutToIt()
-        CardHolders.WhenOpen(Of Login)(AddressOf LogIn)
+        WhenOpen(Of Login)(AddressOf LogIn)
         form = CardHolders.Start()
         Assert.Equal("admin", Common.gLoginID)
         Assert.True(form.Visible)
 
         ' Log out: asked, then the Login dialog; the form stays open.
         Dim asked As Boolean = False
-        CardHolders.WhenOpen(Of Login)(Sub(f)
-                                           asked = True
-                                           LogIn(f)
-                                       End Sub)
+        WhenOpen(Of Login)(Sub(f)
+                               asked = True
+                               LogIn(f)
+                           End Sub)
         Click(form.lkLogout)
         Assert.True(asked)
         Assert.Equal({"Do you want to log out?"}, messages.ToArray())
@@ -197,13 +197,13 @@ Public Class CardHolderTests
         form = CardHolders.Start("admin", "admin")
         Click(form.btPersonNewNew)
         For Each button As Control In {form.btCompanyMngtNew, form.btDepartmentMngtNew, form.btTitleMngtNew}
-            CardHolders.WhenOpen(Of BasicInformation)(Sub(dialog)
-                                                          Dim find As Func(Of String, Control) = Function(name) dialog.Controls.Find(name, True)(0)
-                                                          Click(find("btInfoNew"))
-                                                          find("teInfoName").Text = "Acme " & find("lbSetupTitle").Text
-                                                          Click(find("btInfoSave"))
-                                                          dialog.Close()
-                                                      End Sub)
+            WhenOpen(Of BasicInformation)(Sub(dialog)
+                                              Dim find As Func(Of String, Control) = Function(name) dialog.Controls.Find(name, True)(0)
+                                              Click(find("btInfoNew"))
+                                              find("teInfoName").Text = "Acme " & find("lbSetupTitle").Text
+                                              Click(find("btInfoSave"))
+                                              dialog.Close()
+                                          End Sub)
             Click(button)
         Next
 
@@ -235,7 +235,7 @@ Public Class CardHolderTests
         form.tbPersonPassword1.Text = "1234"
         form.rgAccessRightType1.SelectedIndex = 1
 
-        CardHolders.WhenOpen(Of Global.ZenneVio.IndividualAccessRight)(
+        WhenOpen(Of Global.ZenneVio.IndividualAccessRight)(
             Sub(dialog)
                 dialog.gvDoorList.FocusedRowHandle = 0
                 dialog.gvDoorList.SelectRow(0)

@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Runtime.InteropServices
 Imports Microsoft.VisualBasic.ApplicationServices
 
 ' Test helpers: a fresh database from Database/Schema.sql, the card-holder program started as 006 starts it
@@ -7,10 +6,6 @@ Imports Microsoft.VisualBasic.ApplicationServices
 Friend Module CardHolders
     Private Const Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
     Friend Const DatabaseName As String = "ZenneVioTests"
-
-    <DllImport("__Internal")>
-    Private Function mono_runtime_set_main_args(ByVal argc As Integer, ByVal argv As String()) As Integer
-    End Function
 
     ''' <summary>The settings a program reads from Setup.xml, on a new database of the tests' own with these rows.</summary>
     Friend Sub NewDatabase(ParamArray ByVal rows() As String)
@@ -25,10 +20,6 @@ Friend Module CardHolders
         Dim schema As String = IO.File.ReadAllText(IO.Path.Combine(OutputFolder(), "..", "Database", "Schema.sql"))
         Assert.Equal(0, Global.SqlServer.Database.RunScript(DatabaseName, schema & vbLf & String.Join(vbLf, rows), Console.Error))
     End Sub
-
-    Friend Function OutputFolder() As String
-        Return IO.Path.GetDirectoryName(New Uri(GetType(CardHolders).Assembly.CodeBase).LocalPath)
-    End Function
 
     ''' <summary>
     ''' Starts the program as ZenneVio.exe "id password" does, from bin/ (Application.StartupPath, where it reads
@@ -57,12 +48,6 @@ Friend Module CardHolders
         DatabaseHelper.DisconnectDatabase()
     End Sub
 
-    ''' <summary>A click on a control, as the user gives it.</summary>
-    Friend Sub Click(ByVal control As Control)
-        GetType(Control).GetMethod("OnClick", Hidden).Invoke(control, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>The focus coming to a control, as a click in it gives it.</summary>
     Friend Sub Focus(ByVal control As Control)
         GetType(Control).GetMethod("OnGotFocus", Hidden).Invoke(control, New Object() {EventArgs.Empty})
@@ -86,44 +71,9 @@ Friend Module CardHolders
         Loop
     End Function
 
-    Friend Function Rows(ByVal strSQL As String) As String()
-        Return DatabaseHelper.cmdGetDataTable(strSQL).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
-    End Function
-
     Friend Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
     End Function
-
-    ''' <summary>
-    ''' Collects the text of each message box shown from now on (Mono's MessageBoxForm) and answers it:
-    ''' the next of the answers given to a question (Yes when none is left), OK to a message. Stop it with Dispose.
-    ''' </summary>
-    Friend Class MessageBoxes
-        Inherits List(Of String)
-        Implements IDisposable
-
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-        Public ReadOnly Property Answers As New Queue(Of DialogResult)
-
-        Public Sub New()
-            AddHandler timer.Tick, AddressOf Tick
-            timer.Start()
-        End Sub
-
-        Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
-                    Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
-                    Dim isQuestion As Boolean = (CType(f.GetType().GetField("msgbox_buttons", Hidden).GetValue(f), MessageBoxButtons) = MessageBoxButtons.YesNo)
-                    f.DialogResult = If(Not isQuestion, DialogResult.OK, If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes))
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Stop()
-        End Sub
-    End Class
 
     ''' <summary>Raised out of a message box (ending the start that showed it), so that the End after it is not reached.</summary>
     Friend Class StoppedAtMessage
@@ -158,17 +108,5 @@ Friend Module CardHolders
         Close(Global.ZenneVio.My.MyProject.Forms.m_ZenneVio)
         Return text
     End Function
-
-    ''' <summary>Runs the action once the modal window of this type is open, then lets the window go on.</summary>
-    Friend Sub WhenOpen(Of T As Form)(ByVal action As Action(Of T))
-        Dim poll As New Timer With {.Interval = 100}
-        AddHandler poll.Tick, Sub()
-                                  Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(w) w.Visible AndAlso w.Modal)
-                                  If f Is Nothing Then Return
-                                  poll.Stop()
-                                  action(f)
-                              End Sub
-        poll.Start()
-    End Sub
 
 End Module

@@ -9,7 +9,7 @@ Imports Biometrics
 Public Class EnrolmentTests
     Implements IDisposable
 
-    Private ReadOnly messages As New CardHolders.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private ReadOnly listeners As New List(Of TcpListener)
     Private form As Global.ZenneVio.ZenneVio
 
@@ -140,7 +140,7 @@ Public Class EnrolmentTests
         Dim bs As Global.ZenneVio.FingerprintManagementBioStation = CardHolders.OpenForm(Of Global.ZenneVio.FingerprintManagementBioStation)()
         Suprema.UFScanner.PresentFinger(Bytes(1, 384), 80)
         Suprema.UFScanner.PresentFinger(Bytes(2, 384), 80)
-        CardHolders.WhenOpen(Of Global.ZenneVio.FingerprintManagementBioMini_Enroll)(Sub(dialog) Click(dialog.btnEnroll))
+        WhenOpen(Of Global.ZenneVio.FingerprintManagementBioMini_Enroll)(Sub(dialog) Click(dialog.btnEnroll))
 
         Click(bs.btEnrollByUSB)
 
@@ -164,7 +164,7 @@ Public Class EnrolmentTests
         End Try
 
         Assert.Equal({"The fingerprints are enrolled."}, messages.ToArray())
-        Assert.Equal("1|1|127.0.14.1|", IO.File.ReadAllText(IO.Path.Combine(CardHolders.OutputFolder(), "LumidigmDeviceEnrollInfo.dat")).Substring(0, 15))
+        Assert.Equal("1|1|127.0.14.1|", IO.File.ReadAllText(IO.Path.Combine(OutputFolder(), "LumidigmDeviceEnrollInfo.dat")).Substring(0, 15))
         Assert.Equal({"True|4248|007|False"}, Rows("SELECT FingerprintUse1, LEN(FingerTemplate1), SUBSTRING(FingerTemplate1, 1, 3), FingerprintUse2 FROM Data_Person_Fingerprint_TSG"))
     End Sub
 
@@ -233,7 +233,7 @@ Public Class EnrolmentTests
         Click(iris.btEnrollIris)
         Assert.Equal({"1|3|3|001|002|65|65"}, Rows("SELECT IrisUse, IrisWhichEye, IrisEnrollType, SUBSTRING(IrisRightEyeCode, 1, 3), SUBSTRING(IrisLeftEyeCode, 1, 3), IrisRightEyePer, IrisLeftEyePer FROM Data_Person_Iris"))
         Assert.Equal({"1|1"}, Rows("SELECT COUNT(IrisRightEyeImg), COUNT(IrisLeftEyeImg) FROM Data_Person_Iris"))
-        Assert.True(IO.File.Exists(IO.Path.Combine(CardHolders.OutputFolder(), "IrisCode", "127.0.14.9", "12345678_LE.dat")))
+        Assert.True(IO.File.Exists(IO.Path.Combine(OutputFolder(), "IrisCode", "127.0.14.9", "12345678_LE.dat")))
         Assert.Equal({1, 2}, irisReader.Users("12345678").Templates.Keys.ToArray())
 
         Click(iris.btnDeleteUser)

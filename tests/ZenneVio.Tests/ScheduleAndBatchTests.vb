@@ -7,7 +7,7 @@ Imports System.Reflection
 Public Class ScheduleAndBatchTests
     Implements IDisposable
 
-    Private ReadOnly messages As New CardHolders.MessageBoxes
+    Private ReadOnly messages As New MessageBoxes
     Private form As Global.ZenneVio.ZenneVio
 
     Public Sub New()
@@ -69,7 +69,7 @@ Public Class ScheduleAndBatchTests
         Assert.Equal("Enter a time from 0000 to 2359.", EditCell(form.grdTimeIntervalList, 1, view.Columns(4), "2561"))
         Assert.Equal("Monday 09:00 18:00 __:__", ScheduleRow(1, 1, 4))
 
-        CardHolders.WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
+        WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
         Click(form.btTimescheduleRegister)
 
         Assert.Equal({"The time schedule is saved.", "Do you want to send it to the controllers?"}, messages.ToArray())
@@ -131,7 +131,7 @@ Public Class ScheduleAndBatchTests
         Dim shown As String = ""
 
         ' A new list with two dates, then the same list changed: 12/25 removed, 05/01 added.
-        CardHolders.WhenOpen(Of Global.ZenneVio.HolidayManagement)(
+        WhenOpen(Of Global.ZenneVio.HolidayManagement)(
             Sub(f)
                 Click(f.btInfoNew)
                 f.teHolidayName.Text = "Public"
@@ -161,7 +161,7 @@ Public Class ScheduleAndBatchTests
 
         ' The list chosen beside the focused button is open in the dialog; Delete asks, then deletes it.
         form.cmbHoliday2List.Text = "Public"
-        CardHolders.WhenOpen(Of Global.ZenneVio.HolidayManagement)(
+        WhenOpen(Of Global.ZenneVio.HolidayManagement)(
             Sub(f)
                 shown = f.teHolidayName.Text & " " & String.Join(",", f.lbcHolidays.Items.Cast(Of String)())
                 Click(f.btInfoDelete)
@@ -197,13 +197,13 @@ Public Class ScheduleAndBatchTests
         Assert.Equal({"Back", "Front"}, {form.gvAccessRightListNew.GetRowCellDisplayText(0, form.gvAccessRightListNew.Columns(0)), form.gvDoorListNew.GetRowCellDisplayText(0, form.gvDoorListNew.Columns(0))})
         Assert.Equal(1, form.gvAccessRightListNew.DataRowCount)
 
-        CardHolders.WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
+        WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
         Click(form.btAccessRightSaveNew)
         Assert.Equal({"001|Staff"}, Rows("SELECT AccessRightID, AccessRightName FROM Data_AccessRight_Master WHERE AccessRightID <> '000'"))
         Assert.Equal({"1|2|3|001"}, Rows("SELECT DeviceID, DoorID, ReaderID, TimescheduleID FROM Data_AccessRight_Detail"))
         Assert.Equal({"IAG0|001|1", "IAG0|001|2", "FLW0|IAG0|"}, Rows("SELECT PacketCommand, PacketData1, PacketData2 FROM Comm_Send_Packet ORDER BY PacketIDX"))
 
-        CardHolders.WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
+        WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
         Click(form.btAccessRightDeleteNew)
         Assert.Equal("Do you want to delete the access right?", messages(2))
         Assert.Equal({"000"}, Rows("SELECT AccessRightID FROM Data_AccessRight_Master"))
@@ -262,7 +262,7 @@ Public Class ScheduleAndBatchTests
         Assert.Equal(2, form.clbBatchCardHolderController.CheckedItemsCount)
 
         messages.Answers.Enqueue(DialogResult.No)
-        CardHolders.WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
+        WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
         Click(form.btBatchCHRRegister)
         Dim cards As String = String.Join("■", Enumerable.Range(1, 7).Select(Function(i) 11111110 + i))
         Assert.Equal({"IDRB|" & cards, "IDRB|11111118"}, Rows("SELECT PacketCommand, PacketData1 FROM Comm_Send_Packet ORDER BY PacketIDX"))
@@ -271,7 +271,7 @@ Public Class ScheduleAndBatchTests
         DatabaseHelper.cmdExcuteNonQuery("DELETE FROM Comm_Send_Packet")
         messages.Answers.Enqueue(DialogResult.No)
         messages.Answers.Enqueue(DialogResult.Yes)
-        CardHolders.WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
+        WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
         Click(form.btBatchCHRUnregister)
         Assert.Equal({"IDDB|" & cards, "IDDB|11111118"}, Rows("SELECT PacketCommand, PacketData1 FROM Comm_Send_Packet ORDER BY PacketIDX"))
         Assert.Equal("Do you want to delete the card holders from the database too?", messages.Last())
@@ -294,7 +294,7 @@ Public Class ScheduleAndBatchTests
         Click(form.btBatchModiApply)
         Assert.Equal({"Sales", "Works"}, {form.gvCardModiCardHolderList.GetRowCellDisplayText(0, form.gvCardModiCardHolderList.Columns(3)), form.gvCardModiCardHolderList.GetRowCellDisplayText(1, form.gvCardModiCardHolderList.Columns(3))})
 
-        CardHolders.WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
+        WhenOpen(Of CommunicationStatus)(Sub(f) f.Close())
         Click(form.btBatchModiSave)
         Assert.Equal({"Do you want to send the card holder to the controllers?"}, messages.ToArray())
         Assert.Equal({"1001||Sales", "1002|2|Works"}, Rows("SELECT PersonID, DepartmentID, DepartmentName FROM Data_Person ORDER BY PersonID"))
@@ -363,7 +363,7 @@ Public Class ScheduleAndBatchTests
 
     ' Chooses a file in the import's file dialog (its name typed, then Open) and waits until the grid shows its rows.
     Private Sub ImportFile(ByVal path As String)
-        CardHolders.WhenOpen(Of Form)(Sub(f)
+        WhenOpen(Of Form)(Sub(f)
                                           AllControls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
                                           AllControls(f).OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
                                       End Sub)
