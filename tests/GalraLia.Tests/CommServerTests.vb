@@ -74,6 +74,26 @@ Public Class CommServerTests
         End Using
     End Sub
 
+    ' A person without fingerprint use, queued after one with fingers, gets none of them.
+    <Fact>
+    Public Sub SendsNoFingersForAPersonWithoutFingerprintUse()
+        CommServer.NewDatabase(
+            "INSERT INTO Data_Person_Fingerprint_UC (PersonID, IDRF, EnrollNo, Password, FingerprintUse, FingerprintTemplate) VALUES (N'P101', N'1', N'101', N'1', 1, N'UCFIR,400;1:AQID:BAUG;6:AQID:BAUG')",
+            "INSERT INTO Data_Person_Fingerprint_UC (PersonID, IDRF, EnrollNo, Password, FingerprintUse, FingerprintTemplate) VALUES (N'P200', N'2', N'202', N'2', 0, N'')",
+            "INSERT INTO Comm_Control_Fingerprint_UC (SenderIPAddress, CommCommand) VALUES (N'10.0.0.5', N'RSTART')")
+        StartListening()
+        Using terminal As New Terminal(12)
+            Assert.True(WaitFor(Function() form.lbxTerminals.Items.Count = 1))
+            For Each person As String In {"P101", "P200"}
+                DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Comm_Send_Packet_Fingerprint_UC (SenderIPAddress, TerminalID, PacketCommand, PacketData1, PacketStatus) VALUES (N'10.0.0.5', N'12', N'REG', N'" & person & "', N'SW')")
+            Next
+
+            Assert.True(WaitFor(Function() terminal.Lines.Length = 2, 20))
+            Assert.Equal({"ADDUSER id=101;name=;admin=0;auth=010110;card=1;password=1;fingers=1:400,6:400",
+                          "ADDUSER id=202;name=;admin=0;auth=000110;card=2;password=2;fingers="}, terminal.Lines)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ManagesATerminalsUsersByHand()
         StartListening()
