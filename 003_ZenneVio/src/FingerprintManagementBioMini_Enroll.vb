@@ -618,9 +618,11 @@ Public Class FingerprintManagementBioMini_Enroll
             Dim Sql As String = ""
             ' This table is keyed by the enrollment number, whereas the table above is keyed by
             ' PersonID.
+            Dim userID(31) As Byte : System.Text.Encoding.UTF8.GetBytes(paEnrollNo).CopyTo(userID, 0)
             Sql = "DELETE FROM Data_Person_Fingerprint_BS2Fingerprint"
-            Sql += " WHERE userID = N'" & Replace(paEnrollNo, "'", "''") & "'"
-            CyteTecon.DatabaseHelper.cmdExcuteNonQuery(Sql)
+            Sql += " WHERE userID = ?"
+            Dim del As New OleDb.OleDbCommand(Sql, CyteTecon.DatabaseHelper.gDatabaseConnection)
+            del.Parameters.AddWithValue("@userID", userID) : del.ExecuteNonQuery()
 
             ' The transaction covers only the insert, because the delete has already run outside
             ' it. A row count below 1 rolls the insert back.
@@ -630,7 +632,7 @@ Public Class FingerprintManagementBioMini_Enroll
             Dim nRows As Integer = 0
             For Each fingerData As Byte() In If(m_template_size2(0) > 0, {I1, I2}, {I1})
                 cmd.Parameters.Clear()
-                cmd.Parameters.AddWithValue("@userID", paEnrollNo)
+                cmd.Parameters.AddWithValue("@userID", userID)
                 cmd.Parameters.AddWithValue("@fingerIndex", nRows)
                 cmd.Parameters.AddWithValue("@flag", 0)
                 cmd.Parameters.AddWithValue("@data", fingerData)

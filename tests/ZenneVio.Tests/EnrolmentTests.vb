@@ -148,6 +148,27 @@ Public Class EnrolmentTests
         Assert.Equal({"True|384|True|768|4608"}, Rows("SELECT FingerprintUse1, FingerprintTemplateCheckSum1, FingerprintUse2, FingerprintTemplateCheckSum2, LEN(FingerprintTemplate) FROM Data_Person_Fingerprint_BS"))
     End Sub
 
+    ' A BioStation 2 holder's two fingers scanned on the USB scanner are the user's: the form shows both, and
+    ' registering sends both to the terminal.
+    <Fact>
+    Public Sub EnrolsABioStation2HolderByTheUsbScannerThenRegistersBothFingers()
+        Dim terminal As Reader = AddReader("BioStation 2", 1)
+        StartWithHolder()
+        Click(form.btFingerMngmt1New)
+        Dim bs2 As Global.ZenneVio.FingerprintManagementBioStation2 = CardHolders.OpenForm(Of Global.ZenneVio.FingerprintManagementBioStation2)()
+        Suprema.UFScanner.PresentFinger(Bytes(1, 384), 80)
+        Suprema.UFScanner.PresentFinger(Bytes(2, 384), 80)
+        WhenOpen(Of Global.ZenneVio.FingerprintManagementBioMini_Enroll)(Sub(dialog) Click(dialog.btnEnroll))
+
+        Click(bs2.btEnrollByUSB)
+        Assert.Equal({True, True}, {bs2.ceEnrFingerprint1.Checked, bs2.ceEnrFingerprint2.Checked})
+        Assert.Equal({"1|1001|2"}, Rows("SELECT userID, PersonID, numFingers FROM Data_Person_Fingerprint_BS2UserView"))
+
+        Click(bs2.btSetEnrollData)
+        Assert.Equal("The data is sent to the readers.", messages.Last())
+        Assert.Equal({1, 2}, terminal.Users("1").Templates.Values.Select(Function(t) CInt(t(0))).ToArray())
+    End Sub
+
     ' The outside enrolment program of the third TSG model reads the reader the form names and writes the finger's
     ' template, which the form stores.
     <Fact>
