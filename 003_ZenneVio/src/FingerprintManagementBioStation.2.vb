@@ -43,7 +43,7 @@ Partial Public Class FingerprintManagementBioStation
                     Me.lblEnrNumber.Text = dtr("lblEnrNumber").ToString.Trim
                     Me.lblFingerprintDevice.Text = dtr("lblFingerprintDevice").ToString.Trim
                     Me.btEnrollByUSB.Text = dtr("btEnrollByUSB").ToString.Trim
-                    Me.btEnrollByBS.Text = dtr("btEnrollByUSB").ToString.Trim
+                    Me.btEnrollByBS.Text = dtr("btEnrollByDevice").ToString.Trim
                     Me.btGetEnrollData.Text = dtr("btGetEnrollData").ToString.Trim
                     Me.btSetEnrollData.Text = dtr("btSetEnrollData").ToString.Trim
                     Me.btDeleteEnrollData.Text = dtr("btDeleteEnrollData").ToString.Trim
