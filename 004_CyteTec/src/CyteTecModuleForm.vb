@@ -110,6 +110,14 @@ Public Class CyteTecModuleForm
     Friend Sub MakeSendData()
         Dim dtSend As New DataTable
 
+        ' A row queued by the controller's IP for no device ("000": the quick setup's clock of a new controller)
+        ' is taken as this controller's.
+        Dim cmd As New OleDbCommand("UPDATE Comm_Send_Packet SET SystemWorkID = ?, DeviceID = ? WHERE DestIPAddress = ? AND DeviceID = N'000' AND PacketStatus = N'SW'", DatabaseHelper.gDatabaseConnection)
+        cmd.Parameters.AddWithValue("@SystemWorkID", gSystemWorkID)
+        cmd.Parameters.AddWithValue("@DeviceID", gDeviceID)
+        cmd.Parameters.AddWithValue("@DestIPAddress", gIP)
+        ExecuteCommand(cmd)
+
         Try
             Dim da As New OleDbDataAdapter("SELECT * FROM Comm_Send_Packet WHERE SystemWorkID = ? AND DeviceID = ? AND PacketStatus = N'SW' ORDER BY PacketIDX", DatabaseHelper.gDatabaseConnection)
             da.SelectCommand.Parameters.AddWithValue("@SystemWorkID", gSystemWorkID)

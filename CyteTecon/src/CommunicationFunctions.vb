@@ -8,11 +8,6 @@ Public Module CommunicationFunctions
     Private Const COMM_MODULE As String = "CyteTec"
     Private Const COMM_BIOMETRICS_MODULE As String = "GalviVo"
 
-    ''' <summary>
-    ''' The modules this program started: under Mono they run as "mono-sgen", so their names don't find them.
-    ''' </summary>
-    Private mStartedModules As New List(Of Diagnostics.Process)
-
     Public Sub KillCommModule()
         KillProcess(COMM_MODULE)
     End Sub
@@ -32,17 +27,21 @@ Public Module CommunicationFunctions
         Dim dt As DataTable = cmdGetDataTable("SELECT SystemWorkID, DeviceID, DeviceName, DeviceIP, DevicePort, DeviceType FROM System_Device ORDER BY SystemWorkID, DeviceID")
 
         For Each row As DataRow In dt.Rows
-            Dim cmd As New OleDbCommand("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, DeviceName, DeviceIP, DeviceType, ConnectionStatus, CommunicationStatus, CommActivated)" & _
-                                        " VALUES (?, ?, ?, ?, ?, N'0', N'0', N'0')", gDatabaseConnection)
-            cmd.Parameters.AddWithValue("@SystemWorkID", row("SystemWorkID").ToString)
-            cmd.Parameters.AddWithValue("@DeviceID", row("DeviceID").ToString)
-            cmd.Parameters.AddWithValue("@DeviceName", row("DeviceName").ToString)
-            cmd.Parameters.AddWithValue("@DeviceIP", row("DeviceIP").ToString)
-            cmd.Parameters.AddWithValue("@DeviceType", row("DeviceType").ToString)
-            ExecuteCommand(cmd)
-
+            InsertCommDeviceStatus(row, "0")
             StartCommModule(row)
         Next
+    End Sub
+
+    Private Sub InsertCommDeviceStatus(ByVal row As DataRow, ByVal strCommActivated As String)
+        Dim cmd As New OleDbCommand("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, DeviceName, DeviceIP, DeviceType, ConnectionStatus, CommunicationStatus, CommActivated)" & _
+                                    " VALUES (?, ?, ?, ?, ?, N'0', N'0', ?)", gDatabaseConnection)
+        cmd.Parameters.AddWithValue("@SystemWorkID", row("SystemWorkID").ToString)
+        cmd.Parameters.AddWithValue("@DeviceID", row("DeviceID").ToString)
+        cmd.Parameters.AddWithValue("@DeviceName", row("DeviceName").ToString)
+        cmd.Parameters.AddWithValue("@DeviceIP", row("DeviceIP").ToString)
+        cmd.Parameters.AddWithValue("@DeviceType", row("DeviceType").ToString)
+        cmd.Parameters.AddWithValue("@CommActivated", strCommActivated)
+        ExecuteCommand(cmd)
     End Sub
 
     ''' <summary>
@@ -64,7 +63,8 @@ Public Module CommunicationFunctions
 
     ''' <summary>
     ''' "RSTART": makes sure the comm module of the controller runs (started when its status row shows no
-    ''' active module), before rows are queued for it.
+    ''' active module), before rows are queued for it. The row is marked active before the module starts (and
+    ''' made for a controller added since the main window started), so that the next call starts no other.
     ''' </summary>
     Public Sub CommunicationModuleControl(ByVal strSenderIP As String, ByVal strDeviceIP As String, ByVal strControl As String, ByVal strSystemWorkID As String, ByVal strDeviceID As String)
         If strControl <> "RSTART" Then Exit Sub
@@ -82,7 +82,7 @@ Public Module CommunicationFunctions
 
         Dim dt As New DataTable
         Try
-            Dim da As New OleDbDataAdapter("SELECT SystemWorkID, DeviceID, DeviceIP, DevicePort, DeviceType FROM System_Device WHERE SystemWorkID = ? AND DeviceID = ?", gDatabaseConnection)
+            Dim da As New OleDbDataAdapter("SELECT SystemWorkID, DeviceID, DeviceName, DeviceIP, DevicePort, DeviceType FROM System_Device WHERE SystemWorkID = ? AND DeviceID = ?", gDatabaseConnection)
             da.SelectCommand.Parameters.AddWithValue("@SystemWorkID", strSystemWorkID)
             da.SelectCommand.Parameters.AddWithValue("@DeviceID", strDeviceID)
             da.Fill(dt)
@@ -90,6 +90,14 @@ Public Module CommunicationFunctions
             Console.Error.WriteLine("CommunicationModuleControl: " & ex.Message)
         End Try
         For Each row As DataRow In dt.Rows
+            If obj Is Nothing Then
+                InsertCommDeviceStatus(row, "1")
+            Else
+                cmd = New OleDbCommand("UPDATE Comm_Device_Status SET CommActivated = N'1' WHERE SystemWorkID = ? AND DeviceID = ?", gDatabaseConnection)
+                cmd.Parameters.AddWithValue("@SystemWorkID", strSystemWorkID)
+                cmd.Parameters.AddWithValue("@DeviceID", strDeviceID)
+                ExecuteCommand(cmd)
+            End If
             StartCommModule(row)
         Next
     End Sub
@@ -157,9 +165,20 @@ Public Module CommunicationFunctions
         ExecuteCommand(cmd)
     End Sub
 
+    ''' <summary>
+    ''' System_Device holds the types that 010 and 012 list (VC2M, VC4, VC8, VC2); the comm module knows the
+    ''' controllers by the names they stand for, as 012 maps them.
+    ''' </summary>
     Private Sub StartCommModule(ByVal row As DataRow)
+        Dim strDeviceType As String = row("DeviceType").ToString.Trim
+        Select Case strDeviceType
+            Case "VC2M" : strDeviceType = "CD2X"
+            Case "VC4" : strDeviceType = "CD4X"
+            Case "VC8" : strDeviceType = "CD8X"
+            Case "VC2" : strDeviceType = "CD2S"
+        End Select
         StartProcess(COMM_MODULE, row("DeviceIP").ToString.Trim, row("DevicePort").ToString.Trim, row("SystemWorkID").ToString.Trim, _
-                     row("DeviceID").ToString.Trim, row("DeviceType").ToString.Trim)
+                     row("DeviceID").ToString.Trim, strDeviceType)
     End Sub
 
     Private Sub StartProcess(ByVal strModule As String, ByVal ParamArray strArguments() As String)
@@ -168,17 +187,20 @@ Public Module CommunicationFunctions
             psi.Arguments = """" & String.Join(""" """, strArguments) & """"
             psi.UseShellExecute = False
             psi.WorkingDirectory = Application.StartupPath
-            mStartedModules.Add(Diagnostics.Process.Start(psi))
+            Diagnostics.Process.Start(psi)
         Catch ex As Exception
             Console.Error.WriteLine("StartProcess " & strModule & ": " & ex.Message)
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Ends every running module of that name, whichever program started it: under Mono each runs as "mono-sgen",
+    ''' so it is found by the program its command line names.
+    ''' </summary>
     Private Sub KillProcess(ByVal strModule As String)
-        Dim started As List(Of Diagnostics.Process) = mStartedModules.FindAll(Function(p) p.StartInfo.FileName.EndsWith("/" & strModule & ".exe"))
-        mStartedModules.RemoveAll(Function(p) started.Contains(p))
-        For Each p As Diagnostics.Process In Diagnostics.Process.GetProcessesByName(strModule).Concat(started)
+        For Each p As Diagnostics.Process In Diagnostics.Process.GetProcesses()
             Try
+                If p.ProcessName <> strModule AndAlso Not IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Split(ChrW(0)).Any(Function(a) IO.Path.GetFileName(a) = strModule & ".exe") Then Continue For
                 p.Kill()
                 p.Close()
             Catch ex As Exception

@@ -36,6 +36,23 @@ Friend Module Programs
     End Function
 
     ''' <summary>
+    ''' The arguments of each running comm module of bin/ (CyteTec.exe), whichever program started it: under Mono
+    ''' every program runs as "mono", so they are told apart by their command lines.
+    ''' </summary>
+    Friend Function CommModules() As String()
+        Dim found As New List(Of String)
+        For Each dir As String In IO.Directory.GetDirectories("/proc")
+            Try
+                Dim argv As String() = IO.File.ReadAllText(dir & "/cmdline").Split(ChrW(0))
+                Dim i As Integer = Array.IndexOf(argv, OutputFolder() & "/CyteTec.exe")
+                If i >= 0 Then found.Add(String.Join(" ", argv.Skip(i + 1).Where(Function(a) a <> "")))
+            Catch ex As Exception
+            End Try
+        Next
+        Return found.ToArray()
+    End Function
+
+    ''' <summary>
     ''' Collects the text of each message box shown from now on (Mono's MessageBoxForm) and answers it: a question
     ''' with the next of Answers, else Answer (Yes unless told otherwise), a message with OK. Stop it with Dispose.
     ''' </summary>

@@ -21,8 +21,8 @@ Public Class CommModuleFixture
         Common.gDatabaseName = "CyteTecTests"
         TestDatabase.Create(Root & "/Database/Schema.sql")
         DatabaseHelper.ConnectDatabase()
-        Seed("System_Device", "SystemWorkID=1", "DeviceID=1", "DeviceName=Controller 1", "DeviceIP=" & IP, "DevicePort=5000", "DeviceType=CD4X", "DeviceEventOverwrite=1", "DeviceGlobalID=1")
-        Execute("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, DeviceName, DeviceIP, DeviceType, ConnectionStatus, CommunicationStatus, CommActivated) VALUES ('1', '1', 'Controller 1', '" & IP & "', 'CD4X', '0', '0', '0')")
+        Seed("System_Device", "SystemWorkID=1", "DeviceID=1", "DeviceName=Controller 1", "DeviceIP=" & IP, "DevicePort=5000", "DeviceType=VC4", "DeviceEventOverwrite=1", "DeviceGlobalID=1")
+        Execute("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, DeviceName, DeviceIP, DeviceType, ConnectionStatus, CommunicationStatus, CommActivated) VALUES ('1', '1', 'Controller 1', '" & IP & "', 'VC4', '0', '0', '0')")
 
         Seed("Data_Person", "PersonID=P1", "PersonLastName=Kim", "CompanyName=ACME")
         Seed("Data_Person_Cardholder", "PersonID=P1", "IDIndex=1", "IDRF=12345678", "IDPassword=1234", "IDAccessRightID1=3", "IDAccessRightID2=", "IDAccessRightID3=", "IDAccessRightID4=",

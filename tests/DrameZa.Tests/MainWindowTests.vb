@@ -15,7 +15,7 @@ Public Class MainWindowTests
         CyteTecon.Common.gDatabaseName = TestDatabase.Name
         TestDatabase.Create()
         CyteTecon.DatabaseHelper.ConnectDatabase()
-        Run("INSERT INTO System_Device (SystemWorkID, DeviceID, DeviceName, DeviceIP, DevicePort, DeviceType) VALUES (N'2', N'1', N'Front door', N'10.197.0.2', N'1976', N'CD4X')")
+        Run("INSERT INTO System_Device (SystemWorkID, DeviceID, DeviceName, DeviceIP, DevicePort, DeviceType) VALUES (N'2', N'1', N'Front door', N'10.197.0.2', N'1976', N'VC4')")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -201,8 +201,7 @@ Public Class QuickSetupTests
                          Rows("SELECT OutputName, OutputType FROM System_Device_Output WHERE DeviceID = '001' AND OutputID IN ('3', '4') ORDER BY OutputID"))
             Assert.Equal({"10.197.25.7|1|000|CTR4|ServerTime|SW", "0.0.0.0|0|0|RST0||"},
                          Rows("SELECT DestIPAddress, SystemWorkID, DeviceID, PacketCommand, PacketData1, PacketStatus FROM Comm_Send_Packet ORDER BY PacketIDX"))
-            Dim started As List(Of Process) = GetType(CommunicationFunctions).GetField("mStartedModules", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
-            Assert.Contains(started, Function(p) p.StartInfo.FileName.EndsWith("/CyteTec.exe") AndAlso p.StartInfo.Arguments = """10.197.25.7"" ""5000"" ""1"" ""001"" ""VC4""")
+            Assert.True(WaitFor(Function() CommModules().Contains("10.197.25.7 5000 1 001 CD4X")))
         End Using
     End Sub
 

@@ -50,9 +50,9 @@ Friend Module DeviceControl
     ''' Siren (3) and the inputs Smoke Sensor (5) and Window (input board 0, input 1).
     ''' </summary>
     Private Sub Seed()
-        Execute("INSERT INTO System_Device (SystemWorkID, DeviceID, DeviceName, DeviceIP, DevicePort, DeviceType) VALUES ('1', '1', 'Controller 1', ?, '5000', 'CD4X')", ControllerIP)
+        Execute("INSERT INTO System_Device (SystemWorkID, DeviceID, DeviceName, DeviceIP, DevicePort, DeviceType) VALUES ('1', '1', 'Controller 1', ?, '5000', 'VC4')", ControllerIP)
         Execute("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, DeviceName, DeviceIP, DeviceType, ConnectionStatus, CommunicationStatus, CommActivated)" &
-                " VALUES ('1', '1', 'Controller 1', ?, 'CD4X', '1', '1', '1')", ControllerIP)
+                " VALUES ('1', '1', 'Controller 1', ?, 'VC4', '1', '1', '1')", ControllerIP)
         SetStatus("0000000000000000", "0000", "00000000", "0000", "0000000000000000")
         Execute("INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName, DoorLocationArea, DoorLocationFloor, DoorEntryReader, DoorExitReader, DoorExit, DoorContact, DoorRelay, DoorEnable)" &
                 " VALUES ('1', '1', '1', 'Front Door', 'Lobby', '1F', '1', '2', '2', '1', '1', '1')")

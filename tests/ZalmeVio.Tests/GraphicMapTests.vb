@@ -11,7 +11,7 @@ Public Class GraphicMapTests
         "INSERT INTO Data_Area (AreaName) VALUES (N'Lobby')",
         "INSERT INTO Data_AreaFloor (Floor) VALUES (N'1F')",
         "INSERT INTO Data_AreaFloor (Floor) VALUES (N'2F')",
-        "INSERT INTO System_Device (SystemWorkID, DeviceID, DeviceName, DeviceIP, DevicePort, DeviceType) VALUES (N'1', N'1', N'Controller 1', N'" & Controller.IP & "', N'5000', N'CD4X')",
+        "INSERT INTO System_Device (SystemWorkID, DeviceID, DeviceName, DeviceIP, DevicePort, DeviceType) VALUES (N'1', N'1', N'Controller 1', N'" & Controller.IP & "', N'5000', N'VC4')",
         "INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName, DoorLocationArea, DoorLocationFloor, DoorEntryReader, DoorExitReader, DoorExit, DoorContact, DoorRelay, DoorEnable)" &
         " VALUES (N'1', N'1', N'1', N'Front Door', N'Lobby', N'1F', N'1', N'2', N'1', N'1', N'1', N'1')",
         "INSERT INTO System_Device_Output (SystemWorkID, DeviceID, OutputID, OutputName, OutputLocationArea, OutputLocationFloor, OutputType, OutputEnable) VALUES (N'1', N'1', N'2', N'Gate Lock', N'Lobby', N'1F', N'1', N'1')",
@@ -35,7 +35,7 @@ Public Class GraphicMapTests
     Private Shared Sub SetStatus(ByVal strLog4 As String, ByVal strOutputs As String, Optional ByVal strArm As String = "0000")
         Map.Execute("DELETE FROM Comm_Device_Status")
         Map.Execute("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, DeviceName, DeviceIP, DeviceType, ConnectionStatus, CommunicationStatus, CommActivated, Log4Status, Log2Status," &
-                    " LogOutputStatus, LogArmStatus, LogExpREOutputStatus1, LogExpREOutputStatus2) VALUES ('1', '1', 'Controller 1', ?, 'CD4X', '1', '1', '1', ?, '0000', ?, ?, ?, ?)",
+                    " LogOutputStatus, LogArmStatus, LogExpREOutputStatus1, LogExpREOutputStatus2) VALUES ('1', '1', 'Controller 1', ?, 'VC4', '1', '1', '1', ?, '0000', ?, ?, ?, ?)",
                     Controller.IP, strLog4, strOutputs, strArm, New String("0"c, 16), New String("0"c, 16))
     End Sub
 

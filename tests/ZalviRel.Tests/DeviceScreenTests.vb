@@ -270,6 +270,30 @@ Public Class DeviceScreenTests
     End Sub
 
     <Fact>
+    Public Sub TheMainWindowsCommModuleSendsTheClocksQueuedForAControllerSavedHere()
+        ' The main window, as "DrameZa.exe admin admin" runs, starts the module of "Lobby" (saved here: a VC4).
+        Using controller As New ControllerStandIn("--port3", "2005"), main As Process = RunProgram("DrameZa", DeviceScreen.DatabaseName, "admin", "admin")
+            Try
+                form = DeviceScreen.Start("admin", "admin")
+                Assert.True(WaitFor(Function() Scalar("SELECT CommActivated FROM Comm_Device_Status") = "1", 60))
+                ' The clock that 012 queues for a controller it registers: by its IP, for no device.
+                DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Comm_Send_Packet (DestIPAddress, SystemWorkID, DeviceID, PacketCommand, PacketData1, PacketStatus) VALUES (N'10.197.15.2', N'1', N'000', N'CTR4', N'ServerTime', N'SW')")
+                form.clbFuDeviceList.Items(0).CheckState = CheckState.Checked
+                form.rgpFuFunction.SelectedIndex = 1
+                Click(form.btFuUpload)
+
+                Assert.True(WaitFor(Function() Rows("SELECT PacketStatus FROM Comm_Send_Packet").All(Function(r) r = "SC"), 60))
+                Assert.Equal({"CTR4", "CTR4"}, Rows("SELECT PacketCommand FROM Comm_Send_Packet"))
+                Assert.Equal(2, IO.File.ReadAllLines("/tmp/controller-h15/controller.log").Count(Function(l) l.Contains(" > CTR4 ")))
+            Finally
+                main.Kill()
+                CommunicationFunctions.KillCommModule()
+                RemoveProgramFolder()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OpensTheEventAndFunctionDialogsLogsOutAndLogsTheExit()
         form = DeviceScreen.Start("admin", "admin")
         Dim opened As New List(Of String)

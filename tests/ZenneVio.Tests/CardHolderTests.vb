@@ -16,6 +16,7 @@ Public Class CardHolderTests
     Public Sub Dispose() Implements IDisposable.Dispose
         messages.Dispose()
         CardHolders.Close(form)
+        CommunicationFunctions.KillCommModule()
     End Sub
 
     ' A new holder on the "New" tab: name, ID, card 1 (type, number, access group).
@@ -66,6 +67,21 @@ Public Class CardHolderTests
         Assert.Equal({"1|12345678|1|000", "2||0|", "3||0|"}, Rows("SELECT IDIndex, IDRF, IDRFUSE, IDAccessRightID1 FROM Data_Person_Cardholder WHERE PersonID = '1001' ORDER BY IDIndex"))
         Assert.Equal({"IDR1|1|12345678|SW"}, Rows("SELECT PacketCommand, PacketData1, PacketData2, PacketStatus FROM Comm_Send_Packet WHERE DeviceID = '1'"))
         Assert.NotNull(CardHolders.OpenForm(Of CommunicationStatus)())
+    End Sub
+
+    <Fact>
+    Public Sub SavingAHolderThreeTimesStartsOneCommModuleForItsController()
+        ' The modules that the saves of earlier tests started.
+        CommunicationFunctions.KillCommModule()
+        form = CardHolders.Start("admin", "admin")
+        EnterNewHolder("1001", "Ann Lee", "12345678")
+
+        For i As Integer = 1 To 3
+            Click(form.btPersonSaveNew)
+        Next
+
+        Assert.Equal(3, Rows("SELECT PacketIDX FROM Comm_Send_Packet WHERE PacketCommand = N'IDR1'").Length)
+        Assert.Equal({"10.197.12.2 5000 1 1 CD4X"}, CommModules())
     End Sub
 
     <Fact>
