@@ -53,6 +53,14 @@ Friend Module Programs
     End Function
 
     ''' <summary>
+    ''' Makes the desktop folder: Mono's file dialog opens on the last folder it used, or on the desktop folder once
+    ''' that is gone, and a new machine may lack it (the dialog then waits behind an error box).
+    ''' </summary>
+    Friend Sub MakeTheFileDialogsFolder()
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop, Environment.SpecialFolderOption.DoNotVerify))
+    End Sub
+
+    ''' <summary>
     ''' Collects the text of each message box shown from now on (Mono's MessageBoxForm) and answers it: a question
     ''' with the next of Answers, else Answer (Yes unless told otherwise), a message with OK. Stop it with Dispose.
     ''' </summary>

@@ -72,8 +72,8 @@ Public Class GraphicMapTests
         Assert.Equal("Window", form.gvMapDefInput.GetRowCellValue(0, "DeviceName"))
         Assert.True(form.btMapDefOpenImage.Enabled)
 
-        ' The floor plan through the open-file dialog. Mono's dialog opens on the last folder it used, or on the desktop folder once that is gone, which a new machine may lack.
-        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop, Environment.SpecialFolderOption.DoNotVerify))
+        ' The floor plan through the open-file dialog.
+        MakeTheFileDialogsFolder()
         Map.WhenShown(Function(f) f.GetType().Name = "DialogForm", Sub(f) Map.ChooseFile(f, plan))
         form.btMapDefOpenImage.PerformClick()
         Assert.Equal(New Size(200, 100), form.peMapDef.Image.Size)

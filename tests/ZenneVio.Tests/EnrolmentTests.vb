@@ -138,11 +138,7 @@ Public Class EnrolmentTests
         StartWithHolder()
         Click(form.btFingerMngmt1New)
         Dim bs As Global.ZenneVio.FingerprintManagementBioStation = CardHolders.OpenForm(Of Global.ZenneVio.FingerprintManagementBioStation)()
-        Suprema.UFScanner.PresentFinger(Bytes(1, 384), 80)
-        Suprema.UFScanner.PresentFinger(Bytes(2, 384), 80)
-        WhenOpen(Of Global.ZenneVio.FingerprintManagementBioMini_Enroll)(Sub(dialog) Click(dialog.btnEnroll))
-
-        Click(bs.btEnrollByUSB)
+        EnrolTwoFingersByUsb(bs.btEnrollByUSB)
 
         Assert.Equal({"Place the first finger on the sensor.", "Place the second finger on the sensor.", "No error."}, messages.ToArray())
         Assert.Equal({"True|384|True|768|4608"}, Rows("SELECT FingerprintUse1, FingerprintTemplateCheckSum1, FingerprintUse2, FingerprintTemplateCheckSum2, LEN(FingerprintTemplate) FROM Data_Person_Fingerprint_BS"))
@@ -156,17 +152,21 @@ Public Class EnrolmentTests
         StartWithHolder()
         Click(form.btFingerMngmt1New)
         Dim bs2 As Global.ZenneVio.FingerprintManagementBioStation2 = CardHolders.OpenForm(Of Global.ZenneVio.FingerprintManagementBioStation2)()
-        Suprema.UFScanner.PresentFinger(Bytes(1, 384), 80)
-        Suprema.UFScanner.PresentFinger(Bytes(2, 384), 80)
-        WhenOpen(Of Global.ZenneVio.FingerprintManagementBioMini_Enroll)(Sub(dialog) Click(dialog.btnEnroll))
-
-        Click(bs2.btEnrollByUSB)
+        EnrolTwoFingersByUsb(bs2.btEnrollByUSB)
         Assert.Equal({True, True}, {bs2.ceEnrFingerprint1.Checked, bs2.ceEnrFingerprint2.Checked})
         Assert.Equal({"1|1001|2"}, Rows("SELECT userID, PersonID, numFingers FROM Data_Person_Fingerprint_BS2UserView"))
 
         Click(bs2.btSetEnrollData)
         Assert.Equal("The data is sent to the readers.", messages.Last())
         Assert.Equal({1, 2}, terminal.Users("1").Templates.Values.Select(Function(t) CInt(t(0))).ToArray())
+    End Sub
+
+    ' Two fingers on the USB scanner, enrolled through the BioMini dialog that the button opens.
+    Private Sub EnrolTwoFingersByUsb(ByVal button As Control)
+        Suprema.UFScanner.PresentFinger(Bytes(1, 384), 80)
+        Suprema.UFScanner.PresentFinger(Bytes(2, 384), 80)
+        WhenOpen(Of Global.ZenneVio.FingerprintManagementBioMini_Enroll)(Sub(dialog) Click(dialog.btnEnroll))
+        Click(button)
     End Sub
 
     ' The outside enrolment program of the third TSG model reads the reader the form names and writes the finger's

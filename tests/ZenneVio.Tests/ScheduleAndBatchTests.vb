@@ -363,8 +363,7 @@ Public Class ScheduleAndBatchTests
 
     ' Chooses a file in the import's file dialog (its name typed, then Open) and waits until the grid shows its rows.
     Private Sub ImportFile(ByVal path As String)
-        ' Mono's file dialog opens on the last folder it used, or on the desktop folder once that is gone, which a new machine may lack.
-        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop, Environment.SpecialFolderOption.DoNotVerify))
+        MakeTheFileDialogsFolder()
         WhenOpen(Of Form)(Sub(f)
                                           AllControls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
                                           AllControls(f).OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
