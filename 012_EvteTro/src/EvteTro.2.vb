@@ -438,7 +438,11 @@ Partial Public Class EvteTro
         Dim deserilizedDevExc As DeviceNetworkInfoError
 
         While True
-            receiveBytes = myUDPClient.Receive(receivePoint)
+            Try
+                receiveBytes = myUDPClient.Receive(receivePoint)
+            Catch ex As SocketException
+                Exit Sub
+            End Try
 
             If CheckLoopBackIPAddress(receivePoint.Address) Then
                 Continue While

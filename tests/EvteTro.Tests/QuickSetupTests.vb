@@ -36,10 +36,34 @@ Public Class QuickSetupTests
                             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Brings the deadline forward. Under Mono its Abort does not always end the thread blocked in Receive, and the socket's
+    ''' Close then wakes that thread. A second run of the form's receive loop on the socket, where the Abort doesn't reach
+    ''' it, stands for that thread: it must end quietly, as an exception that ends a thread ends the program.
+    ''' </summary>
     Private Sub EndReceiving()
+        Dim tid As Integer, failure As Exception = Nothing
+        Dim receiving As New Threading.Thread(Sub()
+                                                  tid = syscall(SYS_gettid)
+                                                  Try
+                                                      GetType(Global.EvteTro.EvteTro).GetMethod("Start_Receive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, Nothing)
+                                                  Catch ex As Reflection.TargetInvocationException
+                                                      failure = ex.InnerException
+                                                  End Try
+                                              End Sub)
+        receiving.Start()
+        ' Blocked in recvfrom (45 on x86_64).
+        Assert.True(WaitFor(Function() tid <> 0 AndAlso IO.File.ReadAllText("/proc/self/task/" & tid & "/syscall").StartsWith("45 ")))
         GetType(Global.EvteTro.EvteTro).GetField("tmExpired", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(form, DateTime.MinValue)
         Assert.True(WaitFor(Function() form.btnSearchDevice.Enabled))
+        Assert.True(WaitFor(Function() Not receiving.IsAlive))
+        Assert.Null(failure)
     End Sub
+
+    Private Const SYS_gettid As Integer = 186
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function syscall(ByVal number As Integer) As Integer
+    End Function
 
     ''' <summary>Adds the searched controller and gives it a door control type and this IP through Set network.</summary>
     Private Sub RegisterWithNetwork(ByVal controller As ControllerStandIn, ByVal doorControlType As String, ByVal ip As String)
