@@ -189,9 +189,11 @@ Friend Class BioStation2SDK_DBHandler
                    user.numFaces = 0
                End If
 
+               Reader.Close()
                Return GetUserBlob(deviceInfo, user, userBlob)
            End If
 
+           Reader.Close()
            Return False
        End If
 
@@ -273,6 +275,7 @@ Friend Class BioStation2SDK_DBHandler
            ret = BioStation2SDK.BS2_MakePinCode(m_sdkContext, m_Password, pinCode)
            If ret <> BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_SUCCESS Then
                Console.WriteLine("Can't generate pin code.")
+               Marshal.FreeHGlobal(pinCode)
                Return False
            Else
                Marshal.Copy(pinCode, userBlob.pin, 0, 32)
@@ -501,9 +504,11 @@ Friend Class BioStation2SDK_DBHandler
                    user.numFaces = 0
                End If
 
+               Reader.Close()
                Return GetUserBlobEx(deviceInfo, user, userBlob)
            End If
 
+           Reader.Close()
            Return False
        End If
 
@@ -783,6 +788,7 @@ Friend Class BioStation2SDK_DBHandler
 
        ' Add to User
        cmd = New OleDbCommand("INSERT INTO Data_Person_Fingerprint_BS2User (Id, PersonID, formatVersion, flag, version, fingerChecksum, faceChecksum) VALUES (?, ?, ?, ?, ?, ?, ?)", DatabaseHelper.gDatabaseConnection, BS2_dbTrans)
+       Try
        ' OleDb fills the ? placeholders by position, so keep the AddWithValue order matching
        ' the column list here and in every insert below. Id receives the 32-byte zero-padded
        ' ID array, which is the form the lookups bind.
@@ -942,6 +948,11 @@ Friend Class BioStation2SDK_DBHandler
            Next
        End If
 
+       Catch
+           BS2_dbTrans.Rollback()
+           Throw
+       End Try
+
        ' Commit comes only after every part has been inserted, because any earlier failure
        ' has already rolled back and returned.
        BS2_dbTrans.Commit()
@@ -960,7 +971,8 @@ Friend Class BioStation2SDK_DBHandler
        Dim BS2_dbTrans As OleDbTransaction = DatabaseHelper.gDatabaseConnection.BeginTransaction()
 
        ' Add to User
-       cmd = New OleDbCommand("INSERT INTO User (Id, formatVersion, flag, version, fingerChecksum, faceChecksum) VALUES (@userIDParam, @formatVersionParam, @flagParam, @versionParam, @fingerChecksumParam, @faceChecksumParam)", DatabaseHelper.gDatabaseConnection, BS2_dbTrans)
+       cmd = New OleDbCommand("INSERT INTO Data_Person_Fingerprint_BS2User (Id, formatVersion, flag, version, fingerChecksum, faceChecksum) VALUES (@userIDParam, @formatVersionParam, @flagParam, @versionParam, @fingerChecksumParam, @faceChecksumParam)", DatabaseHelper.gDatabaseConnection, BS2_dbTrans)
+       Try
        cmd.Parameters.AddWithValue("@userIDParam", userBlob.user.userID)
        cmd.Parameters.AddWithValue("@formatVersionParam", userBlob.user.formatVersion)
        cmd.Parameters.AddWithValue("@flagParam", userBlob.user.flag)
@@ -973,7 +985,7 @@ Friend Class BioStation2SDK_DBHandler
        End If
 
        ' Add to UserSetting
-       cmd.CommandText = "INSERT INTO BS2UserSetting (userID, startTime, endTime, fingerAuthMode, cardAuthMode, idAuthMode, securityLevel) VALUES (@userIDParam, @startTimeParam, @endTimeParam, @fingerAuthModeParam, @cardAuthModeParam, @idAuthModeParam, @securityLevelParam)"
+       cmd.CommandText = "INSERT INTO Data_Person_Fingerprint_BS2UserSetting (userID, startTime, endTime, fingerAuthMode, cardAuthMode, idAuthMode, securityLevel) VALUES (@userIDParam, @startTimeParam, @endTimeParam, @fingerAuthModeParam, @cardAuthModeParam, @idAuthModeParam, @securityLevelParam)"
        cmd.Parameters.Clear()
        cmd.Parameters.AddWithValue("@userIDParam", userBlob.user.userID)
        cmd.Parameters.AddWithValue("@startTimeParam", userBlob.setting.startTime)
@@ -993,7 +1005,7 @@ Friend Class BioStation2SDK_DBHandler
 
        ' Add to UserName
        If realLength > 0 Then
-           cmd.CommandText = "INSERT INTO BS2UserName (userID, userName) VALUES (@userIDParam, @userNameParam)"
+           cmd.CommandText = "INSERT INTO Data_Person_Fingerprint_BS2UserName (userID, userName) VALUES (@userIDParam, @userNameParam)"
            cmd.Parameters.Clear()
            cmd.Parameters.AddWithValue("@userIDParam", userBlob.user.userID)
            cmd.Parameters.AddWithValue("@userNameParam", userBlob.name)
@@ -1005,7 +1017,7 @@ Friend Class BioStation2SDK_DBHandler
 
        ' Add to UserPhoto
        If userBlob.photo.size > 0 Then
-           cmd.CommandText = "INSERT INTO BS2UserPhoto (userID, size, data) VALUES (@userIDParam, @sizeParam, @dataParam)"
+           cmd.CommandText = "INSERT INTO Data_Person_Fingerprint_BS2UserPhoto (userID, size, data) VALUES (@userIDParam, @sizeParam, @dataParam)"
            cmd.Parameters.Clear()
            cmd.Parameters.AddWithValue("@userIDParam", userBlob.user.userID)
            cmd.Parameters.AddWithValue("@sizeParam", userBlob.photo.size)
@@ -1025,7 +1037,7 @@ Friend Class BioStation2SDK_DBHandler
            End If
        Next
        If Not isEmptyPin Then
-           cmd.CommandText = "INSERT INTO BS2PinCode (userID, hash) VALUES (@userIDParam, @hashParam)"
+           cmd.CommandText = "INSERT INTO Data_Person_Fingerprint_BS2PinCode (userID, hash) VALUES (@userIDParam, @hashParam)"
            cmd.Parameters.Clear()
            cmd.Parameters.AddWithValue("@userIDParam", userBlob.user.userID)
            cmd.Parameters.AddWithValue("@hashParam", userBlob.pin)
@@ -1041,7 +1053,7 @@ Friend Class BioStation2SDK_DBHandler
            Dim objType As Type = GetType(BS2CSNCard)
            Dim objPtr As IntPtr = userBlob.cardObjs
            Dim i As Byte, card As BS2CSNCard
-           cmd.CommandText = "INSERT INTO BS2CSNCard (userID, type, size, data) VALUES (@userIDParam, @typeParam, @sizeParam, @dataParam)"
+           cmd.CommandText = "INSERT INTO Data_Person_Fingerprint_BS2CSNCard (userID, type, size, data) VALUES (@userIDParam, @typeParam, @sizeParam, @dataParam)"
 
            For i = 0 To userBlob.user.numCards - 1
                card = CType(Marshal.PtrToStructure(objPtr, objType), BS2CSNCard)
@@ -1064,7 +1076,7 @@ Friend Class BioStation2SDK_DBHandler
            Dim objType As Type = GetType(BS2Fingerprint)
            Dim objPtr As IntPtr = userBlob.fingerObjs
            Dim i As Byte, finger As BS2Fingerprint
-           cmd.CommandText = "INSERT INTO BS2Fingerprint (userID, fingerIndex, flag, data, templateFormat) VALUES (@userIDParam, @fingerIndexParam, @flagParam, @dataParam, @templateFormatParam)"
+           cmd.CommandText = "INSERT INTO Data_Person_Fingerprint_BS2Fingerprint (userID, fingerIndex, flag, data, templateFormat) VALUES (@userIDParam, @fingerIndexParam, @flagParam, @dataParam, @templateFormatParam)"
 
            For i = 0 To userBlob.user.numFingers - 1
                finger = CType(Marshal.PtrToStructure(objPtr, objType), BS2Fingerprint)
@@ -1088,7 +1100,7 @@ Friend Class BioStation2SDK_DBHandler
            Dim objType As Type = GetType(BS2Face)
            Dim objPtr As IntPtr = userBlob.faceObjs
            Dim i As Byte, face As BS2Face
-           cmd.CommandText = "INSERT INTO BS2Face (userID, faceIndex, numOfTemplate, flag, imageLen, imageData, templateData) VALUES (@userIDParam, @faceIndexParam, @numOfTemplateParam, @flagParam, @imageLenParam, @imageDataParam, @templatedataParam)"
+           cmd.CommandText = "INSERT INTO Data_Person_Fingerprint_BS2Face (userID, faceIndex, numOfTemplate, flag, imageLen, imageData, templateData) VALUES (@userIDParam, @faceIndexParam, @numOfTemplateParam, @flagParam, @imageLenParam, @imageDataParam, @templatedataParam)"
 
            For i = 0 To userBlob.user.numFaces - 1
                face = CType(Marshal.PtrToStructure(objPtr, objType), BS2Face)
@@ -1110,7 +1122,7 @@ Friend Class BioStation2SDK_DBHandler
 
        ' Add to Job
        If userBlob.job.numJobs > 0 Then
-           cmd.CommandText = "INSERT INTO BS2Job (userID, code, label) VALUES (@userIDParam, @codeParam, @labelParam)"
+           cmd.CommandText = "INSERT INTO Data_Person_Fingerprint_BS2Job (userID, code, label) VALUES (@userIDParam, @codeParam, @labelParam)"
            Dim i As Integer
            For i = 0 To userBlob.job.numJobs - 1
                ' A zero job code ends the list early, so jobs after the first zero code are
@@ -1137,7 +1149,7 @@ Friend Class BioStation2SDK_DBHandler
        ' The phrase is stored only if something besides trailing NULs remains after decoding.
        ' The stored value is the whole phrase array.
        If realStrLen > 0 Then
-           cmd.CommandText = "INSERT INTO BS2UserPhrase (userID, userPhrase) VALUES (@userIDParam, @userPhraseParam)"
+           cmd.CommandText = "INSERT INTO Data_Person_Fingerprint_BS2UserPhrase (userID, userPhrase) VALUES (@userIDParam, @userPhraseParam)"
            cmd.Parameters.Clear()
            cmd.Parameters.AddWithValue("@userIDParam", userBlob.user.userID)
            cmd.Parameters.AddWithValue("@userPhraseParam", userBlob.phrase)
@@ -1165,6 +1177,11 @@ Friend Class BioStation2SDK_DBHandler
                Return False
            End If
        Next
+
+       Catch
+           BS2_dbTrans.Rollback()
+           Throw
+       End Try
 
        BS2_dbTrans.Commit()
        Return True
