@@ -493,7 +493,8 @@ Public Class FingerprintManagementBioMini_Enroll
             End If
         End While
         ' Write Fingerprint into database 
-        If (fingerOnTime > 0) Then
+        Dim strModel As String = CheckFingerprintDeviceType()
+        If (fingerOnTime > 0) And (strModel = itm2011 Or strModel = itm2012 Or strModel = itm2013) Then
             SaveFingerprintData(gPersonID, gIDRF, gEnrollNumber, gPassword)
             MsgBox(msg9000, vbInformation, "VantagePoint")
             UninitScanner()
@@ -666,6 +667,8 @@ Public Class FingerprintManagementBioMini_Enroll
         While drRow.Read
             CheckFingerprintDeviceType = drRow("FingerprintModel").ToString
         End While
+        drRow.Close()
+        Cursor.Current = Cursors.Default
     End Function
 
 
@@ -691,6 +694,7 @@ Public Class FingerprintManagementBioMini_Enroll
         End If
         ' The handler is attached only after a successful Init, because on failure the method
         ' returns first.
+        RemoveHandler m_ScannerManager.ScannerEvent, AddressOf ScannerEvent
         AddHandler m_ScannerManager.ScannerEvent, AddressOf ScannerEvent
         Dim ScannersCount As Integer = CInt(m_ScannerManager.Scanners.Count)
         tbxMessage.AppendText("UFScanner GetScannerNumber: " & ScannersCount & vbCrLf)
