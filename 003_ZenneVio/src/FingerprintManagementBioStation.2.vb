@@ -147,6 +147,7 @@ Partial Public Class FingerprintManagementBioStation
         Do While l_readerDataReader.Read()
             SearchFingerPrintDeviceTypeByName = l_readerDataReader("FingerprintModel").ToString()
         Loop
+        l_readerDataReader.Close()
         l_readerDataReader = Nothing
 
         Return SearchFingerPrintDeviceTypeByName
@@ -175,6 +176,7 @@ Partial Public Class FingerprintManagementBioStation
         Do While l_readerDataReader.Read()
             l_sDeviceType = l_readerDataReader("FingerprintModel").ToString()
         Loop
+        l_readerDataReader.Close()
         l_readerDataReader = Nothing
 
         ' The model names are matched against itm2011 and itm2012, which only LoadLanguageXml
