@@ -43,6 +43,7 @@ Partial Public Class FingerprintManagementBioStation
                     result.sDeviceType = 0
             End Select
         Loop
+        myReader.Close()
 
         Return result
     End Function
@@ -612,10 +613,12 @@ Partial Public Class FingerprintManagementBioStation
                         Dim newSize As New Size(200, 300)
                         Dim objNewImage As New Bitmap(img, newSize)
                         objNewImage.Save(Application.StartupPath & "\FgrUsrImgTmp.jpg", Imaging.ImageFormat.Jpeg)
+                        objNewImage.Dispose()
                         objNewImage = New Bitmap(Application.StartupPath & "\FgrUsrImgTmp.jpg")
 
                         Dim converter As New ImageConverter()
                         Dim data() As Byte = CType(converter.ConvertTo(objNewImage, GetType(Byte())), Byte())
+                        objNewImage.Dispose()
 
                         ' A failed photo upload only shows a message; result stays True because
                         ' the user itself was enrolled. A missing photo or any other exception is
