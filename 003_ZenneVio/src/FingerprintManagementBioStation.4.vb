@@ -116,10 +116,12 @@ Partial Public Class FingerprintManagementBioStation
 
                 ' The enroll number must be numeric text within UInteger range, or CUInt throws.
                 ' This conversion runs after the reader is already connected.
-                blnEnrollment = ReadUserInfo(tbEmployeeID.Text, tbCardNo.Text, CUInt(tbEnrollNumber.Text), tbEnrollPassword.Text)
-
-                'Disconnect the fingerprint reader
-                DisconnectDevice()
+                Try
+                    blnEnrollment = ReadUserInfo(tbEmployeeID.Text, tbCardNo.Text, CUInt(tbEnrollNumber.Text), tbEnrollPassword.Text)
+                Finally
+                    'Disconnect the fingerprint reader
+                    DisconnectDevice()
+                End Try
 
                 If blnEnrollment = True Then
                     MsgBox(msg1704, vbInformation + vbOKOnly, "VantagePoint")
@@ -443,6 +445,7 @@ Partial Public Class FingerprintManagementBioStation
             cbeFingerprintDevice.Properties.Items.Add(dtrData.Item("ReaderName").ToString)
             cbeFingerprintDeviceBatch.Properties.Items.Add(dtrData.Item("ReaderName").ToString)
         Loop
+        dtrData.Close()
         ' SelectedIndex 0 fails when no readers match, and the catch then leaves both lists
         ' without a selection.
         Try
