@@ -172,6 +172,7 @@ Partial Public Class FingerprintManagementBioStation
 
                 End If
             Loop
+            rsData.Close()
 
             Cursor.Current = Cursors.Default
 
@@ -243,6 +244,7 @@ Partial Public Class FingerprintManagementBioStation
 
                 End If
             Loop
+            rsData.Close()
 
             ' Reloaded after the loop, so the screen reflects the stored data once every terminal
             ' has been tried.
@@ -416,6 +418,7 @@ Partial Public Class FingerprintManagementBioStation
 
                 End If
             Loop
+            rsData.Close()
 
             Cursor.Current = Cursors.Default
         Finally
