@@ -174,20 +174,25 @@ Partial Public Class FingerprintManagementBioStation2
         dbcon = CyteTecon.DatabaseHelper.cmdExcuteReader(strSQL)
         ' If several rows match the same reader name, each one overwrites the previous values, so
         ' the last row read wins.
-        While dbcon.Read
-            oValue.sIPAddress = dbcon("FingerprintIP").ToString()
-            ' CInt throws InvalidCastException when the port or device ID column holds an empty or
-            ' non-numeric value, so both columns must always hold whole numbers.
-            oValue.sPort = CInt(dbcon("FingerprintPort").ToString())
-            oValue.sDeviceID = CInt(dbcon("FingerprintDeviceID").ToString())
-            Dim strDeviceType As String = dbcon("FingerprintModel").ToString()
-            If strDeviceType = itm2013 Then
-                oValue.sDeviceType = 0
-            Else
-                oValue.sDeviceType = 0
-            End If
+        Try
+            While dbcon.Read
+                oValue.sIPAddress = dbcon("FingerprintIP").ToString()
+                ' CInt throws InvalidCastException when the port or device ID column holds an empty or
+                ' non-numeric value, so both columns must always hold whole numbers.
+                oValue.sPort = CInt(dbcon("FingerprintPort").ToString())
+                oValue.sDeviceID = CInt(dbcon("FingerprintDeviceID").ToString())
+                Dim strDeviceType As String = dbcon("FingerprintModel").ToString()
+                If strDeviceType = itm2013 Then
+                    oValue.sDeviceType = 0
+                Else
+                    oValue.sDeviceType = 0
+                End If
 
-        End While
+            End While
+        Finally
+            dbcon.Close()
+            dbcon.Dispose()
+        End Try
         oReturnValue = oValue
         Return oReturnValue
     End Function
