@@ -114,6 +114,12 @@ Partial Public Class FingerprintManagementBioStation2
 
     End Function
 
+    Private Sub FreeUserBlobObjs(ByVal sUser As BS2UserBlob)
+        If (sUser.cardObjs <> IntPtr.Zero) Then Marshal.FreeHGlobal(sUser.cardObjs)
+        If (sUser.fingerObjs <> IntPtr.Zero) Then Marshal.FreeHGlobal(sUser.fingerObjs)
+        If (sUser.faceObjs <> IntPtr.Zero) Then Marshal.FreeHGlobal(sUser.faceObjs)
+    End Sub
+
     ''' <summary>
     ''' Builds a user blob from the terminal's capabilities, the PIN, one CSN card and two
     ''' fingerprints, and stores it through the local database handler. Input or scan failures
@@ -345,6 +351,7 @@ Partial Public Class FingerprintManagementBioStation2
         errorCode = BioStation2SDK.BS2_MakePinCode(sdkContext, paPassword, pPinBufBuf)
         If (errorCode <> BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_SUCCESS) Then
             Console.WriteLine("Can't generate pin code.")
+            Marshal.FreeHGlobal(pPinBufBuf)
             Return False
         Else
             Marshal.Copy(pPinBufBuf, sUser.pin, 0, 32)
@@ -374,6 +381,7 @@ Partial Public Class FingerprintManagementBioStation2
                 errorCode = BioStation2SDK.BS2_ScanCard(sdkContext, m_DeviceID, sCard, cbCardOnReadyToScan)
                 If (errorCode <> BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_SUCCESS) Then
                     MsgBox("카드 스캔 - 에러(" & errorCode & ")", MsgBoxStyle.Exclamation, "VantagePoint")
+                    FreeUserBlobObjs(sUser)
                     Return False
                 End If
 
@@ -403,6 +411,7 @@ Partial Public Class FingerprintManagementBioStation2
                 errorCode = BioStation2SDK.BS2_GetFingerprintConfig(sdkContext, m_DeviceID, fingerprintConfig)
                 If (errorCode <> BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_SUCCESS) Then
                     MsgBox("지문 구성 - 에러(" & errorCode & ")", MsgBoxStyle.Exclamation, "VantagePoint")
+                    FreeUserBlobObjs(sUser)
                     Return False
                 End If
 
@@ -445,6 +454,7 @@ Partial Public Class FingerprintManagementBioStation2
                                 Else
                                     MsgBox("지문 스캔 - 에러(" & errorCode & ")", MsgBoxStyle.Exclamation, "VantagePoint")
                                 End If
+                                FreeUserBlobObjs(sUser)
                                 Return False
                             End If
                         Else
@@ -457,7 +467,8 @@ Partial Public Class FingerprintManagementBioStation2
                     If (errorCode <> BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_SUCCESS) Then
                         If (errorCode = BioStation2SDK_Enum.BS2ErrorCode.BS_SDK_ERROR_NOT_SAME_FINGERPRINT) Then
                             MsgBox("지문 검증이 완료되지 않았습니다. 재시도 하십시오.", MsgBoxStyle.Information, "VantagePoint")
-                            fingerIndex = fingerIndex + 1
+                            fingerIndex = fingerIndex - 1
+                            Continue For
                         Else
                             If errorCode = "-601" Then
                                 MsgBox("지문 검증 - 에러(입력시간초과)", MsgBoxStyle.Exclamation, "VantagePoint")
@@ -465,6 +476,7 @@ Partial Public Class FingerprintManagementBioStation2
                                 MsgBox("지문 검증 - 에러(" & errorCode & ")", MsgBoxStyle.Exclamation, "VantagePoint")
                             End If
 
+                            FreeUserBlobObjs(sUser)
                             Return False
                         End If
                     End If
@@ -492,9 +504,11 @@ Partial Public Class FingerprintManagementBioStation2
         ' write for that number.
         rNetDBHandler.RemoveUser(paEnrollNumber)
 
-        ' A failed add is only logged; the result below is still True.
+        ' A failed add is logged, its buffers are freed and the result is False.
         If Not rNetDBHandler.AddUserBlob(paPersonID, sUser, fingerprintTemplateFormat) Then
             Console.WriteLine("Can not enroll user in the system.")
+            FreeUserBlobObjs(sUser)
+            Return False
         End If
 
         ' The unmanaged card, finger and face buffers are freed only after AddUserBlob has used
