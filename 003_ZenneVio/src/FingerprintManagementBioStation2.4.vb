@@ -120,14 +120,16 @@ Partial Public Class FingerprintManagementBioStation2
         bConnected = ConnectDevice(ReaderConnectInfo.sIPAddress, CStr(ReaderConnectInfo.sPort), CStr(ReaderConnectInfo.sDeviceType))
         If bConnected = 0 Then Exit Sub
 
-        ' Read card holder Info of BioStation
-        bSuccess = ReadUserInfo(tbEmployeeID.Text, _
-                                         tbCardNo.Text, _
-                                         CType(tbEnrollNumber.Text, UInt32), _
-                                         tbEnrollPassword.Text)
-
-        ' Disconnecting BioStation
-        DisconnectDevice()
+        Try
+            ' Read card holder Info of BioStation
+            bSuccess = ReadUserInfo(tbEmployeeID.Text, _
+                                             tbCardNo.Text, _
+                                             CType(tbEnrollNumber.Text, UInt32), _
+                                             tbEnrollPassword.Text)
+        Finally
+            ' Disconnecting BioStation
+            DisconnectDevice()
+        End Try
         If bSuccess = True Then
             MsgBox(msg1704, MsgBoxStyle.Information, "VantagePoint")
         Else
@@ -324,6 +326,8 @@ Partial Public Class FingerprintManagementBioStation2
             CType(cbeFingerprintDevice, ComboBoxEdit).Properties.Items.Add(rsData.Item("ReaderName").ToString)
             CType(cbeFingerprintDeviceBatch, ComboBoxEdit).Properties.Items.Add(rsData.Item("ReaderName").ToString)
         End While
+        rsData.Close()
+        rsData = Nothing
         Try
             ' With no enabled readers the device list is empty; any error from selecting index 0
             ' is ignored.
