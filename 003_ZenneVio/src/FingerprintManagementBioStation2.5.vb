@@ -152,6 +152,7 @@ Partial Public Class FingerprintManagementBioStation2
                 End If
 
             End While
+            reader.Close()
             Cursor.Current = Cursors.Default
         End Using
 
@@ -223,6 +224,7 @@ Partial Public Class FingerprintManagementBioStation2
                 End If
 
             End While
+            reader.Close()
 
             ' Reloads the cardholder's fingerprint data only after every terminal has been
             ' processed.
@@ -265,7 +267,7 @@ Partial Public Class FingerprintManagementBioStation2
             ' limits the model and sorts by FingerprintDeviceID.
             If paDevice = itmAll Then
                 nStrSQL = "SELECT * FROM System_Device_Reader_Fingerprint"
-                nStrSQL = nStrSQL & " WHERE ReaderEnable = N'1'" & " AND (FingerprintModel = N'" & itm2011 & "' OR FingerprintModel = N'" & itm2012 & "')"
+                nStrSQL = nStrSQL & " WHERE ReaderEnable = N'1'" & " AND (FingerprintModel = N'" & itm2013 & "')"
                 nStrSQL = nStrSQL & " ORDER BY FingerprintDeviceID ASC"
             Else
                 nStrSQL = "SELECT * FROM System_Device_Reader_Fingerprint"
@@ -413,6 +415,7 @@ Partial Public Class FingerprintManagementBioStation2
                 ' Runs for every row, including rows skipped for having no IP address.
                 DisconnectDevice()
             End While
+            reader.Close()
 
             Cursor.Current = Cursors.Default
         End Using

@@ -232,6 +232,24 @@ Public Class EnrolmentTests
         Assert.Empty(terminal.Users)
     End Sub
 
+    ' With a BioStation and a BioStation 2 reader in the holder's group, the batch tab opens the form of the last
+    ' reader's model, BioStation 2, whose send to all readers puts the holder on its terminal.
+    <Fact>
+    Public Sub SendsTheSearchedHoldersToTheBioStation2TerminalsFromTheBatchTab()
+        AddReader("BioStation", 1)
+        Dim terminal As Reader = AddReader("BioStation 2", 2)
+        Insert("INSERT INTO Data_AccessRight_Detail (AccessRightID, SystemWorkID, DeviceID, ReaderID, DoorID, TimescheduleID) VALUES (N'001', N'1', N'1', N'2', N'1', N'001')")
+        StartWithHolder()
+        Click(form.btBatchCHRSearch)
+        Click(form.btBatchFingerprint)
+        Dim bs2 As Global.ZenneVio.FingerprintManagementBioStation2 = CardHolders.OpenForm(Of Global.ZenneVio.FingerprintManagementBioStation2)()
+
+        Click(bs2.btSetAllEnrollData)
+
+        Assert.Equal("The data is sent to the readers.", messages.Last())
+        Assert.Equal({"1|Ann Lee|12345678"}, terminal.Users.Values.Select(Function(u) u.ID & "|" & u.Name & "|" & u.Card).ToArray())
+    End Sub
+
     ' The iris reader: the holder added with its card, both eyes enrolled (codes and images stored, code files
     ' written), the holder deleted; the batch sends the searched holders and deletes all.
     <Fact>
