@@ -188,6 +188,7 @@ Partial Public Class FingerprintManagementTSG
             cbeFingerprintDeviceBatch.Properties.Items.Add(oReaderReader.Item("ReaderName").ToString)
 
         End While
+        oReaderReader.Close()
         Try
             cbeFingerprintDevice.SelectedIndex = 0
             cbeFingerprintDeviceBatch.SelectedIndex = 0
@@ -399,6 +400,7 @@ Partial Public Class FingerprintManagementTSG
             sFingerprintDeviceIP = oReader.Item("FingerprintIP").ToString
             sFingerprintDevicePort = oReader.Item("FingerprintPort").ToString
         End While
+        oReader.Close()
         iEnrollNo = CInt(tbEnrollNumber.Text)
 
         Dim procs() As System.Diagnostics.Process = System.Diagnostics.Process.GetProcessesByName("LumidigmScanner")
