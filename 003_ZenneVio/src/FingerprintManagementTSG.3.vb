@@ -112,6 +112,7 @@ Partial Public Class FingerprintManagementTSG
             FingerprintIP = dr("FingerprintIP").ToString
             FingerprintPort = dr("FingerprintPort").ToString
         Loop
+        dr.Close()
         ' Drops any earlier session under this device ID so ConnectTcpip starts from a closed
         ' connection.
         AxSFC3KPC1.Disconnect(FingerprintDeviceID)
@@ -129,6 +130,8 @@ Partial Public Class FingerprintManagementTSG
         ' whatever its outcome.
         If pubEnabeDevice(FingerprintDeviceID, False) = False Then
             MsgBox(pubGetErrorString(pubGetErrorCode), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "VantagePoint")
+            AxSFC3KPC1.Disconnect(FingerprintDeviceID)
+            Cursor.Current = Cursors.Default
             Exit Sub
         End If
 
@@ -162,11 +165,13 @@ Partial Public Class FingerprintManagementTSG
             EnrollData.dwTempIdNumber = EnrollDataArray(4)
             EnrollData.dwManager = EnrollDataArray(5)
             Marshal.Copy(EnrollDataArray, 6, CardDataPtr, 2)
+            hEnrollDataPtr.Free()
             hEnrollDataPtr = GCHandle.Alloc(EnrollData.byFpData1, GCHandleType.Pinned)
             CardDataPtr = hEnrollDataPtr.AddrOfPinnedObject()
             ' 354 Integers are 1416 bytes, matching the 1416 entries (0 to 1415) read back below
             ' for each template.
             Marshal.Copy(EnrollDataArray, 8, CardDataPtr, 354)
+            hEnrollDataPtr.Free()
             hEnrollDataPtr = GCHandle.Alloc(EnrollData.byFpData2, GCHandleType.Pinned)
             CardDataPtr = hEnrollDataPtr.AddrOfPinnedObject()
             Marshal.Copy(EnrollDataArray, 362, CardDataPtr, 354)
@@ -252,7 +257,7 @@ Partial Public Class FingerprintManagementTSG
 
                 Result = False
                 IsDeleteEnrollDataComplete = False
-                splash.Caption = msg0906 & " - " & ReaderName
+                splash.Caption = msg0906 & " - " & drFingerprint("ReaderName").ToString
                 Application.DoEvents()
                 FingerprintDeviceID = drFingerprint("FingerprintDeviceID").ToString
                 ReaderName = drFingerprint("ReaderName").ToString
@@ -264,10 +269,12 @@ Partial Public Class FingerprintManagementTSG
                 ' SetUserEID call.
                 Result = SetEnrollData(paEmpId, paCardIdx, paCardNumber, paEnrollNumber, ReaderName)
                 If Not Result Then
+                    IsSetEnrollDataComplete = False
                     IsDeleteEnrollDataComplete = DeleteAdvEnrollData(paEnrollNumber, paEmpId, paEmpName, paCardIdx, paCardNumber, ReaderName)
                 End If
 
             Loop
+            drFingerprint.Close()
 
             LoadFingerprintData(paEmpId, paCardIdx, paCardNumber)
 
@@ -346,7 +353,7 @@ Partial Public Class FingerprintManagementTSG
             sqlString = sqlString & " ORDER BY FingerprintDeviceID ASC"
             drFingerprint = DatabaseHelper.cmdExcuteReader(sqlString)
             Do While drFingerprint.Read()
-                splash.Caption = msg9202 & " - " & paEmpID & " - " & tbName.Text & " - " & ReaderName
+                splash.Caption = msg9202 & " - " & paEmpID & " - " & tbName.Text & " - " & drFingerprint("ReaderName").ToString
                 Application.DoEvents()
                 FingerprintDeviceID = drFingerprint("FingerprintDeviceID").ToString
                 ReaderName = drFingerprint("ReaderName").ToString
@@ -363,6 +370,7 @@ Partial Public Class FingerprintManagementTSG
                     If Not EnrollDataIsValid() Then
                         MsgBox(msg1701, vbOKOnly + vbExclamation, "VantagePoint")
                         Cursor.Current = Cursors.Default
+                        drFingerprint.Close()
                         Exit Function
                     End If
 
@@ -372,7 +380,10 @@ Partial Public Class FingerprintManagementTSG
                     Dim CardDataPtr As IntPtr = hEnrollDataPtr.AddrOfPinnedObject()
                     If pubEnabeDevice(FingerprintDeviceID, False) = False Then
                         MsgBox(pubGetErrorString(pubGetErrorCode))
+                        hEnrollDataArray.Free()
+                        hEnrollDataPtr.Free()
                         Cursor.Current = Cursors.Default
+                        drFingerprint.Close()
                         Exit Function
                     Else
                         EmployeeName = tbName.Text
@@ -389,9 +400,11 @@ Partial Public Class FingerprintManagementTSG
                         ' templates into 8 to 361 and 362 to 715.
                         Marshal.Copy(CardDataPtr, EnrollDataArray, 6, 2)
 
+                        hEnrollDataPtr.Free()
                         hEnrollDataPtr = GCHandle.Alloc(EnrollData.byFpData1, GCHandleType.Pinned)
                         CardDataPtr = hEnrollDataPtr.AddrOfPinnedObject()
                         Marshal.Copy(CardDataPtr, EnrollDataArray, 8, 354)
+                        hEnrollDataPtr.Free()
                         hEnrollDataPtr = GCHandle.Alloc(EnrollData.byFpData2, GCHandleType.Pinned)
                         CardDataPtr = hEnrollDataPtr.AddrOfPinnedObject()
                         Marshal.Copy(CardDataPtr, EnrollDataArray, 362, 354)
@@ -426,6 +439,8 @@ Partial Public Class FingerprintManagementTSG
                                 End If
                             End If
                         End If
+                        hEnrollDataArray.Free()
+                        hEnrollDataPtr.Free()
                         ' Re-enabled whether or not the writes succeeded.
                         Result = pubEnabeDevice(FingerprintDeviceID, True)
                         AxSFC3KPC1.Disconnect(FingerprintDeviceID)
@@ -438,6 +453,7 @@ Partial Public Class FingerprintManagementTSG
                     Cursor.Current = Cursors.Default
                 End If
             Loop
+            drFingerprint.Close()
             Cursor.Current = Cursors.Default
             If FunctionResult = True Then
                 Return True
