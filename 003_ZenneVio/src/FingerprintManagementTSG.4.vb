@@ -357,16 +357,16 @@ Partial Public Class FingerprintManagementTSG
             sSQLcmd = sSQLcmd & " ORDER BY FingerprintDeviceID ASC"
             FpReader = DatabaseHelper.cmdExcuteReader(sSQLcmd)
             While FpReader.Read()
+                FpDeviceID = FpReader("FingerprintDeviceID").ToString
+                FpDeviceName = FpReader("ReaderName").ToString
+                FpDeviceIP = FpReader("FingerprintIP").ToString
+                FpDevicePort = FpReader("FingerprintPort").ToString
+
                 wdfAttendLog.Caption = msg9203 & " - " & paEmpId & " - " & paEmpName & " - " & FpDeviceName
 
                 ' Lets the wait dialog repaint between terminals. Other queued UI events also run
                 ' here.
                 Application.DoEvents()
-
-                FpDeviceID = FpReader("FingerprintDeviceID").ToString
-                FpDeviceName = FpReader("ReaderName").ToString
-                FpDeviceIP = FpReader("FingerprintIP").ToString
-                FpDevicePort = FpReader("FingerprintPort").ToString
 
                 ' Drops any earlier session under this device ID before connecting again.
                 AxSFC3KPC1.Disconnect(FpDeviceID)
@@ -412,6 +412,7 @@ Partial Public Class FingerprintManagementTSG
                 End If
 
             End While
+            FpReader.Close()
             ' Runs once after every terminal has been tried, whatever the outcome.
             LoadFingerprintData(paEmpId, paCardIdx, paCardNumber)
 
@@ -508,6 +509,7 @@ Partial Public Class FingerprintManagementTSG
                 End If
 
             End While
+            FpReader.Close()
             LoadFingerprintData(paEmpId, paCardIdx, paCardNumber)
 
             Cursor.Current = Cursors.Default
@@ -628,8 +630,8 @@ Partial Public Class FingerprintManagementTSG
             LoadFingerprintData(mEmpID, mEmpIDX, mEmpIDRF)
             Cursor.Current = Cursors.Default
 
-            ' True whenever the loops complete, whatever SetEnrollData returned.
-            SetAllEnrollData = True
+            ' True only when every SetEnrollData call succeeded.
+            SetAllEnrollData = isSuccess
         End Using
 
     End Function
@@ -692,6 +694,7 @@ Partial Public Class FingerprintManagementTSG
                                 "VantagePoint")
 
                     Cursor.Current = Cursors.Default
+                    Continue While
                 End If
 
                 isValid = pubEnabeDevice(FpDeviceID, False)
@@ -714,9 +717,10 @@ Partial Public Class FingerprintManagementTSG
                 AxSFC3KPC1.Disconnect(FpDeviceID)
 
             End While
+            FpReader.Close()
 
-            ' True whenever the loop completes, whatever isSuccess holds.
-            DeleteAllEnrollData = True
+            ' True unless a reached terminal returned an error code other than 0 or 501.
+            DeleteAllEnrollData = isSuccess
             Cursor.Current = Cursors.Default
         End Using
 

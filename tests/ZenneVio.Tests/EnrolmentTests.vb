@@ -325,6 +325,24 @@ Public Class EnrolmentTests
         Assert.Empty(terminal.Users)
     End Sub
 
+    ' The TSG batch wipe names the reader that does not answer and goes on to the next, which it empties.
+    <Fact>
+    Public Sub TheTsgBatchWipeNamesTheReaderThatDoesNotAnswerAndEmptiesTheOthers()
+        AddReader("TSG Fingerprint 1", 1, listening:=False)
+        Dim terminal As Reader = AddReader("TSG Fingerprint 1", 2)
+        terminal.User("1")
+        StartWithHolder()
+        Click(form.btBatchCHRSearch)
+        Click(form.btBatchFingerprint)
+        Dim tsg As Global.ZenneVio.FingerprintManagementTSG = CardHolders.OpenForm(Of Global.ZenneVio.FingerprintManagementTSG)()
+        messages.Clear()
+
+        Click(tsg.btDeleteAllEnrollData)
+
+        Assert.Equal({"Do you want to delete all fingerprint data from the readers?", "The reader does not answer." & vbCr & vbCr & "Reader 1", "The data is deleted from the readers."}, messages.ToArray())
+        Assert.Empty(terminal.Users)
+    End Sub
+
     ' Exit closes each form.
     <Fact>
     Public Sub ExitClosesTheEnrolmentForms()
