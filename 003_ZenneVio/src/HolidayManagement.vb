@@ -140,6 +140,7 @@ Public Class HolidayManagement
     Private Sub btInfoNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btInfoNew.Click
 
         bInfoNew = True
+        strGinfoID = ""
         AllInputEnable()
         NewInfoData()
         cbHoliday.Text = ""
@@ -151,6 +152,9 @@ Public Class HolidayManagement
         End If
 
         SaveInfoData()
+        If bInfoNew = True Or Not strGInfoName = teHolidayName.Text Then
+            Exit Sub
+        End If
         setHolidayList()
         cbHoliday.Text = ""
         btInfoNew_Click(Nothing, Nothing)
@@ -362,7 +366,9 @@ Public Class HolidayManagement
     End Class
 
     Private Sub addHolidayList(ByVal strDate As String)
-
+        If Me.lbcHolidays.Items.IndexOf(strDate) >= 0 Then
+            Exit Sub
+        End If
         Me.lbcHolidays.Items.Add(strDate)
         Me.lbcHolidays.SortOrder = SortOrder.Ascending
     End Sub

@@ -176,6 +176,37 @@ Public Class ScheduleAndBatchTests
         Assert.Empty(Rows("SELECT HolidayID FROM System_Holiday_Detail"))
     End Sub
 
+    ' In the holiday dialog a date added twice is listed and saved once, a name already taken keeps what was entered,
+    ' and New, a name and Delete leave the list saved before.
+    <Fact>
+    Public Sub KeepsTheEnteredAndTheSavedHolidayListsWhereNothingIsSavedOrDeleted()
+        Seed("INSERT INTO System_Holiday_Master (HolidayID, HolidayName) VALUES (N'001', N'Public')",
+             "INSERT INTO System_Holiday_Detail (HolidayID, HolidayDate) VALUES (N'001', N'0101')")
+        StartOnTab(Function(f) f.tabTimescheduleMngt)
+        Dim entered As String = ""
+        WhenOpen(Of Global.ZenneVio.HolidayManagement)(
+            Sub(f)
+                Click(f.btInfoNew)
+                f.teHolidayName.Text = "Public"
+                f.cbeHolidayMonth.Text = "05"
+                f.cbeHolidayDay.Text = "01"
+                Click(f.btAdd)
+                Click(f.btAdd)
+                Click(f.btInfoSave)
+                entered = f.teHolidayName.Text & " " & String.Join(",", f.lbcHolidays.Items.Cast(Of String)())
+                f.teHolidayName.Text = "Spring"
+                Click(f.btInfoSave)
+                Click(f.btInfoNew)
+                f.teHolidayName.Text = "Other"
+                Click(f.btInfoDelete)
+                Click(f.lkExit)
+            End Sub)
+        Click(form.btHoliday1)
+
+        Assert.Equal("Public 05/01", entered)
+        Assert.Equal({"001|Public|0101", "002|Spring|0501"}, Rows("SELECT m.HolidayID, m.HolidayName, d.HolidayDate FROM System_Holiday_Master m INNER JOIN System_Holiday_Detail d ON d.HolidayID = m.HolidayID ORDER BY m.HolidayID"))
+    End Sub
+
     <Fact>
     Public Sub SavesAnAccessGroupWithItsDoorsQueuesItAndDeletesIt()
         Seed("INSERT INTO System_Timeschedule_Master (TimescheduleID, TimescheduleName) VALUES (N'001', N'Office')")
