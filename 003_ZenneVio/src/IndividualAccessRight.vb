@@ -325,9 +325,9 @@ Public Class IndividualAccessRight
             strSQLSelect = strSQLSelect & "     AND Data_Person_Cardholder_Indi_AccessRight.DeviceID = System_Device_Door.DeviceID "
             strSQLSelect = strSQLSelect & "     AND Data_Person_Cardholder_Indi_AccessRight.DoorID = System_Device_Door.DoorID"
             strSQLSelect = strSQLSelect & " WHERE"
-            ' The filter on the joined door table drops rows with no matching door. It also drops
-            ' doors whose DoorEnable is NULL, which SetDoorList still offers.
-            strSQLSelect = strSQLSelect & "     System_Device_Door.DoorEnable <> '0' AND"
+            ' The filter on the joined door table drops rows with no matching door. Doors whose
+            ' DoorEnable is NULL are kept, as SetDoorList offers them.
+            strSQLSelect = strSQLSelect & "     (System_Device_Door.DoorEnable <> '0' OR (System_Device_Door.DoorEnable IS NULL AND System_Device_Door.DoorID IS NOT NULL)) AND"
             strSQLSelect = strSQLSelect & "     Data_Person_Cardholder_Indi_AccessRight.PersonID = N'" & SqlText(m_PersonID) & "' AND Data_Person_Cardholder_Indi_AccessRight.IDIndex = N'" & SqlText(m_PersonCardIndex) & "'"
 
 
@@ -412,6 +412,7 @@ Public Class IndividualAccessRight
                 End If
                 SyncDoorList(oReader.Item("DoorName").ToString, oReader.Item("DoorLocationArea").ToString, oReader.Item("DoorLocationFloor").ToString)
             Loop
+            oReader.Close()
             strSQLSelect = ""
             strSQLSelect = strSQLSelect & " SELECT"
             strSQLSelect = strSQLSelect & "     DISTINCT System_Device_Door.DoorName, System_Timeschedule_Master.TimescheduleName, System_Device_Door.DoorLocationArea, System_Device_Door.DoorLocationFloor"
@@ -435,6 +436,7 @@ Public Class IndividualAccessRight
                 End If
                 SyncDoorList(oReader.Item("DoorName").ToString, oReader.Item("DoorLocationArea").ToString, oReader.Item("DoorLocationFloor").ToString)
             Loop
+            oReader.Close()
 
             strSQLSelect = ""
             strSQLSelect = strSQLSelect & " SELECT"

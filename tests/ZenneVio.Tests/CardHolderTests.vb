@@ -267,6 +267,43 @@ Public Class CardHolderTests
         Assert.Contains("Saved.", messages)
     End Sub
 
+    ' A door whose DoorEnable is NULL, which the dialog's door list offers: its right is shown when the dialog opens
+    ' again, and the next save keeps it.
+    <Fact>
+    Public Sub KeepsTheIndividualRightOfADoorWithoutAnEnabledFlag()
+        DatabaseHelper.ConnectDatabase()
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device SET FirmwareVersion = N'02000'")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName, DoorLocationArea, DoorLocationFloor, DoorEntryReader, DoorExitReader) VALUES (N'1', N'1', N'1', N'Front Door', N'Lobby', N'1F', N'1', N'2')")
+        form = CardHolders.Start("admin", "admin")
+        Click(form.btPersonNew)
+        form.tbPersonID.Text = "1001"
+        form.tbPersonName.Text = "Ann Lee"
+        form.tbPersonCardNo1.Text = "12345678"
+        form.tbPersonPassword1.Text = "1234"
+        form.rgAccessRightType1.SelectedIndex = 1
+        WhenOpen(Of Global.ZenneVio.IndividualAccessRight)(
+            Sub(dialog)
+                dialog.gvDoorList.FocusedRowHandle = 0
+                dialog.gvDoorList.SelectRow(0)
+                Click(dialog.btAccessRightAdd)
+                Click(dialog.btIndiAccessRightSave)
+                dialog.Close()
+            End Sub)
+        Click(form.btIndiAccessRight1)
+        Dim shown As Integer = -1
+
+        WhenOpen(Of Global.ZenneVio.IndividualAccessRight)(
+            Sub(dialog)
+                shown = dialog.gvAccessRightList.DataRowCount
+                Click(dialog.btIndiAccessRightSave)
+                dialog.Close()
+            End Sub)
+        Click(form.btIndiAccessRight1)
+
+        Assert.Equal(1, shown)
+        Assert.Equal({"1001|1|1|1", "1001|1|1|2"}, Rows("SELECT PersonID, IDIndex, DoorID, ReaderID FROM Data_Person_Cardholder_Indi_AccessRight ORDER BY ReaderID"))
+    End Sub
+
     <Fact>
     Public Sub ReadsCardOneFromTheUsbReader()
         form = CardHolders.Start("admin", "admin")
