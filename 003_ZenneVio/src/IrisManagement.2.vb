@@ -50,6 +50,7 @@ Partial Public Class IrisManagement
             DisconnectAllIrisDevice()
             Me.Close()
         Catch ex As Exception
+            MessageBox.Show(Me, ex.Message, "iCAM7000-3 SDK", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -280,7 +281,7 @@ Partial Public Class IrisManagement
                 lconnectionDetails.Status = "Disconnected"
                 lconnectionDetails.ConnectionID = 0
                 UnRegisterCallBackEvents(o_DeviceControl)
-                lblConnectionStatus.Text = "Connected to iCAM : " & paIPAddress & " (ConnectionID : " & lconnectionDetails.ConnectionID & ")"
+                lblConnectionStatus.Text = "Disconnected from iCAM : " & paIPAddress
             End If
         End If
     End Sub
@@ -352,18 +353,21 @@ Partial Public Class IrisManagement
     Private Sub OnEnrollBothIrisResponse(ByVal ConnectionID As Integer, ByVal EnrollResult As Integer, ByVal RMatchedUserID As String, ByVal RMatchedEye As iCAM70003SDKCLib.EEyeType, ByVal RMatchedHD As Single, ByVal LMatchedUserID As String, ByVal LMatchedEye As iCAM70003SDKCLib.EEyeType, ByVal LMatchedHD As Single, ByVal RIrisCode As Object, ByVal LIrisCode As Object, ByVal RIrisImage As Object, ByVal lRIrisImageQuality As Integer, ByVal LIrisImage As Object, ByVal lLIrisImageQuality As Integer)
         ' Only 0, 285212743 and 285212744 go on to display and store the capture. 285212721 and
         ' 285212723 keep the user but record a failed enrollment. Every other code, 285212720
-        ' included, goes to ProcessError. All of these early exits skip the disconnect at the end.
+        ' included, goes to ProcessError. All of these early exits disconnect before returning.
         Select Case EnrollResult
             Case 285212720
                 ProcessError(EnrollResult)
+                DisconnectIrisDevice(IrisRecogDevice.IrisIPAddress)
                 Exit Sub
             Case 0, 285212743, 285212744
             Case 285212721, 285212723
                 UpdateUserIris(0, EnrollResult)
                 MessageBox.Show("User Added Successfully, Enrollment Failed.", "iCAM7000-3 SDK", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                DisconnectIrisDevice(IrisRecogDevice.IrisIPAddress)
                 Exit Sub
             Case Else
                 ProcessError(EnrollResult)
+                DisconnectIrisDevice(IrisRecogDevice.IrisIPAddress)
                 Exit Sub
         End Select
         Dim s_Temp As String
@@ -449,14 +453,17 @@ Partial Public Class IrisManagement
         Select Case EnrollResult
             Case 285212720
                 ProcessError(EnrollResult)
+                DisconnectIrisDevice(IrisRecogDevice.IrisIPAddress)
                 Exit Sub
             Case 0, 285212743, 285212744
             Case 285212721, 285212723
                 UpdateUserIris(0, EnrollResult)
                 MessageBox.Show("User Added Successfully, Enrollment Failed.", "iCAM7000-3 SDK", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                DisconnectIrisDevice(IrisRecogDevice.IrisIPAddress)
                 Exit Sub
             Case Else
                 ProcessError(EnrollResult)
+                DisconnectIrisDevice(IrisRecogDevice.IrisIPAddress)
                 Exit Sub
         End Select
 
@@ -640,7 +647,7 @@ Partial Public Class IrisManagement
             Return lStatus
         Catch ex As Exception
             MessageBox.Show(ex.Message, "iCAM7000-3 SDK", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return lStatus
+            Return -1
         End Try
     End Function
 
