@@ -80,6 +80,7 @@ Partial Public Class IrisManagement
 
             ' If several rows match, the last row read decides the codes, the eye flag and the
             ' type.
+            Try
             While dtrResult.Read
                 strIrisRightEyeCode = dtrResult.Item("IrisRightEyeCode").ToString()
                 strIrisLeftEyeCode = dtrResult.Item("IrisLeftEyeCode").ToString()
@@ -88,7 +89,9 @@ Partial Public Class IrisManagement
                 lb_EnableRecFlag = dtrResult.Item("IrisWhichEye")
                 Type = dtrResult.Item("IrisEnrollType")
             End While
-            dtrResult.Close()
+            Finally
+                dtrResult.Close()
+            End Try
         End If
 
         ' A user with no stored iris counts as success, so the caller does not treat that as a
@@ -328,18 +331,18 @@ Partial Public Class IrisManagement
                         Exit Sub
                     Else
 
-                        ' The eye is taken from "_LE" or "_RE" anywhere in the full path, and the
+                        ' The eye is taken from "_LE" or "_RE" in the file name, and the
                         ' first file is tested first. If both names carry the same marker, the
                         ' first file wins.
-                        If m_OpenDialog.FileNames(0).Contains("_LE") Then
+                        If System.IO.Path.GetFileName(m_OpenDialog.FileNames(0)).Contains("_LE") Then
                             strLeftIrisFileName = m_OpenDialog.FileNames(0)
-                        ElseIf m_OpenDialog.FileNames(1).Contains("_LE") Then
+                        ElseIf System.IO.Path.GetFileName(m_OpenDialog.FileNames(1)).Contains("_LE") Then
                             strLeftIrisFileName = m_OpenDialog.FileNames(1)
                         End If
 
-                        If m_OpenDialog.FileNames(0).Contains("_RE") Then
+                        If System.IO.Path.GetFileName(m_OpenDialog.FileNames(0)).Contains("_RE") Then
                             strRightIrisFileName = m_OpenDialog.FileNames(0)
-                        ElseIf m_OpenDialog.FileNames(1).Contains("_RE") Then
+                        ElseIf System.IO.Path.GetFileName(m_OpenDialog.FileNames(1)).Contains("_RE") Then
                             strRightIrisFileName = m_OpenDialog.FileNames(1)
                         End If
 
@@ -643,7 +646,7 @@ Partial Public Class IrisManagement
 
     ''' <summary>
     ''' Sends the cancel on a freshly opened session, after dropping any existing one. On failure,
-    ''' Exit Sub skips the final disconnect and leaves the session open.
+    ''' the session is disconnected before Exit Sub.
     ''' </summary>
     Private Sub CancelIris()
 
@@ -658,6 +661,7 @@ Partial Public Class IrisManagement
 
             If lReturnCode <> 0 Then
                 ProcessError(lReturnCode)
+                DisconnectIrisDevice(IrisRecogDevice.IrisIPAddress)
                 Exit Sub
             End If
         End If
