@@ -245,7 +245,7 @@ Partial Public Class IrisManagement
         ' truncated.
         Dim FileContents() As Byte
         Try
-            Dim theFile As FileStream = New FileStream(strFileName, FileMode.Open, FileAccess.Read)
+            Using theFile As FileStream = New FileStream(strFileName, FileMode.Open, FileAccess.Read)
             If theFile.Length < 512 Then
                 Return Nothing
             End If
@@ -254,6 +254,7 @@ Partial Public Class IrisManagement
             theFile.Read(FileContents, 0, FileContents.Length)
             theFile.Close()
             Return FileContents
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "iCAM7000-3 SDK", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -281,7 +282,7 @@ Partial Public Class IrisManagement
                 strImageFormat = strFilePath.Substring(index, strFilePath.Length - index)
 
                 If (strImageFormat <> String.Empty) Then
-                    index = strImageFormat.IndexOf(".")
+                    index = strImageFormat.LastIndexOf(".")
                     If (index <> -1) Then
                         ' truncate the string after the '.'
                         strImageFormat = strImageFormat.Substring(index, strImageFormat.Length - index)
@@ -316,6 +317,7 @@ Partial Public Class IrisManagement
             If bmData IsNot Nothing Then
                 bitmap.UnlockBits(bmData)
             End If
+            bitmap.Dispose()
         End Try
 
         Return rawimage
@@ -328,7 +330,7 @@ Partial Public Class IrisManagement
     Private Shared Function ReadIrisImageBinaryData(ByVal strFileName As String, ByVal iLength As Integer) As Byte()
         Dim FileContents() As Byte
         Try
-            Dim theFile As FileStream = New FileStream(strFileName, FileMode.Open, FileAccess.Read)
+            Using theFile As FileStream = New FileStream(strFileName, FileMode.Open, FileAccess.Read)
             If theFile.Length < iLength Then
                 Return Nothing
             End If
@@ -336,6 +338,7 @@ Partial Public Class IrisManagement
             theFile.Read(FileContents, 0, FileContents.Length)
             theFile.Close()
             Return FileContents
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "iCAM7000-3 SDK", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -391,7 +394,9 @@ Partial Public Class IrisManagement
                 End If
             Else
                 WriteByteArrayToFile(userFolder, imageData)
-                MessageBox.Show(Me, "IrisCode Saved Successfully for " & strEyeType, "iCAM7000-3 SDK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If File.Exists(userFolder) Then
+                    MessageBox.Show(Me, "IrisCode Saved Successfully for " & strEyeType, "iCAM7000-3 SDK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
             End If
 
 
@@ -472,6 +477,7 @@ Partial Public Class IrisManagement
                     ' stays 0, and enrollment still proceeds.
                     varDeviceCount = irisData.Item("DeviceCount").ToString
                 End While
+                irisData.Close()
             Catch ex As Exception
                 varDeviceCount = 0
             End Try
@@ -488,7 +494,15 @@ Partial Public Class IrisManagement
             varStrSQL = varStrSQL & " WHERE "
             varStrSQL = varStrSQL & "     ReaderEnable = N'1' AND (AccessRightID = N'" & Replace(varAccessRightID1, "'", "''") & _
                                                        "' OR AccessRightID = N'" & Replace(varAccessRightID2, "'", "''") & _
-                                                       "' OR AccessRightID = N'" & Replace(varAccessRightID3, "'", "''") & "')"
+                                                       "' OR AccessRightID = N'" & Replace(varAccessRightID3, "'", "''") & _
+                                                       "' OR AccessRightID = N'" & Replace(varAccessRightID4, "'", "''") & _
+                                                       "' OR AccessRightID = N'" & Replace(varAccessRightID5, "'", "''") & _
+                                                       "' OR AccessRightID = N'" & Replace(varAccessRightID6, "'", "''") & _
+                                                       "' OR AccessRightID = N'" & Replace(varAccessRightID7, "'", "''") & _
+                                                       "' OR AccessRightID = N'" & Replace(varAccessRightID8, "'", "''") & _
+                                                       "' OR AccessRightID = N'" & Replace(varAccessRightID9, "'", "''") & _
+                                                       "' OR AccessRightID = N'" & Replace(varAccessRightID10, "'", "''") & "')"
+            varStrSQL = varStrSQL & "     AND  AccessRightID <> N''"
             If paIrisDevice <> itmAll Then
                 varStrSQL = varStrSQL & " AND ReaderName = N'" & Replace(paIrisDevice, "'", "''") & "'"
             End If
@@ -533,6 +547,7 @@ Partial Public Class IrisManagement
                 DisconnectAllIrisDevice()
                 o_DeviceControl = Nothing
             End While
+            irisData.Close()
             Cursor.Current = Cursors.Default
         End Using
         Return varReturnEnroll
@@ -570,6 +585,7 @@ Partial Public Class IrisManagement
                     While irisData.Read
                         varDeviceCount = irisData.Item("DeviceCount").ToString
                     End While
+                    irisData.Close()
                 End If
             Catch ex As Exception
                 varDeviceCount = 0

@@ -291,6 +291,27 @@ Public Class EnrolmentTests
         Assert.Empty(irisReader.Users)
     End Sub
 
+    ' The holder's access group in the card's fourth slot: the holder is registered on the iris reader of that group.
+    <Fact>
+    Public Sub RegistersTheHolderOnTheIrisReaderOfTheGroupInTheFourthSlot()
+        Dim listener As New TcpListener(IPAddress.Parse("127.0.14.9"), 0)
+        listener.Start()
+        listeners.Add(listener)
+        iCAM70003SDKCLib.iCAM70003SDKC.ServerPort = CType(listener.LocalEndpoint, IPEndPoint).Port
+        Dim irisReader As Reader = Reader.At("127.0.14.9", iCAM70003SDKCLib.iCAM70003SDKC.ServerPort)
+        Insert("INSERT INTO System_Device_Reader_Iris (SystemWorkID, DeviceID, ReaderID, ReaderEnable, ReaderName, IrisModel, IrisIP, IrisSecurityID, IrisUserID, IrisPassword) VALUES (N'1', N'1', N'1', N'1', N'Iris 1', N'iCAM7000', N'127.0.14.9', N'1', N'admin', N'admin')")
+        StartWithHolder()
+        form.cbAccessRight11New.Text = "All Doors"
+        form.cbAccessRight14New.Text = "Front"
+        Click(form.btIrisMngmt1New)
+        Dim iris As Global.ZenneVio.IrisManagement = CardHolders.OpenForm(Of Global.ZenneVio.IrisManagement)()
+
+        Click(iris.btnAddUser)
+
+        Assert.Equal("The card holder is registered on the iris readers.", messages.Last())
+        Assert.Equal({"12345678"}, irisReader.Users.Keys.ToArray())
+    End Sub
+
     ' The UC form queues the holder's registration for the UC terminal of its group and its deletion for every UC
     ' terminal, for the UC comm server, and follows them in the UC status window.
     <Fact>
