@@ -88,6 +88,7 @@ Partial Public Class IrisManagement
                     End If
                 End If
             Loop
+            pdrItem.Close()
 
             ' Connections close only after every reader has been visited. The SDK object is then
             ' released, so any later use of o_DeviceControl needs a new instance.
