@@ -155,6 +155,8 @@ Partial Public Class IrisManagement
             SqlConn.Close()
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Information, "VantagePoint")
+        Finally
+            SqlConn.Close()
         End Try
 
 
@@ -189,6 +191,8 @@ Partial Public Class IrisManagement
             SqlConn.Close()
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Information, "VantagePoint")
+        Finally
+            SqlConn.Close()
         End Try
     End Sub
 
@@ -198,7 +202,7 @@ Partial Public Class IrisManagement
 
         Dim SQLStr As String = "SELECT IDRF, IrisRightEyeImg FROM Data_Person_Iris WHERE IDRF = @IDRF"
         Dim ConStr As String = "Password=" & Common.gDatabaseLoginPassword & ";Persist Security Info=False;User ID=" & Common.gDatabaseLoginID & ";Initial Catalog=" & Common.gDatabaseName & ";Data Source=" & Common.gDatabaseServer
-        Dim SqldtrReader As SqlClient.SqlDataReader
+        Dim SqldtrReader As SqlClient.SqlDataReader = Nothing
         Dim bytarr() As Byte
         Dim memStream As System.IO.MemoryStream
 
@@ -229,6 +233,8 @@ Partial Public Class IrisManagement
             SqldtrReader.Close()
 
         Catch ex As Exception
+        Finally
+            If SqldtrReader IsNot Nothing Then SqldtrReader.Close()
         End Try
 
         SQLStr = "SELECT IDRF, IrisLeftEyeImg FROM Data_Person_Iris WHERE IDRF = @IDRF"
@@ -250,6 +256,8 @@ Partial Public Class IrisManagement
             End If
             SqldtrReader.Close()
         Catch ex As System.Exception
+        Finally
+            If SqldtrReader IsNot Nothing Then SqldtrReader.Close()
         End Try
     End Sub
 
