@@ -111,6 +111,7 @@ Partial Public Class IrisManagement
         ' BeginUpdate holds back layout recalculation while many captions change, so the layout is
         ' rebuilt once at EndUpdate instead of after each caption. The two calls must stay paired.
         Me.LayoutControlGroup.BeginUpdate()
+        Try
         ' Each table is picked by its TableName, and tables with any other name are skipped. Every
         ' row of a matching table overwrites the same fields, so if a table has several rows, the
         ' last row's values are kept.
@@ -224,8 +225,10 @@ Partial Public Class IrisManagement
                 End If
             Next
         Next
+        Finally
         Me.LayoutControlGroup.EndUpdate()
         Cursor.Current = Cursors.Default
+        End Try
 
     End Sub
 #End Region
