@@ -292,6 +292,7 @@ Partial Public Class ZenneVio
             ' returns no rows.
             CardHolderInputEnableDisable("Enable")
 
+            Try
             Do Until rdrCH.Read() = False
 
 
@@ -529,9 +530,11 @@ Partial Public Class ZenneVio
                 cbPersonVisitorLevel.SelectedIndex = Trim(rdrCH.Item("IDVisitorLevel").ToString)
 
             Loop
+            Finally
             rdrCH.Close()
 
             LayoutControlGroup.EndUpdate()
+            End Try
         End If
 
         '** Picture Load **'
