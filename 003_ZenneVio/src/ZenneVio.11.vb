@@ -41,6 +41,7 @@ Partial Public Class ZenneVio
             ' This suspends layout recalculation while dozens of controls change. It must stay
             ' paired with the EndUpdate after the reader closes.
             LayoutControlGroup.BeginUpdate()
+            Try
             ' This processes pending window messages before the bulk update, so event handlers may
             ' run at this point.
             Application.DoEvents()
@@ -158,7 +159,7 @@ Partial Public Class ZenneVio
                         ceAccessCardEnable2New.Checked = False
                     End If
 
-                    cbPersonCardType2New.SelectedIndex = Trim(dReader("IDType").ToString)
+                    cbPersonCardType2New.SelectedIndex = IIf(Trim(dReader("IDType").ToString) = "", "0", Trim(dReader("IDType").ToString))
 
                     m_CardHolderCard2 = Trim(dReader("IDRF").ToString)
 
@@ -188,23 +189,22 @@ Partial Public Class ZenneVio
 
                     If Trim(dReader("IDCreditEnable").ToString) = "1" Then
                         cePersonCredit2New.Checked = True
-                        If cbPersonCardMode2New.SelectedIndex = "1" Then
-                            tbPersonPassword2New.Enabled = True
-                        Else
-                            tbPersonPassword2New.Enabled = False
-                        End If
                     Else
                         cePersonCredit2New.Checked = False
                     End If
 
                     tbPersonCredit2New.Text = Trim(dReader("IDCredit").ToString)
 
-                    ' The mode is set here, after the credit block above has already read
-                    ' cbPersonCardMode2New.SelectedIndex.
                     cbPersonCardMode2New.SelectedIndex = IIf(Trim(dReader("IDMode").ToString) = "", "0", Trim(dReader("IDMode").ToString))
 
                     If Trim(dReader("IDModeEnable").ToString) = "1" Then
                         cePersonCardMode2New.Checked = True
+
+                        If cbPersonCardMode2New.SelectedIndex = "1" Then
+                            tbPersonPassword2New.Enabled = True
+                        Else
+                            tbPersonPassword2New.Enabled = False
+                        End If
                     Else
                         cePersonCardMode2New.Checked = False
                         cbPersonCardMode2New.SelectedIndex = 0
@@ -315,10 +315,12 @@ Partial Public Class ZenneVio
                 tbPersonMemoNew.Text = Trim(dReader("PersonMemo").ToString)
 
             End While
+            Finally
             ' The reader is closed before the photo query runs.
             dReader.Close()
 
             LayoutControlGroup.EndUpdate()
+            End Try
         End If
 
         ' The photo is loaded even when the query returned no reader, so the picture box is always
