@@ -102,6 +102,8 @@ Partial Public Class ZenneVio
             ' Errors are shown to the user and not rethrown, so the caller cannot tell whether the
             ' photo was saved.
             MsgBox(ex.Message, vbInformation, "VantagePoint")
+        Finally
+            cnSQL.Close()
         End Try
 
     End Sub
@@ -147,6 +149,9 @@ Partial Public Class ZenneVio
 
             myReader.Close()
         Catch
+        Finally
+            If myReader IsNot Nothing Then myReader.Close()
+            cnSQL.Close()
         End Try
 
         ' The fallback runs in its own Try so a problem with the default picture cannot mask the
@@ -212,7 +217,10 @@ Partial Public Class ZenneVio
             ' The count goes up only when the update ran without an exception. An UPDATE that
             ' matched no PersonID still counts.
             m_ImageImportCount += 1
+            bResult = True
         Catch ex As Exception
+        Finally
+            If myImage IsNot Nothing Then myImage.Dispose()
         End Try
 
         Return bResult
@@ -485,6 +493,7 @@ Partial Public Class ZenneVio
         Do While myReader.Read
             CheckFingerprintDeviceType = myReader("FingerprintModel").ToString
         Loop
+        myReader.Close()
     End Function
 #End Region
 #Region "Fingerprint - Suprema Fingerprint integration TSG"
