@@ -407,6 +407,7 @@ Partial Public Class ZenneVio
                             .o_DeviceControl = Nothing
                             .Dispose()
                             c_IrisManagement = Nothing
+                            getReader.Close()
                             Return resultSetIris
                         End If
 
@@ -417,7 +418,7 @@ Partial Public Class ZenneVio
                         ' for that row.
                         .teUserName.Text = paPersonName
 
-                        ' The device data always uses the passed card number, not the stored IDRF.
+                        ' The device data is first set from the passed card number.
                         .SetIrisUserData(paPersonID, paCardNo, paPersonName)
 
                         If paRegUnregType = "Reg" Then
@@ -431,7 +432,7 @@ Partial Public Class ZenneVio
                         Else
 
                             If paCardNo <> strIDRF Then
-                                .SetIrisUserData(paPersonID, paCardNo, paPersonName)
+                                .SetIrisUserData(paPersonID, strIDRF, paPersonName)
                             End If
 
                             If .UnregisterUser() = False Then
@@ -554,6 +555,7 @@ Partial Public Class ZenneVio
         strSQLCmd &= "     System_Device_Door.DoorEnable <> '0' AND"
         strSQLCmd &= "     Data_AccessRight_Master.AccessRightName"
         strSQLCmd &= "     IN (N'" & Replace(strAccessRight2Name, "'", "''") & "')"
+        getReader.Close()
 
         getReader = DatabaseHelper.cmdExcuteReader(strSQLCmd)
 
@@ -598,6 +600,7 @@ Partial Public Class ZenneVio
         strSQLCmd &= "     System_Device_Door.DoorEnable <> '0' AND"
         strSQLCmd &= "     Data_AccessRight_Master.AccessRightName"
         strSQLCmd &= "     IN (N'" & Replace(strAccessRight3Name, "'", "''") & "')"
+        getReader.Close()
 
         getReader = DatabaseHelper.cmdExcuteReader(strSQLCmd)
 
