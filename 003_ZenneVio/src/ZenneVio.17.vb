@@ -103,6 +103,8 @@ Partial Public Class ZenneVio
         ' the rows.
         Dim iMsg2 As MsgBoxResult = MsgBox(msg0031, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "VantagePoint")
         If iMsg = MsgBoxResult.Yes Then
+            Dim dbLogString As String = Me.tbPersonID.Text & " - " & Me.tbPersonName.Text & " - " & Me.cbPersonCompany.Text & " - " & Me.cbPersonDepartment.Text & " - " & Me.cbPersonTitle.Text
+            Dim m_LogPersonID As String = Me.tbPersonID.Text
             Using m_frmWaitingProcess As New DevExpress.Utils.WaitDialogForm(msg0907, msg0901, New Size(1200, 80))
                 ' The name is read here, before NewPersonData can clear the form, so the UC and
                 ' iris removals still get it.
@@ -145,9 +147,8 @@ Partial Public Class ZenneVio
                 End If
             End Using
 
-            Dim dbLogString As String = Me.tbPersonID.Text & " - " & Me.tbPersonName.Text & " - " & Me.cbPersonCompany.Text & " - " & Me.cbPersonDepartment.Text & " - " & Me.cbPersonTitle.Text
             'Save Mgmt Log
-            CyteTecon.LogManagement.SaveUserManagementLog(CyteTecon.Common.gLoginID, Me.tbPersonID.Text, "Delete", Me.btPersonDelete.Text, dbLogString, "")
+            CyteTecon.LogManagement.SaveUserManagementLog(CyteTecon.Common.gLoginID, m_LogPersonID, "Delete", Me.btPersonDelete.Text, dbLogString, "")
         End If
 
         ' Check Waiting Loop
