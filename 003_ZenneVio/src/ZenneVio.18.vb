@@ -62,7 +62,7 @@ Partial Public Class ZenneVio
                 If .Text = "" Then
                     tcgCardholder.SelectedTabPageIndex = 1
                     .Focus()
-                    ErrorProvider1.SetError(cbPersonCardType1, msg0007)
+                    ErrorProvider1.SetError(tbPersonCardNo1, msg0008)
                     Exit Function
                 ' The 4 to 20 length rule applies in both card number formats and runs before the
                 ' format-specific rule.
@@ -201,7 +201,7 @@ Partial Public Class ZenneVio
                 If .Text = "" Then
                     tcgCardholder.SelectedTabPageIndex = 2
                     .Focus()
-                    ErrorProvider1.SetError(cbPersonCardType2, msg0007)
+                    ErrorProvider1.SetError(tbPersonCardNo2, msg0008)
                     Exit Function
                 ElseIf .Text.Length < 4 Or .Text.Length > 20 Then
                     tcgCardholder.SelectedTabPageIndex = 2
@@ -314,7 +314,7 @@ Partial Public Class ZenneVio
                 If .Text = "" Then
                     tcgCardholder.SelectedTabPageIndex = 3
                     .Focus()
-                    ErrorProvider1.SetError(cbPersonCardType3, msg0007)
+                    ErrorProvider1.SetError(tbPersonCardNo3, msg0008)
                     Exit Function
                 ElseIf .Text.Length < 4 Or .Text.Length > 20 Then
                     tcgCardholder.SelectedTabPageIndex = 3
