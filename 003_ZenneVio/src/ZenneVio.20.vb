@@ -62,9 +62,10 @@ Partial Public Class ZenneVio
         ' Read the stored card numbers before anything is written. The unregister step compares
         ' them with the form values to find replaced cards, and the iris UPDATE uses card 1's old
         ' number to find its row.
-        m_CardHolderCard1 = CyteTecon.CommonFunctions.getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & sqlValue(Trim(tbPersonIDNew.Text)) & "' AND IDIndex = '1'")
-        m_CardHolderCard2 = CyteTecon.CommonFunctions.getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & sqlValue(Trim(tbPersonIDNew.Text)) & "' AND IDIndex = '2'")
-        m_CardHolderCard3 = CyteTecon.CommonFunctions.getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & sqlValue(Trim(tbPersonIDNew.Text)) & "' AND IDIndex = '3'")
+        Dim strStoredPersonID As String = If(bPersonNew = True, Trim(tbPersonIDNew.Text), strGlobalPersonID)
+        m_CardHolderCard1 = CyteTecon.CommonFunctions.getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & sqlValue(strStoredPersonID) & "' AND IDIndex = '1'")
+        m_CardHolderCard2 = CyteTecon.CommonFunctions.getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & sqlValue(strStoredPersonID) & "' AND IDIndex = '2'")
+        m_CardHolderCard3 = CyteTecon.CommonFunctions.getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & sqlValue(strStoredPersonID) & "' AND IDIndex = '3'")
 
 
         Dim strPersonID As String
@@ -252,14 +253,14 @@ Partial Public Class ZenneVio
                 Exit Function
             End If
         Else
-            ' When the ID has changed, only the new ID is checked for duplicates here. The
-            ' per-card owner checks in the Else branch run only when the ID is unchanged.
+            ' When the ID has changed, the new ID is also checked for duplicates. The per-card
+            ' owner checks below run whether or not the ID has changed.
             If strGlobalPersonID <> strPersonID Then
                 If CheckPersonIDDuplicate(strPersonID) = True Then
                     MsgBox(msg0014, MsgBoxStyle.Exclamation, "VantagePoint")
                     Exit Function
                 End If
-            Else
+            End If
                 ' A card number is refused only when some other person holds it. Cards already
                 ' held by this person pass, and so do empty card numbers.
                 If strIDRF(0) <> "" And CheckCardHolderID(strIDRF(0)) <> "" And CheckCardHolderID(strIDRF(0)) <> strGlobalPersonID Then
@@ -274,7 +275,6 @@ Partial Public Class ZenneVio
                     MsgBox(tabAccessCard3New.Text & " : " & msg0032, MsgBoxStyle.Exclamation, "VantagePoint")
                     Exit Function
                 End If
-            End If
         End If
 
         ' Replaced cards are removed from devices before the database rows are overwritten. The

@@ -168,6 +168,22 @@ Public Class CardHolderTests
         Assert.Equal({"IDD0|1001|12345678", "IDR1|1|11112222"}, Rows("SELECT PacketCommand, PacketData1, PacketData2 FROM Comm_Send_Packet ORDER BY PacketIDX"))
     End Sub
 
+    ' The ID and card 1 changed in one save: the old card is still deleted from the controllers, under the old ID.
+    <Fact>
+    Public Sub QueuesTheDeleteOfTheOldCardWhenTheIdChangesToo()
+        form = CardHolders.Start("admin", "admin")
+        EnterNewHolder("1001", "Ann Lee", "12345678")
+        Click(form.btPersonSaveNew)
+        DatabaseHelper.cmdExcuteNonQuery("DELETE FROM Comm_Send_Packet")
+
+        form.tbPersonIDNew.Text = "1002"
+        form.tbPersonCardNo1New.Text = "11112222"
+        Click(form.btPersonSaveNew)
+
+        Assert.Equal({"1002|1|11112222"}, Rows("SELECT PersonID, IDIndex, IDRF FROM Data_Person_Cardholder WHERE IDRF <> ''"))
+        Assert.Equal({"IDD0|1001|12345678", "IDR1|1|11112222"}, Rows("SELECT PacketCommand, PacketData1, PacketData2 FROM Comm_Send_Packet ORDER BY PacketIDX"))
+    End Sub
+
     <Fact>
     Public Sub DeletesAHolderAfterTwoQuestionsAndQueuesTheDeletes()
         form = CardHolders.Start("admin", "admin")
