@@ -121,6 +121,9 @@ Partial Public Class ZenneVio
         ' Both answers are collected before the wait dialog opens. A No at the first prompt has
         ' already exited, so only Yes reaches here.
         If response = MsgBoxResult.Yes Then
+            ' The log reads the form fields here, before NewPersonDataNew can clear them.
+            Dim strLogPersonID As String = tbPersonIDNew.Text
+            strContents1 = tbPersonIDNew.Text & " - " & tbPersonNameNew.Text & " - " & cbPersonCompanyNew.Text & " - " & cbPersonDepartmentNew.Text & " - " & cbPersonTitleNew.Text
             Using CustomForm As New WaitDialogForm(Me.msg0907, Me.msg0901, New System.Drawing.Size(1200, 80))
                 strPersonName = tbPersonNameNew.Text
 
@@ -208,13 +211,11 @@ Partial Public Class ZenneVio
 
             ' Every mode
             ' Update Log
-            strContents1 = tbPersonIDNew.Text & " - " & tbPersonNameNew.Text & " - " & cbPersonCompanyNew.Text & " - " & cbPersonDepartmentNew.Text & " - " & cbPersonTitleNew.Text
-            ' The log reads the form fields at this point. When the database rows were deleted,
-            ' that is after NewPersonDataNew has run.
+            ' The log uses the form fields read before the wait dialog opened.
             strContents2 = ""
             ' A log entry is written after every confirmed deletion, whether or not the database
             ' rows were removed.
-            LogManagement.SaveUserManagementLog(Common.gLoginID, tbPersonIDNew.Text, "Delete", Me.btPersonDeleteNew.Text, strContents1, strContents2)
+            LogManagement.SaveUserManagementLog(Common.gLoginID, strLogPersonID, "Delete", Me.btPersonDeleteNew.Text, strContents1, strContents2)
 
         End If
 
