@@ -68,7 +68,7 @@ Partial Public Class ZenneVio
                 If .Text = "" Then
                     tcgCardholder.SelectedTabPageIndex = 1
                     .Focus()
-                    ErrorProvider1.SetError(cbPersonCardType1New, msg0007)
+                    ErrorProvider1.SetError(tbPersonCardNo1New, msg0008)
                     Valid = False
                     GoTo InvalidData
                 ' Length 4 to 20 applies in both formats. Hex mode below narrows it further to
@@ -203,7 +203,7 @@ Partial Public Class ZenneVio
                 If .Text = "" Then
                     tcgCardholder.SelectedTabPageIndex = 2
                     .Focus()
-                    ErrorProvider1.SetError(cbPersonCardType2New, msg0007)
+                    ErrorProvider1.SetError(tbPersonCardNo2New, msg0008)
                     Valid = False
                     GoTo InvalidData
                 ElseIf .Text.Length < 4 Or .Text.Length > 20 Then
@@ -320,7 +320,7 @@ Partial Public Class ZenneVio
                 If .Text = "" Then
                     tcgCardholder.SelectedTabPageIndex = 3
                     .Focus()
-                    ErrorProvider1.SetError(cbPersonCardType3New, msg0007)
+                    ErrorProvider1.SetError(tbPersonCardNo3New, msg0008)
                     Valid = False
                     GoTo InvalidData
                 ElseIf .Text.Length < 4 Or .Text.Length > 20 Then
