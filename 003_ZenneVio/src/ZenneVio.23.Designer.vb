@@ -61,7 +61,7 @@ Partial Class ZenneVio
         Me.EmptySpaceItem91.Text = "EmptySpaceItem91"
         Me.EmptySpaceItem91.TextSize = New System.Drawing.Size(0, 0)
         Me.OpenFileDialog.Filter = "CSV(Comma delimited) (*.CSV) File(*.csv;*.txt), Excel Workbook (*.xls;*.xlsx)|*.cs" & _
-            "v; *.txt,*.xls; *.xlsx"
+            "v;*.txt;*.xls;*.xlsx"
         Me.OpenFileDialog.RestoreDirectory = True
         Me.OpenFileDialog.Title = "DnX Firmware"
         Me.LayoutControlItem49.Control = Me.btBatchImportCHRFileOpen
