@@ -187,6 +187,7 @@ Partial Public Class ZenneVio
         ' passes 1 and the title button passes 2.
         frmCom.intGInfoType = 0
         frmCom.ShowDialog(Me)
+        frmCom.Dispose()
 
         '' set company
         DisplayPersonData(tbPersonID.Text)
@@ -206,6 +207,7 @@ Partial Public Class ZenneVio
 
         frmDep.intGInfoType = 1
         frmDep.ShowDialog(Me)
+        frmDep.Dispose()
 
         '' set department
         DisplayPersonData(tbPersonID.Text)
@@ -223,6 +225,7 @@ Partial Public Class ZenneVio
 
         frmTit.intGInfoType = 2
         frmTit.ShowDialog(Me)
+        frmTit.Dispose()
 
         '' set title
         DisplayPersonData(tbPersonID.Text)
@@ -685,6 +688,7 @@ Partial Public Class ZenneVio
 
         frmCom.intGInfoType = 0
         frmCom.ShowDialog(Me)
+        frmCom.Dispose()
 
         '' set company
         DisplayPersonDataNew(tbPersonIDNew.Text)
@@ -700,6 +704,7 @@ Partial Public Class ZenneVio
 
         frmDep.intGInfoType = 1
         frmDep.ShowDialog(Me)
+        frmDep.Dispose()
 
         '' set department
         DisplayPersonDataNew(tbPersonIDNew.Text)
