@@ -118,6 +118,8 @@ Partial Public Class ZenneVio
 
         End Try
 
+        drTemp.Close()
+
         If nCnt > 0 Then
             strSQL = "SELECT * FROM Data_Person_Cardholder"
             strSQL = strSQL & " WHERE IDAccessRightID1 = N'" & Replace(paAccessRightCode, "'", "''") & "' OR IDAccessRightID2 = N'" & Replace(paAccessRightCode, "'", "''") & "' OR IDAccessRightID3 = N'" & Replace(paAccessRightCode, "'", "''") & "'"
@@ -570,7 +572,7 @@ Partial Public Class ZenneVio
         ValidCheckAccessGroupNew = False
 
         With tbAccessRightNameNew
-            If .Text = "" Then
+            If .Text.Trim = "" Then
                 ErrorProvider1.SetError(tbAccessRightNameNew, msg0021)
                 Exit Function
             End If
