@@ -176,12 +176,14 @@ Partial Public Class ZenneVio
         Dim i As Integer
         Dim myRow() As Integer
         Dim myRemoveList As ArrayList = New ArrayList
+        Dim myRemoveRow As ArrayList = New ArrayList
 
         myRow = gvAccessRightListNew.GetSelectedRows
 
         For i = 0 To gvAccessRightListNew.SelectedRowsCount - 1
 
             gvAccessRightListNew.FocusedRowHandle = myRow(i)
+            myRemoveRow.Add(gvAccessRightListNew.GetRow(myRow(i)))
 
             ' Access-right columns 0, 2 and 3 are door, area and floor. Column 1, the schedule, is
             ' skipped.
@@ -203,13 +205,14 @@ Partial Public Class ZenneVio
         Dim i3 As Integer
         Dim myItem2 As RegisteredAccessRightList
 
-        ' Matching ignores the schedule. If the same door appears with two schedules, the last
-        ' matching entry in the list is removed, whichever schedule the user selected.
+        ' Matching uses the selected entry itself, so when the same door appears with two
+        ' schedules only the entry the user selected is removed.
         For i2 = 0 To myRemoveList.Count - 1
             myItem1 = CType(myRemoveList.Item(i2), AccessRightDoorList)
             For i3 = myAccessRightList.Count - 1 To 0 Step -1
                 myItem2 = CType(myAccessRightList.Item(i3), RegisteredAccessRightList)
-                If myItem1.DoorName = myItem2.DoorName And _
+                If myAccessRightList.Item(i3) Is myRemoveRow.Item(i2) And _
+                   myItem1.DoorName = myItem2.DoorName And _
                    myItem1.DoorLocationArea = myItem2.DoorLocationArea And _
                    myItem1.DoorLocationFloor = myItem2.DoorLocationFloor Then
                     myAccessRightList.RemoveAt(i3)
@@ -467,9 +470,9 @@ Partial Public Class ZenneVio
         objBand.Appearance.FocusedRow.BackColor = Color.Transparent
 
 
-        ' Columns 3 to 21 share RepositoryItemTextEdit1. Its mask is used for display, and
+        ' Columns 2 to 21 share RepositoryItemTextEdit1. Its mask is used for display, and
         ' literals are not stored with the value.
-        For i = 3 To 21
+        For i = 2 To 21
             gvBandedTimeIntervalList.Columns(i).ColumnEdit = RepositoryItemTextEdit1
         Next
         With RepositoryItemTextEdit1

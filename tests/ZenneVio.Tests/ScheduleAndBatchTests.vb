@@ -275,6 +275,34 @@ Public Class ScheduleAndBatchTests
         Assert.Equal(1, form.gvAccessRightListNew.DataRowCount)
     End Sub
 
+    ' Two doors named Front in the same hall and floor, each with its own schedule: removing the first entry keeps the
+    ' other one.
+    <Fact>
+    Public Sub RemovesTheChosenEntryOfTwoDoorsOfOneName()
+        Seed("INSERT INTO System_Timeschedule_Master (TimescheduleID, TimescheduleName) VALUES (N'001', N'Office')",
+             "INSERT INTO System_Timeschedule_Master (TimescheduleID, TimescheduleName) VALUES (N'002', N'Night')",
+             "INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName, DoorLocationArea, DoorLocationFloor, DoorEntryReader, DoorExitReader, DoorEnable) VALUES (N'1', N'1', N'3', N'Front', N'Hall', N'1F', N'4', N'', N'1')")
+        StartOnTab(Function(f) f.tabAccessRightMngtNew)
+        Click(form.btAccessRightNewNew)
+        For Each schedule As String In {"Office", "Night"}
+            ClickRow(form.grdAccessRightTimezoneListNew, RowOf(form.gvTimeListNew, schedule))
+            ClickRow(form.grdAccessRightDoorListNew, RowOf(form.gvDoorListNew, "Front"))
+            Click(form.btAccessRightAddNew)
+        Next
+        Dim view As DevExpress.XtraGrid.Views.Grid.GridView = form.gvAccessRightListNew
+        Dim entries = Function() Enumerable.Range(0, view.DataRowCount).Select(Function(r) view.GetRowCellDisplayText(r, view.Columns(0)) & " " & view.GetRowCellDisplayText(r, view.Columns(1))).ToArray()
+        Assert.Equal({"Front Office", "Front Night"}, entries())
+
+        ClickRow(form.grdAccessRightListNew, 0)
+        Click(form.btAccessRightRemoveNew)
+        Assert.Equal({"Front Night"}, entries())
+    End Sub
+
+    ' The first row of a grid whose first column shows this text.
+    Private Shared Function RowOf(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal text As String) As Integer
+        Return Enumerable.Range(0, view.DataRowCount).First(Function(r) view.GetRowCellDisplayText(r, view.Columns(0)) = text)
+    End Function
+
     <Fact>
     Public Sub BatchRegistersTheFoundCardsInSevensAndUnregistersThem()
         SeedHolders(Enumerable.Range(1, 8).Select(Function(i) (1000 + i) & "|Holder " & i & "|Acme|Sales|" & (11111110 + i)).ToArray())

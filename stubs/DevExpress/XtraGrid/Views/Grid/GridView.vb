@@ -288,6 +288,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return Source(rowHandle)
         End Function
 
+        Public Function GetRow(ByVal rowHandle As Integer) As Object
+            Return RowObject(rowHandle)
+        End Function
+
         ' A view of the detail rows of one master row, through the row's relation of that index (Nothing when the row has none).
         Public Function GetDetailView(ByVal rowHandle As Integer, ByVal relationIndex As Integer) As DevExpress.XtraGrid.Views.Base.BaseView
             If rowHandle < 0 OrElse rowHandle >= DataRowCount Then Return Nothing
