@@ -63,6 +63,8 @@ Partial Public Class ZenneVio
                 End If
             End If
         Catch ex As Exception
+            e.ErrorText = msg0030
+            e.Valid = False
         End Try
     End Sub
 
@@ -492,6 +494,9 @@ Partial Public Class ZenneVio
         End If
 
         'Reader AccessVerification - ReaderMode - AccessofRequest
+        strTempText10 = ""
+        strTempText11 = ""
+
         strQuery = "SELECT * FROM System_Device_Reader_Function"
         strQuery += " WHERE ReaderModeTimeSchedule = N'" & strGlobalTimescheduleID & "'"
         strQuery += " ORDER BY SystemWorkID, DeviceID, ReaderID"
