@@ -81,6 +81,8 @@ Partial Public Class ZenneVio
                         oSheet = oBook.Worksheets(1)
                     Catch ex As Exception
                         Cursor.Current = Cursors.Default
+                        If oBook IsNot Nothing Then oBook.Close(False)
+                        If oExcel IsNot Nothing Then oExcel.Quit()
                         oExcel = Nothing
                         MsgBox(ex.Message, MsgBoxStyle.Exclamation, "VantagePoint")
                         Exit Sub
@@ -93,6 +95,7 @@ Partial Public Class ZenneVio
                     ' Reading starts at sheet row 1, so the file has no header row; ioRecord
                     ' doubles as the number shown in the Index column.
                     ioRecord = 1
+                    Try
                     Do
                         pcPersonID = ""
                         pcPersonName = ""
@@ -130,8 +133,11 @@ Partial Public Class ZenneVio
                         waitDialog.Caption = Me.msg0902 & " (" & ioRecord & ")"
                         ioRecord = ioRecord + 1
                     Loop
-                    oExcel.Quit()
-                    oExcel = Nothing
+                    Finally
+                        oBook.Close(False)
+                        oExcel.Quit()
+                        oExcel = Nothing
+                    End Try
 
                 Else
                     'Import csv
@@ -358,7 +364,10 @@ Partial Public Class ZenneVio
                     Me.gvCardHolderImportList.BestFitColumns()
 
                 Catch ex As Exception
-
+                    rvStatus = False
+                    Me.gvCardHolderImportList.ActiveFilterEnabled = True
+                    Me.gvCardHolderImportList.EndDataUpdate()
+                    Me.gvCardHolderImportList.EndUpdate()
                 End Try
 
                 Return rvStatus

@@ -40,6 +40,11 @@ Namespace Microsoft.Office.Interop.Excel
                 Return Sheets(index - 1)
             End Get
         End Property
+
+        ' Closes the workbook without saving (the stand-in changes nothing): its sheets are let go.
+        Public Sub Close(Optional ByVal saveChanges As Object = Nothing)
+            Sheets.Clear()
+        End Sub
     End Class
 
     Public Class Worksheet
