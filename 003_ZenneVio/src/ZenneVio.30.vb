@@ -171,6 +171,7 @@ Partial Public Class ZenneVio
                                              ByVal paCompanyName As String, ByVal paDepartmentID As String, ByVal paDepartmentName As String, _
                         ByVal paTitleID As String, ByVal paTitleName As String, ByVal paIDRF As String, ByVal paExpiryDate As String, _
                         ByVal paIDPassword As String, ByVal paIDAccessRight As String, ByVal paMemo As String) As Boolean
+        Dim personInserted As Boolean = False
         Try
             Dim paRFUse As String
             Dim paPersonEmail As String = ""
@@ -255,6 +256,7 @@ Partial Public Class ZenneVio
             strSQL &= "N'" & "127.0.0.1" & "')"
 
             DatabaseHelper.cmdExcuteNonQuery(strSQL)
+            personInserted = True
 
             strSQL = "INSERT INTO Data_Person_Cardholder"
             strSQL &= " (PersonID, IDIndex, IDRF, IDRFUSE, IDPassword, IDAccessRightID1, " & _
@@ -380,6 +382,13 @@ Partial Public Class ZenneVio
 
             Return True
         Catch ex As Exception
+            If personInserted Then
+                Try
+                    DatabaseHelper.cmdExcuteNonQuery("DELETE FROM Data_Person_Cardholder WHERE PersonID = N'" & SqlText(paPersonID) & "'")
+                    DatabaseHelper.cmdExcuteNonQuery("DELETE FROM Data_Person WHERE PersonID = N'" & SqlText(paPersonID) & "'")
+                Catch
+                End Try
+            End If
             Return False
         End Try
     End Function
