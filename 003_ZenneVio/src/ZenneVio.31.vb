@@ -216,8 +216,8 @@ xxx:
                     Exit Sub
                 End If
 
-                ' The password editor allows up to 8 characters and needs only IsNumeric.
-                If e.Value.ToString.Length > 8 Then
+                ' The password editor needs exactly 4 characters and IsNumeric, as the row rule does.
+                If Not e.Value.ToString.Length = 4 Then
                     e.ErrorText = msg0011
                     e.Valid = False
                     Exit Sub
@@ -259,6 +259,13 @@ xxx:
                 End If
 
                 If CType(e.Value.ToString, Long) < CType(Format(Now.Date, "yyyyMMdd"), Long) Then
+                    e.ErrorText = msg0011
+                    e.Valid = False
+                    Exit Sub
+                End If
+
+                ' Month must be 01 to 12 and day 01 to 31, as in the row styling.
+                If CType(Mid(e.Value.ToString, 5, 2), Long) > 12 Or CType(Mid(e.Value.ToString, 5, 2), Long) < 1 Or CType(Mid(e.Value.ToString, 7, 2), Long) > 31 Or CType(Mid(e.Value.ToString, 7, 2), Long) < 1 Then
                     e.ErrorText = msg0011
                     e.Valid = False
                     Exit Sub
