@@ -304,6 +304,7 @@ Partial Public Class ZenneVio
         Dim var_dtExpDate As String
 
         Dim iCntRows As Integer
+        Dim bUpdating As Boolean = False
 
         Try
             ' 取得現時combo box所選的值
@@ -324,6 +325,7 @@ Partial Public Class ZenneVio
             ' 判斷使開始改資料開始
             Me.gvCardModiCardHolderList.BeginUpdate()
             Me.gvCardModiCardHolderList.BeginDataUpdate()
+            bUpdating = True
             ' With the filter off, DataRowCount and the row handles cover every loaded row. A
             ' value written in the loop also cannot move a row out of the filtered set and shift
             ' the handles being walked.
@@ -390,13 +392,16 @@ Partial Public Class ZenneVio
                 End If
             Next
 
-            ' The filter is restored before the updates close, so the grid refreshes once with the
-            ' filter applied.
-            gvCardModiCardHolderList.ActiveFilterEnabled = True
-            Me.gvCardModiCardHolderList.EndDataUpdate()
-            Me.gvCardModiCardHolderList.EndUpdate()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+        Finally
+            If bUpdating Then
+                ' The filter is restored before the updates close, so the grid refreshes once with the
+                ' filter applied.
+                gvCardModiCardHolderList.ActiveFilterEnabled = True
+                Me.gvCardModiCardHolderList.EndDataUpdate()
+                Me.gvCardModiCardHolderList.EndUpdate()
+            End If
         End Try
     End Sub
 
