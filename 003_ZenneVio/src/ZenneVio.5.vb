@@ -470,11 +470,12 @@ Partial Public Class ZenneVio
         End If
 
         ' Check Administrator
-        If gUserAuthType <> "" And gUserAuthType = 0 Then
+        If gUserAuthType <> "" AndAlso gUserAuthType = 0 Then
             ' Auth type 0 hides the schedule, access-right and batch tabs and locks the
             ' access-right type selector for all three cards.
             Me.tabTimescheduleMngt.Visibility = Utils.LayoutVisibility.Never
             Me.tabAccessRightMngt.Visibility = Utils.LayoutVisibility.Never
+            Me.tabAccessRightMngtNew.Visibility = Utils.LayoutVisibility.Never
             Me.tabBatchProcess.Visibility = Utils.LayoutVisibility.Never
             Me.LayoutControlItem79.Visibility = Utils.LayoutVisibility.Never
 
