@@ -155,6 +155,7 @@ Partial Public Class ZenneVio
                 While vRsCount.Read() = True
                     vCardHolderCount = CInt(vRsCount("DEVICECOUNT").ToString())
                 End While
+                vRsCount.Close()
                 ' The array holds one row per selected device, with columns 0 = SystemWorkID, 1 =
                 ' DeviceID and 2 = DeviceIP. Both branches below read it by the count, so the
                 ' count and the read loop must agree.
@@ -323,7 +324,7 @@ Partial Public Class ZenneVio
                     ' is queued for every selected controller.
                     vLogData = vCardHolderID & " - " & vLogData2 & " - " & vLogData3 & " - " & vLogData4 & " - " & vLogData5
                     vLogData1 = ""
-                    SaveUserManagementLog(gLoginID, tbPersonID.Text, "BatchDelete", tabBatchUploadCardHolder.Text & " - " & btBatchCHRUnregister.Text, vLogData, vLogData1)
+                    SaveUserManagementLog(gLoginID, vCardHolderID, "BatchDelete", tabBatchUploadCardHolder.Text & " - " & btBatchCHRUnregister.Text, vLogData, vLogData1)
                     For i As Integer = 0 To vCardHolderCount - 1
                         vSystemWorkID = vDeviceArray(i, 0)
                         vDeviceID = vDeviceArray(i, 1)
