@@ -163,6 +163,8 @@ Partial Public Class ZenneVio
                     l_intDataCount = CInt(l_Count.Item("DEVICECOUNT").ToString)
                 End While
 
+                l_Count.Close()
+
                 ' One row per device, with columns 0 = SystemWorkID, 1 = DeviceID, 2 = DeviceIP.
                 l_DeviceDetails = New String(0 To l_intDataCount - 1, 0 To 2) {}
 
