@@ -946,7 +946,7 @@ Partial Class ZenneVio
         '
         Me.LayoutControlItem78.Control = Me.tbTimescheduleMemo
         Me.LayoutControlItem78.CustomizationFormText = "Memo"
-        Me.LayoutControlItem78.Location = New System.Drawing.Point(444, 30000)
+        Me.LayoutControlItem78.Location = New System.Drawing.Point(444, 667)
         Me.LayoutControlItem78.MinSize = New System.Drawing.Size(214, 24)
         Me.LayoutControlItem78.Name = "LayoutControlItem78"
         Me.LayoutControlItem78.Size = New System.Drawing.Size(377, 24)
