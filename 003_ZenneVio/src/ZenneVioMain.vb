@@ -494,9 +494,9 @@ Partial Public Class ZenneVio
                 .BestFitColumns()
             End With
 
-            ' Columns 3 to 21 share this one repository item, so the mask settings below apply
+            ' Columns 2 to 21 share this one repository item, so the mask settings below apply
             ' to all of them at once.
-            For J = 3 To 21
+            For J = 2 To 21
                 gvBandedTimeIntervalList.Columns(J).ColumnEdit = RepositoryItemTextEdit1
             Next
             With Me.RepositoryItemTextEdit1
