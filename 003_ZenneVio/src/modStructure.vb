@@ -35,10 +35,10 @@ Public Module modStructure
         SYS_LOG_OPTIONS_ENABLED = &H3              ' Enable All System log operation
         GET_OPERATION_LOG_ENABLED = &H4            ' Enable Operation log get operation
         DELETE_OPERATION_LOG_ENABLED = &H8         ' Enable Operation log delete operation
-        OPERATION_LOG_OPTIONS_ENABLED = &HF        ' Enable all Operation log operation
+        OPERATION_LOG_OPTIONS_ENABLED = &HC        ' Enable all Operation log operation
         GET_TRANSACTION_LOG_ENABLED = &H10         ' Enable Transaction log get operation
         DELETE_TRANSACTION_LOG_ENABLED = &H20      ' Enable Transaction log delete operation
-        TRANSACTION_LOG_OPTIONS_ENABLED = &H41         ' Enable all Transaction log operation
+        TRANSACTION_LOG_OPTIONS_ENABLED = &H30         ' Enable all Transaction log operation
     End Enum
 
     ''' <summary>
