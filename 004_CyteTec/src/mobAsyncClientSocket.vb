@@ -2,6 +2,7 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
 Imports System.Text
+Imports System.Collections.Generic
 
 Module mobAsyncClientSocket
     Public byteResponse As Byte()
@@ -42,13 +43,15 @@ Module mobAsyncClientSocket
         Public buffer(4096) As Byte
         ' Received data string.
         Public sb As New StringBuilder
+        ' Bytes received so far for this reply.
+        Public received As New List(Of Byte)
     End Class 'StateObject        
 
     Public Sub Connect(ByVal strIP As String, ByVal strPort As String)
-        ' Parsing runs before the Try, so a bad address or a port outside the Int16 range (above
-        ' 32767) throws to the caller instead of being logged.
+        ' Parsing runs before the Try, so a bad address or a port that is not a valid number
+        ' throws to the caller instead of being logged.
         Dim ipAddress As IPAddress = IPAddress.Parse(gIP)
-        Dim port As Int16 = Convert.ToInt16(gPort)
+        Dim port As Integer = Convert.ToInt32(gPort)
         Dim remoteEP As New IPEndPoint(ipAddress, port)
 
         Try
@@ -56,8 +59,8 @@ Module mobAsyncClientSocket
                 If client.Connected Then
                     client.Shutdown(SocketShutdown.Both)
                     Thread.Sleep(10)
-                    client.Close()
                 End If
+                client.Close()
             End If
             client = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             ' Connect to the remote endpoint.
@@ -143,16 +146,16 @@ Module mobAsyncClientSocket
             If readingSocket Is client Then readingSocket = Nothing
 
             If bytesRead > 0 Then
-                ReDim byteResponse(bytesRead - 1)
                 For i As Integer = 0 To bytesRead - 1
-                    byteResponse(i) = state.buffer(i)
+                    state.received.Add(state.buffer(i))
                 Next
 
                 ' The device frames a reply with 0x02 at the start and 0x03 at the end. Each chunk
-                ' replaces byteResponse rather than adding to it, so receiveDone is set only when
-                ' one chunk alone carries both markers. Otherwise another read is started on the
-                ' same buffer.
-                If byteResponse(0) = &H2 And byteResponse(bytesRead - 1) = &H3 Then
+                ' is added to the bytes already received, and the reply goes to byteResponse and
+                ' receiveDone is set once the whole of it carries both markers. Otherwise another
+                ' read is started on the same buffer.
+                If state.received(0) = &H2 And state.received(state.received.Count - 1) = &H3 Then
+                    byteResponse = state.received.ToArray()
                     receiveDone.Set()
                 Else
                     ' Get the rest of the data.

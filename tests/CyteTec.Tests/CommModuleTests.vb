@@ -158,6 +158,41 @@ Public Class CommModuleTests
                                   End Function)
     End Sub
 
+    ' A controller of the test's own on this machine, on a port above 32767, that writes its OK reply in two parts.
+    <Fact>
+    Public Sub ReachesAControllerOnAHighPortWhoseReplyComesInTwoReads()
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 40000)
+        listener.Start()
+        mobAsyncClientSocket.gIP = "127.0.0.1"
+        mobAsyncClientSocket.gPort = "40000"
+        Try
+            ' The flag still holds the last test's connection until this one is made.
+            mobAsyncClientSocket.socketConnection = False
+            mobAsyncClientSocket.Connect(mobAsyncClientSocket.gIP, mobAsyncClientSocket.gPort)
+            Using controller As Net.Sockets.TcpClient = listener.AcceptTcpClient()
+                controller.ReceiveTimeout = 10000
+                CommModuleFixture.WaitFor(Function() mobAsyncClientSocket.socketConnection)
+                Dim result As Task(Of String) = Task.Run(Function() modParsePacket.ParseCommon("CTR6"))
+                Dim command(30) As Byte
+                Dim intRead As Integer = 0
+                While intRead < command.Length
+                    intRead += controller.GetStream().Read(command, intRead, command.Length - intRead)
+                End While
+                Dim reply As Byte() = {2, 31, 0, 4, 0, 1, 88, 52, 68, 67, 0, 0, 255, 255, 255, 255, 255, 255, 84, 83, 49, 67, 86, 69, 4, 0, 1, 0, 0, 0, 75, 79, 0, 1, 3}
+                Threading.Thread.Sleep(300)
+                controller.GetStream().Write(reply, 0, 20)
+                Threading.Thread.Sleep(300)
+                controller.GetStream().Write(reply, 20, reply.Length - 20)
+                Assert.Equal("OK0000", result.Result)
+            End Using
+        Finally
+            mobAsyncClientSocket.gIP = CommModuleFixture.IP
+            mobAsyncClientSocket.gPort = "5000"
+            mobAsyncClientSocket.Disconnect()
+            listener.Stop()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DiscoveryByUdpAndTcpUpdatesTheDevice()
         ' With the TCP port wrong, only the UDP search (GNI0 to port 1973) can fill the row.
