@@ -37,7 +37,9 @@ Module modCommLog
     Public Sub SaveCommLogToDB(ByVal strDate As String, ByVal strIP As String, ByVal strMsg As String)
 
         ' Each entry is a three-string array: time, source label, message.
-        arCommLog.Add(New String() {strDate, strIP, strMsg})
+        SyncLock arCommLog.SyncRoot
+            arCommLog.Add(New String() {strDate, strIP, strMsg})
+        End SyncLock
 
     End Sub
 End Module
