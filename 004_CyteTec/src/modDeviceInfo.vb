@@ -69,6 +69,7 @@ Module modDeviceInfo
         myUDPClient = New Net.Sockets.UdpClient(server_port)
         'Strart the receive procedure which will be run using different thread
         startReceive = New System.Threading.Thread(AddressOf Start_Receive_UDP)
+        startReceive.IsBackground = True
         ' The socket is bound to port 1973 before either request goes out, and both requests are
         ' sent to port 1973. Replies addressed to that port queue on this socket until the thread
         ' reads them. The UdpClient constructor above throws if the port is already bound, and
@@ -120,6 +121,7 @@ Module modDeviceInfo
             'Send the data to specific remote IP adress
             myUDPClient.Send(buffer, buffer.Length, myStringIP, server_port)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -331,11 +333,10 @@ Module modDeviceInfo
                 deviceNet.byteDestMACAdd(i) = buffer(i + 8)
             Next
             For i = 0 To 3
-                deviceNet.byteIP(i) = buffer(i + 14)
+                deviceNet.byteDestIP(i) = buffer(i + 14)
             Next
             For i = 0 To 3
-                ' This overwrites the IP bytes read from offset 14, so the IP at 22 is the one
-                ' stored.
+                ' The device's own IP is read from offset 22.
                 deviceNet.byteIP(i) = buffer(i + 22)
                 deviceNet.byteGateway(i) = buffer(i + 26)
                 deviceNet.byteSubnet(i) = buffer(i + 30)
