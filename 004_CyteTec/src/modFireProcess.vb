@@ -31,8 +31,9 @@ Friend Module modFireProcess
                 vlQuery &= "N'Fire Alarm',"
                 ' Date and time are stored as text, eight digits and six digits, so they sort in
                 ' order as strings.
-                vlQuery &= "N'" & Format(Now, "yyyyMMdd") & "',"
-                vlQuery &= "N'" & Format(Now, "HHmmss") & "',"
+                Dim vlNow As Date = Now
+                vlQuery &= "N'" & Format(vlNow, "yyyyMMdd") & "',"
+                vlQuery &= "N'" & Format(vlNow, "HHmmss") & "',"
                 ' Confirmed starts empty.
                 vlQuery = vlQuery & "N'')"
 
@@ -60,8 +61,9 @@ Friend Module modFireProcess
             vlQuery &= " VALUES("
             vlQuery &= "N'" & 255 & "',"
             vlQuery &= "N'System Fire Alarm',"
-            vlQuery &= "N'" & Format(Now, "yyyyMMdd") & "',"
-            vlQuery &= "N'" & Format(Now, "HHmmss") & "',"
+            Dim vlNow As Date = Now
+            vlQuery &= "N'" & Format(vlNow, "yyyyMMdd") & "',"
+            vlQuery &= "N'" & Format(vlNow, "HHmmss") & "',"
             vlQuery = vlQuery & "N'')"
 
             cmdExcuteNonQuery(vlQuery)
