@@ -101,6 +101,7 @@ Partial Module modMakePacket
             End With
 
         Loop
+        rdoRecordset.Close()
 
         strReturnMessage = ParseCommon(strCommand)
         SaveReturnMessage(strDeviceIP, strCommand, strReturnMessage, strData1, strData2, strData3, strData4, strData5)
@@ -140,9 +141,8 @@ Partial Module modMakePacket
 
             resultIP = CType(rdoRecordset("DeviceIP").ToString, String).Split("."c)
 
-            ' Exit Do ends the whole read, not just this row. Rows are ordered by DeviceID, not
-            ' DeviceGlobalID, so any later row with a lower global ID is dropped too.
-            If ControllerID > 99 Then Exit Do
+            ' A row with a global ID above 100 is skipped; later rows are still read.
+            If ControllerID > 99 Then Continue Do
 
             With myPacketControllerGlobalInfoSetting
                 ' Byte 0 is FF for used and empty slots alike; only bytes 1 to 4 differ.
@@ -154,6 +154,7 @@ Partial Module modMakePacket
             End With
 
         Loop
+        rdoRecordset.Close()
 
         strReturnMessage = ParseCommon(strCommand)
         SaveReturnMessage(strDeviceIP, strCommand, strReturnMessage, strData1, strData2, strData3, strData4, strData5)
@@ -189,6 +190,9 @@ Partial Module modMakePacket
                     & " AND ReaderID = N'" & SqlText(paData3) & "'"
             sqlCmd += " ORDER BY APBSystemWorkID, APBDeviceID, APBReaderID"
 
+            myPacketControllerAntipassbackSetting.byteControllerNo = (CDbl(paData4) - 1)
+            myPacketControllerAntipassbackSetting.byteReaderNo = (CDbl(paData3) - 1)
+
             rdoRecordset = cmdExcuteReader(sqlCmd)
             Do While rdoRecordset.Read()
                 strAPBSystemWorkID = rdoRecordset("APBSystemWorkID").ToString
@@ -199,8 +203,8 @@ Partial Module modMakePacket
                 strAPBPermitDeny = rdoRecordset("APBPermitDeny").ToString
                 With myPacketControllerAntipassbackSetting
                     ' paData4 and paData3 are the 1-based controller global number and reader ID.
-                    ' They are written on every row and keep their earlier values if no row
-                    ' matches.
+                    ' They are also set before the read, so they hold this call's values even if
+                    ' no row matches.
                     .byteControllerNo = (CDbl(paData4) - 1)
                     .byteReaderNo = (CDbl(paData3) - 1)
                     .byteAPBControllerNo(iLoop) = CDbl(strAPBDeviceGlobalID) - 1
@@ -219,6 +223,7 @@ Partial Module modMakePacket
                 iLoop += 1  'Current Reader Counter
 
             Loop
+            rdoRecordset.Close()
 
         End If
         For arraySize = iLoop To 99
@@ -263,6 +268,7 @@ Partial Module modMakePacket
             End With
 
         Loop
+        rdoRecordset.Close()
 
         strReturnMessage = ParseCommon(strCommand)
         SaveReturnMessage(strDeviceIP, strCommand, strReturnMessage, strData1, strData2, strData3, strData4, strData5)
