@@ -112,7 +112,7 @@ Partial Module modMakePacket
         ' This holds the code as text, and it is converted back to a number when assigned to
         ' byteReaderWikType, so 10 stays 10.
         Dim strReaderWiegandType As String
-        Dim myDataReader As OleDbDataReader = cmdExcuteReader(strSQL)
+        Using myDataReader As OleDbDataReader = cmdExcuteReader(strSQL)
         ' Zero rows leave the shared record unchanged, so it keeps the values from an earlier
         ' call. The reply is still parsed and saved either way. If several rows match, the last
         ' row wins.
@@ -228,6 +228,7 @@ Partial Module modMakePacket
                 .byteParityBitLength(4) = 0
             End With
         Loop
+        End Using
 
         ' This runs after the loop whether or not any row was read.
         Dim strReturnCode As String = modParsePacket.ParseCommon(strCommand)
@@ -265,7 +266,7 @@ Partial Module modMakePacket
         Dim strSupervisedData As String
         Dim i As Integer
         Dim strDuessData As String
-        Dim myDataReader As OleDbDataReader = cmdExcuteReader(strSQL)
+        Using myDataReader As OleDbDataReader = cmdExcuteReader(strSQL)
         ' The query filters on DeviceID and ReaderID but not SystemWorkID. The same device ID
         ' under several work IDs gives several rows, and only the last one stays in the record.
         Do While myDataReader.Read
@@ -376,6 +377,7 @@ Partial Module modMakePacket
                 .byteReaderGlobalNo = CInt(Trim(myDataReader("ReaderGlobalReaderID").ToString)) - 1
             End With
         Loop
+        End Using
 
         Dim strReturnCode As String = modParsePacket.ParseCommon(strCommand)
         SaveReturnMessage(strDeviceIP, strCommand, strReturnCode, strData1, strData2, strData3, strData4, strData5)
