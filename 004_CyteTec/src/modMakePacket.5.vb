@@ -80,6 +80,8 @@ Partial Module modMakePacket
                 End With
             Loop
 
+            rd.Close()
+
             'RISDevice/Global Local Output
             For i = 0 To 10 - 1
                 ' Global slots start as unused: controller and output number 255, with mode, times
@@ -185,6 +187,8 @@ Partial Module modMakePacket
                     End With
                 Loop
             End If
+
+            rd.Close()
 
             'RISDevice/Global Local Output
             myPath = "SELECT *" & _
