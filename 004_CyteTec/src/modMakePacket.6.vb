@@ -60,6 +60,7 @@ Partial Module modMakePacket
                 .byteHolidayIndex(2) = getHolidayID(Trim(objExcuteReader("InputTimeschedule").ToString()), "3")
             End With
         End While
+        objExcuteReader.Close()
         '本機連結動作
         strSQL = "SELECT * FROM System_Device_Event_Input_Local_Link_Output_Time"
         strSQL = strSQL + " WHERE DeviceID = N'" & Replace(strDeviceID, "'", "''") & "'"
@@ -116,6 +117,7 @@ Partial Module modMakePacket
                 End If
             End With
         End While
+        objExcuteReader.Close()
 
         'Reset 連結位置255:表示無連結Output
         For i = 0 To 9
@@ -153,6 +155,7 @@ Partial Module modMakePacket
             End With
             i = i + 1
         End While
+        objExcuteReader.Close()
 
         'Parse the Common Message Header
         strParseCommon = ParseCommon(strCommand)
@@ -257,6 +260,7 @@ Partial Module modMakePacket
                 .byteHolidayIndex(2) = getHolidayID(Trim(objExcuteReader("InputTimeschedule").ToString()), "3")
             End With
         End While
+        objExcuteReader.Close()
 
         'Parse the Common Message Header
         strParseCommon = ParseCommon(strCommand)
