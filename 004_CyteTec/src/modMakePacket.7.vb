@@ -31,6 +31,7 @@ Partial Module modMakePacket
         ' Single quotes are doubled so the card number cannot end the SQL literal.
         str_Device_ID_Temp = str_Device_ID_Temp & " WHERE IDRF = N'" & Replace(strData2, "'", "''") & "'"
         ds = DatabaseHelper.cmdExcuteReader(str_Device_ID_Temp)
+        Try
         Do While ds.Read
             With myPacketIDRegistration0
                 .byteAliveFlag = &HFE
@@ -265,6 +266,9 @@ Partial Module modMakePacket
 
             End With
         Loop
+        Finally
+            ds.Close()
+        End Try
         ' This runs after the loop whether or not any cardholder row was found.
         strTemp = ParseCommon(strCommand)
         Call SaveReturnMessage(strDeviceIP, strCommand, strTemp, strData1, strData2, strData3, strData4, strData5)
