@@ -46,8 +46,8 @@ Module modMakePacket
             dr = cmdExcuteReader(strSQL)
 
             ' Every matching row is written into the same shared packet, so with several rows the
-            ' last one's values remain. With no rows the packet is left as it was, and parsing and
-            ' saving below still run.
+            ' last one's values remain. With no rows the packet is left as it was, and it is not
+            ' sent.
             Do While dr.Read
 
                 With myPacketIDRegistration1
@@ -570,8 +570,12 @@ Module modMakePacket
 
         End If
 
-        ' Runs after whichever branch was taken, including when no row matched.
-        strReturn = ParseCommon(strCommand)
+        Dim bFound As Boolean = dr.HasRows
+        dr.Close()
+
+        ' Runs after whichever branch was taken. With no matching row nothing is sent and the row
+        ' is marked "LE0000", as a packet that cannot be built is.
+        strReturn = If(bFound, ParseCommon(strCommand), "LE0000")
 
         ' strData1 to strData5 are passed through unchanged with the parsed reply.
         SaveReturnMessage(strDeviceIP, strCommand, strReturn, strData1, strData2, strData3, strData4, strData5)

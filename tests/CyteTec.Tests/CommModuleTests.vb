@@ -31,6 +31,13 @@ Public Class CommModuleTests
         Assert.StartsWith("IDR1 count=1 size=101 data=12345678FFFFFFFFFFFF1234FFFF00000300", F.Received("IDR1").Last())
         Assert.Equal("SCOK0000", Status("IDR1"))
 
+        ' a card with no cardholder row: nothing goes out (not the card before it), and the row is marked
+        Dim intSent As Integer = F.Received("IDR1").Length
+        Queue("IDR1", "P1", "99999999")
+        F.Form.MakeSendData()
+        Assert.Equal(intSent, F.Received("IDR1").Length)
+        Assert.Equal("SELE0000", Status("IDR1"))
+
         F.Control("reply NG0005")
         CommModuleFixture.WaitFor(Function() IO.File.ReadAllText("/tmp/controller-" & CommModuleFixture.NAME & "/controller.log").Contains("reply NG0005"))
         Queue("IDRB", "12345678")
