@@ -23,6 +23,7 @@ Partial Module modMakePacket
         strSQL &= "      AND System_Device_Reader.ReaderID = N'" & Replace(strData1, "'", "''") & "'"
 
         dataRd = DatabaseHelper.cmdExcuteReader(strSQL)
+        Try
         ' With no matching row the structure keeps whatever an earlier call left in it; with
         ' several rows the last row wins.
         While dataRd.Read
@@ -37,6 +38,9 @@ Partial Module modMakePacket
                 .ushortAlarmErrorTime = Trim(dataRd("ReaderTryOutAlarmResetTime").ToString() & "0")
             End With
         End While
+        Finally
+            dataRd.Close()
+        End Try
 
         ' Runs only after the structure is filled, so the setting values are in place first.
         retString = modParsePacket.ParseCommon(strCommand)
@@ -55,6 +59,7 @@ Partial Module modMakePacket
         strSQL &= "      AND ReaderID = N'" & Replace(strData1, "'", "''") & "'"
 
         dataRd = DatabaseHelper.cmdExcuteReader(strSQL)
+        Try
         While dataRd.Read
             With myPacketArmDisarmSetting
                 .byteReaderIndex = Trim(dataRd("ReaderID").ToString()) - 1
@@ -67,6 +72,9 @@ Partial Module modMakePacket
                 Next
             End With
         End While
+        Finally
+            dataRd.Close()
+        End Try
 
         retString = modParsePacket.ParseCommon(strCommand)
         SaveReturnMessage(strDeviceIP, strCommand, retString, strData1, strData2, strData3, strData4, strData5)
