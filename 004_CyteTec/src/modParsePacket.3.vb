@@ -109,12 +109,14 @@ Partial Module modParsePacket
     Public Function ParseIDRegCount() As String
         Dim packetErrorResponse As modPacketClass.PacketErrorReceive
 
+        byteResponse = New Byte() {}
+
         SendByte(client, MakePacketData("IDC1"))
         sendDone.WaitOne(1)
         Threading.Thread.Sleep(10)
         Receive(client)
         receiveDone.WaitOne(1)
-        Threading.Thread.Sleep(50)
+        myDelay(10)
 
         If byteResponse Is Nothing Then
             Return "NO Response"
@@ -365,6 +367,9 @@ Partial Module modParsePacket
     End Function
     Public Function StringMid(ByVal str As String, ByVal startlen As Integer, ByVal endlen As Integer) As String
         If startlen < str.Length And endlen < str.Length Then
+            If startlen + endlen > str.Length Then
+                endlen = str.Length - startlen
+            End If
             ' The third argument is passed to Substring as a length, not an end position.
             StringMid = str.Substring(startlen, endlen)
         Else
