@@ -292,7 +292,7 @@ Public Class CyteTecModuleFormBioMetrics
     Private Sub MakeSendData()
         ' declare
         Dim strSql As String = ""
-        Dim drSend As OleDb.OleDbDataReader
+        Dim drSend As OleDb.OleDbDataReader = Nothing
         Dim strData1, strData2, strData3, strData4, strData5 As String
         Dim strPacketIDX As String
         Dim strPacketCommand As String
@@ -316,27 +316,31 @@ Public Class CyteTecModuleFormBioMetrics
             tmrPacket.Start()
             Exit Sub
         Else
-            drSend = DatabaseHelper.cmdExcuteReader(strSql)
-            ' Each row's status is written by SaveReturnMessage while this reader is still open on
-            ' the same connection.
-            While drSend.Read()
-                ' retreive information
-                strPacketIDX = Trim(drSend("PacketIDX").ToString)
-                strSenderIP = Trim(drSend("SenderIPAddress").ToString)
-                strPacketCommand = Trim(drSend("PacketCommand").ToString)
-                strSystemWorkID = Trim(drSend("SystemWorkID").ToString)
-                strDeviceID = Trim(drSend("DeviceID").ToString)
-                strData1 = Trim(drSend("PacketData1").ToString)
-                strData2 = Trim(drSend("PacketData2").ToString)
-                strData3 = Trim(drSend("PacketData3").ToString)
-                strData4 = Trim(drSend("PacketData4").ToString)
-                strData5 = Trim(drSend("PacketData5").ToString)
+            Try
+                drSend = DatabaseHelper.cmdExcuteReader(strSql)
+                ' Each row's status is written by SaveReturnMessage while this reader is still open on
+                ' the same connection.
+                While drSend.Read()
+                    ' retreive information
+                    strPacketIDX = Trim(drSend("PacketIDX").ToString)
+                    strSenderIP = Trim(drSend("SenderIPAddress").ToString)
+                    strPacketCommand = Trim(drSend("PacketCommand").ToString)
+                    strSystemWorkID = Trim(drSend("SystemWorkID").ToString)
+                    strDeviceID = Trim(drSend("DeviceID").ToString)
+                    strData1 = Trim(drSend("PacketData1").ToString)
+                    strData2 = Trim(drSend("PacketData2").ToString)
+                    strData3 = Trim(drSend("PacketData3").ToString)
+                    strData4 = Trim(drSend("PacketData4").ToString)
+                    strData5 = Trim(drSend("PacketData5").ToString)
 
-                ' Passing gDeviceIP is equivalent to the row's DestIPAddress, since the query
-                ' above filters on it.
-                CheckPacketCommand(gDeviceIP, strSystemWorkID, strDeviceID, strPacketCommand, strData1, strData2, strData3, strData4, strData5)
-            End While
-            drSend.Close()
+                    ' Passing gDeviceIP is equivalent to the row's DestIPAddress, since the query
+                    ' above filters on it.
+                    CheckPacketCommand(gDeviceIP, strSystemWorkID, strDeviceID, strPacketCommand, strData1, strData2, strData3, strData4, strData5)
+                End While
+            Finally
+                If drSend IsNot Nothing Then drSend.Close()
+                tmrPacket.Start()
+            End Try
         End If
 
         ' restart timer
