@@ -57,6 +57,8 @@ Public Class FingerprintManagementBioStation
             connectionInfo.sDeviceID = dataR.Item("FingerprintDeviceID").ToString
         Loop
 
+        dataR.Close()
+
         Return connectionInfo
 
     End Function
@@ -546,8 +548,8 @@ Public Class FingerprintManagementBioStation
                 Buffer.BlockCopy(tmpPassword, 0, user_hdr_ex.password, 0, tmpPassword.Length)
 
                 Dim tmp As Byte() = System.Text.Encoding.UTF8.GetBytes(paPersonName)
-                ' The same limit applies here with the 33-byte name array.
-                Buffer.BlockCopy(tmp, 0, user_hdr_ex.name, 0, tmp.Length)
+                ' Names longer than the 33-byte name array are cut to fit.
+                Buffer.BlockCopy(tmp, 0, user_hdr_ex.name, 0, Math.Min(tmp.Length, user_hdr_ex.name.Length))
                 user_hdr_ex.adminLevel = 241
 
                 'user security level : please you define.
@@ -709,7 +711,7 @@ Public Class FingerprintManagementBioStation
         Dim ret As Integer
         Dim enrollNumber As UInteger = 0
         Dim paEnrollNumber As String
-        Dim tmpCardID As Integer
+        Dim tmpCardID As String
         Dim tmpCustomID As Integer
 
         Try
@@ -721,8 +723,8 @@ Public Class FingerprintManagementBioStation
 
         ' Only an eight-character card number goes on; anything else leaves the device untouched.
         If tbCardNo.Text.Length = 8 Then
-            tmpCardID = CType((Mid(tbCardNo.Text, 1, 3)), Integer)
-            tmpCustomID = CType((Hex(CInt(Mid(tbCardNo.Text, 4, 5)))), Integer)
+            tmpCustomID = CType((Mid(tbCardNo.Text, 1, 3)), Integer)
+            tmpCardID = Hex(CInt(Mid(tbCardNo.Text, 4, 5)))
         Else
             Exit Sub
         End If
@@ -792,9 +794,9 @@ Public Class FingerprintManagementBioStation
 
                 ret = BioStationSDK.BS_EnrollUserEx(m_Handle, ptr, m_TemplateData)
 
-                ' A failed re-enroll is not reported. ptr is freed either way.
+                ' A failed re-enroll is reported to the user. ptr is freed either way.
                 If ret <> CInt((ErrorCodes.BS_SDK_SUCCESS)) Then
-
+                    MessageBox.Show(GalviVo.CyteTecModuleFormBioMetrics.msg1705)
                 End If
 
                 Marshal.FreeHGlobal(ptr)
@@ -1220,6 +1222,8 @@ Public Class FingerprintManagementBioStation
             End If
         Loop
 
+        dataR.Close()
+
         ' The result is "OK0000" when every reader succeeds; otherwise it is the message for the
         ' last reader that failed.
         SetEnrollData = mErrMsg
@@ -1276,6 +1280,8 @@ Public Class FingerprintManagementBioStation
             End If
 
         Loop
+
+        dataR.Close()
 
         ' As in SetEnrollData, this is "OK0000" or the message for the last failing reader.
         DeleteEnrollData = mErrMsg
@@ -1344,7 +1350,7 @@ Public Class FingerprintManagementBioStation
 
                     ' Card numbers of exactly 20 characters are skipped.
                     If (mIDRF.Length <> 20) Then
-                        bRetFlag2 = SetEnrollData(mPersonID, mName, mIDRF, mEnrollNumber, mPassword, mDeviceName, bFingerUse)
+                        bRetFlag2 = (SetEnrollData(dataR.Item("FingerprintIP").ToString, mPersonID, mName, mIDRF, mEnrollNumber, mPassword, bFingerUse) = "OK0000")
                     End If
 
                     If bRetFlag2 = False Then
@@ -1422,6 +1428,8 @@ Public Class FingerprintManagementBioStation
 
             End If
         Loop
+
+        dataR.Close()
 
         Return bRetFlag2
     End Function

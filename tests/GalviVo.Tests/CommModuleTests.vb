@@ -67,6 +67,17 @@ Public Class CommModuleTests
         Assert.Equal({1, 2}, terminal.Users("1").Templates.Values.Select(Function(t) CInt(t(0))).ToArray())
     End Sub
 
+    ' A name longer than the reader's 33-byte name field goes to the reader cut to fit.
+    <Fact>
+    Public Sub RegistersAHolderWhoseNameIsLongerThanTheReadersNameField()
+        Dim terminal As Reader = AddReader("BioStation", 1)
+        form = CommModule.Start("BioStation", "1", "127.0.23.1", "")
+
+        Queue("127.0.23.1", "IDRBS", "1001", "12345678", "Ann Elizabeth Lee-Montgomery Smith", "1234", "Reg")
+        Assert.Equal({"IDRBS|SC|OK0000"}, Results())
+        Assert.Equal({"Ann Elizabeth Lee-Montgomery Smit"}, terminal.Users.Values.Select(Function(u) u.Name).ToArray())
+    End Sub
+
     ' The holder's enroll number removed from the reader; a second removal, of a user the reader lacks, is no failure.
     <Fact>
     Public Sub UnregistersTheHolderFromTheBioStationReader()
