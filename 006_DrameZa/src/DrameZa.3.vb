@@ -410,6 +410,7 @@ Partial Public Class DrameZa
                     UploadDateTimeToDevice(strSystemWorkID, strDeviceID, strDeviceIP)
 
                 End While
+                dr.Close()
             End If
 
         Catch
@@ -444,11 +445,12 @@ Partial Public Class DrameZa
         '*** StartCommunication ***
         CommunicationFunctions.CommunicationModuleControl(strTerminalIP, strDeviceIPAddress, "RSTART", strSystemWorkID, strDeviceID)
 
-        strDate = Format(DateAndTime.Now(), "yyyyMMdd")
-        strTime = Format(DateAndTime.Now(), "HHmmss")
+        Dim dtNow As DateTime = DateAndTime.Now()
+        strDate = Format(dtNow, "yyyyMMdd")
+        strTime = Format(dtNow, "HHmmss")
         ' Weekday with Sunday first gives 1-7. Subtracting 1 sends 0 for Sunday through 6 for
         ' Saturday.
-        strWeekDay = Weekday(DateAndTime.Now(), FirstDayOfWeek.Sunday) - 1
+        strWeekDay = Weekday(dtNow, FirstDayOfWeek.Sunday) - 1
 
         '** Insert Date Into Communication Send Table
         CommunicationFunctions.InsertUploadDataToDevice(strSystemWorkID, strDeviceID, strTerminalIP, strDeviceIPAddress, "CTR4", strDate, strTime, strWeekDay, "", "", "", "SW")
@@ -527,7 +529,7 @@ Module modFireProcess
     '* Fire Door Group List
     '##################################################################
     Friend Sub CheckFireDoorGroupLog()
-        Dim dr As OleDbDataReader
+        Dim dr As OleDbDataReader = Nothing
         Dim SQL As String
 
         Try
@@ -553,6 +555,8 @@ Module modFireProcess
 
         Catch
 
+        Finally
+            If dr IsNot Nothing Then dr.Close()
         End Try
     End Sub
     ''' <summary>
@@ -637,7 +641,7 @@ Module modInputRelationProcess
     '* Input Relation Group List
     '##################################################################
     Friend Sub CheckInputRelationLog()
-        Dim dr As OleDbDataReader
+        Dim dr As OleDbDataReader = Nothing
         Dim SQL As String
 
         Try
@@ -662,6 +666,8 @@ Module modInputRelationProcess
 
         Catch
 
+        Finally
+            If dr IsNot Nothing Then dr.Close()
         End Try
     End Sub
 
