@@ -154,11 +154,12 @@ Partial Public Class DrameZa
     End Sub
 
     ''' <summary>
-    ''' Closing only really ends the program when gExit is True. Otherwise the close is cancelled
+    ''' Closing only really ends the program when gExit is True or Windows is shutting down or
+    ''' logging off. Otherwise the close is cancelled
     ''' and the window drops to the tray, so the communication modules keep running.
     ''' </summary>
     Private Sub DrameZa_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If Not gExit Then
+        If Not gExit AndAlso e.CloseReason <> System.Windows.Forms.CloseReason.WindowsShutDown Then
             NotifyIcon.Visible = True
 
             ' The selector is a fixed literal, so the branch taken is the one that loads

@@ -173,4 +173,17 @@ Public Class MainWindowTests
         Assert.Equal({"Login", "Logout"}, Rows("SELECT ConLog_ConType FROM App_Connect_Log ORDER BY ConLog_ConType").Select(Function(r) r(0)))
     End Sub
 
+    ' Windows shutting down or logging off closes the window instead of sending it to the tray, and the logout is logged.
+    <Fact>
+    Public Sub WindowsShutdownClosesTheWindowAndLogsTheLogout()
+        form = Open()
+
+        Dim closing As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+        Raise(form, "DrameZa_FormClosing", closing)
+
+        Assert.False(closing.Cancel)
+        CyteTecon.DatabaseHelper.ConnectDatabase()
+        Assert.Equal({"Login", "Logout"}, Rows("SELECT ConLog_ConType FROM App_Connect_Log ORDER BY ConLog_ConType").Select(Function(r) r(0)))
+    End Sub
+
 End Class
