@@ -48,8 +48,8 @@ Module modSIIntegration
 
         Try
 
-            ' gSI must already be open. Errors are not rethrown, so callers cannot tell whether
-            ' the statement ran.
+            ' gSI must already be open. Concurrency errors are not rethrown; other errors are
+            ' shown and then rethrown to the caller.
             sqlCmd.ExecuteNonQuery()
         Catch ex As DBConcurrencyException
             MsgBox(ex.ToString(), MsgBoxStyle.Exclamation, "VantagePoint")
@@ -59,6 +59,7 @@ Module modSIIntegration
                 .lbCopyRight.Text = ex.Message.ToString + vbCrLf + vbCrLf + ex.ToString + vbCrLf + "Query: " + strSQL
 
             End With
+            Throw
         End Try
     End Sub
 
