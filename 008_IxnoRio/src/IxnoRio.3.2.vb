@@ -101,7 +101,7 @@ Partial Public Class IxnoRio
                         gv.Columns("DoorContactStatus").AppearanceCell.BackColor = Red
                     Case itm0153 'short
                         gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = Red
+                        gv.Columns("DoorContactStatus").AppearanceCell.BackColor = Red
                     Case Else
                         gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
                         gv.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
@@ -227,6 +227,7 @@ Partial Public Class IxnoRio
         Dim tmpDataReader As OleDbDataReader = cmdExcuteReader(sqlInputParameter)
         ' A Nothing reader skips this block with no message, and the list simply lacks these rows.
         If Not tmpDataReader Is Nothing Then
+            Try
             While tmpDataReader.Read
 
                 sSysID = tmpDataReader("SystemWorkID").ToString()
@@ -281,7 +282,9 @@ Partial Public Class IxnoRio
                     Next
                 End If
             End While
+            Finally
             tmpDataReader.Close()
+            End Try
         End If
 
         ' Expansion-board inputs are appended after all main-board inputs. Each query is sorted by
@@ -294,6 +297,7 @@ Partial Public Class IxnoRio
 
         tmpDataReader = cmdExcuteReader(sqlInputParameter)
         If Not tmpDataReader Is Nothing Then
+            Try
             While tmpDataReader.Read
 
                 sSysID = tmpDataReader("SystemWorkID").ToString()
@@ -341,7 +345,9 @@ Partial Public Class IxnoRio
                     Next
                 End If
             End While
+            Finally
             tmpDataReader.Close()
+            End Try
         End If
 
         setInputDeviceStatusGridDataSource(InputDeviceMonitoringList)
