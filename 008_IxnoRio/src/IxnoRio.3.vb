@@ -113,7 +113,7 @@ Partial Public Class IxnoRio
                         View.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
                     Case itm0153
                         View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = Color.Red
+                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
                     Case Else
                         View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
                         View.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
@@ -257,6 +257,7 @@ Partial Public Class IxnoRio
             Dim InputType As String
             Dim InputStatData As String
 
+            Try
             While drData.Read
                 strSystemWorkID = drData("SystemWorkID").ToString
                 DeviceID = drData("DeviceID").ToString
@@ -306,7 +307,9 @@ Partial Public Class IxnoRio
                     Next
                 End If
             End While
-            drData.Close()
+            Finally
+                drData.Close()
+            End Try
 
         End If
 
@@ -333,6 +336,7 @@ Partial Public Class IxnoRio
             Dim InputType As String
             Dim InputStatData As String
 
+            Try
             While drData.Read
                 strSystemWorkID = drData("SystemWorkID").ToString
                 DeviceID = drData("DeviceID").ToString
@@ -378,7 +382,9 @@ Partial Public Class IxnoRio
                     Next
                 End If
             End While
-            drData.Close()
+            Finally
+                drData.Close()
+            End Try
 
         End If
 
