@@ -465,6 +465,7 @@ Partial Public Class IxnoRio
 
         If Not objDataReader Is Nothing Then
 
+            Try
             Do While objDataReader.Read
                 SystemCardWholeID = objDataReader("SystemWorkID").ToString
                 DeviceIDStr = objDataReader("DeviceID").ToString
@@ -503,7 +504,9 @@ Partial Public Class IxnoRio
                 End If
             Loop
 
+            Finally
             objDataReader.Close()
+            End Try
 
         End If
 
@@ -518,6 +521,7 @@ Partial Public Class IxnoRio
 
         If Not objDataReader Is Nothing Then
 
+            Try
             Do While objDataReader.Read
                 SystemCardWholeID = objDataReader("SystemWorkID").ToString
                 DeviceIDStr = objDataReader("DeviceID").ToString
@@ -553,7 +557,9 @@ Partial Public Class IxnoRio
 
             Loop
 
+            Finally
             objDataReader.Close()
+            End Try
 
         End If
 
