@@ -155,13 +155,13 @@ Partial Public Class IxnoRio
                     End If
                 Next iRowhandle
 
-                .ActiveFilterEnabled = True
-                .EndDataUpdate()
-                .EndUpdate()
-
             End With
         Catch
 
+        Finally
+            gvOutputStatus.ActiveFilterEnabled = True
+            gvOutputStatus.EndDataUpdate()
+            gvOutputStatus.EndUpdate()
         End Try
     End Sub
     Private Sub DisplayExpansionOutputStatus(ByVal paSystemWorkID As String, ByVal paDeviceID As String, ByVal paExpBoardType As String, ByVal paExpBoardIndex As String, ByVal paLogOutputStatus As String)
@@ -233,13 +233,13 @@ Partial Public Class IxnoRio
                     End If
                 Next iRowhandle
 
-                .ActiveFilterEnabled = True
-                .EndDataUpdate()
-                .EndUpdate()
-
             End With
         Catch
 
+        Finally
+            gvOutputStatus.ActiveFilterEnabled = True
+            gvOutputStatus.EndDataUpdate()
+            gvOutputStatus.EndUpdate()
         End Try
     End Sub
 
