@@ -149,10 +149,11 @@ Partial Public Class IxnoRio
                     gvOutputStatus.SetRowCellValue(liLoop, "OutputStatus", lcDisplayOutputStatus)
                 End If
             Next liLoop
+        Catch
+        Finally
             gvOutputStatus.ActiveFilterEnabled = True
             gvOutputStatus.EndDataUpdate()
             gvOutputStatus.EndUpdate()
-        Catch
         End Try
     End Sub
 
@@ -226,10 +227,11 @@ Partial Public Class IxnoRio
                     gvOutputStatus.SetRowCellValue(liLoop, "OutputStatus", lcDisplayOutputStatus)
                 End If
             Next liLoop
+        Catch
+        Finally
             gvOutputStatus.ActiveFilterEnabled = True
             gvOutputStatus.EndDataUpdate()
             gvOutputStatus.EndUpdate()
-        Catch
         End Try
     End Sub
 
