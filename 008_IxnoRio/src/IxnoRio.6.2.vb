@@ -100,7 +100,7 @@ Partial Public Class IxnoRio
             End If
         Next
 
-        ' Any exception inside this block ends the loop without a message. Commands queued for
+        ' Any exception inside this block ends the loop and shows its message. Commands queued for
         ' earlier rows stay queued, and the status dialog is not shown.
         Try
             If paOutputProtocolType = "OUTPUT_CONTROL" Then
@@ -110,6 +110,12 @@ Partial Public Class IxnoRio
 
                 ' Code Setting
                 Select Case paOutputMode
+                    Case "FIRE_RELEASE" ' Fire Release
+                        vOutputProtocol = "0"
+
+                        vOutputONTime = "0"
+                        vOutputOFFTime = "0"
+                        vOutputOPCount = "0"
                     ' Numeric cases convert paOutputMode to a number before comparing, so "0" and
                     ' "00" both match Case 0. Only On (1) carries an ON time; every other control
                     ' mode sends zeros for ON time, OFF time and count.
@@ -124,12 +130,6 @@ Partial Public Class IxnoRio
 
                         vOutputONTime = paOutputONTime
 
-                        vOutputOFFTime = "0"
-                        vOutputOPCount = "0"
-                    Case "FIRE_RELEASE" ' Fire Release
-                        vOutputProtocol = "0"
-
-                        vOutputONTime = "0"
                         vOutputOFFTime = "0"
                         vOutputOPCount = "0"
                     Case "8"
@@ -173,6 +173,9 @@ Partial Public Class IxnoRio
 
                         If paOutputProtocolType = "OUTPUT_CONTROL" Then
                             Select Case paOutputMode
+                                Case "FIRE_RELEASE"
+                                    vComTypeMessage = "20"
+                                    vCommandMessage = itmuc20
                                 Case 0
                                     vComTypeMessage = "00"
                                     vCommandMessage = itmuc00
@@ -182,9 +185,6 @@ Partial Public Class IxnoRio
                                     ' "0". For example, ON time "5" logs itmuc01 & " (5" & itmSec
                                     ' & ")".
                                     vCommandMessage = itmuc01 & IIf(vOutputONTime = "0", "", " (" & vOutputONTime & itmSec & ")")
-                                Case "FIRE_RELEASE"
-                                    vComTypeMessage = "20"
-                                    vCommandMessage = itmuc20
                                 Case 8
                                     vSelectedDoorStatusType = "u"
                                     vComTypeMessage = "UL" : vCommandMessage = "문서감지 경보해제"
@@ -216,6 +216,9 @@ Partial Public Class IxnoRio
 
                         If paOutputProtocolType = "OUTPUT_CONTROL" Then
                             Select Case paOutputMode
+                                Case "FIRE_RELEASE"
+                                    vComTypeMessage = "20"
+                                    vCommandMessage = itmuc20
                                 Case 0
                                     vComTypeMessage = "10"
                                     vCommandMessage = itmuc10
@@ -231,9 +234,6 @@ Partial Public Class IxnoRio
                                             vSecondMessage = " (" & Strings.Left(vOutputONTime, vOutputONTime.Length - 1) & itmSec & ")"
                                     End Select
                                     vCommandMessage = itmuc11 & vSecondMessage
-                                Case "FIRE_RELEASE"
-                                    vComTypeMessage = "20"
-                                    vCommandMessage = itmuc20
                                 Case 8
                                     vSelectedDoorStatusType = "u"
                                     vComTypeMessage = "UL" : vCommandMessage = "문서감지 경보해제"
@@ -356,7 +356,9 @@ Partial Public Class IxnoRio
                 dlg.gCommunicationTypeName = lbViewTitle.Text
                 dlg.Show(Me)
             End If
-        Catch
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -490,7 +492,9 @@ Partial Public Class IxnoRio
                 dlg.gCommunicationTypeName = lbViewTitle.Text
                 dlg.Show(Me)
             End If
-        Catch
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -529,6 +533,7 @@ Partial Public Class IxnoRio
         vSQLText = "SELECT * FROM Comm_Device_Status ORDER BY SystemWorkID, DeviceID"
         vDataReader = cmdExcuteReader(vSQLText)
 
+        Try
         If Not vDataReader Is Nothing Then
             While vDataReader.Read()
                 vSelectedSystemWorkID = vDataReader.Item("SystemWorkID")
@@ -548,9 +553,12 @@ Partial Public Class IxnoRio
                 End If
             End While
 
-            ' The reader is closed only after every row has been read.
+            ' On success the reader is closed after every row has been read.
             vDataReader.Close()
         End If
+        Finally
+            If Not vDataReader Is Nothing Then vDataReader.Close()
+        End Try
 
         vDataReader = Nothing
     End Sub
@@ -725,7 +733,9 @@ Partial Public Class IxnoRio
                 dlg.gCommunicationTypeName = lbViewTitle.Text
                 dlg.Show(Me)
             End If
-        Catch
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class
