@@ -438,14 +438,14 @@ Partial Public Class IxnoRio
                    "     Log2Status = N'0000'," & _
                    "     LogOutputStatus = N'00000000'," & _
                    "     LogArmStatus = N'0000'," & _
-                   "     LogExp4Status1 = N'0000000000000000'," & _
-                   "     LogExp4Status2 = N'0000000000000000'," & _
-                   "     LogExp4Status3 = N'0000000000000000'," & _
-                   "     LogExp4Status4 = N'0000000000000000'," & _
-                   "     LogExp2Status1 = N'0000'," & _
-                   "     LogExp2Status2 = N'0000'," & _
-                   "     LogExp2Status3 = N'0000'," & _
-                   "     LogExp2Status4 = N'0000'"
+                   "     LogExpAEInput4Status1 = N'0000000000000000'," & _
+                   "     LogExpAEInput4Status2 = N'0000000000000000'," & _
+                   "     LogExpREOutputStatus1 = N'0000000000000000'," & _
+                   "     LogExpREOutputStatus2 = N'0000000000000000'," & _
+                   "     LogExpAEInput2Status1 = N'0000'," & _
+                   "     LogExpAEInput2Status2 = N'0000'," & _
+                   "     LogExpREInput2Status1 = N'0000'," & _
+                   "     LogExpREInput2Status2 = N'0000'"
         ' Single quotes are doubled because the IDs are joined into the SQL text.
         If strSystemWorkID <> "0" And strDeviceID <> "0" Then
             strQuery = strQuery & " WHERE SystemWorkID = N'" & Replace(strSystemWorkID, "'", "''") & "'" & _
