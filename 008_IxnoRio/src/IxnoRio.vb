@@ -314,12 +314,22 @@ Partial Public Class IxnoRio
     Private Sub lkLogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lkLogout.Click
         Dim dlgResult As MsgBoxResult
 
-        ' Only the login dialog is shown here. No Logout or Login entry is written, and the lists
-        ' are not reloaded.
+        ' The login dialog is shown, Logout and Login entries are written, and the new user's
+        ' permission and authority are loaded. The lists are not reloaded.
         dlgResult = MsgBox(msg0002, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "VantagePoint")
         If dlgResult = MsgBoxResult.Yes Then
+            SaveConnectionLog(gLoginID, lbViewTitle.Text, "Logout", "")
             Dim loginForm As New CyteTecon.Login()
             loginForm.ShowDialog(Me)
+
+            If CheckUserAccountPermissioin(gLoginID, CStr(4)) = False Then
+                DisconnectDatabase()
+                MsgBox(msgUserPermissionDeny, MsgBoxStyle.Exclamation, "VantagePoint")
+                End
+            End If
+
+            UserAccountAuthorityList(gLoginID)
+            SaveConnectionLog(gLoginID, lbViewTitle.Text, "Login", "")
         End If
     End Sub
     Private Sub lkExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lkExit.Click
@@ -476,14 +486,14 @@ Partial Public Class IxnoRio
         strSql += "     Log2Status = N'0000',"
         strSql += "     LogOutputStatus = N'00000000',"
         strSql += "     LogArmStatus = N'0000',"
-        strSql += "     LogExp4Status1 = N'0000000000000000',"
-        strSql += "     LogExp4Status2 = N'0000000000000000',"
-        strSql += "     LogExp4Status3 = N'0000000000000000',"
-        strSql += "     LogExp4Status4 = N'0000000000000000',"
-        strSql += "     LogExp2Status1 = N'0000',"
-        strSql += "     LogExp2Status2 = N'0000',"
-        strSql += "     LogExp2Status3 = N'0000',"
-        strSql += "     LogExp2Status4 = N'0000'"
+        strSql += "     LogExpAEInput4Status1 = N'0000000000000000',"
+        strSql += "     LogExpAEInput4Status2 = N'0000000000000000',"
+        strSql += "     LogExpREOutputStatus1 = N'0000000000000000',"
+        strSql += "     LogExpREOutputStatus2 = N'0000000000000000',"
+        strSql += "     LogExpAEInput2Status1 = N'0000',"
+        strSql += "     LogExpAEInput2Status2 = N'0000',"
+        strSql += "     LogExpREInput2Status1 = N'0000',"
+        strSql += "     LogExpREInput2Status2 = N'0000'"
 
         ' The filter is added only when both IDs differ from "0". If either one is "0", the UPDATE
         ' resets every device row. For example, "12" and "3" give WHERE SystemWorkID = N'12' AND

@@ -107,7 +107,7 @@ Public Class MonitoringTests
                     outputs.GetRowCellValue(0, "OutputStatus"), inputs.GetRowCellValue(0, "InputStatus"), inputs.GetRowCellValue(1, "InputStatus")}, Sub(v) Assert.Equal("", v))
     End Sub
 
-    ' Select all, Refresh (a door added since the start appears), Log out (the Login dialog), Exit (layouts saved,
+    ' Select all, Refresh (a door added since the start appears), Log out (Logout and Login logged, the Login dialog), Exit (layouts saved,
     ' Logout logged); the next start restores the saved layout.
     <Fact>
     Public Sub ListButtonsLogoutAndExitWithTheGridLayoutsKept()
@@ -146,7 +146,7 @@ Public Class MonitoringTests
         Assert.Equal({"Do you want to log out?", "Do you want to close device monitoring and control?"}, messages.ToArray())
         Assert.True(form.IsDisposed)
         Assert.True(IO.File.Exists(DeviceControl.OutputFolder() & "/GridLayout/IxnoRio_grdDoorStatus.xml"))
-        Assert.Equal({"Login", "Logout"}, DeviceControl.Rows("SELECT ConLog_ConType FROM App_Connect_Log ORDER BY ConLog_ConDateTime"))
+        Assert.Equal({"Login", "Logout", "Login", "Logout"}, DeviceControl.Rows("SELECT ConLog_ConType FROM App_Connect_Log ORDER BY ConLog_ConDateTime"))
 
         form = DeviceControl.Open("admin", "admin")
         Assert.False(DeviceControl.Grid(form, "gvDoorStatus").Columns("DoorArmStatus").Visible)
