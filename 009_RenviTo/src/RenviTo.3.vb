@@ -95,10 +95,11 @@ Partial Public Class RenviTo
                         ' the area name here, and field 2 with the floor below, so every entry
                         ' must have at least three space-separated fields.
                         Dim str1 As String() = areaInfo.Split(New [Char]() {" "c})
-                        ' An area that matches several authority entries is added once per match,
-                        ' so it can appear more than once.
+                        ' An area that matches several authority entries is added only once, on
+                        ' its first match.
                         If (str1(0) = rd(0).ToString()) Then
                             cbeEvtReportArea.Properties.Items.Add(rd(0).ToString())
+                            Exit For
                         End If
                     Next
                 End While
@@ -127,9 +128,10 @@ Partial Public Class RenviTo
                         areaInfo = UserAdministrativeAuthority.gUserAuthAreaList(i)
                         Dim str2 As String() = areaInfo.Split(New [Char]() {" "c})
                         ' Floors are matched on the third space-separated field of each authority
-                        ' entry. A floor shared by several entries is added once per match.
+                        ' entry. A floor shared by several entries is added only once per row.
                         If (str2(2) = rdFloor(0).ToString()) Then
                             cbeEvtReportFloor.Properties.Items.Add(rdFloor(0).ToString())
+                            Exit For
                         End If
                     Next
                 End While
@@ -401,6 +403,7 @@ Partial Public Class RenviTo
                         Dim str1 As String() = areaInfo.Split(New [Char]() {" "c})
                         If (str1(0) = rd(0).ToString()) Then
                             cbeAAReportArea.Properties.Items.Add(rd(0).ToString())
+                            Exit For
                         End If
                     Next
                 End While
@@ -429,6 +432,7 @@ Partial Public Class RenviTo
                         Dim str2 As String() = areaInfo.Split(New [Char]() {" "c})
                         If (str2(2) = rdFloor(0).ToString()) Then
                             cbeAAReportFloor.Properties.Items.Add(rdFloor(0).ToString())
+                            Exit For
                         End If
                     Next
                 End While
