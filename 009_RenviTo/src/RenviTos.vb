@@ -71,20 +71,22 @@ Partial Public Class RenviTo
         If Not gUserAuthAreaList(0) = "ALL" Then
             strWhereFilter = ""
             Dim strArray() As String
-            Dim delimStr = " "
-            Dim delimiter As Char() = delimStr.ToCharArray()
+            Dim delimStr As String = " || "
             strWhereFilter = strWhereFilter & " AND ("
 
             For index = 0 To gUserAuthAreaList.Count - 1
-                ' Each entry is split on single spaces. Token 0 is used as the area and token 2 as
-                ' the floor, so every entry needs at least three tokens. For example, "North - 3F"
-                ' gives area North and floor 3F. An area or floor name that contains a space would
-                ' split into the wrong tokens.
-                strArray = gUserAuthAreaList(index).Split(delimiter)
+                ' Each entry is split on " || ", as the management tools store it. Token 0 is used as
+                ' the area and the rest as the floor. For example, "North Wing || 3F" gives area
+                ' North Wing and floor 3F. An entry without the separator matches no door.
+                strArray = gUserAuthAreaList(index).Split(New String() {delimStr}, StringSplitOptions.None)
                 ' The allowed area/floor pairs are joined with OR inside one bracket, so the whole
                 ' group is ANDed with the area and floor the user picked.
                 If index > 0 Then strWhereFilter = strWhereFilter & " OR "
-                strWhereFilter = strWhereFilter & " (DoorLocationArea = N'" & Replace(strArray(0), "'", "''") & "' AND DoorLocationfloor = N'" & Replace(strArray(2), "'", "''") & "')"
+                If strArray.Length < 2 Then
+                    strWhereFilter = strWhereFilter & " (1=0)"
+                Else
+                    strWhereFilter = strWhereFilter & " (DoorLocationArea = N'" & Replace(strArray(0), "'", "''") & "' AND DoorLocationfloor = N'" & Replace(String.Join(delimStr, strArray, 1, strArray.Length - 1), "'", "''") & "')"
+                End If
             Next
             strWhereFilter = strWhereFilter & ")"
 
@@ -115,16 +117,19 @@ Partial Public Class RenviTo
             If Not gUserAuthAreaList(0) = "ALL" Then
                 strWhereFilter = ""
                 Dim strArray() As String
-                Dim delimStr = " "
-                Dim delimiter As Char() = delimStr.ToCharArray()
+                Dim delimStr As String = " || "
                 strWhereFilter = strWhereFilter & " AND ("
 
                 For index = 0 To gUserAuthAreaList.Count - 1
                     ' This uses the same entry layout as the door filter: token 0 is the area and
-                    ' token 2 is the floor.
-                    strArray = gUserAuthAreaList(index).Split(delimiter)
+                    ' the rest is the floor.
+                    strArray = gUserAuthAreaList(index).Split(New String() {delimStr}, StringSplitOptions.None)
                     If index > 0 Then strWhereFilter = strWhereFilter & " OR "
-                    strWhereFilter = strWhereFilter & " (InputLocationArea = N'" & Replace(strArray(0), "'", "''") & "' AND InputLocationFloor = N'" & Replace(strArray(2), "'", "''") & "')"
+                    If strArray.Length < 2 Then
+                        strWhereFilter = strWhereFilter & " (1=0)"
+                    Else
+                        strWhereFilter = strWhereFilter & " (InputLocationArea = N'" & Replace(strArray(0), "'", "''") & "' AND InputLocationFloor = N'" & Replace(String.Join(delimStr, strArray, 1, strArray.Length - 1), "'", "''") & "')"
+                    End If
                 Next
                 strWhereFilter = strWhereFilter & ")"
 
