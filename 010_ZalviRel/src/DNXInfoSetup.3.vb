@@ -128,8 +128,16 @@ Partial Public Class DNXInfoSetup
         Dim MsgBoxResult As MsgBoxResult = MsgBox(msg0002, vbQuestion + vbYesNo, "VantagePoint")
         If MsgBoxResult = vbYes Then
             ' This form stays open behind the login dialog.
+            gLoginID = Nothing
             Dim fLogin As Login = New Login
             fLogin.ShowDialog(Me)
+
+            If Not CheckUserAccountPermissioin(gLoginID, CStr(1)) Then
+                DisconnectDatabase()
+
+                MsgBox(msgUserPermissionDeny, MsgBoxStyle.Exclamation, "VantagePoint")
+                End
+            End If
         End If
     End Sub
 #End Region

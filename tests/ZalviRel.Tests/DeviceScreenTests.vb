@@ -310,8 +310,9 @@ Public Class DeviceScreenTests
         closer.Stop()
         Assert.Equal({"DNXInfoSetupEvent", "DNXInfoSetupFunc"}, opened.ToArray())
 
-        ' Logout shows the Login dialog; another user logs in there.
+        ' Logout shows the Login dialog; another user with the right to this screen logs in there.
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Master (UserID, UserName, UserPassword) VALUES (N'op', N'Operator', N'pw')")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Detail (UserID, UserApplication) VALUES (N'op', N'1')")
         LogInWhenAsked("op", "pw")
         Click(form.lkLogout)
         Assert.Equal({"Do you want to log out?"}, messages.ToArray())
