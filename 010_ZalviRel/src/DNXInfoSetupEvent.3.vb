@@ -49,6 +49,7 @@ Partial Public Class DNXInfoSetupEvent
                 ' the tree is cleared first and nodes are only appended.
                 lCount = lCount + 1
             End While
+            strDeviceName.Close()
             tvwDeviceList.EndUpdate()
             LayoutControlGroup.EndUpdate()
         Finally
@@ -117,6 +118,7 @@ Partial Public Class DNXInfoSetupEvent
                     lArea = lArea + 1
                     strSearchFloorList.Close()
                 End While
+                strSearchAreaList.Close()
             End If
             tvwDoorList.Nodes.Add(cit0014)
             lArea = 0
@@ -141,6 +143,7 @@ Partial Public Class DNXInfoSetupEvent
                     lArea = lArea + 1
                     strSearchFloorList.Close()
                 End While
+                strSearchAreaList.Close()
             End If
             tvwDoorList.EndUpdate()
         Finally
@@ -168,9 +171,8 @@ Partial Public Class DNXInfoSetupEvent
             Dim strArea As String = e.Node.Parent.Parent.Text
             Dim strFloor As String = e.Node.Parent.Text
             Dim strDoor As String = e.Node.Text
-            ' Door rows are matched by DoorName alone; the area and floor of the node are not part
-            ' of the query.
-            strSQL = "SELECT * FROM System_Device_Door WHERE DoorName = N'" & EscapeSql(strDoor) & "'"
+            ' Door rows are matched by DoorName together with the area and floor of the node.
+            strSQL = "SELECT * FROM System_Device_Door WHERE DoorName = N'" & EscapeSql(strDoor) & "'" & " AND DoorLocationArea = N'" & EscapeSql(strArea) & "' AND DoorLocationFloor = N'" & EscapeSql(strFloor) & "'"
             strDeviceDoor = DatabaseHelper.cmdExcuteReader(strSQL)
             If (Not strDeviceDoor Is Nothing) Then
                 Dim strReaderName As String
@@ -186,9 +188,8 @@ Partial Public Class DNXInfoSetupEvent
                         If strDeviceItem.Read Then
                             strReaderName = strDeviceItem("ReaderName").ToString()
                             ' The reader group is refilled in place: the entry label goes in at
-                            ' index lCount and its reader name under it. lCount rises only when an
-                            ' entry reader is found, so the exit label that follows lands at index
-                            ' 0 or 1 to match.
+                            ' index lCount and its reader name under it. lCount rises each time a
+                            ' label is added, so the next label lands at the index it tracks.
                             tvwDoorList.Nodes(0).Nodes(lStartArea).Nodes(lStartFloor).Nodes(lStartDoor).Nodes(0).Nodes.Add(itm0001 & " " & cit0013)
                             tvwDoorList.Nodes(0).Nodes(lStartArea).Nodes(lStartFloor).Nodes(lStartDoor).Nodes(0).Nodes(lCount).Nodes.Add(strReaderName)
                             lCount = lCount + 1
@@ -202,6 +203,7 @@ Partial Public Class DNXInfoSetupEvent
                             strReaderName = strDeviceItem("ReaderName").ToString()
                             tvwDoorList.Nodes(0).Nodes(lStartArea).Nodes(lStartFloor).Nodes(lStartDoor).Nodes(0).Nodes.Add(itm0002 & " " & cit0013)
                             tvwDoorList.Nodes(0).Nodes(lStartArea).Nodes(lStartFloor).Nodes(lStartDoor).Nodes(0).Nodes(lCount).Nodes.Add(strReaderName)
+                            lCount = lCount + 1
                         End If
                         strDeviceItem.Close()
                     End If
