@@ -104,8 +104,8 @@ Partial Public Class DNXInfoSetupFunc
                         ' by one for each group row.
                         tvwFuOutputGroupList.Nodes(i).Nodes.Add(RdrOutputGroupList.Item("ReaderName").ToString + " :: " + RdrOutputGroupList.Item("DoorLocationArea").ToString + " :: " + RdrOutputGroupList.Item("DoorLocationFloor").ToString + " - " + RdrOutputGroupList.Item("OutputGroupSetUpName").ToString)
                     Loop
-                    RdrOutputGroupList.Close()
                 End If
+                RdrOutputGroupList.Close()
 
                 ' The counter must grow once for every group row, even a group with no readers, or
                 ' later readers attach to the wrong group node.
