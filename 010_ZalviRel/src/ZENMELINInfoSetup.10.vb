@@ -137,6 +137,7 @@ Partial Public Class DNXInfoSetup
             ' IDs address the upload.
             InsertUploadDataToDevice(paSystemWorkID, paDeviceID, m_LocalIPAddress, paDeviceIPAddress, strUploadCmd, strSystemWorkID, strDeviceID, strReaderID, strGlobalReaderID, "", "", "SW")
         End While
+        drZENMELIN.Close()
 
         ' FLW0 carrying "CTR3" is queued after all CTR3 rows. It is also queued when the table is
         ' empty.
@@ -293,6 +294,7 @@ Partial Public Class DNXInfoSetup
                             While (drZENMELIN02.Read())
                                 tvwDeviceList.Nodes(index).Nodes(intExpBoardTypeCount).Nodes(0).Nodes.Add(drZENMELIN02("InputName").ToString())
                             End While
+                            drZENMELIN02.Close()
                         Else
                             tvwDeviceList.Nodes(index).Nodes(intExpBoardTypeCount).Nodes.Add(cit0015)
 
@@ -301,6 +303,7 @@ Partial Public Class DNXInfoSetup
                             While (drZENMELIN02.Read())
                                 tvwDeviceList.Nodes(index).Nodes(intExpBoardTypeCount).Nodes(0).Nodes.Add(drZENMELIN02("OutputName").ToString())
                             End While
+                            drZENMELIN02.Close()
 
                             tvwDeviceList.Nodes(index).Nodes(intExpBoardTypeCount).Nodes.Add(cit0014)
                             strCmd = "SELECT * FROM System_Device_Input_Exp WHERE DeviceID =   N'" & Replace(drZENMELIN01("DeviceID").ToString(), "'", "''") & "' AND ExpBoardType = N'1' AND ExpBoardIndex = N'" & Replace(drZENMELIN05("ExpBoardIndex").ToString(), "'", "''") & "' AND InputStatusType = N'20' ORDER BY CONVERT(INT, InputStatusType), CONVERT(INT, InputID)"
@@ -308,13 +311,16 @@ Partial Public Class DNXInfoSetup
                             While (drZENMELIN02.Read())
                                 tvwDeviceList.Nodes(index).Nodes(intExpBoardTypeCount).Nodes(1).Nodes.Add(drZENMELIN02("InputName").ToString())
                             End While
+                            drZENMELIN02.Close()
                         End If
 
                     End While
                 End If
+                drZENMELIN05.Close()
 
                 index = index + 1
             End While
+            drZENMELIN01.Close()
 
             tvwDeviceList.EndUpdate()
 
