@@ -62,6 +62,7 @@ Partial Public Class DNXInfoSetup
         ' layout is worked out once instead of after every label. It has to be balanced by the
         ' EndUpdate after the loops, or the layout group stays frozen.
         LayoutControlGroup.BeginUpdate()
+        Try
 
 
         'message
@@ -640,14 +641,16 @@ Partial Public Class DNXInfoSetup
                 End If
             Next
         Next
+        Finally
 
         ' This is the EndUpdate that balances the BeginUpdate above. The layout is recalculated
         ' once here, with all new captions in place.
         LayoutControlGroup.EndUpdate()
 
-        ' The cursor is set back only on this path. It is reached only after every table and row
-        ' has been applied without an exception.
+        ' The cursor is set back here whether or not every table and row was applied without an
+        ' exception.
         Cursor.Current = Cursors.Default
+        End Try
 
     End Sub
 #End Region
