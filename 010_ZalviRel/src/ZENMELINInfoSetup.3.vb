@@ -119,9 +119,8 @@ Partial Public Class DNXInfoSetup
         teRdCredit.Text = ""
         ceRdCreditEnable.Checked = False
         teRdTryoutCount.Text = ""
-        ' The tryout reset time is disabled here as well. Any caller that enables the reader group
-        ' and then clears ends with this field disabled.
-        cbeRdTryoutResetTime.Enabled = False
+        ' The tryout reset time goes back to its first entry as well.
+        cbeRdTryoutResetTime.SelectedIndex = 0
         ceRdTryoutCountEnable.Checked = False
 
         cbeRdArmDelayTime.SelectedIndex = 0
@@ -332,7 +331,7 @@ Partial Public Class DNXInfoSetup
         cbeInPointType.Enabled = False
         cbeInputOPType.Enabled = False
         cbeInTimeschedule.Enabled = False
-        cbeInDoorContactAlarmEnable.SelectedIndex = 0
+        cbeInDoorContactAlarmEnable.Enabled = False
         cbeInDoorContactDoorLock.Enabled = False
         cbeInDoorOpenAlarmDelayTime.Enabled = False
         ceInDoorOpenAlarmEnable.Enabled = False
@@ -537,8 +536,7 @@ Partial Public Class DNXInfoSetup
         cbeInPointType.Enabled = True
         cbeInputOPType.Enabled = True
         cbeInTimeschedule.Enabled = True
-        ' Enabling the group also overwrites the user's choice here with "Door open".
-        cbeInDoorContactAlarmEnable.SelectedIndex = 1 '"Door open"
+        cbeInDoorContactAlarmEnable.Enabled = True
         cbeInDoorContactDoorLock.Enabled = True
         cbeInDoorOpenAlarmDelayTime.Enabled = True
         ceInDoorOpenAlarmEnable.Enabled = True
