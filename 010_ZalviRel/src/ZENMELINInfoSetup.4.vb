@@ -562,6 +562,8 @@ Partial Public Class DNXInfoSetup
             Reader.Close()
         End If
 
+        Me.cbeInArea.SelectedIndex = 0
+
         ' 清空
         Me.cbeInFloor.Properties.Items.Clear()
         Me.cbeInFloor.Properties.Items.Add(itm1003)
@@ -572,6 +574,8 @@ Partial Public Class DNXInfoSetup
             Loop
             Reader.Close()
         End If
+
+        Me.cbeInFloor.SelectedIndex = 0
 
         ' 清空
         Me.cbeInType.Properties.Items.Clear()
