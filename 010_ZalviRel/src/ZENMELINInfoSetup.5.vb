@@ -201,6 +201,8 @@ Partial Public Class DNXInfoSetup
 
         If IsDBNull(strID) Then
             CheckDeviceWorkID = 0
+        ElseIf strID Is Nothing Then
+            CheckDeviceWorkID = 0
         Else
             CheckDeviceWorkID = strID.ToString
         End If
