@@ -311,9 +311,11 @@ Partial Public Class DNXInfoSetup
                     Else
                         MsgBox(msg1621, vbExclamation, "VantagePoint")
                         flagReturn = False
+                        rd.Close()
                         Exit Function
                     End If
                 Loop
+                rd.Close()
 
                 strCommand1 = "SELECT * FROM System_Device_Reader_Fingerprint"
                 strCommand1 = strCommand1 & " WHERE FingerprintDeviceID = N'" & Replace(teRdFingerprintDeviceID.Text.Trim, "'", "''") & "'"
@@ -326,9 +328,11 @@ Partial Public Class DNXInfoSetup
                     Else
                         MsgBox(msg1622, vbExclamation, "VantagePoint")
                         flagReturn = False
+                        rd.Close()
                         Exit Function
                     End If
                 Loop
+                rd.Close()
             End If
         End With
 
@@ -347,9 +351,11 @@ Partial Public Class DNXInfoSetup
                     Else
                         MsgBox(msg1721, vbExclamation, "VantagePoint")
                         flagReturn = False
+                        rd0.Close()
                         Exit Function
                     End If
                 Loop
+                rd0.Close()
             End If
         End With
 
