@@ -120,6 +120,7 @@ Partial Public Class DNXInfoSetup
                         ' anti-passback row's IDs are the payload.
                         CommunicationFunctions.InsertUploadDataToDevice(SystemWorkID, DeviceID, m_LocalIPAddress, DeviceIP, "CTR3", txSystemWorkID, txDeviceID, txReaderID, fieldValue, "", "", "SW")
                     End While
+                    rsT.Close()
                 End If
             Next
             For idx As Integer = 0 To clbFuDeviceList.Items.Count - 1
