@@ -109,10 +109,10 @@ Partial Public Class DNXInfoSetupEvent
             cbeInGlobalLinkOPTimeOFF.Properties.Items.Add(CStr(loop1) & " " & itm1002)
             cbeInGlobalLinkOPCount.Properties.Items.Add(CStr(loop1) & " " & itm1004)
 
-            ' These grid repository combos use the itm1004 suffix, the same one the count
-            ' boxes use, not the itm1002 suffix of the time boxes.
-            rcboOperatingTimeON.Items.Add(CStr(loop1) & " " & itm1004)
-            rcboOperatingTimeOFF.Items.Add(CStr(loop1) & " " & itm1004)
+            ' These grid repository combos use the itm1002 suffix, the same one the time
+            ' boxes use.
+            rcboOperatingTimeON.Items.Add(CStr(loop1) & " " & itm1002)
+            rcboOperatingTimeOFF.Items.Add(CStr(loop1) & " " & itm1002)
         Next loop1
         ' Added after the loop so it always sits at index 601, after the numbered entries;
         ' code that maps an index to a number has to treat this last index separately.
