@@ -518,6 +518,13 @@ Partial Public Class DNXInfoSetupEvent
             Exit Function
         End If
 
+        If Me.cbeReaderID.Text = "" Then
+            ValidCheckReaderLocalOP = False
+            Me.cbeReaderID.Focus()
+            ErrorProvider.SetError(Me.cbeReaderID, "")
+            Exit Function
+        End If
+
         'stt 1
         If Me.cbeRdLocalOutputID.Text = "" Then
             ValidCheckReaderLocalOP = False
