@@ -91,6 +91,7 @@ Partial Public Class DNXInfoSetupFunc
         ' DataRowCount counts data rows only, and their row handles run from 0 to DataRowCount -
         ' 1, so i serves as the handle.
         For i = 0 To gvFuGAPBPermitReaders.DataRowCount - 1
+            waAPBSystemWorkID = ""
 
             ' Column 1 is read as the reader name and looked up exactly as stored in
             ' System_Device_Reader.ReaderName.
@@ -150,6 +151,7 @@ Partial Public Class DNXInfoSetupFunc
         Next i
 
         For i = 0 To gvFuGAPBDenyReaders.DataRowCount - 1
+            waAPBSystemWorkID = ""
 
             waAPBReaderName = gvFuGAPBDenyReaders.GetRowCellValue(i, gvFuGAPBDenyReaders.Columns(1)).ToString
 

@@ -245,6 +245,23 @@ Public Class FunctionTests
                  End Sub)
     End Sub
 
+    ' A permitted reader that no door reads any more (its door was given other readers) is passed over at the save,
+    ' not stored again as the reader before it.
+    <Fact>
+    Public Sub GlobalAntipassbackSavePassesOverAPermittedReaderThatNoDoorReads()
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device_Reader_Function SET ReaderAntipassbackEnable = N'1'")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Global_AntiPassback (SystemWorkID, DeviceID, DoorID, ReaderID, APBSystemWorkID, APBDeviceID, APBGlobalDeviceID, APBDoorID, APBReaderID, APBPermitDeny) " &
+                                         "VALUES (N'1', N'001', N'1', N'1', N'1', N'002', N'2', N'1', N'1', N'P'), (N'1', N'001', N'1', N'1', N'1', N'002', N'2', N'2', N'2', N'P')")
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device_Door SET DoorEntryReader = N'0', DoorExitReader = N'0' WHERE DeviceID = N'002' AND DoorID = N'2'")
+        InDialog(Sub(f)
+                     f.TabbedControlGroup3.SelectedTabPage = f.tabGlobalAntipassback
+                     f.cbeFuGAPBReader.Text = "Lobby_Reader.01"
+                     Assert.Equal({"Annex_Reader.01", "Annex_Reader.02"}, Column(f.gvFuGAPBPermitReaders, 1))
+                     Click(f.btGlobalAPBSave)
+                     Assert.Equal({"1|002|1|1|P"}, Rows("SELECT APBSystemWorkID, APBDeviceID, APBDoorID, APBReaderID, APBPermitDeny FROM System_Device_Global_AntiPassback"))
+                 End Sub)
+    End Sub
+
     <Fact>
     Public Sub OutputSetUpKeepsTheControllersOutputsAndGlobalOutputsWithTheirModes()
         InDialog(Sub(f)
