@@ -135,6 +135,12 @@ Partial Public Class DNXInfoSetupFunc
             sSql = sSql & " WHERE"
             sSql = sSql & "     System_Device_Reader.ReaderName = N'" & Replace(sRelatedReaderName, "'", "''") & "'"
 
+            sRelatedSystemWorkID = ""
+            sRelatedDeviceID = ""
+            sRelatedDoorID = ""
+            sRelatedReaderID = ""
+            sRelatedGlobalDeviceID = ""
+
             oReader = cmdExcuteReader(sSql)
 
             While oReader.Read
@@ -273,11 +279,11 @@ Partial Public Class DNXInfoSetupFunc
             gvFuGADAReaders.FocusedRowHandle = mySelectedRows(i)
 
             ' The cap is checked before each add, so alGADAArmReaderList never goes past 100 here.
-            ' Rows already moved earlier in this pass stay in alGADAArmReaderList when the sub
-            ' exits.
+            ' Rows already moved earlier in this pass are still taken out of alGADAReaderList
+            ' and both grids are rebound.
             If alGADAArmReaderList.Count >= 100 Then
                 MsgBox(msg0501, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "VantagePoint")
-                Exit Sub
+                Exit For
             End If
 
             alGADAArmReaderList.Add(New ReaderInfo(gvFuGADAReaders.GetFocusedRowCellValue(gvFuGADAReaders.Columns(0)), gvFuGADAReaders.GetFocusedRowCellValue(gvFuGADAReaders.Columns(1)), gvFuGADAReaders.GetFocusedRowCellValue(gvFuGADAReaders.Columns(2)), gvFuGADAReaders.GetFocusedRowCellValue(gvFuGADAReaders.Columns(3))))
