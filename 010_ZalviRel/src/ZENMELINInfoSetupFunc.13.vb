@@ -156,6 +156,7 @@ Partial Public Class DNXInfoSetupFunc
             gvFuOutputSetUpOutputListOfOutputSetUpLocal.BestFitColumns()
 
         End If
+        reader.Close()
 
         'Get Global Output Set Up
 
@@ -266,6 +267,7 @@ Partial Public Class DNXInfoSetupFunc
             gvFuOutputSetUpOutputListOfOutputSetUpGlobal.RefreshData()
             gvFuOutputSetUpOutputListOfOutputSetUpGlobal.BestFitColumns()
         End If
+        reader.Close()
 
         'Display Output List
         grdFuOutputSetUpOutputList.DataSource = myOutputListOfOutputSetUp
