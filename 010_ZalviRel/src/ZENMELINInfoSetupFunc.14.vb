@@ -378,8 +378,8 @@ Partial Public Class DNXInfoSetupFunc
 
         myDataReader = cmdExcuteReader(mySQL)
 
-        ' When the query returns no rows, myOutputGroupList, its grid and txtFuOutputGroupName
-        ' keep whatever they held before.
+        ' When the query returns no rows, myOutputGroupList is emptied and txtFuOutputGroupName
+        ' keeps whatever it held before.
         If myDataReader.HasRows Then
 
             myOutputGroupList.Clear()
@@ -422,7 +422,17 @@ Partial Public Class DNXInfoSetupFunc
             Me.gvFuOutputGroupList.BestFitColumns()
 
 
+        Else
+
+            myOutputGroupList.Clear()
+
+            Me.grdFuOutputGroupList.DataSource = Nothing
+            Me.grdFuOutputGroupList.DataSource = myOutputGroupList
+            Me.gvFuOutputGroupList.RefreshData()
+
         End If
+
+        myDataReader.Close()
 
         ' The reader grid is bound even when no rows came back, so it always shows the list as
         ' SetReaderListOfOutputGroup left it.
