@@ -383,7 +383,7 @@ Partial Public Class DNXInfoSetupFunc
             Loop
             reader.Close()
         End If
-        cbeFuGAPBReader.Text = ""
+        cbeFuGADAGroup.Text = ""
 
     End Sub
 #End Region
