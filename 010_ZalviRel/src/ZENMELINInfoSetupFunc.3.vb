@@ -191,9 +191,9 @@ Partial Public Class DNXInfoSetupFunc
                         ' group.
                         tvwFuFireDoorLockGroupList.Nodes(ii).Nodes.Add(oDataReader1("OutputName").ToString & " - " & oDataReader1("OutputLocationArea").ToString & " - " & oDataReader1("OutputLocationFloor").ToString)
                     Loop
-
-                    oDataReader1.Close()
                 End If
+
+                oDataReader1.Close()
 
                 ii = ii + 1
             Loop
@@ -262,9 +262,9 @@ Partial Public Class DNXInfoSetupFunc
                     Do While (oDataReader1.Read() = True)
                         tvwFuInputRelationOutputGroupList.Nodes(ii).Nodes.Add(oDataReader1("OutputName").ToString & " - " & oDataReader1("OutputLocationArea").ToString & " - " & oDataReader1("OutputLocationFloor").ToString)
                     Loop
-
-                    oDataReader1.Close()
                 End If
+
+                oDataReader1.Close()
 
                 ii = ii + 1
             Loop
@@ -352,10 +352,11 @@ Partial Public Class DNXInfoSetupFunc
                     tvwFuGAPBReaderList.Nodes(iI).Nodes.Add("(" & IIf(oDataReader1("APBPermitDeny").ToString = "P", itm2151, itm2152) & ") " & oDataReader1("GAPBDoorName").ToString & " - " & oDataReader1("GAPBReaderName").ToString & " - " & oDataReader1("GAPBDoorLocationArea").ToString & " - " & oDataReader1("GAPBDoorLocationFloor").ToString)
                 Loop
 
-                oDataReader1.Close()
                 iI = iI + 1
 
             End If
+
+            oDataReader1.Close()
         Loop
 
         oDataReader.Close()
@@ -405,6 +406,8 @@ Partial Public Class DNXInfoSetupFunc
 
             ii = ii + 1
         Loop
+
+        oDataReader.Close()
 
         tvwFuGADAReaderList.EndUpdate()
 
