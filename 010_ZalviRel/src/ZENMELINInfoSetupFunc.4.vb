@@ -405,8 +405,9 @@ Partial Public Class DNXInfoSetupFunc
     Private Sub lkLogout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lkLogout.Click
         ' Login is shown modally with this form as owner, and this form stays open behind it.
         If MsgBox(msg0002, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "VantagePoint") = MsgBoxResult.Yes Then
-            Dim loginForm As New Login
-            loginForm.ShowDialog(Me)
+            Using loginForm As New Login
+                loginForm.ShowDialog(Me)
+            End Using
         End If
     End Sub
 
