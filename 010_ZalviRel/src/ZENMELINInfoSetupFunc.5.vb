@@ -35,10 +35,10 @@ Partial Public Class DNXInfoSetupFunc
             strSetupCode = test0(2).ToString.Trim
             strSetupDesc = test0(4).ToString.Trim
 
-            txtFuOutputSetUpName.Text = strSetupDesc
             Me.cmbFuOutputSetUpController.Text = strControllerCode
 
             Me.cmbFuOutputSetUpCode.Text = strSetupCode
+            txtFuOutputSetUpName.Text = strSetupDesc
 
             SetOutputListOfOutputSetup()
             SetOutputListOfMainOutputController(Me.cmbFuOutputSetUpController.Text)
@@ -166,6 +166,7 @@ Partial Public Class DNXInfoSetupFunc
                 Next intModule
             Loop
         End If
+        objDR.Close()
 
         ' The message appears after the database rows are updated and before any upload. Uploads
         ' start only once the user dismisses this modal box.
@@ -190,6 +191,7 @@ Partial Public Class DNXInfoSetupFunc
                 UploadInputEventOPDataToDevice(strSystemWorkID, strDeviceID, strDeviceIP)
             Loop
         End If
+        objDR.Close()
 
         Dim newfrmCommunicationStatus As New CommunicationStatus
         newfrmCommunicationStatus.gSenderIPAddress = m_LocalIPAddress
@@ -245,6 +247,7 @@ Partial Public Class DNXInfoSetupFunc
                 Next intModule
             Loop
         End If
+        objDR.Close()
 
         MsgBox(msg0201, MsgBoxStyle.Information, "VantagePoint")
 
@@ -262,6 +265,7 @@ Partial Public Class DNXInfoSetupFunc
                 UploadInputEventOPDataToDevice(strSystemWorkID, strDeviceID, strDeviceIP)
             Loop
         End If
+        objDR.Close()
 
         Dim newfrmCommunicationStatus As New CommunicationStatus
         newfrmCommunicationStatus.gSenderIPAddress = m_LocalIPAddress
