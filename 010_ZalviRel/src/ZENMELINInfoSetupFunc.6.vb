@@ -483,6 +483,7 @@ Partial Public Class DNXInfoSetupFunc
                         strInputStatusID = sqlRd("InputStatusType").ToString
                     End While
                 End If
+                sqlRd.Close()
             End If
         End If
 
