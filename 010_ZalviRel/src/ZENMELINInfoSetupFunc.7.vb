@@ -78,6 +78,7 @@ Partial Public Class DNXInfoSetupFunc
                     strInputStatusType = dr("InputStatusType").ToString
                 Loop
             End If
+            dr.Close()
             ' The group code is not part of this filter, so any group already bound to this input,
             ' including the one being edited, makes the result False.
             SQL = "SELECT * FROM Fire_Alarm_Door_Group_Code"
@@ -89,6 +90,7 @@ Partial Public Class DNXInfoSetupFunc
                     blnReturn = False
                 Loop
             End If
+            dr.Close()
         End If
         Return blnReturn
     End Function
@@ -315,13 +317,16 @@ Partial Public Class DNXInfoSetupFunc
             ' The available list is rebuilt here, before member rows are read, so that each member
             ' read below can be struck from that fresh list. Reversing this order would show
             ' members in both grids.
+            dr.Close()
             SetDoorLockListOfFireDoorGroup()
+            dr = cmdExcuteReader(SQL)
             While dr.Read
                 ' Members arrive ordered by area, floor and name, and that order is kept in the
                 ' grid.
                 myFireDoorLockGroupDoorLockList.Add(New FireDoorLockGroupList(dr("OutputName").ToString, dr("OutputLocationArea").ToString, dr("OutputLocationFloor").ToString))
                 SyncFireDoorGroupDoorList(dr("OutputName").ToString, dr("OutputLocationArea").ToString, dr("OutputLocationFloor").ToString)
             End While
+            dr.Close()
 
             grdFuDoorLockListOfFireDoorGroup.DataSource = myFireDoorLockGroupDoorLockList
             DirectCast(gvFuDoorLockListOfFireDoorGroup, DevExpress.XtraGrid.Views.Base.ColumnView).RefreshData()
@@ -332,6 +337,7 @@ Partial Public Class DNXInfoSetupFunc
             myFireDoorLockGroupDoorLockList.Clear()
             grdFuDoorLockListOfFireDoorGroup.DataSource = Nothing
             DirectCast(gvFuDoorLockListOfFireDoorGroup, DevExpress.XtraGrid.Views.Base.ColumnView).RefreshData()
+            dr.Close()
             SetDoorLockListOfFireDoorGroup()
         End If
         SQL = "SELECT        Fire_Alarm_Door_Group_Code.FireAlarmCode, Fire_Alarm_Door_Group_Code.FireAlarmName, Fire_Alarm_Door_Group_Code.SystemWorkID, Fire_Alarm_Door_Group_Code.DeviceID, "
@@ -358,6 +364,7 @@ Partial Public Class DNXInfoSetupFunc
         Else
             cmbFireInputDevice.Text = itm2101
         End If
+        dr.Close()
 
     End Sub
 
