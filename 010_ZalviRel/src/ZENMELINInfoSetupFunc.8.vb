@@ -69,6 +69,7 @@ Partial Public Class DNXInfoSetupFunc
                     strOutputGroupInputDeviceInputStatusType = myReader.Item("InputStatusType").ToString()
                 End While
             End If
+            myReader.Close()
         End If
 
         ' The group header row goes in before its output rows; both tables are keyed by the code
@@ -284,6 +285,7 @@ Partial Public Class DNXInfoSetupFunc
                     strOutputGroupInputDeviceInputStatusType = myReader.Item("InputStatusType").ToString()
                 End While
             End If
+            myReader.Close()
 
             strSQLCmd = "SELECT * FROM Input_Relation_Output_Group_Code"
             strSQLCmd &= "  WHERE SystemWorkID = N'" & Replace(strSystemWorkID, "'", "''") & "' AND DeviceID = N'" & Replace(strOutputGroupInputDeviceID, "'", "''") & "' AND InputID = N'" & Replace(strOutputGroupInputDeviceInputID, "'", "''") & "' AND InputStatusType = N'" & Replace(strOutputGroupInputDeviceInputStatusType, "'", "''") & "'"
@@ -294,6 +296,7 @@ Partial Public Class DNXInfoSetupFunc
                     blnResult = False
                 End While
             End If
+            myReader2.Close()
         End If
 
         Return blnResult
