@@ -199,6 +199,7 @@ Partial Public Class DNXInfoSetupFunc
 
 
         End If
+        myReader.Close()
 
         Query = "SELECT        Input_Relation_Output_Group_Code.InputRelationOutputGroupCode, Input_Relation_Output_Group_Code.InputRelationOutputGroupName, Input_Relation_Output_Group_Code.SystemWorkID, Input_Relation_Output_Group_Code.DeviceID, "
         Query = Query & "     Input_Relation_Output_Group_Code.InputID, Input_Relation_Output_Group_Code.InputStatusType, System_Device_Input.InputName, System_Device_Input.InputLocationArea, System_Device_Input.InputLocationFloor"
@@ -226,6 +227,7 @@ Partial Public Class DNXInfoSetupFunc
             ' as the input device.
             cmbInputRelationOutputGroupInputDevice.Text = itm2102
         End If
+        myReader.Close()
 
     End Sub
 
@@ -391,19 +393,25 @@ Partial Public Class DNXInfoSetupFunc
         gvFuGAPBDenyReaders.BestFitColumns()
 
         ' Columns are addressed by position and assumed to be door, reader, area, floor in that
-        ' order. When a list is empty the view may have no columns. The empty Catch then leaves
-        ' captions unset instead of failing the whole refresh.
+        ' order. When a list is empty the view may have no columns. Each view's empty Catch then
+        ' leaves that view's captions unset instead of failing the whole refresh.
         Try
             gvFuGAPBReaders.Columns(0).Caption = grdDoor
             gvFuGAPBReaders.Columns(1).Caption = grdReader
             gvFuGAPBReaders.Columns(2).Caption = grdArea
             gvFuGAPBReaders.Columns(3).Caption = grdFloor
+        Catch
+        End Try
 
+        Try
             gvFuGAPBPermitReaders.Columns(0).Caption = grdDoor
             gvFuGAPBPermitReaders.Columns(1).Caption = grdReader
             gvFuGAPBPermitReaders.Columns(2).Caption = grdArea
             gvFuGAPBPermitReaders.Columns(3).Caption = grdFloor
+        Catch
+        End Try
 
+        Try
             gvFuGAPBDenyReaders.Columns(0).Caption = grdDoor
             gvFuGAPBDenyReaders.Columns(1).Caption = grdReader
             gvFuGAPBDenyReaders.Columns(2).Caption = grdArea
