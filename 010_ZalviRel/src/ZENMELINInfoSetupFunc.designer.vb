@@ -89,7 +89,7 @@ Partial Class DNXInfoSetupFunc
         'GridColumn44
         '
         Me.GridColumn44.Caption = "Operating Time-ON"
-        Me.GridColumn44.FieldName = "Operating Time-ON"
+        Me.GridColumn44.FieldName = "OperatingTimeON"
         Me.GridColumn44.Name = "GridColumn44"
         Me.GridColumn44.Visible = True
         Me.GridColumn44.VisibleIndex = 1
@@ -97,7 +97,7 @@ Partial Class DNXInfoSetupFunc
         'GridColumn47
         '
         Me.GridColumn47.Caption = "Operating Time-OFF"
-        Me.GridColumn47.FieldName = "Operating Time-OFF"
+        Me.GridColumn47.FieldName = "OperatingTimeOFF"
         Me.GridColumn47.Name = "GridColumn47"
         Me.GridColumn47.Visible = True
         Me.GridColumn47.VisibleIndex = 2
