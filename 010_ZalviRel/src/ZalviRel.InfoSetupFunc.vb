@@ -21,8 +21,8 @@ Partial Public Class DNXInfoSetupFunc
         ' The focused cell is compared as Object. Under Visual Basic rules a null cell also equals
         ' "", so an empty or null first column stops the move.
         If gvFuGAPBReaders.GetFocusedRowCellValue(gvFuGAPBReaders.Columns(0)) = "" Then Exit Sub
-        ' The cap counts permit and deny entries together. It is checked once before the loop, so
-        ' the whole selection is added if the total is under 100 at that moment.
+        ' The cap counts permit and deny entries together. It is checked before the loop and again
+        ' before each add, so adding stops once the total reaches 100.
         If (myGAPBPermitReaderList.Count + myGAPBDenyReaderList.Count) >= 100 Then
             MsgBox(msg0501, MsgBoxStyle.Exclamation, "VantagePoint")
             Exit Sub
@@ -33,6 +33,10 @@ Partial Public Class DNXInfoSetupFunc
         selectedRows = gvFuGAPBReaders.GetSelectedRows
         For i = 0 To gvFuGAPBReaders.SelectedRowsCount - 1
             gvFuGAPBReaders.FocusedRowHandle = selectedRows(i)
+            If (myGAPBPermitReaderList.Count + myGAPBDenyReaderList.Count) >= 100 Then
+                MsgBox(msg0501, MsgBoxStyle.Exclamation, "VantagePoint")
+                Exit For
+            End If
             ' Column order is door, reader, area, floor, matching the four-argument constructor.
             myGAPBDenyReaderList.Add(New AntipassbackReaderList( _
                                  CStr(gvFuGAPBReaders.GetFocusedRowCellValue(gvFuGAPBReaders.Columns(0))) _
@@ -145,7 +149,7 @@ Partial Public Class DNXInfoSetupFunc
         Dim tmpsql As String = ""
 
         myGAPBReaderList.Clear()
-        grdFuGADAReaders.DataSource = Nothing
+        grdFuGAPBReaders.DataSource = Nothing
 
         tmpsql = ""
         tmpsql = tmpsql & "                  SELECT System_Device_Door.SystemWorkID, System_Device_Door.DeviceID, System_Device_Door.DoorID, System_Device_Reader.ReaderID, System_Device_Door.DoorName, "
