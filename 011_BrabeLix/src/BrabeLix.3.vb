@@ -75,6 +75,8 @@ Partial Public Class BrabeLix
         holidayItem.strHolidayDate = deHolidayDate.Text
 
         If modWorkHoliday.CheckValidationForAdd(holidayItem) = False Then Return
+        ' A date box that is empty or cannot be parsed adds nothing.
+        If Not IsDate(holidayItem.strHolidayDate) Then Return
 
         modWorkHoliday.AddHolidayList(holidayItem.strHolidayName, holidayItem.strHolidayDate)
     End Sub
@@ -325,8 +327,9 @@ Partial Public Class BrabeLix
         modWorkDataGeneration.GetSetupTaReaderInfo()
         Dim strDateS, strDateE As String
 
-        ' CDate raises InvalidCastException if a date box is empty or cannot be parsed. The start
+        ' Generation is skipped if a date box is empty or cannot be parsed. The start
         ' date is not checked against the end date.
+        If Not IsDate(dtWorkDataDateS.Text) OrElse Not IsDate(dtWorkDataDateE.Text) Then Return
         strDateS = modWorkDataGeneration.ConvertDateToString(CDate(dtWorkDataDateS.Text))
         strDateE = modWorkDataGeneration.ConvertDateToString(CDate(dtWorkDataDateE.Text))
 
