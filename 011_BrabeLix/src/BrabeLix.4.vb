@@ -296,6 +296,37 @@ Partial Public Class BrabeLix
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Sets the fore colour of each result cell from its own row's values.
+    ''' </summary>
+    Private Sub gvTAResult_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles gvTAResult.RowCellStyle, gvTAReport1.RowCellStyle
+        Try
+            Dim View As DevExpress.XtraGrid.Views.Grid.GridView = sender
+            If e.RowHandle < 0 OrElse e.Column Is Nothing Then Exit Sub
+            Dim strField As String = e.Column.FieldName
+            Dim cellColor As Color = lbTitle.ForeColor
+            Select Case strField
+                Case "WorkResultDayWorkOK"
+                    If View.GetRowCellDisplayText(e.RowHandle, View.Columns("WorkResultDayWorkOK")) = "X" Then cellColor = Color.Red
+                Case "WorkInDateTime", "WorkOutDateTime", "WorkResult", "WorkResultLate", "WorkResultEarlyOut"
+                    Dim bLate As Boolean = (View.GetRowCellDisplayText(e.RowHandle, View.Columns("WorkResultLate")) = "O")
+                    Dim bEarlyOut As Boolean = (View.GetRowCellDisplayText(e.RowHandle, View.Columns("WorkResultEarlyOut")) = "O")
+                    Select Case Trim(View.GetRowCellDisplayText(e.RowHandle, View.Columns("WorkResult")))
+                        Case itm0401 'OK
+                        Case itm0403 'Exception
+                            If strField = "WorkOutDateTime" OrElse strField = "WorkResult" Then cellColor = Color.Red
+                        Case Else
+                            If bLate AndAlso (strField = "WorkInDateTime" OrElse strField = "WorkResult" OrElse strField = "WorkResultLate") Then cellColor = Color.Gold
+                            If bEarlyOut AndAlso (strField = "WorkOutDateTime" OrElse strField = "WorkResult" OrElse strField = "WorkResultEarlyOut") Then cellColor = Color.DarkOrange
+                    End Select
+                Case Else
+                    Exit Sub
+            End Select
+            e.Appearance.ForeColor = cellColor
+        Catch ex As Exception
+        End Try
+    End Sub
+
 #End Region
 
 #Region "Change the report's left panel cardholder list dynamicly"
