@@ -829,15 +829,15 @@ Module modWeekWorkTimeRule
     End Sub
 
     ''' <summary>
-    ''' Compares against the display text of column 0 for the rows the view holds, so it relies on
-    ''' column 0 being PersonID.
+    ''' Compares against the PersonID of every entry in the bound assignment list, including rows
+    ''' hidden by the find panel.
     ''' </summary>
     Private Function CheckDupInGrid(ByVal strPersonelID As String) As Boolean
 
         With BrabeLix
 
-            For i As Int64 = 0 To .gvPersonWorkRuleList.RowCount - 1
-                If strPersonelID = BrabeLix.gvPersonWorkRuleList.GetRowCellDisplayText(CInt(i), BrabeLix.gvPersonWorkRuleList.Columns(0)) Then
+            For i As Int64 = 0 To arPersonWorkRuleList.Count - 1
+                If strPersonelID = CType(arPersonWorkRuleList(CInt(i)), PersonWorkRuleList).strPersonID Then
                     Return True
                 End If
             Next
