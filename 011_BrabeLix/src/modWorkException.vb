@@ -542,7 +542,7 @@ Module modWorkException
         strSQL = strSQL & " WHERE ExceptionCodeName = N" & "'" & SqlText(str) & "'"
 
         obj = cmdExcuteScalar(strSQL)
-        If IsDBNull(obj) Then
+        If obj Is Nothing OrElse IsDBNull(obj) Then
             ID = 0
         Else
             ID = CType(obj.ToString, Integer)
@@ -565,7 +565,7 @@ Module modWorkException
         strSQL = strSQL & " WHERE ExceptionWorkID = N" & "'" & CStr(ID) & "'"
 
         obj = cmdExcuteScalar(strSQL)
-        If IsDBNull(obj) Then
+        If obj Is Nothing OrElse IsDBNull(obj) Then
             strCode = 0
         Else
             strCode = obj.ToString
