@@ -235,6 +235,7 @@ Module modWorkHoliday
         dbReader = DatabaseHelper.cmdExcuteReader(strSQL)
 
         If Not dbReader Is Nothing Then
+            Try
 
             ' This clears the list before loading. Each row goes through AddHolidayList, so rows
             ' with a repeated date are skipped, with a message for each one.
@@ -253,7 +254,9 @@ Module modWorkHoliday
 
             End While
 
-            dbReader.Close()
+            Finally
+                dbReader.Close()
+            End Try
             bHolidayNew = False
 
         End If
@@ -299,9 +302,10 @@ Module modWorkHoliday
 
         frm = BrabeLix
         selection = frm.gvHolidayList.GetSelectedRows()
+        Array.Sort(selection)
 
         For i As Integer = 0 To frm.gvHolidayList.SelectedRowsCount - 1
-            ' This assumes the selected handles are in ascending order. Each removal shifts later
+            ' The selected handles are sorted into ascending order above. Each removal shifts later
             ' items down by one. For example, with rows 1 and 3 selected, row 1 is removed first,
             ' so the old row 3 is now at 3 - 1 = 2.
             arHolidayList.RemoveAt(selection(i) - i)
