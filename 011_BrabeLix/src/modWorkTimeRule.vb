@@ -314,6 +314,7 @@ Module modWorkTimeRule
 
         ' Resets the form to its defaults once the row is gone.
         InitControl()
+        bTimeRuleNew = True
 
         Return True
     End Function
@@ -321,6 +322,7 @@ Module modWorkTimeRule
     Public Sub ShowDataInControl(ByVal Name As String)
         Dim Sqls As String
         Dim dataRead As OleDbDataReader
+        Dim bFound As Boolean = False
         Sqls = "SELECT * FROM Time_TimeRule WHERE TimeRuleName = N'" & Replace(Name, "'", "''") & "'"
         dataRead = DatabaseHelper.cmdExcuteReader(Sqls)
 
@@ -335,6 +337,7 @@ Module modWorkTimeRule
                     ' The ID text is converted implicitly to Integer and becomes the key that
                     ' SaveData uses in its WHERE clause.
                     gTimeRuleGlobalID = dataRead("TimeRuleID").ToString()
+                    bFound = True
                     gTimeRuleGlobalName = dataRead("TimeRuleName").ToString()
                     .tbTimeRuleName.Text = dataRead("TimeRuleName").ToString()
 
@@ -374,8 +377,8 @@ Module modWorkTimeRule
                 End With
             End While
             dataRead.Close()
-            ' This runs whenever the reader was returned, even when no row matched.
-            bTimeRuleNew = False
+            ' The form counts as a new record when no row matched.
+            bTimeRuleNew = Not bFound
         End If
     End Sub
 #End Region

@@ -137,6 +137,30 @@ Public Class TimeAttendanceTests
         Assert.Equal("", form.tbTimeRuleName.Text)
     End Sub
 
+    ' Job 3: after the loaded rule is deleted, or a search hit that is gone is opened, the rule filled in is saved as a
+    ' new rule, and the rule saved before stays.
+    <Fact>
+    Public Sub ARuleFilledInAfterADeleteOrAGoneHitIsSavedAsANewRule()
+        form = TimeAttendance.Start("admin", "admin")
+        Click(form.btTimeRuleNew)
+        form.tbTimeRuleName.Text = "Early"
+        Click(form.btTimeRuleSave)
+        form.tbSearch.Text = "Early"
+        Click(form.btSearch)
+
+        Click(form.btTimeRuleDelete)
+        form.tbTimeRuleName.Text = "Night"
+        Click(form.btTimeRuleSave)
+        Assert.Equal({"The data has been saved.", "Do you want to delete this time rule?", "The data has been deleted.", "The data has been saved."}, messages.Take())
+        Assert.Equal({"1|Day shift", "2|Night"}, Rows("SELECT TimeRuleID, TimeRuleName FROM Time_TimeRule ORDER BY TimeRuleID"))
+
+        DoubleClickRow(form.grSearchList, 0)
+        Assert.Equal("", form.tbTimeRuleName.Text)
+        form.tbTimeRuleName.Text = "Late"
+        Click(form.btTimeRuleSave)
+        Assert.Equal({"1|Day shift", "2|Night", "3|Late"}, Rows("SELECT TimeRuleID, TimeRuleName FROM Time_TimeRule ORDER BY TimeRuleID"))
+    End Sub
+
     ' Job 4: dates are added (one twice is refused) and removed; the group is saved and deleted.
     <Fact>
     Public Sub SavesAHolidayGroupOfDatesAndDeletesIt()
