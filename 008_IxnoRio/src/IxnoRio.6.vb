@@ -95,6 +95,11 @@ Partial Public Class IxnoRio
             ' not listed here leaves all four at "0".
             If paOutputProtocolType = "OUTPUT_CONTROL" Then
                 Select Case paOutputMode
+                    Case "FIRE_RELEASE"
+                        strBitType = "0"
+                        strBitONTime = "0"
+                        strBitOFFTime = "0"
+                        strBitOPCount = "0"
                     Case 0
                         strBitType = 0  'peculiar bit 5 - 0 : OFF, 1 : ON, 2 : TOGGLE, 3 : ON & OFF, 4 : OFF & ON
                         strBitONTime = "0"
@@ -104,11 +109,6 @@ Partial Public Class IxnoRio
                         strBitType = 1
                         ' Only mode 1 carries the operator's ON time. Every other mode sends zero.
                         strBitONTime = paOutputONTime
-                        strBitOFFTime = "0"
-                        strBitOPCount = "0"
-                    Case "FIRE_RELEASE"
-                        strBitType = "0"
-                        strBitONTime = "0"
                         strBitOFFTime = "0"
                         strBitOPCount = "0"
                     Case "8"
@@ -150,6 +150,9 @@ Partial Public Class IxnoRio
 
                         If paOutputProtocolType = "OUTPUT_CONTROL" Then
                             Select Case paOutputMode
+                                Case "FIRE_RELEASE"
+                                    strCommandCode = "20"
+                                    strUserEventCode = itmuc20
                                 Case 0
                                     strCommandCode = "00"
                                     strUserEventCode = itmuc00
@@ -158,9 +161,6 @@ Partial Public Class IxnoRio
                                     ' The ON time counts tenths of a second, as in the output branch: "50" gives
                                     ' " (5" & itmSec & ")". "0" and "65535" (unlocked until locked) add no suffix.
                                     strUserEventCode = itmuc01 & If(strBitONTime = "0" Or strBitONTime = "65535", "", " (" & Strings.Left(strBitONTime, strBitONTime.Length - 1) & itmSec & ")")
-                                Case "FIRE_RELEASE"
-                                    strCommandCode = "20"
-                                    strUserEventCode = itmuc20
                                 Case 8
                                     strUserEventCommandCode = "u"
                                     strCommandCode = "UL"
@@ -189,6 +189,9 @@ Partial Public Class IxnoRio
 
                         If paOutputProtocolType = "OUTPUT_CONTROL" Then
                             Select Case paOutputMode
+                                Case "FIRE_RELEASE"
+                                    strCommandCode = "20"
+                                    strUserEventCode = itmuc20
                                 Case 0
                                     strCommandCode = "10"
                                     strUserEventCode = itmuc10
@@ -205,9 +208,6 @@ Partial Public Class IxnoRio
                                             strUserEventCode = " (" & Strings.Left(strBitONTime, strBitONTime.Length - 1) & itmSec & ")"
                                     End Select
                                     strUserEventCode = itmuc11 & strUserEventCode
-                                Case "FIRE_RELEASE"
-                                    strCommandCode = "20"
-                                    strUserEventCode = itmuc20
                                 Case 8
                                     strUserEventCommandCode = "u"
                                     strCommandCode = "UL"
@@ -433,8 +433,9 @@ Partial Public Class IxnoRio
                 frmUploadStatus.Show(Me)
             End If
 
-        Catch
-
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -544,8 +545,9 @@ Partial Public Class IxnoRio
                 frmUploadStatus.Show(Me)
             End If
 
-        Catch
-
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -578,6 +580,7 @@ Partial Public Class IxnoRio
         dtrReader = DatabaseHelper.cmdExcuteReader(varSQL)
         If Not dtrReader Is Nothing Then
             Dim strSWID As String
+            Try
             While dtrReader.Read()
                 strSWID = dtrReader("SystemWorkID")
                 arrDeviceID = dtrReader("DeviceID")
@@ -591,9 +594,9 @@ Partial Public Class IxnoRio
                     Call CommunicationFunctions.InsertUploadDataToDevice(strSWID, arrDeviceID, strSenderIP, strDeviceIP, "CTR6", "", "", "", "", "", "", "SW")
                 End If
             End While
-            ' The reader is closed only after every row has been read. An exception inside the
-            ' loop leaves it open.
+            Finally
             dtrReader.Close()
+            End Try
         End If
         dtrReader = Nothing
     End Sub
@@ -769,7 +772,9 @@ Partial Public Class IxnoRio
                 dlg.gCommunicationTypeName = lbViewTitle.Text
                 dlg.Show(Me)
             End If
-        Catch
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class
