@@ -183,6 +183,7 @@ Partial Public Class IxnoRio
         L_OleDbDataReader = DatabaseHelper.cmdExcuteReader(L_strSQL)
 
         If L_OleDbDataReader IsNot Nothing Then
+            Try
             While L_OleDbDataReader.Read
 
                 paSystemWorkID = L_OleDbDataReader.Item("SystemWorkID").ToString
@@ -258,7 +259,9 @@ Partial Public Class IxnoRio
                     Next
                 End If
             End While
+            Finally
             L_OleDbDataReader.Close()
+            End Try
         End If
         L_OleDbDataReader = Nothing
 
@@ -278,6 +281,7 @@ Partial Public Class IxnoRio
         L_OleDbDataReader = DatabaseHelper.cmdExcuteReader(L_strSQL)
 
         If L_OleDbDataReader IsNot Nothing Then
+            Try
             While L_OleDbDataReader.Read
 
                 paSystemWorkID = L_OleDbDataReader.Item("SystemWorkID").ToString
@@ -348,7 +352,9 @@ Partial Public Class IxnoRio
                     Next
                 End If
             End While
+            Finally
             L_OleDbDataReader.Close()
+            End Try
         End If
         L_OleDbDataReader = Nothing
 
@@ -362,6 +368,7 @@ Partial Public Class IxnoRio
         L_OleDbDataReader = DatabaseHelper.cmdExcuteReader(L_strSQL)
 
         If L_OleDbDataReader IsNot Nothing Then
+            Try
             While L_OleDbDataReader.Read
 
                 paSystemWorkID = L_OleDbDataReader.Item("SystemWorkID").ToString
@@ -430,7 +437,9 @@ Partial Public Class IxnoRio
                     Next
                 End If
             End While
+            Finally
             L_OleDbDataReader.Close()
+            End Try
         End If
         L_OleDbDataReader = Nothing
 
