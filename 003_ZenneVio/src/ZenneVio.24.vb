@@ -19,6 +19,7 @@ Partial Public Class ZenneVio
 
         basicInformationForm.intGInfoType = 2
         basicInformationForm.ShowDialog(Me)
+        basicInformationForm.Dispose()
         ' ShowDialog blocks until the dialog closes, so the person data is reloaded only after the
         ' titles have been edited.
         DisplayPersonDataNew(tbPersonIDNew.Text)
