@@ -599,9 +599,9 @@ Partial Public Class ZenneVio
         Dim Valid As Boolean = False
 
         With tbAccessRightName
-            ' Only an exactly empty name fails here. Leading and trailing spaces are trimmed
-            ' afterwards by the callers.
-            If .Text = "" Then
+            ' An empty name, or one of spaces only, fails here. Leading and trailing spaces are
+            ' trimmed afterwards by the callers.
+            If .Text.Trim = "" Then
                 ErrorProvider1.SetError(tbAccessRightName, msg0021)
             Else
                 Valid = True
