@@ -165,6 +165,7 @@ Partial Public Class ZenneVio
         End If
 
         Dim pickedDoorList As New ArrayList
+        Dim pickedRowList As New ArrayList
         Dim pickedDoor As AccessRightDoorList
         Dim registeredItem As RegisteredAccessRightList
         Dim i As Integer
@@ -175,6 +176,7 @@ Partial Public Class ZenneVio
 
         For rIdx = 0 To gvAccessRightList.SelectedRowsCount - 1
             gvAccessRightList.FocusedRowHandle = rowHandleArray(rIdx)
+            pickedRowList.Add(gvAccessRightList.GetRow(rowHandleArray(rIdx)))
 
             ' The door goes back to the available list built from columns 0, 2 and 3. The time
             ' schedule in column 1 is dropped.
@@ -184,11 +186,11 @@ Partial Public Class ZenneVio
 
         For i = 0 To pickedDoorList.Count - 1
             pickedDoor = pickedDoorList(i)
-            ' Only one assigned entry is removed per picked door, matched on name, area and
-            ' floor.
+            ' Only the picked entry itself is removed, so a door listed with two schedules
+            ' keeps the one the user did not pick.
             For j = myAccessRightList.Count - 1 To 0 Step -1
                 registeredItem = myAccessRightList(j)
-                If pickedDoor.DoorName = registeredItem.DoorName And pickedDoor.DoorLocationArea = registeredItem.DoorLocationArea And pickedDoor.DoorLocationFloor = registeredItem.DoorLocationFloor Then
+                If registeredItem Is pickedRowList(i) And pickedDoor.DoorName = registeredItem.DoorName And pickedDoor.DoorLocationArea = registeredItem.DoorLocationArea And pickedDoor.DoorLocationFloor = registeredItem.DoorLocationFloor Then
                     myAccessRightList.RemoveAt(j)
                     Exit For
                 End If
