@@ -701,7 +701,7 @@ Partial Public Class ZenneVio
             strSQLCmd &= "     AND Data_Person_Cardholder_Indi_AccessRight.DeviceID = System_Device_Door.DeviceID "
             strSQLCmd &= "     AND Data_Person_Cardholder_Indi_AccessRight.DoorID = System_Device_Door.DoorID"
             strSQLCmd &= " WHERE"
-            strSQLCmd &= "     System_Device_Door.DoorEnable <> '0' AND"
+            strSQLCmd &= "     (System_Device_Door.DoorEnable <> '0' OR (System_Device_Door.DoorEnable IS NULL AND System_Device_Door.DoorID IS NOT NULL)) AND"
             ' paIDIndex is inserted without quote doubling. The Select Case above limits it to
             ' "1", "2" or "3".
             strSQLCmd &= "     Data_Person_Cardholder_Indi_AccessRight.PersonID = N'" & Replace(paPersonID, "'", "''") & "' AND Data_Person_Cardholder_Indi_AccessRight.IDIndex = N'" & paIDIndex & "'"
