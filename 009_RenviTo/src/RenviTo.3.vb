@@ -91,10 +91,9 @@ Partial Public Class RenviTo
                 While rd.Read()
                     For i = 0 To UserAdministrativeAuthority.gUserAuthAreaList.Count - 1
                         areaInfo = UserAdministrativeAuthority.gUserAuthAreaList(i)
-                        ' Each authority entry is split on single spaces. Field 0 is compared with
-                        ' the area name here, and field 2 with the floor below, so every entry
-                        ' must have at least three space-separated fields.
-                        Dim str1 As String() = areaInfo.Split(New [Char]() {" "c})
+                        ' Each authority entry is "area || floor", split on " || ". Field 0 is
+                        ' compared with the area name here, and the rest with the floor below.
+                        Dim str1 As String() = areaInfo.Split(New String() {" || "}, 2, StringSplitOptions.None)
                         ' An area that matches several authority entries is added only once, on
                         ' its first match.
                         If (str1(0) = rd(0).ToString()) Then
@@ -126,10 +125,10 @@ Partial Public Class RenviTo
                 While rdFloor.Read()
                     For i = 0 To UserAdministrativeAuthority.gUserAuthAreaList.Count - 1
                         areaInfo = UserAdministrativeAuthority.gUserAuthAreaList(i)
-                        Dim str2 As String() = areaInfo.Split(New [Char]() {" "c})
-                        ' Floors are matched on the third space-separated field of each authority
-                        ' entry. A floor shared by several entries is added only once per row.
-                        If (str2(2) = rdFloor(0).ToString()) Then
+                        Dim str2 As String() = areaInfo.Split(New String() {" || "}, 2, StringSplitOptions.None)
+                        ' Floors are matched on the part after " || " of each authority entry. A
+                        ' floor shared by several entries is added only once per row.
+                        If (str2.Length > 1 AndAlso str2(1) = rdFloor(0).ToString()) Then
                             cbeEvtReportFloor.Properties.Items.Add(rdFloor(0).ToString())
                             Exit For
                         End If
@@ -400,7 +399,7 @@ Partial Public Class RenviTo
                 While rd.Read()
                     For i = 0 To UserAdministrativeAuthority.gUserAuthAreaList.Count - 1
                         areaInfo = UserAdministrativeAuthority.gUserAuthAreaList(i)
-                        Dim str1 As String() = areaInfo.Split(New [Char]() {" "c})
+                        Dim str1 As String() = areaInfo.Split(New String() {" || "}, 2, StringSplitOptions.None)
                         If (str1(0) = rd(0).ToString()) Then
                             cbeAAReportArea.Properties.Items.Add(rd(0).ToString())
                             Exit For
@@ -429,8 +428,8 @@ Partial Public Class RenviTo
                 While rdFloor.Read()
                     For i = 0 To UserAdministrativeAuthority.gUserAuthAreaList.Count - 1
                         areaInfo = UserAdministrativeAuthority.gUserAuthAreaList(i)
-                        Dim str2 As String() = areaInfo.Split(New [Char]() {" "c})
-                        If (str2(2) = rdFloor(0).ToString()) Then
+                        Dim str2 As String() = areaInfo.Split(New String() {" || "}, 2, StringSplitOptions.None)
+                        If (str2.Length > 1 AndAlso str2(1) = rdFloor(0).ToString()) Then
                             cbeAAReportFloor.Properties.Items.Add(rdFloor(0).ToString())
                             Exit For
                         End If

@@ -231,6 +231,33 @@ Public Class ReportTests
         Assert.True(form.gvEventReport.Columns("LogPersonLastName").Visible)
     End Sub
 
+    ' A user kept to some areas, stored as the management tools store them ("area || floor"), is offered each of
+    ' their areas and floors once and the doors of those alone.
+    <Fact>
+    Public Sub ARestrictedUserSeesItsAreasAndFloorsOnceAndTheirDoors()
+        Global.SqlServer.Database.RunScript(DatabaseName, String.Join(vbLf,
+            "INSERT INTO Security_User_Master (UserID, UserName, UserPassword, UserAdmin, UserType) VALUES (N'op', N'Operator', N'pw', N'0', N'0')",
+            "INSERT INTO Security_User_Detail (UserID, UserApplication, UserApplicationName) VALUES (N'op', N'5', N'5')",
+            "INSERT INTO Security_User_Auth_AreaFloor (UserID, Auth_AreaFloor) VALUES (N'op', N'Lobby || 1')",
+            "INSERT INTO Security_User_Auth_AreaFloor (UserID, Auth_AreaFloor) VALUES (N'op', N'Main Hall || 1')",
+            "INSERT INTO Security_User_Auth_AreaFloor (UserID, Auth_AreaFloor) VALUES (N'op', N'Main Hall || 2')",
+            "INSERT INTO Security_User_Auth_Company (UserID, Auth_Company) VALUES (N'op', N'ALL')",
+            "INSERT INTO Security_User_Auth_AccessRight (UserID, Auth_AccessRight) VALUES (N'op', N'ALL')",
+            "INSERT INTO Data_Area (AreaName) VALUES (N'Main Hall')",
+            "INSERT INTO Data_Area (AreaName) VALUES (N'Roof')",
+            "INSERT INTO Data_AreaFloor (Floor) VALUES (N'2')",
+            "INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName, DoorLocationArea, DoorLocationFloor) VALUES (N'1', N'1', N'3', N'Side', N'Main Hall', N'2')",
+            "INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName, DoorLocationArea, DoorLocationFloor) VALUES (N'1', N'1', N'4', N'Hatch', N'Roof', N'2')"), Console.Error)
+        form = Reports.Start("op", "pw")
+        Dim doors As Func(Of String()) = Function() Enumerable.Range(0, form.clbEvtReportDoorDeviceList.ItemCount).Select(Function(i) form.clbEvtReportDoorDeviceList.Items(i).ToString()).ToArray()
+
+        Assert.Equal({"Lobby", "Main Hall"}, form.cbeEvtReportArea.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+        Assert.Equal({"", "1", "2"}, form.cbeEvtReportFloor.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+        Assert.Equal({"All", "Back", "Front"}, doors())
+        form.cbeEvtReportArea.Text = "Main Hall"
+        Assert.Equal({"All", "Side"}, doors())
+    End Sub
+
     ' A user without the reports' permission (5) is refused at the start: the message, then the program ends.
     <Fact>
     Public Sub RefusesAUserWithoutTheReportsPermission()
