@@ -289,6 +289,7 @@ Module modWeekWorkTimeRule
 
         ' Reloads the screen so the deleted schedule no longer shows.
         InitControl()
+        bWeekTimeRuleNew = True
 
         Return True
 
@@ -760,6 +761,7 @@ Module modWeekWorkTimeRule
         Dim strSQL As String
 
         Dim objReader As OleDb.OleDbDataReader
+        Dim bFound As Boolean = False
 
         strSQL = "SELECT * FROM Time_WorkSch WHERE TimeWorkSchName = N'" & EscapeSql(Name) & "'"
 
@@ -779,6 +781,7 @@ Module modWeekWorkTimeRule
         While objReader.Read()
             With BrabeLix
                 gWeekTimeRuleGlobalID = CType(objReader.Item("TimeWorkSchID").ToString, Int32)
+                bFound = True
                 gWeekTimeRuleGlobalName = objReader.Item("TimeWorkSchName").ToString
                 .tbWorkScheduleName.Text = objReader.Item("TimeWorkSchName").ToString
                 .cbMonday.Text = GetTimeRuleName(CInt(objReader.Item("TimeRuleIDofMon").ToString))
@@ -795,8 +798,10 @@ Module modWeekWorkTimeRule
 
         objReader.Close()
 
-        ' From here on, the loaded schedule counts as existing and not new.
-        bWeekTimeRuleNew = False
+        ' From here on, the loaded schedule counts as existing and not new; a name that matched no
+        ' row leaves a new schedule, without the persons of the one loaded before.
+        bWeekTimeRuleNew = Not bFound
+        If bWeekTimeRuleNew Then Exit Sub
 
         ' Uses the ID just read, so the assignment list is that schedule's saved people.
         strSQL = "SELECT * FROM Time_PersonWorkSch WHERE TimeWorkSchID = N'" & CType(gWeekTimeRuleGlobalID, String) & "'"
