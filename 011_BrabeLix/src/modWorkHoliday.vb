@@ -229,6 +229,7 @@ Module modWorkHoliday
 
         Dim strSQL As String
         Dim dbReader As OleDbDataReader
+        Dim bFound As Boolean = False
 
         strSQL = "SELECT * FROM Time_WorkOffDay WHERE TimeWorkOffName = N'" & Replace(Name, "'", "''") & "'"
 
@@ -247,6 +248,7 @@ Module modWorkHoliday
                     ' Every row of a group carries the same ID and name, so the values from the
                     ' last row read are kept.
                     gHolidayGlobalID = CInt(dbReader("TimeWorkOffID").ToString)
+                    bFound = True
                     gHolidayGlobalName = dbReader("TimeWorkOffName").ToString
                     .tbWorkHolidayName.Text = dbReader("TimeWorkOffName").ToString
                     AddHolidayList(dbReader("TimeWorkOffDateName").ToString, dbReader("TimeWorkOffDate").ToString)
@@ -257,7 +259,8 @@ Module modWorkHoliday
             Finally
                 dbReader.Close()
             End Try
-            bHolidayNew = False
+            ' A name that matched no row leaves a new group.
+            bHolidayNew = Not bFound
 
         End If
 
