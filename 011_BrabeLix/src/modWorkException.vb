@@ -583,6 +583,7 @@ Module modWorkException
 
         Dim cmd As OleDbDataReader
         Dim strSQL As String
+        Dim bFound As Boolean = False
 
         strSQL = "SELECT * FROM Time_ExceptionWork " _
                & "WHERE ExceptionName = N" & "'" & SqlText(Name) & "'"
@@ -597,6 +598,7 @@ Module modWorkException
             Do While cmd.Read()
                 With BrabeLix
                     gWorkExceptionGlobalID = CType(cmd("ExceptionID").ToString, Integer)
+                    bFound = True
                     gWorkExceptionGlobalName = cmd("ExceptionName").ToString
 
                     .tbWorkExceptionName.Text = cmd("ExceptionName").ToString
@@ -607,8 +609,9 @@ Module modWorkException
                 End With
             Loop
             cmd.Close()
-            ' A group loaded from the database counts as existing.
-            bWorkExceptionNew = False
+            ' A group loaded from the database counts as existing; a name that matched no row leaves
+            ' a new group.
+            bWorkExceptionNew = Not bFound
         End If
 
     End Sub
