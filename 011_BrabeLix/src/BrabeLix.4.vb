@@ -25,6 +25,9 @@ Partial Public Class BrabeLix
         Dim nCheckedNameState(0) As Integer
         Dim ds As New DataSet
 
+        ' The report is skipped if a date box is empty or cannot be parsed.
+        If Not IsDate(dtTAReportStartDate.Text) OrElse Not IsDate(dtTAReportEndDate.Text) Then Return
+
         ' Saved before the data source is cleared, so the user's current sort and columns carry
         ' over to the new result.
         SaveGridLayout()
