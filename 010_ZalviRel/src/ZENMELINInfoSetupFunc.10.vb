@@ -304,8 +304,8 @@ Partial Public Class DNXInfoSetupFunc
             Exit Sub
         End If
 
-        ' The limit covers permit and deny entries together. It is checked once, before the
-        ' selection is added, so the selected rows themselves are not counted against it.
+        ' The limit covers permit and deny entries together. It is checked before the selection
+        ' is added and again before each add, so adding stops once the total reaches 100.
         If myGAPBPermitReaderList.Count + myGAPBDenyReaderList.Count >= 100 Then
 
             MsgBox(msg0501, MsgBoxStyle.Exclamation, "VantagePoint")
@@ -321,6 +321,10 @@ Partial Public Class DNXInfoSetupFunc
 
         For i = 0 To gvFuGAPBReaders.SelectedRowsCount - 1
             gvFuGAPBReaders.FocusedRowHandle = selRows(i)
+            If myGAPBPermitReaderList.Count + myGAPBDenyReaderList.Count >= 100 Then
+                MsgBox(msg0501, MsgBoxStyle.Exclamation, "VantagePoint")
+                Exit For
+            End If
 
             ' Two separate objects are built per row. One joins the permit list; the other is used
             ' only below, to find and remove the same reader from the available list.
