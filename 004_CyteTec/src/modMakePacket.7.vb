@@ -7,7 +7,7 @@ Partial Module modMakePacket
     ''' <summary>
     ''' Fills the shared myPacketIDRegistration0 from the cardholder row whose IDRF equals strData2,
     ''' then records the command's reply. If several rows match, each one overwrites the packet and
-    ''' the last one wins. If none match, the packet keeps whatever an earlier call left in it.
+    ''' the last one wins. If none match, nothing is sent and the row is marked "LE0000".
     ''' strData4 must hold at least four single-digit access-enable flags, one per reader.
     ''' </summary>
     Public Sub MakeIDR0(ByVal strDeviceIP As String, ByVal strDeviceID As String, ByVal strCommand As String, ByVal strData1 As String, ByVal strData2 As String, ByVal strData3 As String, ByVal strData4 As String, ByVal strData5 As String)
@@ -31,6 +31,7 @@ Partial Module modMakePacket
         ' Single quotes are doubled so the card number cannot end the SQL literal.
         str_Device_ID_Temp = str_Device_ID_Temp & " WHERE IDRF = N'" & Replace(strData2, "'", "''") & "'"
         ds = DatabaseHelper.cmdExcuteReader(str_Device_ID_Temp)
+        Dim bFound As Boolean = ds.HasRows
         Try
         Do While ds.Read
             With myPacketIDRegistration0
@@ -269,8 +270,8 @@ Partial Module modMakePacket
         Finally
             ds.Close()
         End Try
-        ' This runs after the loop whether or not any cardholder row was found.
-        strTemp = ParseCommon(strCommand)
+        ' Without a cardholder row the packet would still hold an earlier card, so it is not sent.
+        strTemp = If(bFound, ParseCommon(strCommand), "LE0000")
         Call SaveReturnMessage(strDeviceIP, strCommand, strTemp, strData1, strData2, strData3, strData4, strData5)
     End Sub
 
