@@ -30,8 +30,9 @@ Friend Module modInputRelationPrecoess
                 vlQuery &= "N'" & Replace(vlInputRelationsCode, "'", "''") & "',"
                 vlQuery &= "N'',"
                 vlQuery &= "N'Input Relation',"
-                vlQuery &= "N'" & Format(Now, "yyyyMMdd") & "',"
-                vlQuery &= "N'" & Format(Now, "HHmmss") & "',"
+                Dim vlNow As Date = Now
+                vlQuery &= "N'" & Format(vlNow, "yyyyMMdd") & "',"
+                vlQuery &= "N'" & Format(vlNow, "HHmmss") & "',"
                 vlQuery = vlQuery & "N'')"
 
                 cmdExcuteNonQuery(vlQuery)
