@@ -284,6 +284,7 @@ Partial Module modMakePacket
 
             End With
         End While
+        myDataReader.Close()
         Dim strSuccess As String
         ' The reply is parsed and saved even when the query returned no rows, so a recorded
         ' success does not mean any schedule data was loaded.
@@ -320,6 +321,7 @@ Partial Module modMakePacket
             End With
             index += 1
         End While
+        myDataReader.Close()
         ' Entries from the first unfilled index through 199 are padded, giving 200 entries in all.
         ' With no rows, all 200 entries become 255.
         If index <= 199 Then
