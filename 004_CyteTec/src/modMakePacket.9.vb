@@ -278,6 +278,7 @@ Partial Module modMakePacket
                 ' the database.
                 myPacketIDRegistration1List.Add(myPacketIDRegistration1)
             Loop
+            objMSRReader.Close()
 
         Next
 
