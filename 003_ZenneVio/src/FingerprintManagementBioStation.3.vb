@@ -466,13 +466,13 @@ Partial Public Class FingerprintManagementBioStation
                 myUser.checksum(0) = myCheckSum1
                 myUser.checksum(1) = myCheckSum2
                 myUser.ID = myFPInfo.sEnrollNo
-                ' Type 0 takes names and passwords as UTF-8, type 6 as UTF-16. Text longer than
-                ' its target array (33 bytes for the name, 17 for the password) makes BlockCopy
+                ' Type 0 takes names and passwords as UTF-8, type 6 as UTF-16. A name longer than
+                ' its array (33 bytes) is cut to fit; a password longer than 17 bytes makes BlockCopy
                 ' throw, and that exception is not caught.
                 myNamePass = System.Text.Encoding.UTF8.GetBytes(paPassword)
                 Buffer.BlockCopy(myNamePass, 0, myUser.password, 0, myNamePass.Length)
                 myName = System.Text.Encoding.UTF8.GetBytes(paPersonName)
-                Buffer.BlockCopy(myName, 0, myUser.name, 0, myName.Length)
+                Buffer.BlockCopy(myName, 0, myUser.name, 0, Math.Min(myName.Length, myUser.name.Length))
 
                 myUser.adminLevel = 241
                 myUser.securityLevel = 260
@@ -556,7 +556,7 @@ Partial Public Class FingerprintManagementBioStation
                 Buffer.BlockCopy(myNamePass, 0, myUser.password, 0, myNamePass.Length)
 
                 myName = System.Text.Encoding.Unicode.GetBytes(paPersonName)
-                Buffer.BlockCopy(myName, 0, myUser.name, 0, myName.Length)
+                Buffer.BlockCopy(myName, 0, myUser.name, 0, Math.Min(myName.Length, myUser.name.Length))
 
                 myUser.adminLevel = 241
                 myUser.securityLevel = 260
