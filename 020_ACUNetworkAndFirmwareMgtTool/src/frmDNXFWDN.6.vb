@@ -31,10 +31,10 @@ Partial Public Class frmDNXFWDN
         Dim iSubnetBytes() As String = Split(txtSubnetMask.Text, ".")
         Dim iMacAddrBytes() As String = Split(txtMacAddress.Text, "-")
         Dim iHostBytes() As String = Split("192.168.100.150", ".")
-        ' Valid input is 0 to 32767, and other text throws. This line runs before the Try
+        ' Valid input is 0 to 65535, and other text throws. This line runs before the Try
         ' below, outside its handler.
-        Dim port As UInt16 = CShort(txtPort.Text)
-        Dim WebPort As UInt16 = CShort(txtWebPort.Text)
+        Dim port As UInt16 = CUShort(txtPort.Text)
+        Dim WebPort As UInt16 = CUShort(txtWebPort.Text)
         Dim DeviceType() As Char = "CD4X".ToCharArray
         Dim WebPassword() As Char = txtWebPassword.Text.ToCharArray
         Dim DestMacAddress As String
@@ -152,8 +152,8 @@ Partial Public Class frmDNXFWDN
         Dim iSubnetBytes() As String = Split(txtSubnetMask.Text, ".")
         Dim iMacAddrBytes() As String = Split(txtMacAddress.Text, "-")
         Dim iHostBytes() As String = Split("192.168.100.150", ".")
-        Dim port As UInt16 = CShort(txtPort.Text)
-        Dim WebPort As UInt16 = CShort(txtWebPort.Text)
+        Dim port As UInt16 = CUShort(txtPort.Text)
+        Dim WebPort As UInt16 = CUShort(txtWebPort.Text)
         ' strDeviceType must be set and hold at least four characters before this click, and
         ' this line is outside the Try.
         Dim DeviceType() As Char = strDeviceType.ToCharArray

@@ -34,11 +34,11 @@ Partial Public Class frmDNXFWDN
             Dim modNW As String() = Split(txtSubnetMask.Text, ".")
             Dim modMac As String() = Split(txtMacAddress.Text, "-")
             Dim compIP As String() = Split(broadcastAdd, ".")
-            ' CShort converts only 0 to 32767. This conversion sits outside the Try, so a bad port
+            ' CUShort converts 0 to 65535. This conversion sits outside the Try, so a bad port
             ' is not caught here.
-            Dim modPort As UInt16 = CShort(txtPort.Text)
+            Dim modPort As UInt16 = CUShort(txtPort.Text)
             'change web info
-            Dim modWebPort As UInt16 = CShort(txtWebPort.Text)
+            Dim modWebPort As UInt16 = CUShort(txtWebPort.Text)
             Dim modDevType() As Char = txtDeviceType.Text.ToCharArray
             Dim modWebPassword() As Char = txtWebPassword.Text.ToCharArray
             Dim newProtocol As String = txtNewProtocol.Text.Trim
