@@ -42,6 +42,7 @@ Module modSIIntegration
             cmdSend.ExecuteNonQuery()
         Catch inconcur As DBConcurrencyException
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>
