@@ -256,7 +256,7 @@ Partial Public Class CalvaLix
                         View.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
                     Case itm0153
                         View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = Color.Red
+                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
                     Case Else
                         View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
                         View.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
