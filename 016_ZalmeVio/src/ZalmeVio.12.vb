@@ -45,7 +45,7 @@ Partial Public Class ZalmeVio
                         aGridView.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
                     Case itm0153  '//故障
                         aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = Color.Red
+                        aGridView.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
                     Case Else
                         aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
                         aGridView.Columns("DoorContactStatus").AppearanceCell.BackColor = lbMapViewTitle.BackColor
