@@ -330,6 +330,11 @@ cleanup:
 
             ' Set up control sequence based on mode
             Select Case paOutputMode
+                Case "FIRE_RELEASE"
+                    myDoorControlLockStatus = "0"
+                    myActivationDuration = "0"
+                    myMonitorActiveDuration = "0"
+                    myMonitorIdleDuration = "0"
                 Case 0 ' Manual lock
                     myDoorControlLockStatus = "0"
                     myActivationDuration = "0"
@@ -340,11 +345,6 @@ cleanup:
                     ' Only manual unlock carries a duration, taken from paOutputTime. Lock and
                     ' fire release send every duration as "0".
                     myActivationDuration = CStr(paOutputTime)
-                    myMonitorActiveDuration = "0"
-                    myMonitorIdleDuration = "0"
-                Case "FIRE_RELEASE"
-                    myDoorControlLockStatus = "0"
-                    myActivationDuration = "0"
                     myMonitorActiveDuration = "0"
                     myMonitorIdleDuration = "0"
             End Select
@@ -362,6 +362,9 @@ cleanup:
                         myDoorRelay = grdType.GetRowCellValue(i, "DoorRelay")
                         myCheckCommand = "u"
                         Select Case paOutputMode
+                            Case "FIRE_RELEASE"
+                                myProtocolType = "20"
+                                myOutputModeName = itmuc20
                             Case 0 ' Manual lock
                                 ' These protocol codes are what gets logged. Doors use 00/01,
                                 ' outputs use 10/11, and fire release is 20 for both.
@@ -370,9 +373,6 @@ cleanup:
                             Case 1 ' Manual unlock
                                 myProtocolType = "01"
                                 myOutputModeName = itmuc01
-                            Case "FIRE_RELEASE"
-                                myProtocolType = "20"
-                                myOutputModeName = itmuc20
                         End Select
                         myDoorID = CType(grdType.GetRowCellValue(i, "DoorID"), String)
                         myDoorName = CType(grdType.GetRowCellValue(i, "DoorName"), String)
@@ -383,15 +383,15 @@ cleanup:
                         myDoorRelay = grdType.GetRowCellValue(i, "OutputID")
                         myCheckCommand = "u"
                         Select Case paOutputMode
+                            Case "FIRE_RELEASE"
+                                myProtocolType = "20"
+                                myOutputModeName = itmuc20
                             Case 0 ' Manual lock
                                 myProtocolType = "10"
                                 myOutputModeName = itmuc10
                             Case 1 ' Manual unlock
                                 myProtocolType = "11"
                                 myOutputModeName = itmuc11
-                            Case "FIRE_RELEASE"
-                                myProtocolType = "20"
-                                myOutputModeName = itmuc20
                         End Select
                         myOutputID = CType(grdType.GetRowCellValue(i, "OutputID"), String)
                         myOutputType = CType(grdType.GetRowCellValue(i, "OutputType"), String)
