@@ -262,9 +262,16 @@ Partial Class CalvaLix
         Dim iResultCancelData As MsgBoxResult = MsgBox(msg0002, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "VantagePoint")
 
         If iResultCancelData = MsgBoxResult.Yes Then
+            CyteTecon.LogManagement.SaveConnectionLog(CyteTecon.Common.gLoginID, Me.lbViewTitle.Text, "Logout", "")
             Dim FrmLogin As CyteTecon.Login
             FrmLogin = New CyteTecon.Login
             FrmLogin.ShowDialog(Me)
+            If CyteTecon.CommonFunctions.CheckUserAccountPermissioin(CyteTecon.Common.gLoginID, CStr(3)) = False Then
+                CyteTecon.DatabaseHelper.DisconnectDatabase()
+                MsgBox(msgUserPermissionDeny, MsgBoxStyle.Exclamation, "VantagePoint")
+                End
+            End If
+            CyteTecon.LogManagement.SaveConnectionLog(CyteTecon.Common.gLoginID, Me.lbViewTitle.Text, "Login", "")
         End If
     End Sub
 

@@ -149,11 +149,25 @@ Public Class MonitorTests
         Assert.True(Monitor.Field(Of PictureBox)(form, "picEdit1").Visible)
 
         Dim messages As List(Of String) = Monitor.WatchMessageBoxes(DialogResult.Yes)
+        ' Log Out, and the same user logs in again through the dialog: Logout and Login are logged.
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               ' The start's AutoLogin leaves a hidden Login form open; the dialog is the visible one.
+                               Dim login As CyteTecon.Login = Application.OpenForms.OfType(Of CyteTecon.Login)().FirstOrDefault(Function(f) f.Visible)
+                               If login Is Nothing Then Return
+                               t.Stop()
+                               login.Controls("teUserID").Text = "admin"
+                               login.Controls("tePassword").Text = "admin"
+                               CType(login.Controls("btOK"), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Monitor.Raise(form, "lkLogout_Click", form, EventArgs.Empty)
+        Assert.Equal(2, CInt(Monitor.Scalar("SELECT COUNT(*) FROM App_Connect_Log WHERE ConLog_ConType = 'Login'")))
         Monitor.Raise(form, "lkExit_Click", form, EventArgs.Empty)
-        Assert.Equal({"Do you want to close the event monitor?"}, messages.ToArray())
+        Assert.Equal({"Do you want to log out?", "Do you want to close the event monitor?"}, messages.ToArray())
         Assert.True(form.IsDisposed)
         Assert.True(IO.File.Exists(Monitor.OutputFolder() & "/GridLayout/CalvaLix_grdEventStatus.xml"))
-        Assert.Equal(1, CInt(Monitor.Scalar("SELECT COUNT(*) FROM App_Connect_Log WHERE ConLog_ConType = 'Logout'")))
+        Assert.Equal(2, CInt(Monitor.Scalar("SELECT COUNT(*) FROM App_Connect_Log WHERE ConLog_ConType = 'Logout'")))
     End Sub
 
     <Fact>
