@@ -307,9 +307,16 @@ Partial Public Class ZalmeVio
     Private Sub lkLogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lkLogout.Click
         Dim rs As MsgBoxResult = MsgBox(msg0002, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "VantagePoint")
         If rs = vbYes Then
+            SaveConnectionLog(gLoginID, lbMapViewTitle.Text, "Logout", "")
             ' The login dialog opens modally over this form, and this form stays open behind it.
             Dim frmLogin As New Login()
             frmLogin.ShowDialog(Me)
+            If CheckUserAccountPermissioin(gLoginID, "8") = False Then
+                DatabaseHelper.DisconnectDatabase()
+                MsgBox(msgUserPermissionDeny, MsgBoxStyle.Exclamation, "VantagePoint")
+                End
+            End If
+            SaveConnectionLog(gLoginID, lbMapViewTitle.Text, "Login", "")
         End If
     End Sub
 

@@ -246,7 +246,7 @@ Public Class GraphicMapTests
             Assert.Equal({"Do you want to log out?", "Do you want to close the graphic map?"}, messages.ToArray())
         End Using
         Assert.True(form.IsDisposed)
-        Assert.Equal({"admin|Logout"}, Map.Rows("SELECT ConLog_ID, ConLog_ConType FROM App_Connect_Log WHERE ConLog_ConType = 'Logout'"))
+        Assert.Equal({"admin|Logout", "admin|Logout"}, Map.Rows("SELECT ConLog_ID, ConLog_ConType FROM App_Connect_Log WHERE ConLog_ConType = 'Logout'"))
     End Sub
 
 End Class
