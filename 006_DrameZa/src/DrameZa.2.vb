@@ -413,8 +413,10 @@ Partial Public Class DrameZa
 
     Private Sub lkLogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lkLogout.Click
 
+        SaveConnectionLog(gLoginID, lbTitle.Text, "Logout", "")
         Dim myLogin As New CyteTecon.Login
         myLogin.ShowDialog(Me)
+        SaveConnectionLog(gLoginID, lbTitle.Text, "Login", "")
 
     End Sub
 

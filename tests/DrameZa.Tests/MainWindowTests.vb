@@ -170,7 +170,7 @@ Public Class MainWindowTests
         Assert.True(form.IsDisposed)
         CyteTecon.DatabaseHelper.ConnectDatabase()
         Assert.Equal({"0", "0", "0"}, Rows("SELECT ConnectionStatus, CommunicationStatus, CommActivated FROM Comm_Device_Status").Single())
-        Assert.Equal({"Login", "Logout"}, Rows("SELECT ConLog_ConType FROM App_Connect_Log ORDER BY ConLog_ConType").Select(Function(r) r(0)))
+        Assert.Equal({"Login", "Login", "Logout", "Logout"}, Rows("SELECT ConLog_ConType FROM App_Connect_Log ORDER BY ConLog_ConType").Select(Function(r) r(0)))
     End Sub
 
     ' Windows shutting down or logging off closes the window instead of sending it to the tray, and the logout is logged.
