@@ -457,6 +457,8 @@ cleanup:
             End If
 
         Catch ex As Exception
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -546,6 +548,8 @@ cleanup:
             End If
 
         Catch ex As Exception
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
