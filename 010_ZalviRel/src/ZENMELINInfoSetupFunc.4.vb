@@ -408,6 +408,11 @@ Partial Public Class DNXInfoSetupFunc
             Using loginForm As New Login
                 loginForm.ShowDialog(Me)
             End Using
+            If Not CheckUserAccountPermissioin(gLoginID, CStr(1)) Then
+                DisconnectDatabase()
+                MsgBox(msgUserPermissionDeny, MsgBoxStyle.Exclamation, "VantagePoint")
+                End
+            End If
         End If
     End Sub
 

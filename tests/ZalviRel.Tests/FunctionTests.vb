@@ -345,6 +345,7 @@ Public Class FunctionTests
     <Fact>
     Public Sub LogoutShowsTheLoginDialogAndExitClosesTheDialog()
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Master (UserID, UserName, UserPassword) VALUES (N'op', N'Operator', N'pw')")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Detail (UserID, UserApplication) VALUES (N'op', N'1')")
         InDialog(Sub(f)
                      LogInWhenAsked("op", "pw")
                      Click(f.lkLogout)
