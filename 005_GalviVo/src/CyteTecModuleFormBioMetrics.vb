@@ -342,9 +342,6 @@ Public Class CyteTecModuleFormBioMetrics
                 tmrPacket.Start()
             End Try
         End If
-
-        ' restart timer
-        tmrPacket.Start()
     End Sub
 
     ''' <summary>
