@@ -71,6 +71,8 @@ Friend Module Programs
         Private ReadOnly timer As New Timer With {.Interval = 50}
         Public Property Answer As DialogResult = DialogResult.Yes
         Public ReadOnly Property Answers As New Queue(Of DialogResult)
+        ''' <summary>Runs with a box's text once it is answered, before the box's own loop ends.</summary>
+        Public Property Answered As Action(Of String)
 
         Public Sub New()
             AddHandler timer.Tick, AddressOf Tick
@@ -80,9 +82,11 @@ Friend Module Programs
         Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                 If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
-                    Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
+                    Dim text As String = CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f))
+                    Add(text)
                     Dim isQuestion As Boolean = (CType(f.GetType().GetField("msgbox_buttons", Hidden).GetValue(f), MessageBoxButtons) = MessageBoxButtons.YesNo)
                     f.DialogResult = If(Not isQuestion, DialogResult.OK, If(Answers.Count > 0, Answers.Dequeue(), Answer))
+                    If Answered IsNot Nothing Then Answered.Invoke(text)
                 End If
             Next
         End Sub

@@ -59,14 +59,7 @@ Public Class DeviceScreenTests
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Security_User_Detail (UserID, UserApplication) VALUES (N'op', N'2')")
         ' The refusal ends the program (End) once its message is answered: the message box is left here by ending
         ' the start instead, where End would run.
-        Dim refusal As New Timer With {.Interval = 50}
-        AddHandler refusal.Tick, Sub()
-                                     If messages.Contains("You do not have permission to use this program.") Then
-                                         refusal.Stop()
-                                         Threading.Thread.CurrentThread.Abort()
-                                     End If
-                                 End Sub
-        refusal.Start()
+        messages.Answered = Sub(text) If text = "You do not have permission to use this program." Then Threading.Thread.CurrentThread.Abort()
         Try
             form = DeviceScreen.Start("op", "pw")
         Catch ex As Threading.ThreadAbortException
