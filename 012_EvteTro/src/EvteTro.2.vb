@@ -61,6 +61,7 @@ Partial Public Class EvteTro
                     Case Else
                         strMsg = "Wrong Device Type - " & txtSetDeviceType.Text
                         MsgBox(strMsg, MsgBoxStyle.Exclamation, "VantagePoint")
+                        LayoutControlGroup.EndUpdate()
                         Exit Sub
                 End Select
 
@@ -88,8 +89,10 @@ Partial Public Class EvteTro
                 btnSetDeviceNetwork.ForeColor = Color.OrangeRed
                 btnSetDeviceNetwork.Enabled = True
                 LayoutControlGroup.EndUpdate()
-            Catch
-
+            Catch ex As Exception
+                LayoutControlGroup.EndUpdate()
+                btnSetDeviceNetwork.Enabled = False
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "VantagePoint")
             End Try
 
         Else
@@ -162,8 +165,16 @@ Partial Public Class EvteTro
         Dim cOEMCode As Char()
         Dim byteSendBytes As Byte()
 
-        sPort = CType(txtSetPort.Text, UInt16)
-        sWebPort = CType(txtSetWebPort.Text, UInt16)
+        If Not UInt16.TryParse(txtSetPort.Text, sPort) Then
+            MsgBox(msg0012, MsgBoxStyle.Exclamation, "VantagePoint")
+            Exit Sub
+        ElseIf Not UInt16.TryParse(txtSetWebPort.Text, sWebPort) Then
+            MsgBox(msg0013, MsgBoxStyle.Exclamation, "VantagePoint")
+            Exit Sub
+        ElseIf txtSetPassword.Text.Length < 8 Then
+            MsgBox(msg0049, MsgBoxStyle.Exclamation, "VantagePoint")
+            Exit Sub
+        End If
         cPassword = txtSetPassword.Text.ToCharArray
         bNewProtocol = ceNewProtocol.Checked
 
@@ -423,7 +434,7 @@ Partial Public Class EvteTro
 
                 tmrModifiedView.Enabled = False
 
-                Exit For
+                Exit Sub
 
             End If
         Next
@@ -493,6 +504,7 @@ Partial Public Class EvteTro
                     End Select
 
                     strErrorText = strErrorName & strErrorCode
+                    Me.BeginInvoke(Sub() MsgBox(strErrorText, MsgBoxStyle.Exclamation, "VantagePoint"))
 
                 End If
 

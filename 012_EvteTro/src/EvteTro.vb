@@ -43,7 +43,7 @@ Partial Public Class EvteTro
 #Region "Common Variables"
     Private msg0001, msg0002, msgUserPermissionDeny As String
     Private msg0003, msg0004, msg0005, msg0006, msg0009 As String
-    Private msg0201, msg0202, msg0301, msg0082 As String
+    Private msg0201, msg0202, msg0301, msg0082, msg0012, msg0013, msg0049 As String
     Private cit0000, cit0001, cit0011, cit0012, cit0013, cit0014, cit0015, cit0016, cit0017, cit0018, cit0019 As String
     Private itmD2SDT2, itmD2SDT1, itmD8XDT8, itmD8XDT7, itmD8XDT6, itmD8XDT5, itmD8XDT4, itmD4XDT4, itmD4XDT3, itmD4XDT2, itmD2XDT1, itmD2XDT2 As String
 
@@ -137,6 +137,9 @@ Partial Public Class EvteTro
                 ElseIf dtXml.TableName = "SetupFormMessage" Then
                     msg0201 = dr("msg0201").ToString.Trim
                     msg0202 = dr("msg0202").ToString.Trim
+                    msg0012 = dr("msg0012").ToString.Trim
+                    msg0013 = dr("msg0013").ToString.Trim
+                    msg0049 = dr("msg0049").ToString.Trim
                     msg0082 = dr("msg0082").ToString.Trim
                     msg0009 = dr("msg0009").ToString.Trim
                     msg0301 = dr("msg0301").ToString.Trim

@@ -204,6 +204,37 @@ Public Class QuickSetupTests
     End Sub
 
     <Fact>
+    Public Sub SetNetworkRefusesAPortPast65535AndAShortPasswordAndStopsWatchingOnceAnswered()
+        Using controller As New ControllerStandIn
+            form = QuickSetup.Start("admin", "admin")
+            QuickSearch(controller)
+            Click(form.btToAdd)
+            form.gvRegisted1.FocusedRowHandle = 0
+            Click(form.lstRegisteredDeviceList1)
+
+            ' Refused with their messages before anything is sent; the fields stay to be corrected.
+            form.txtSetPort.Text = "70000"
+            Click(form.btnSetDeviceNetwork)
+            form.txtSetPort.Text = "5000"
+            form.txtSetPassword.Text = "1234"
+            Click(form.btnSetDeviceNetwork)
+            Assert.Equal({"Enter the port.", "The password must be 8 characters long."}, messages.Take())
+            Assert.DoesNotContain("> SNI0", controller.Log())
+            Assert.True(form.btnSetDeviceNetwork.Enabled)
+
+            form.txtSetPassword.Text = "12345678"
+            controller.OnPcSide(Sub()
+                                    Click(form.btnSetDeviceNetwork)
+                                    Assert.True(WaitFor(Function() Cell(form.gvRegisted1, 0, "Modified") = "v"))
+                                    EndReceiving()
+                                End Sub)
+            ' The answered row ends the watch for the answer.
+            Assert.False(form.tmrModifiedView.Enabled)
+            Assert.Empty(messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SaveRegistersANewControllerWithItsDefaultRowsAndStartsItsCommModule()
         Using controller As New ControllerStandIn
             form = QuickSetup.Start("admin", "admin")
