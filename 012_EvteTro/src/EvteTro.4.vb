@@ -272,7 +272,7 @@ Partial Public Class EvteTro
                             DatabaseHelper.cmdExcuteNonQuery(SQLStr)
                             DeviceInformationManagementFunctions.InsertReaderDoorInputOutputDefaultData(SystemWorkID, DeviceID, DeviceType, DeviceName, CStr(CInt(DeviceID)), DeviceDoorControlType)
                         Catch ex As Exception
-
+                            Throw
                         End Try
 
                         Dim str As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName())
@@ -440,7 +440,7 @@ Partial Public Class EvteTro
 
         ' Clearing column 13 drops the "v" mark, so the moved row is not drawn in orange in the
         ' registration grid.
-        gvSearched.SetRowCellValue(SrcIdx, gvSearched.Columns(13), "")
+        gvSearched.SetRowCellValue(gvSearched.FocusedRowHandle, gvSearched.Columns(13), "")
         RegistedDataSource.Add(SearchedDataSource.Item(SrcIdx))
         Call setGridDataSource(RegistedDataSource, lstRegisteredDeviceList1, gvRegisted1)
 
