@@ -69,6 +69,7 @@ Partial Public Class EvteTro
         ' Batches the many label changes into one layout pass. EndUpdate must follow on every
         ' path.
         LayoutControlWizard.BeginUpdate()
+        Try
         For Each dtXml In dsXml.Tables
             For Each dr In dtXml.Rows
                 If dtXml.TableName = "WizardForm" Then
@@ -147,8 +148,10 @@ Partial Public Class EvteTro
 
             Next
         Next
+        Finally
         LayoutControlWizard.EndUpdate()
         Cursor.Current = Cursors.Default
+        End Try
     End Sub
 #End Region
 
@@ -333,6 +336,11 @@ Partial Public Class EvteTro
             ' Kept disabled while the socket is bound, since a second click would try to bind port
             ' 1973 again.
             btnSearchDevice.Enabled = False
+        Catch ex As FormatException
+            MsgBox(ex.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "VantagePoint")
+            StartReceive.Abort()
+            myUDPClient.Close()
+            Exit Sub
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "VantagePoint")
         End Try
