@@ -311,7 +311,8 @@ Partial Public Class SyriTec
             ValidCheckUserAccount()
 
             teUserID.Enabled = False
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "VantagePoint")
         End Try
     End Sub
 
@@ -338,6 +339,7 @@ Partial Public Class SyriTec
         strSQL &= " ORDER BY EvtType, EvtStatus"
 
         oReader = DatabaseHelper.cmdExcuteReader(strSQL)
+        Try
         While oReader.Read
             evttype = oReader("EvtType").ToString
             evtstatus = oReader("EvtStatus").ToString
@@ -349,7 +351,9 @@ Partial Public Class SyriTec
             itemEventOption = New EventOptionClass(evttype, evtstatus, "", bMonitoring, bSave, bSoundChk, bNotifChk, strSoundType)
             listEventOption.Add(itemEventOption)
         End While
-        oReader.Close()
+        Finally
+            oReader.Close()
+        End Try
 
         If listEventOption.Count <> 0 Then
             grdEventNotiOption.DataSource = listEventOption
@@ -427,10 +431,12 @@ Partial Public Class SyriTec
                 gvEventNotiOption.SetRowCellValue(ir, "SoundType", strSoundType)
             Next
 
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "VantagePoint")
+        Finally
             gvEventNotiOption.ActiveFilterEnabled = True
             gvEventNotiOption.EndDataUpdate()
             gvEventNotiOption.EndUpdate()
-        Catch
         End Try
     End Sub
 #End Region

@@ -154,6 +154,20 @@ Public Class ManagementToolTests
         Assert.Equal("11", Scalar("SELECT COUNT(*) FROM Security_User_Detail WHERE UserID = 'admin'"))
     End Sub
 
+    ' A user whose stored program the tool does not list: opening it says why the account shows only in part.
+    <Fact>
+    Public Sub OpeningAUserThatCannotBeShownWholeSaysSo()
+        Assert.Equal(0, Global.SqlServer.Database.RunScript(ManagementTool.DatabaseName,
+            "INSERT INTO Security_User_Master (UserID, UserName, UserPassword, UserAdmin, UserType) VALUES (N'op4', N'Operator', N'pw4', N'1', N'1')" & vbLf &
+            "INSERT INTO Security_User_Detail (UserID, UserApplication) VALUES (N'op4', N'11')", Console.Error))
+        form = ManagementTool.Start("admin", "admin")
+
+        form.gvUserList.FocusedRowHandle = 1
+        Click(form.grdUserList)
+        Assert.Equal("op4", form.teUserID.Text)
+        Assert.Single(messages)
+    End Sub
+
     <Fact>
     Public Sub DeletesAUserButNotAdmin()
         form = ManagementTool.Start("admin", "admin")
