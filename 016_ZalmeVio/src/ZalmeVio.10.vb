@@ -170,10 +170,14 @@ Partial Public Class ZalmeVio
         tmrCommAndDeviceStatus.Enabled = False
         '-------------------------------------------------------------------------
 
-        CheckCommStatus()
+        Try
+            CheckCommStatus()
 
-        '-------------------------------------------------------------------------
-        tmrCommAndDeviceStatus.Enabled = True
+            '-------------------------------------------------------------------------
+        Catch ex As Exception
+        Finally
+            tmrCommAndDeviceStatus.Enabled = True
+        End Try
 
     End Sub
 
