@@ -423,6 +423,9 @@ Partial Public Class ZalmeVio
                 ' expansion board type or index are skipped.
                 If iSystemWorkID = paSystemWorkID And iDeviceID = paDeviceID And iExpBoardType = "" And iExpBoardIndex = "" Then
 
+                    sWSR = ""
+                    MSS = ""
+
                     Try
 
                         ' DoorContact is 1-based. Contact 3 reads character index 2 of the input
@@ -513,11 +516,12 @@ Partial Public Class ZalmeVio
                                 iSystemWorkID = arText(0).ToString
 
                                 If iSystemWorkID = iDoorName Then
+                                    Dim oldImage As System.Drawing.Image = .Image
                                     If sWSR = "2" Then
                                         .Image = New Bitmap(Me.GetType, "INP_CUT.png")
                                     ElseIf sWSR = "3" Then
                                         .Image = New Bitmap(Me.GetType, "INP_SHRT.png")
-                                    End If
+                                    Else
 
 
                                     ' The icon key is the contact character followed by the relay
@@ -539,6 +543,11 @@ Partial Public Class ZalmeVio
                                         Case Else
                                             .Image = New Bitmap(Me.GetType, "DCLL.png")
                                     End Select
+                                    End If
+
+                                    If oldImage IsNot Nothing AndAlso oldImage IsNot .Image Then
+                                        oldImage.Dispose()
+                                    End If
 
                                     ' Only the first matching icon for a door is updated.
                                     Exit For
@@ -554,11 +563,13 @@ Partial Public Class ZalmeVio
 
             Next
 
+        Catch
+
+        Finally
+
             gvMapMoDoor.ActiveFilterEnabled = True
             gvMapMoDoor.EndDataUpdate()
             gvMapMoDoor.EndUpdate()
-
-        Catch
 
         End Try
 

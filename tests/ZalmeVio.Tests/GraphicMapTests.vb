@@ -159,6 +159,25 @@ Public Class GraphicMapTests
     End Sub
 
     <Fact>
+    Public Sub ACutOrShortedDoorContactShowsOnItsIconAndPollingGoesOnAfterAFailedPass()
+        Map.AddMap("Lobby", "1F", "Door|1")
+        SetStatus("2000000000000000", "00000000")
+        form = Map.Open("admin", "admin")
+        form.cbeMapMoArea.Text = "Lobby"
+        form.cbeMapMoFloor.Text = "1F"
+        Dim doors As GridView = form.gvMapMoDoor
+        Assert.True(Map.WaitFor(Function() "Cut".Equals(doors.GetRowCellValue(0, "DoorContactStatus"))))
+        Assert.True(Map.Shows(Icon(form.peMapMo, "Front Door"), "INP_CUT"))
+
+        ' A controller numbered past the form's 255 status slots fails every pass after controller 1's row.
+        Map.Execute("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, ConnectionStatus) VALUES ('1', '300', '1')")
+        Map.WaitFor(Function() False, 1)
+        Map.Execute("UPDATE Comm_Device_Status SET Log4Status = '3000000000000000' WHERE DeviceID = '1'")
+        Assert.True(Map.WaitFor(Function() "Short".Equals(doors.GetRowCellValue(0, "DoorContactStatus"))))
+        Assert.True(Map.Shows(Icon(form.peMapMo, "Front Door"), "INP_SHRT"))
+    End Sub
+
+    <Fact>
     Public Sub ANewEventShowsItsMapUnlessPinnedAndAFireEventOpensTheFireWindow()
         Map.AddMap("Lobby", "1F", "Door|1")
         Map.AddMap("Lobby", "2F")
