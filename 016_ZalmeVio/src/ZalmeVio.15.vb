@@ -50,6 +50,7 @@ Partial Public Class ZalmeVio
         rsDevice = cmdExcuteReader(fsql)
 
         If IsNothing(rsDevice) = False Then
+            Try
             Do While rsDevice.Read
                 paSystemWorkID = rsDevice("SystemWorkID")
                 paDeviceID = rsDevice("DeviceID")
@@ -61,7 +62,9 @@ Partial Public Class ZalmeVio
                 Call CommunicationFunctions.CommunicationModuleControl(MyMacServer, paDeviceIP, "RSTART", paSystemWorkID, paDeviceID)
                 If paSystemWorkID <> "" And paDeviceID <> "" Then Call CommunicationFunctions.InsertUploadDataToDevice(paSystemWorkID, paDeviceID, MyMacServer, paDeviceIP, "CTR6", "", "", "", "", "", "", "SW")
             Loop
-            rsDevice.Close()
+            Finally
+                rsDevice.Close()
+            End Try
         End If
 
         rsDevice = Nothing
@@ -430,13 +433,14 @@ Class MapDoorArrayCollection
     End Function
 
     ''' <summary>
-    ''' Removes the control at nIndex from HostForm.Controls and the entry at nIndex here, so both
-    ''' positions must refer to the same icon. Count &gt; 0 only guards the empty case, and an index
-    ''' out of range still throws from RemoveAt.
+    ''' Removes the icon at nIndex from the control that holds it, if any, and the entry at nIndex
+    ''' here. Count &gt; 0 only guards the empty case, and an index
+    ''' out of range still throws.
     ''' </summary>
     Public Sub RemoveDoorIcon(ByVal nIndex As Integer)
         If Count > 0 Then
-            HostForm.Controls.RemoveAt(nIndex)
+            Dim paDoor As PictureEdit = CType(MyBase.List(nIndex), PictureEdit)
+            If paDoor.Parent IsNot Nothing Then paDoor.Parent.Controls.Remove(paDoor)
             MyBase.List.RemoveAt(nIndex)
         End If
     End Sub
