@@ -362,8 +362,8 @@ Partial Public Class ZalmeVio
                 ' The icon cannot move past the top or left edge.
                 If peMapItem.Left <= 0 Then peMapItem.Left = 0
                 If peMapItem.Top <= 0 Then peMapItem.Top = 0
-                If peMapItem.Left >= Me.peMapMo.Left + Me.peMapMo.Width Then peMapItem.Left = Me.peMapMo.Left + Me.peMapMo.Width
-                If peMapItem.Top >= Me.peMapMo.Top + Me.peMapMo.Height Then peMapItem.Top = Me.peMapMo.Top + Me.peMapMo.Height
+                If peMapItem.Left >= Me.peMapDef.Width - peMapItem.Width Then peMapItem.Left = Me.peMapDef.Width - peMapItem.Width
+                If peMapItem.Top >= Me.peMapDef.Height - peMapItem.Height Then peMapItem.Top = Me.peMapDef.Height - peMapItem.Height
 
                 ' Dropping an icon resets its border, which removes the Simple border used for
                 ' highlighting.
