@@ -111,7 +111,7 @@ Partial Public Class ZalmeVio
         intItemCnt = peMapMo.Controls.Count
         If intItemCnt = 0 Then Exit Sub
 
-        ' Any exception ends the pass with no message. Icons after that point keep their
+        ' Any exception ends the pass and its message is shown. Icons after that point keep their
         ' visibility, and RelocateMapItem is not called.
         Try
             For i = 0 To intItemCnt - 1
@@ -195,7 +195,7 @@ Partial Public Class ZalmeVio
             ' RelocateMapItem runs only after every icon has been checked.
             RelocateMapItem(peMapMo)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information, "VantagePoint")
         End Try
 
     End Sub
@@ -484,6 +484,8 @@ Partial Public Class ZalmeVio
             End If
             tgSQLDR.Close()
         Catch
+        Finally
+            tgSqlConn.Close()
         End Try
     End Sub
 
