@@ -438,10 +438,10 @@ Partial Public Class TelsaVanForm
 
                 'Get Detail information by person
                 strCond2 = "SELECT '" & Format(dtMealReportStartDate.DateTime, "Short Date") & " ~ " & Format(dtMealReportEndDate.DateTime, "Short Date") & "' AS MealDate,  LogCompanyName, LogDepartmentName, LogTitleName, LogPersonLastName,  LogPersonID, SUM(Event_Logs.LogIDCredit * 1) AS MealCount, SUM(Event_Logs.LogIDCredit * Meal_Management_Info.UnitPrice) AS MealPrice"
-                ' This is the relation key. It joins the five name and ID columns with no
-                ' separator between them. Under SQL Server's default null handling, a NULL in any
-                ' one part makes the whole key NULL.
-                strCond2 = strCond2 & ", LogCompanyName + LogDepartmentName + LogTitleName + LogPersonLastName +  LogPersonID AS UNIQUEID"
+                ' This is the relation key. It joins the five name and ID columns with a
+                ' separator between them. A NULL part becomes empty text and stays distinct from
+                ' an empty string.
+                strCond2 = strCond2 & ", ISNULL(N'.' + LogCompanyName, N'') + CHAR(31) + ISNULL(N'.' + LogDepartmentName, N'') + CHAR(31) + ISNULL(N'.' + LogTitleName, N'') + CHAR(31) + ISNULL(N'.' + LogPersonLastName, N'') + CHAR(31) + ISNULL(N'.' + LogPersonID, N'') AS UNIQUEID"
                 strCond2 = strCond2 & " FROM"
                 strCond2 = strCond2 & " (SELECT * FROM Log_Device_Normal WHERE (LogDate >= N'" & strMealReportParamByDate & "') AND (LogDate <= N'" & strMealReportParamByPerson & "') AND (LogType = N'0') AND (LogStatus = N'0')) AS Event_Logs"
                 strCond2 = strCond2 & " INNER JOIN"
@@ -462,7 +462,7 @@ Partial Public Class TelsaVanForm
                 dtDetail_1 = CyteTecon.DatabaseHelper.cmdGetDataTable(strCond2)
                 'Get Detail information about Meal Type
                 strCond2 = "SELECT '" & Format(dtMealReportStartDate.DateTime, "Short Date") & " ~ " & Format(dtMealReportEndDate.DateTime, "Short Date") & "' AS MealDate,  LogCompanyName, LogDepartmentName, LogTitleName, LogPersonLastName,  LogPersonID, MealType, MealTypeName, SUM(Event_Logs.LogIDCredit * 1) AS MealCount, SUM(Event_Logs.LogIDCredit * Meal_Management_Info.UnitPrice) AS MealPrice"
-                strCond2 = strCond2 & ", LogCompanyName + LogDepartmentName + LogTitleName + LogPersonLastName +  LogPersonID AS UNIQUEID"
+                strCond2 = strCond2 & ", ISNULL(N'.' + LogCompanyName, N'') + CHAR(31) + ISNULL(N'.' + LogDepartmentName, N'') + CHAR(31) + ISNULL(N'.' + LogTitleName, N'') + CHAR(31) + ISNULL(N'.' + LogPersonLastName, N'') + CHAR(31) + ISNULL(N'.' + LogPersonID, N'') AS UNIQUEID"
                 strCond2 = strCond2 & " FROM"
                 strCond2 = strCond2 & " (SELECT * FROM Log_Device_Normal WHERE (LogDate >= N'" & strMealReportParamByDate & "') AND (LogDate <= N'" & strMealReportParamByPerson & "') AND (LogType = N'0') AND (LogStatus = N'0')) AS Event_Logs"
                 strCond2 = strCond2 & " INNER JOIN"
@@ -614,7 +614,7 @@ Partial Public Class TelsaVanForm
 
                 'Get Detail information by person
                 strCond2 = "SELECT '" & Format(dtMealReportStartDate.DateTime, "Short Date") & " ~ " & Format(dtMealReportEndDate.DateTime, "Short Date") & "' AS MealDate,  LogCompanyName, LogDepartmentName, LogTitleName, LogPersonLastName,  LogPersonID, SUM(Event_Logs.LogIDCredit * 1) AS MealCount, SUM(Event_Logs.LogIDCredit * Meal_Management_Info.UnitPrice) AS MealPrice"
-                strCond2 = strCond2 & ", LogCompanyName + LogDepartmentName + LogTitleName + LogPersonLastName +  LogPersonID AS UNIQUEID"
+                strCond2 = strCond2 & ", ISNULL(N'.' + LogCompanyName, N'') + CHAR(31) + ISNULL(N'.' + LogDepartmentName, N'') + CHAR(31) + ISNULL(N'.' + LogTitleName, N'') + CHAR(31) + ISNULL(N'.' + LogPersonLastName, N'') + CHAR(31) + ISNULL(N'.' + LogPersonID, N'') AS UNIQUEID"
                 strCond2 = strCond2 & " FROM"
                 strCond2 = strCond2 & " (SELECT * FROM Log_Device_Normal WHERE (LogDate >= N'" & strMealReportParamByDate & "') AND (LogDate <= N'" & strMealReportParamByPerson & "') AND (LogType = N'0') AND (LogStatus = N'0')) AS Event_Logs"
                 strCond2 = strCond2 & " INNER JOIN"
@@ -634,7 +634,7 @@ Partial Public Class TelsaVanForm
 
                 'Get Detail information by date and meal type
                 strCond2 = "SELECT '" & Format(dtMealReportStartDate.DateTime, "Short Date") & " ~ " & Format(dtMealReportEndDate.DateTime, "Short Date") & "' AS MealDate,  LogCompanyName, LogDepartmentName, LogTitleName, LogPersonLastName,  LogPersonID, CONVERT(SmallDateTime, LogDate) as LogDate, MealType, MealTypeName, SUM(Event_Logs.LogIDCredit * 1) AS MealCount, SUM(Event_Logs.LogIDCredit * Meal_Management_Info.UnitPrice) AS MealPrice"
-                strCond2 = strCond2 & ", LogCompanyName + LogDepartmentName + LogTitleName + LogPersonLastName +  LogPersonID AS UNIQUEID"
+                strCond2 = strCond2 & ", ISNULL(N'.' + LogCompanyName, N'') + CHAR(31) + ISNULL(N'.' + LogDepartmentName, N'') + CHAR(31) + ISNULL(N'.' + LogTitleName, N'') + CHAR(31) + ISNULL(N'.' + LogPersonLastName, N'') + CHAR(31) + ISNULL(N'.' + LogPersonID, N'') AS UNIQUEID"
                 strCond2 = strCond2 & " FROM"
                 strCond2 = strCond2 & " (SELECT * FROM Log_Device_Normal WHERE (LogDate >= N'" & strMealReportParamByDate & "') AND (LogDate <= N'" & strMealReportParamByPerson & "') AND (LogType = N'0') AND (LogStatus = N'0')) AS Event_Logs"
                 strCond2 = strCond2 & " INNER JOIN"
