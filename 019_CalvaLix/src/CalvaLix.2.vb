@@ -62,10 +62,14 @@ Partial Public Class CalvaLix
     ''' </summary>
     Private Sub tmrEventStatus_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrEventStatus.Tick
         tmrEventStatus.Stop()
-        If Not PauseEventMonitoring Then
-            DisplayEventStatus()
-        End If
-        tmrEventStatus.Start()
+        Try
+            If Not PauseEventMonitoring Then
+                DisplayEventStatus()
+            End If
+        Catch
+        Finally
+            tmrEventStatus.Start()
+        End Try
     End Sub
 
 
@@ -99,6 +103,7 @@ Partial Public Class CalvaLix
 
         ' When no reader comes back, nothing is shown and the next tick simply tries again.
         If Not readEventStatus Is Nothing Then
+            Try
             While readEventStatus.Read
                 ' The current layout is saved before each row, so the RestoreLayoutFromXml calls
                 ' below reapply the user's latest column, sort and group settings instead of an
@@ -117,7 +122,7 @@ Partial Public Class CalvaLix
                     ' and then the short date format. If it won't convert, the raw value is shown.
                     LogDate = Format(CDate(Mid(readEventStatus.Item("LogDate").ToString, 1, 4) & "-" & Mid(readEventStatus.Item("LogDate").ToString, 5, 2) & "-" & Mid(readEventStatus.Item("LogDate").ToString, 7, 2)), "Short Date")
                 Catch
-                    LogDate = readEventStatus.Item("LogDate")
+                    LogDate = readEventStatus.Item("LogDate").ToString
                 End Try
 
                 ' LogTime is expected as HHmmss, for example "134502" becomes "13:45:02".
@@ -323,8 +328,10 @@ Partial Public Class CalvaLix
                 Application.DoEvents()
 
             End While
+            Finally
             ' Every Exit While lands here, so the reader is closed on all paths out of the loop.
             readEventStatus.Close()
+            End Try
         End If
         readEventStatus = Nothing
 

@@ -71,6 +71,21 @@ Public Class MonitorTests
         Assert.Equal("Card + PIN", Events().GetRowCellValue(1, "LogIDType"))
     End Sub
 
+    ' An event stored without its date is listed with the date blank, and the monitor goes on to the next one.
+    <Fact>
+    Public Sub AnEventWithoutADateIsListedAndMonitoringGoesOn()
+        form = Monitor.Open("admin", "admin")
+        Monitor.AddEvent("0", "0", "P1", "Kim")
+        Monitor.Execute("UPDATE Log_Device_Normal_View SET LogDate = NULL")
+        Monitor.AddEvent("0", "0", "P2", "Lee")
+
+        Assert.True(Monitor.WaitFor(Function() Events().DataRowCount = 2))
+        Assert.Equal("", Events().GetRowCellValue(1, "LogDate"))
+        Monitor.AddEvent("0", "0", "P3", "Park")
+        Assert.True(Monitor.WaitFor(Function() Events().DataRowCount = 3))
+        Assert.True(Monitor.Field(Of Timer)(form, "tmrEventStatus").Enabled)
+    End Sub
+
     <Fact>
     Public Sub PersonPanelShowsTheLastPeopleWithTheirPhotoOrThePlaceholder()
         Monitor.Execute("INSERT INTO Data_Person (PersonID, PersonLastName, PersonPhoto) VALUES ('P1', 'Kim', ?)", Monitor.Png(10, 20))
