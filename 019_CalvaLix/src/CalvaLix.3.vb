@@ -273,6 +273,8 @@ Partial Public Class CalvaLix
             dtrImage.Close()
             Conn.Close()
         Catch ex As Exception
+        Finally
+            Conn.Close()
         End Try
 
         Try
