@@ -38,16 +38,18 @@ Partial Public Class frmDNXFWDN
                 bFirmware(i) = brFirmware.ReadByte()
                 i = i + 1
             End While
-            ' Set only when every byte was read; if a read throws, the previous value is kept.
+            ' Set only when every byte was read; if a read throws, the Catch sets it to 0.
             iFirmwareLength = i
-        Catch ex As Exception
-            MsgBox("Failed to open file stream with error: " & ex.Message, MsgBoxStyle.Critical)
-        Finally
-            ' Runs after success or failure, so the download button is enabled either way.
-            fstrmFirmware.Close()
             btnDownload.Enabled = True
             btnDownload.ForeColor = Color.Gold
             btnDownload.Focus()
+        Catch ex As Exception
+            MsgBox("Failed to open file stream with error: " & ex.Message, MsgBoxStyle.Critical)
+            btnDownload.Enabled = False
+            iFirmwareLength = 0
+        Finally
+            ' Runs after success or failure; the download button is enabled only after a full read.
+            fstrmFirmware.Close()
         End Try
 
 
@@ -70,6 +72,7 @@ Partial Public Class frmDNXFWDN
 
         ' A fresh socket is created on every attempt because a closed socket cannot be connected
         ' again.
+        If aSocket IsNot Nothing Then aSocket.Close()
         aSocket = New Sockets.Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
         ServerIP = txtIP.Text.ToString
         ServerPort = txtPort.Text.ToString
@@ -114,6 +117,7 @@ Partial Public Class frmDNXFWDN
         End Try
 
         ' Clears the field in every case so that the next ConnectDnX builds a new socket.
+        If aSocket IsNot Nothing Then aSocket.Close()
         aSocket = Nothing
 
         Return True
