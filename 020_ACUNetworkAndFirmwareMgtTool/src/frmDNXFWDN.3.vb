@@ -102,6 +102,10 @@ Partial Public Class frmDNXFWDN
                             strErrorCode = "000" + strErrorCode
                         End If
                         strErrorCodeMsg = strErrorMsg & strErrorCode
+                        MsgBox("Failed - Return: " & strErrorCodeMsg, MsgBoxStyle.Exclamation, "ZENMELIN NFMT")
+
+                        '>Reset all variable 
+                        mCompMACAddress = ""
                     End If
                 ElseIf buf.Length >= 4 Then
                     ' The four tag bytes arrive in reverse order, so bytes "0ING" give the key
