@@ -5,9 +5,9 @@ Partial Public Class frmDNXFWDN
 
 
     Private Sub SetNetworkInfo(ByVal paCmd As String)
-        ' A blank field in any of these boxes makes the call do nothing. Device type and OEM code
-        ' are not tested for blank.
-        If txtIP.Text.Trim = "" Or txtGateway.Text.Trim = "" Or txtSubnetMask.Text.Trim = "" Or txtMacAddress.Text.Trim = "" Or txtPort.Text.Trim = "" Or txtWebPort.Text.Trim = "" Or txtWebPassword.Text.Trim = "" Then
+        ' A blank field in any of these boxes, or a password shorter than 8 characters, makes the
+        ' call do nothing. Device type and OEM code are not tested for blank.
+        If txtIP.Text.Trim = "" Or txtGateway.Text.Trim = "" Or txtSubnetMask.Text.Trim = "" Or txtMacAddress.Text.Trim = "" Or txtPort.Text.Trim = "" Or txtWebPort.Text.Trim = "" Or txtWebPassword.Text.Trim.Length < 8 Then
         Else
             Dim broadcastAdd As String = "255.255.255.255"
             Dim nIndex As Integer

@@ -46,6 +46,27 @@ Public Class ControllerTests
     End Sub
 
     <Fact>
+    Public Sub SetNetworkInfoRefusesAShortPasswordAndKeepsTheInputs()
+        Using ctl As New ControllerStandIn("--type", "CD8X")
+            Dim form = ToolForm.Start()
+            Dim answer = ToolForm.AnswerMessageBoxes()
+            Try
+                ToolForm.SearchAndPick(form)
+                form.txtIP.Text = "10.197.20.7"
+                form.txtWebPassword.Text = "1234"
+                form.btnNewSetNetworkInfo.PerformClick()
+                ToolForm.WaitFor(Function() False, 1)
+                Assert.DoesNotContain("set 10.197.20.7", ctl.Log())
+                Assert.Equal("10.197.20.7", form.txtIP.Text)
+                Assert.True(form.btnNewSetNetworkInfo.Enabled)
+            Finally
+                answer.Dispose()
+                ToolForm.Stop(form)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DownloadSendsFirmwareThenDisconnects()
         Dim firmware As String = Path.Combine(ControllerStandIn.Folder, "firmware.bin")
         Using ctl As New ControllerStandIn("--firmware-out", firmware)
