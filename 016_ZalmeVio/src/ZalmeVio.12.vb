@@ -29,63 +29,87 @@ Partial Public Class ZalmeVio
                 DoorRelayStatusText = aGridView.GetRowCellDisplayText(e.RowHandle, aGridView.Columns("DoorRelayStatus"))
                 DoorArmStatusText = aGridView.GetRowCellDisplayText(e.RowHandle, aGridView.Columns("DoorArmStatus"))
 
-                ' Matching is on display text, so a cell takes a state colour only when its text
-                ' equals one of the itm strings exactly.
-                Select Case DoorContactStatusText
-                    Case itm0150  '//準備
-                        ' Ready and unknown states borrow the title label's colours, so those
-                        ' cells follow the map title's look.
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.BackColor = lbMapViewTitle.BackColor
-                    Case itm0151  '//開路
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = Color.Red
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.BackColor = lbMapViewTitle.BackColor
-                    Case itm0152  '//短路
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
-                    Case itm0153  '//故障
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
-                    Case Else
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                        aGridView.Columns("DoorContactStatus").AppearanceCell.BackColor = lbMapViewTitle.BackColor
-                End Select
-
-                Select Case DoorRelayStatusText
-                    Case itm0160  '//斷電
-                        aGridView.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                    Case itm0161   '//通電 
-                        aGridView.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Color.Red
-                    Case Else
-                        aGridView.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                End Select
-
-                Select Case DoorArmStatusText
-                    Case itm0201
-                        aGridView.Columns("DoorArmStatus").AppearanceCell.ForeColor = Color.Yellow
-                    Case itm0200
-                        aGridView.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                    Case Else
-                        aGridView.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                End Select
-
-                ' These checks run after the per-column colours, so they win. An armed door whose
-                ' contact is not ready and whose relay is not off gets a red row, and the cell
-                ' texts fall back to the title colour so they stay readable on red.
+                ' An armed door whose contact is not ready and whose relay is not off gets a red
+                ' row. The cell colours are set per cell in gvMapMoDoor_RowCellStyle.
                 If (DoorArmStatusText = itm0201) And (DoorContactStatusText <> itm0150) And (DoorRelayStatusText <> itm0160) Then
-                    aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                    aGridView.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                    aGridView.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
                     e.Appearance.BackColor = Color.Red
                 End If
 
                 ' An open contact with the relay off also turns the whole row red, whatever the
                 ' arm state.
                 If (DoorContactStatusText = itm0151) And (DoorRelayStatusText = itm0160) Then
-                    aGridView.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                    aGridView.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                    aGridView.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
                     e.Appearance.BackColor = Color.Red
+                End If
+            End If
+        Catch
+        End Try
+    End Sub
+
+    '//===================================================
+    '//表格列樣式更改 
+    '//===================================================
+    Private Sub gvMapMoDoor_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles gvMapMoDoor.RowCellStyle
+        Try
+            Dim aGridView As GridView = CType(sender, GridView)
+            Dim DoorContactStatusText As String
+            Dim DoorRelayStatusText As String
+            Dim DoorArmStatusText As String
+
+            If e.RowHandle >= 0 Then
+                DoorContactStatusText = aGridView.GetRowCellDisplayText(e.RowHandle, aGridView.Columns("DoorContactStatus"))
+                DoorRelayStatusText = aGridView.GetRowCellDisplayText(e.RowHandle, aGridView.Columns("DoorRelayStatus"))
+                DoorArmStatusText = aGridView.GetRowCellDisplayText(e.RowHandle, aGridView.Columns("DoorArmStatus"))
+
+                ' Matching is on display text, so a cell takes a state colour only when its text
+                ' equals one of the itm strings exactly.
+                Select Case e.Column.FieldName
+                    Case "DoorContactStatus"
+                        Select Case DoorContactStatusText
+                            Case itm0150  '//準備
+                                ' Ready and unknown states borrow the title label's colours, so those
+                                ' cells follow the map title's look.
+                                e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                                e.Appearance.BackColor = lbMapViewTitle.BackColor
+                            Case itm0151  '//開路
+                                e.Appearance.ForeColor = Color.Red
+                                e.Appearance.BackColor = lbMapViewTitle.BackColor
+                            Case itm0152  '//短路
+                                e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                                e.Appearance.BackColor = Color.Red
+                            Case itm0153  '//故障
+                                e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                                e.Appearance.BackColor = Color.Red
+                            Case Else
+                                e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                                e.Appearance.BackColor = lbMapViewTitle.BackColor
+                        End Select
+                    Case "DoorRelayStatus"
+                        Select Case DoorRelayStatusText
+                            Case itm0160  '//斷電
+                                e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                            Case itm0161   '//通電 
+                                e.Appearance.ForeColor = Color.Red
+                            Case Else
+                                e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                        End Select
+                    Case "DoorArmStatus"
+                        Select Case DoorArmStatusText
+                            Case itm0201
+                                e.Appearance.ForeColor = Color.Yellow
+                            Case itm0200
+                                e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                            Case Else
+                                e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                        End Select
+                    Case Else
+                        Exit Sub
+                End Select
+
+                ' On a row that RowStyle paints red, the cell texts fall back to the title colour
+                ' so they stay readable on red.
+                If ((DoorArmStatusText = itm0201) And (DoorContactStatusText <> itm0150) And (DoorRelayStatusText <> itm0160)) Or _
+                    ((DoorContactStatusText = itm0151) And (DoorRelayStatusText = itm0160)) Then
+                    e.Appearance.ForeColor = lbMapViewTitle.ForeColor
                 End If
             End If
         Catch
@@ -286,21 +310,26 @@ Partial Public Class ZalmeVio
                                 ' Exit For stops at the first visible icon with this name, so only
                                 ' one icon per output is changed. Unknown characters show the same
                                 ' DCLL.png image as '0'.
+                                Dim OldImage As Image = pePtr.Image
                                 Select Case CharList(CInt(aOutputID) - 1)
                                     Case "0"  '//00 斷電 
                                         ' The image is read from an embedded resource scoped to
                                         ' this form type's namespace, so the PNG files must be
                                         ' embedded there.
                                         pePtr.Image = New Bitmap(Me.GetType(), "DCLL.png")
+                                        If OldImage IsNot Nothing Then OldImage.Dispose()
                                         Exit For
                                     Case "1"  '//01 通電 
                                         pePtr.Image = New Bitmap(Me.GetType(), "DCLU.png")
+                                        If OldImage IsNot Nothing Then OldImage.Dispose()
                                         Exit For
                                     Case "2"  '//20 通電 
                                         pePtr.Image = New Bitmap(Me.GetType(), "DCLU.png")
+                                        If OldImage IsNot Nothing Then OldImage.Dispose()
                                         Exit For
                                     Case Else
                                         pePtr.Image = New Bitmap(Me.GetType(), "DCLL.png")
+                                        If OldImage IsNot Nothing Then OldImage.Dispose()
                                         Exit For
                                 End Select
                             End If
@@ -308,11 +337,12 @@ Partial Public Class ZalmeVio
                     Next
                 End If
             Next
+
+        Catch
+        Finally
             gvMapMoDoorLock.ActiveFilterEnabled = True
             gvMapMoDoorLock.EndDataUpdate()
             gvMapMoDoorLock.EndUpdate()
-
-        Catch
         End Try
     End Sub
 
@@ -320,32 +350,32 @@ Partial Public Class ZalmeVio
     '//===================================================
     '//表格列樣式更改 
     '//===================================================
-    Private Sub gvMapMoDoorLock_RowStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles gvMapMoDoorLock.RowStyle
+    Private Sub gvMapMoDoorLock_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles gvMapMoDoorLock.RowCellStyle
         Try
             Dim aGridView As GridView = CType(sender, GridView)
             Dim MoDoorLockText As String
 
-            If e.RowHandle >= 0 Then
+            If e.RowHandle >= 0 And e.Column.FieldName = "OutputStatus" Then
                 MoDoorLockText = aGridView.GetRowCellDisplayText(e.RowHandle, aGridView.Columns("OutputStatus"))
 
                 ' The itm016x and itm026x pairs colour alike: on shows red text, while off and
                 ' unknown use the title label's colours.
                 Select Case MoDoorLockText
                     Case itm0160  '//斷電（解除)
-                        aGridView.Columns("OutputStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                        aGridView.Columns("OutputStatus").AppearanceCell.BackColor = lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = lbMapViewTitle.BackColor
                     Case itm0161  '//通電（聯動)
-                        aGridView.Columns("OutputStatus").AppearanceCell.ForeColor = Color.Red
-                        aGridView.Columns("OutputStatus").AppearanceCell.BackColor = lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Color.Red
+                        e.Appearance.BackColor = lbMapViewTitle.BackColor
                     Case itm0260  '//斷電（解除)
-                        aGridView.Columns("OutputStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                        aGridView.Columns("OutputStatus").AppearanceCell.BackColor = lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = lbMapViewTitle.BackColor
                     Case itm0261  '//通電（聯動)
-                        aGridView.Columns("OutputStatus").AppearanceCell.ForeColor = Color.Red
-                        aGridView.Columns("OutputStatus").AppearanceCell.BackColor = lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Color.Red
+                        e.Appearance.BackColor = lbMapViewTitle.BackColor
                     Case Else
-                        aGridView.Columns("OutputStatus").AppearanceCell.ForeColor = lbMapViewTitle.ForeColor
-                        aGridView.Columns("OutputStatus").AppearanceCell.BackColor = lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = lbMapViewTitle.BackColor
                 End Select
             End If
         Catch
