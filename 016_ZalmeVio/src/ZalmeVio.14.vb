@@ -127,6 +127,7 @@ Partial Public Class ZalmeVio
                             If displayInp = myInputName Then
                                 ' Code "9" sets a grid text but has no icon of its own, so it
                                 ' shows as INP_OFF.
+                                Dim oldImage As System.Drawing.Image = me_pic.Image
                                 Select Case laststatus
                                     Case "0"
                                         ' Icons are loaded from resources embedded under this
@@ -141,6 +142,7 @@ Partial Public Class ZalmeVio
                                     Case Else
                                         me_pic.Image = New Bitmap(Me.GetType, "INP_OFF.png")
                                 End Select
+                                If oldImage IsNot Nothing AndAlso oldImage IsNot me_pic.Image Then oldImage.Dispose()
                                 ' Only the first visible icon with a matching name is changed.
                                 Exit For
                             End If
@@ -254,6 +256,7 @@ cleanup:
                             If displayOup = myOutputName Then
                                 ' States "1" and "2" both show the ON icon, matching the grid
                                 ' text, which also treats "2" like "1".
+                                Dim oldImage As System.Drawing.Image = me_pic.Image
                                 Select Case laststatus
                                     Case "0"
                                         me_pic.Image = New Bitmap(Me.GetType, "OUP_OFF.png")
@@ -262,6 +265,7 @@ cleanup:
                                     Case Else
                                         me_pic.Image = New Bitmap(Me.GetType, "OUP_OFF.png")
                                 End Select
+                                If oldImage IsNot Nothing AndAlso oldImage IsNot me_pic.Image Then oldImage.Dispose()
                                 Exit For
                             End If
                         End If
@@ -274,6 +278,9 @@ cleanup:
             gvMapMoOutput.EndUpdate()
 
         Catch ex As Exception
+            gvMapMoOutput.ActiveFilterEnabled = True
+            gvMapMoOutput.EndDataUpdate()
+            gvMapMoOutput.EndUpdate()
         End Try
 
     End Sub
