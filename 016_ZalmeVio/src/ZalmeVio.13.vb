@@ -108,6 +108,7 @@ Partial Public Class ZalmeVio
                             strPicOutputName = arrayStringSplit_PictureEditTag(0).ToString
 
                             If strPicOutputName = strOutputName Then
+                                Dim oldImage As System.Drawing.Image = picControl.Image
                                 Select Case strTempOutputStatus
                                     Case "0"
                                         ' The image is loaded as a resource embedded beside this
@@ -121,6 +122,7 @@ Partial Public Class ZalmeVio
                                     Case Else
                                         picControl.Image = New System.Drawing.Bitmap(Me.GetType, "OUP_OFF.png")
                                 End Select
+                                If oldImage IsNot Nothing AndAlso oldImage IsNot picControl.Image Then oldImage.Dispose()
 
                                 ' Only the first visible icon whose name matches is updated. The
                                 ' jump then moves on to the next grid row.
@@ -344,6 +346,7 @@ UpdateOutputStatusOnMap_Escape:
                             strPicInputName = arrayStringSplit_PictureEditTag(0).ToString
 
                             If strPicInputName = strInputName Then
+                                Dim oldImage As System.Drawing.Image = picControl.Image
                                 Select Case strTempInputStatus
                                     Case "0"
                                         picControl.Image = New System.Drawing.Bitmap(Me.GetType, "INP_OFF.png")
@@ -361,6 +364,7 @@ UpdateOutputStatusOnMap_Escape:
                                         picControl.Image = New System.Drawing.Bitmap(Me.GetType, "INP_OFF.png")
 
                                 End Select
+                                If oldImage IsNot Nothing AndAlso oldImage IsNot picControl.Image Then oldImage.Dispose()
 
                                 Exit For
                             End If
