@@ -142,7 +142,9 @@ UpdateOutputStatusOnMap_Escape:
             gvMapMoOutput.EndUpdate()
 
         Catch ex As Exception
-            'Do nothing!
+            gvMapMoOutput.ActiveFilterEnabled = True
+            gvMapMoOutput.EndDataUpdate()
+            gvMapMoOutput.EndUpdate()
         End Try
 
     End Sub
@@ -378,7 +380,9 @@ UpdateOutputStatusOnMap_Escape:
             gvMapMoInput.EndUpdate()
 
         Catch ex As Exception
-            'Do nothing!
+            gvMapMoInput.ActiveFilterEnabled = True
+            gvMapMoInput.EndDataUpdate()
+            gvMapMoInput.EndUpdate()
         End Try
     End Sub
     ''' <summary>
