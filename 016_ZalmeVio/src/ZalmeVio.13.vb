@@ -151,30 +151,30 @@ UpdateOutputStatusOnMap_Escape:
     ''' <summary>
     ''' Cells with an on label get red text. All other cells take the title label's colours.
     ''' </summary>
-    Private Sub gvMapMoOutput_RowStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles gvMapMoOutput.RowStyle
+    Private Sub gvMapMoOutput_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles gvMapMoOutput.RowCellStyle
         Try
             Dim view As GridView = CType(sender, GridView)
 
             ' Negative handles are not data rows and are skipped.
-            If (e.RowHandle >= 0) Then
+            If (e.RowHandle >= 0) And e.Column.FieldName = "OutputStatus" Then
                 Dim newRow As String = view.GetRowCellDisplayText(e.RowHandle, view.Columns("OutputStatus"))
 
                 Select Case newRow
                     Case itm0160   '<< TERM: PULSE >>
-                        view.Columns("OutputStatus").AppearanceCell.ForeColor = Me.lbMapViewTitle.ForeColor
-                        view.Columns("OutputStatus").AppearanceCell.BackColor = Me.lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Me.lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = Me.lbMapViewTitle.BackColor
                     Case itm0161   '<< TERM: PULSE >>
-                        view.Columns("OutputStatus").AppearanceCell.ForeColor = Color.Red
-                        view.Columns("OutputStatus").AppearanceCell.BackColor = Me.lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Color.Red
+                        e.Appearance.BackColor = Me.lbMapViewTitle.BackColor
                     Case itm0260
-                        view.Columns("OutputStatus").AppearanceCell.ForeColor = Me.lbMapViewTitle.ForeColor
-                        view.Columns("OutputStatus").AppearanceCell.BackColor = Me.lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Me.lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = Me.lbMapViewTitle.BackColor
                     Case itm0261
-                        view.Columns("OutputStatus").AppearanceCell.ForeColor = Color.Red
-                        view.Columns("OutputStatus").AppearanceCell.BackColor = Me.lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Color.Red
+                        e.Appearance.BackColor = Me.lbMapViewTitle.BackColor
                     Case Else
-                        view.Columns("OutputStatus").AppearanceCell.ForeColor = Me.lbMapViewTitle.ForeColor
-                        view.Columns("OutputStatus").AppearanceCell.BackColor = Me.lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Me.lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = Me.lbMapViewTitle.BackColor
                 End Select
             End If
         Catch ex As Exception
@@ -389,27 +389,27 @@ UpdateOutputStatusOnMap_Escape:
     ''' itm0251 gets red text. itm0252 and itm0253 get a red background. Everything else takes the
     ''' title label's colours.
     ''' </summary>
-    Private Sub gvMapMoInput_RowStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles gvMapMoInput.RowStyle
+    Private Sub gvMapMoInput_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles gvMapMoInput.RowCellStyle
         Try
             Dim view As GridView = CType(sender, GridView)
-            If (e.RowHandle >= 0) Then
+            If (e.RowHandle >= 0) And e.Column.FieldName = "InputStatus" Then
                 Dim newRow As String = view.GetRowCellDisplayText(e.RowHandle, view.Columns("InputStatus"))
                 Select Case newRow
                     Case itm0250
-                        view.Columns("InputStatus").AppearanceCell.ForeColor = Me.lbMapViewTitle.ForeColor
-                        view.Columns("InputStatus").AppearanceCell.BackColor = Me.lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Me.lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = Me.lbMapViewTitle.BackColor
                     Case itm0251   '<< TERM: Cut >>
-                        view.Columns("InputStatus").AppearanceCell.ForeColor = Color.Red
-                        view.Columns("InputStatus").AppearanceCell.BackColor = Me.lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Color.Red
+                        e.Appearance.BackColor = Me.lbMapViewTitle.BackColor
                     Case itm0252   '<< TERM: SHRT >>
-                        view.Columns("InputStatus").AppearanceCell.ForeColor = Me.lbMapViewTitle.ForeColor
-                        view.Columns("InputStatus").AppearanceCell.BackColor = Color.Red
+                        e.Appearance.ForeColor = Me.lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = Color.Red
                     Case itm0253 '<< TERM: FIRE >>
-                        view.Columns("InputStatus").AppearanceCell.ForeColor = Me.lbMapViewTitle.ForeColor
-                        view.Columns("InputStatus").AppearanceCell.BackColor = Color.Red
+                        e.Appearance.ForeColor = Me.lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = Color.Red
                     Case Else
-                        view.Columns("InputStatus").AppearanceCell.ForeColor = Me.lbMapViewTitle.ForeColor
-                        view.Columns("InputStatus").AppearanceCell.BackColor = Me.lbMapViewTitle.BackColor
+                        e.Appearance.ForeColor = Me.lbMapViewTitle.ForeColor
+                        e.Appearance.BackColor = Me.lbMapViewTitle.BackColor
                 End Select
             End If
         Catch ex As Exception
