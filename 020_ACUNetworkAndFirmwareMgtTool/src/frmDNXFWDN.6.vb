@@ -18,8 +18,9 @@ Partial Public Class frmDNXFWDN
 #End Region
 
     Private Sub btnIPSetup_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIPSetup.Click
-        ' All seven fields are required. A blank one returns without a message.
-        If txtIP.Text.Trim = "" Or txtGateway.Text.Trim = "" Or txtSubnetMask.Text.Trim = "" Or txtMacAddress.Text.Trim = "" Or txtPort.Text.Trim = "" Or txtWebPort.Text.Trim = "" Or txtWebPassword.Text.Trim = "" Then Return
+        ' All seven fields are required, the password with 8 characters. A blank or short one
+        ' returns without a message.
+        If txtIP.Text.Trim = "" Or txtGateway.Text.Trim = "" Or txtSubnetMask.Text.Trim = "" Or txtMacAddress.Text.Trim = "" Or txtPort.Text.Trim = "" Or txtWebPort.Text.Trim = "" Or txtWebPassword.Text.Trim.Length < 8 Then Return
         ' Payload after the 14-byte command: 0-3 IP, 4-7 gateway, 8-11 subnet mask, 12-17 MAC,
         ' 18-21 fixed host address, 22-23 server_port, 24-25 the value 1976, 26-27 port, 28-29
         ' web port, 30-33 device type, 34-41 web password.
@@ -108,7 +109,7 @@ Partial Public Class frmDNXFWDN
             Next
             For j = 0 To 7
                 ' Exactly eight password characters are sent. A longer password is cut to
-                ' eight, and a shorter one throws here.
+                ' eight, and a shorter one is refused above.
                 sendBytesExt(j + 34) = Asc(WebPassword(j))
             Next
 
@@ -143,7 +144,7 @@ Partial Public Class frmDNXFWDN
     ''' </summary>
     Private Sub btnMACSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMACSetup.Click
 
-        If txtIP.Text.Trim = "" Or txtGateway.Text.Trim = "" Or txtSubnetMask.Text.Trim = "" Or txtMacAddress.Text.Trim = "" Or txtPort.Text.Trim = "" Or txtWebPort.Text.Trim = "" Or txtWebPassword.Text.Trim = "" Then Return
+        If txtIP.Text.Trim = "" Or txtGateway.Text.Trim = "" Or txtSubnetMask.Text.Trim = "" Or txtMacAddress.Text.Trim = "" Or txtPort.Text.Trim = "" Or txtWebPort.Text.Trim = "" Or txtWebPassword.Text.Trim.Length < 8 Then Return
         Dim sendBytes(13) As Byte
         Dim sendBytesExt(41) As Byte
         Dim j As Integer
