@@ -244,80 +244,117 @@ Partial Public Class CalvaLix
                 Dim _DoorRelayStatusColor As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorRelayStatus"))
                 Dim _DoorArmStatusColor As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorArmStatus"))
 
-                Select Case _DoorContactStatusColor
-                    Case itm0150
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itm0151
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = Color.Red
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itm0152
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
-                    Case itm0153
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
-                    Case Else
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                End Select
-
-                Select Case _DoorRelayStatusColor
-                    Case itm0160
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itm0161
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Color.Red
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itmucom1
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Color.DodgerBlue
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = Color.White
-                    Case itmucom2
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Color.Red
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = Color.White
-                        ' itmucom2 is the only relay state that also recolours the whole row, red
-                        ' text on white.
-                        e.Appearance.ForeColor = Color.Red
-                        e.Appearance.BackColor = Color.White
-                    Case "Err"
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Color.Red
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = Color.White
-                    Case Else
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                End Select
-
-                Select Case _DoorArmStatusColor
-                    Case itm0201
-                        View.Columns("DoorArmStatus").AppearanceCell.ForeColor = Color.Orange
-                        View.Columns("DoorArmStatus").AppearanceCell.BackColor = Color.White
-                    Case itm0200
-                        View.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorArmStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case Else
-                        View.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorArmStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                End Select
+                ' itmucom2 is the only relay state that also recolours the whole row, red
+                ' text on white. The status cells are coloured in gvDoorStatus_RowCellStyle.
+                If _DoorRelayStatusColor = itmucom2 Then
+                    e.Appearance.ForeColor = Color.Red
+                    e.Appearance.BackColor = Color.White
+                End If
 
                 If _DoorArmStatusColor = itm0201 And _
                     Not (_DoorContactStatusColor = itm0150) And _
                     Not (_DoorRelayStatusColor = itm0160) Then
-                    View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    View.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
                     e.Appearance.BackColor = Color.Red
                 End If
 
-                ' Contact code "1" together with relay code "0" turns the row background red and
-                ' resets the three status columns to the title colour.
+                ' Contact code "1" together with relay code "0" turns the row background red.
                 If _DoorContactStatusColor = itm0151 And _
                     _DoorRelayStatusColor = itm0160 Then
-                    View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    View.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
                     e.Appearance.BackColor = Color.Red
                 End If
 
+
+            End If
+
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Colours each status cell from its row's display texts, so rows in different states show
+    ''' different colours in the same column.
+    ''' </summary>
+    Private Sub gvDoorStatus_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles gvDoorStatus.RowCellStyle
+
+        Try
+
+            Dim View As GridView = CType(sender, GridView)
+
+            ' Negative handles are not data rows, so they are skipped.
+            If e.RowHandle >= 0 Then
+
+                Dim _DoorContactStatusColor As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorContactStatus"))
+                Dim _DoorRelayStatusColor As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorRelayStatus"))
+                Dim _DoorArmStatusColor As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorArmStatus"))
+
+                Select Case e.Column.FieldName
+                    Case "DoorContactStatus"
+                        Select Case _DoorContactStatusColor
+                            Case itm0150
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itm0151
+                                e.Appearance.ForeColor = Color.Red
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itm0152
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = Color.Red
+                            Case itm0153
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = Color.Red
+                            Case Else
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                        End Select
+                    Case "DoorRelayStatus"
+                        Select Case _DoorRelayStatusColor
+                            Case itm0160
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itm0161
+                                e.Appearance.ForeColor = Color.Red
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itmucom1
+                                e.Appearance.ForeColor = Color.DodgerBlue
+                                e.Appearance.BackColor = Color.White
+                            Case itmucom2
+                                e.Appearance.ForeColor = Color.Red
+                                e.Appearance.BackColor = Color.White
+                            Case "Err"
+                                e.Appearance.ForeColor = Color.Red
+                                e.Appearance.BackColor = Color.White
+                            Case Else
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                        End Select
+                    Case "DoorArmStatus"
+                        Select Case _DoorArmStatusColor
+                            Case itm0201
+                                e.Appearance.ForeColor = Color.Orange
+                                e.Appearance.BackColor = Color.White
+                            Case itm0200
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case Else
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                        End Select
+                    Case Else
+                        Exit Sub
+                End Select
+
+                ' On a row that gvDoorStatus_RowStyle turns red, the status cells take the title
+                ' colour.
+                If (_DoorArmStatusColor = itm0201 And _
+                    Not (_DoorContactStatusColor = itm0150) And _
+                    Not (_DoorRelayStatusColor = itm0160)) Or _
+                    (_DoorContactStatusColor = itm0151 And _
+                    _DoorRelayStatusColor = itm0160) Then
+                    e.Appearance.ForeColor = lbViewTitle.ForeColor
+                End If
 
             End If
 

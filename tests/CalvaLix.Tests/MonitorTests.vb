@@ -127,19 +127,27 @@ Public Class MonitorTests
     <Fact>
     Public Sub DoorStatusFollowsTheControllersStatus()
         Monitor.Execute("INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName, DoorLocationArea, DoorLocationFloor, DoorEntryReader, DoorExitReader, DoorExit, DoorContact, DoorRelay, DoorEnable)" &
-                        " VALUES ('1', '1', '1', 'Front Door', 'Lobby', '1F', '1', '2', '1', '1', '1', '1')")
+                        " VALUES ('1', '1', '1', 'Front Door', 'Lobby', '1F', '1', '2', '1', '1', '1', '1'), ('1', '1', '2', 'Side Door', 'Lobby', '1F', '3', '4', '2', '2', '2', '1')")
         Monitor.Execute("INSERT INTO Comm_Device_Status (SystemWorkID, DeviceID, DeviceName, ConnectionStatus, Log4Status, LogOutputStatus, LogArmStatus, LogExpREOutputStatus1, LogExpREOutputStatus2)" &
-                        " VALUES ('1', '1', 'Controller 1', '1', '1000000000000000', '10000000', '1000', '0000000000000000', '0000000000000000')")
+                        " VALUES ('1', '1', 'Controller 1', '1', '1200000000000000', '10000000', '1000', '0000000000000000', '0000000000000000')")
         form = Monitor.Open("admin", "admin")
         Dim doors As GridView = Monitor.Field(Of GridView)(form, "gvDoorStatus")
 
-        Assert.True(Monitor.WaitFor(Function() doors.DataRowCount = 1 AndAlso "Open".Equals(doors.GetRowCellValue(0, "DoorContactStatus"))))
+        Assert.True(Monitor.WaitFor(Function() doors.DataRowCount = 2 AndAlso "Open".Equals(doors.GetRowCellValue(0, "DoorContactStatus"))))
         Assert.Equal("Front Door", doors.GetRowCellValue(0, "DoorName"))
         Assert.Equal("Unlocked", doors.GetRowCellValue(0, "DoorRelayStatus"))
         Assert.Equal("Armed", doors.GetRowCellValue(0, "DoorArmStatus"))
         Dim armedAndOpen As New RowStyleEventArgs(0)
         Monitor.Raise(form, "gvDoorStatus_RowStyle", doors, armedAndOpen)
         Assert.Equal(Color.Red, armedAndOpen.Appearance.BackColor)
+        ' The other door, its contact cut, shows its own colour in the same column.
+        Assert.Equal("Cut", doors.GetRowCellValue(1, "DoorContactStatus"))
+        Dim openCell As New RowCellStyleEventArgs(0, doors.Columns("DoorContactStatus"))
+        Dim cutCell As New RowCellStyleEventArgs(1, doors.Columns("DoorContactStatus"))
+        Monitor.Raise(form, "gvDoorStatus_RowCellStyle", doors, openCell)
+        Monitor.Raise(form, "gvDoorStatus_RowCellStyle", doors, cutCell)
+        Assert.Equal(Color.Red, cutCell.Appearance.BackColor)
+        Assert.NotEqual(Color.Red, openCell.Appearance.BackColor)
 
         Monitor.Execute("UPDATE Comm_Device_Status SET Log4Status = '0000000000000000', LogOutputStatus = '00000000', LogArmStatus = '0000'")
         Assert.True(Monitor.WaitFor(Function() "Closed".Equals(doors.GetRowCellValue(0, "DoorContactStatus"))))
