@@ -100,83 +100,107 @@ Partial Public Class IxnoRio
                 Dim sRelayStatus As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorRelayStatus"))
                 Dim sDoorArmStatus As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorArmStatus"))
 
-                'Set DoorContactStatus Color
-                Select Case sDcStatus
-                    Case itm0150
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itm0151
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = Color.Red
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itm0152
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
-                    Case itm0153
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = Color.Red
-                    Case Else
-                        View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                End Select
+                ' The status cells are coloured per cell in gvDoorStatus_RowCellStyle. Besides its
+                ' cell, itmucom2 turns the whole row red on white.
+                If sRelayStatus = itmucom2 Then
+                    e.Appearance.ForeColor = Color.Red
+                    e.Appearance.BackColor = Color.White
+                End If
 
-                'Set DoorRelayStatus(Output) Color
-                Select Case sRelayStatus
-                    Case itm0160
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itm0161
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Color.Red
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itmucom1
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Color.DodgerBlue
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = Color.White
-                    Case itmucom2
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Color.Red
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = Color.White
-                        ' Besides the cell, itmucom2 turns the whole row red on white.
-                        e.Appearance.ForeColor = Color.Red
-                        e.Appearance.BackColor = Color.White
-                    Case "Err"
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Color.Red
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = Color.White
-                    Case Else
-                        View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorRelayStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                End Select
-
-                'Set DoorArmStatus Color
-                Select Case sDoorArmStatus
-                    Case itm0201
-                        View.Columns("DoorArmStatus").AppearanceCell.ForeColor = Color.Orange
-                        View.Columns("DoorArmStatus").AppearanceCell.BackColor = Color.White
-                    Case itm0200
-                        View.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorArmStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case Else
-                        View.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        View.Columns("DoorArmStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                End Select
-
-
-                ' These two whole-row overrides run after the per-column cases on purpose, so they
-                ' win. They reset every status cell's text to the title colour so it stays
-                ' readable on the red row. The first fires when the door is armed, the contact is
-                ' not itm0150 and the relay is not itm0160.
+                ' These two whole-row overrides run after the itmucom2 row colours on purpose, so
+                ' they win; gvDoorStatus_RowCellStyle resets every status cell's text to the title
+                ' colour on these rows so it stays readable on the red row. The first fires when
+                ' the door is armed, the contact is not itm0150 and the relay is not itm0160.
                 If sDoorArmStatus = itm0201 And sDcStatus <> itm0150 And sRelayStatus <> itm0160 Then  'Door Arm
-                    View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    View.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
                     e.Appearance.BackColor = Color.Red
                 End If
                 ' A contact showing itm0151 while the relay shows itm0160 also paints the row red,
                 ' even when the door is not armed.
                 If sDcStatus = itm0151 And sRelayStatus = itm0160 Then
-                    View.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    View.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    View.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
                     e.Appearance.BackColor = Color.Red
                 End If
 
+            End If
+
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub gvDoorStatus_RowCellStyle(ByVal sender As Object, ByVal e As RowCellStyleEventArgs) Handles gvDoorStatus.RowCellStyle
+        Try
+            Dim View As GridView = sender
+
+            If e.RowHandle >= 0 Then
+                Dim sDcStatus As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorContactStatus"))
+                Dim sRelayStatus As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorRelayStatus"))
+                Dim sDoorArmStatus As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorArmStatus"))
+
+                Select Case e.Column.FieldName
+                    Case "DoorContactStatus"
+                        'Set DoorContactStatus Color
+                        Select Case sDcStatus
+                            Case itm0150
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itm0151
+                                e.Appearance.ForeColor = Color.Red
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itm0152
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = Color.Red
+                            Case itm0153
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = Color.Red
+                            Case Else
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                        End Select
+                    Case "DoorRelayStatus"
+                        'Set DoorRelayStatus(Output) Color
+                        Select Case sRelayStatus
+                            Case itm0160
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itm0161
+                                e.Appearance.ForeColor = Color.Red
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itmucom1
+                                e.Appearance.ForeColor = Color.DodgerBlue
+                                e.Appearance.BackColor = Color.White
+                            Case itmucom2
+                                e.Appearance.ForeColor = Color.Red
+                                e.Appearance.BackColor = Color.White
+                            Case "Err"
+                                e.Appearance.ForeColor = Color.Red
+                                e.Appearance.BackColor = Color.White
+                            Case Else
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                        End Select
+                    Case "DoorArmStatus"
+                        'Set DoorArmStatus Color
+                        Select Case sDoorArmStatus
+                            Case itm0201
+                                e.Appearance.ForeColor = Color.Orange
+                                e.Appearance.BackColor = Color.White
+                            Case itm0200
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case Else
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                        End Select
+                    Case Else
+                        Exit Sub
+                End Select
+
+                ' On a row that gvDoorStatus_RowStyle paints red, the status cells' text falls
+                ' back to the title colour so it stays readable on the red row.
+                If (sDoorArmStatus = itm0201 And sDcStatus <> itm0150 And sRelayStatus <> itm0160) Or _
+                    (sDcStatus = itm0151 And sRelayStatus = itm0160) Then
+                    e.Appearance.ForeColor = lbViewTitle.ForeColor
+                End If
             End If
 
         Catch ex As Exception

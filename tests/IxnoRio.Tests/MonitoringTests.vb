@@ -95,11 +95,15 @@ Public Class MonitoringTests
         Dim outputOn As New RowStyleEventArgs(0)
         DeviceControl.Raise(form, "gvOutputStatus_RowStyle", outputs, outputOn)
         Assert.Equal(Color.Red, outputOn.Appearance.ForeColor)
-        ' A shorted door contact shows on red, as a cut one does.
+        ' A shorted door contact shows on red, as a cut one does; the Back Lock's contact cell in the same column does not.
         DeviceControl.SetStatus("3000100000000000", "0000", "10100000", "1000", "0100000000000000")
         Assert.True(DeviceControl.WaitFor(Function() "Short".Equals(doors.GetRowCellValue(frontDoor, "DoorContactStatus"))))
-        DeviceControl.Raise(form, "gvDoorStatus_RowStyle", doors, New RowStyleEventArgs(frontDoor))
-        Assert.Equal(Color.Red, doors.Columns("DoorContactStatus").AppearanceCell.BackColor)
+        Dim shorted As New RowCellStyleEventArgs(frontDoor, doors.Columns("DoorContactStatus"))
+        Dim backLockContact As New RowCellStyleEventArgs(DeviceControl.RowOf(doors, "DoorName", "Back Lock"), doors.Columns("DoorContactStatus"))
+        DeviceControl.Raise(form, "gvDoorStatus_RowCellStyle", doors, shorted)
+        DeviceControl.Raise(form, "gvDoorStatus_RowCellStyle", doors, backLockContact)
+        Assert.Equal(Color.Red, shorted.Appearance.BackColor)
+        Assert.NotEqual(Color.Red, backLockContact.Appearance.BackColor)
 
         DeviceControl.Execute("UPDATE Comm_Device_Status SET ConnectionStatus = '0'")
         Assert.True(DeviceControl.WaitFor(Function() "".Equals(doors.GetRowCellValue(frontDoor, "DoorContactStatus"))))
