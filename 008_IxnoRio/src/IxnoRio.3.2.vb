@@ -87,75 +87,96 @@ Partial Public Class IxnoRio
                 v2 = gv.GetRowCellDisplayText(e.RowHandle, gv.Columns("DoorContactStatus"))
                 v3 = gv.GetRowCellDisplayText(e.RowHandle, gv.Columns("DoorRelayStatus"))
                 v1 = gv.GetRowCellDisplayText(e.RowHandle, gv.Columns("DoorArmStatus"))
-                ' Styling is decided from display text, so a status text that matches no itm
-                ' string takes the title label's colours.
-                Select Case v2
-                    Case itm0150 'normal
-                        gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        gv.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itm0151 'open
-                        gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = Red
-                        gv.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itm0152 'alarm
-                        gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        gv.Columns("DoorContactStatus").AppearanceCell.BackColor = Red
-                    Case itm0153 'short
-                        gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        gv.Columns("DoorContactStatus").AppearanceCell.BackColor = Red
-                    Case Else
-                        gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        gv.Columns("DoorContactStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                End Select
-
-                Select Case v3
-                    Case itm0160
-                        gv.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        gv.Columns("DoorRelayStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itm0161
-                        gv.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Red
-                        gv.Columns("DoorRelayStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case itmucom1
-                        gv.Columns("DoorRelayStatus").AppearanceCell.ForeColor = DodgerBlue
-                        gv.Columns("DoorRelayStatus").AppearanceCell.BackColor = White
-                    Case itmucom2
-                        gv.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Red
-                        gv.Columns("DoorRelayStatus").AppearanceCell.BackColor = White
-                        ' Only this relay state also colours the whole row.
-                        e.Appearance.ForeColor = Red
-                        e.Appearance.BackColor = White
-                    Case "Err"
-                        gv.Columns("DoorRelayStatus").AppearanceCell.ForeColor = Red
-                        gv.Columns("DoorRelayStatus").AppearanceCell.BackColor = White
-                    Case Else
-                        gv.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        gv.Columns("DoorRelayStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                End Select
-
-                Select Case v1
-                    Case itm0201
-                        gv.Columns("DoorArmStatus").AppearanceCell.ForeColor = Orange
-                        gv.Columns("DoorArmStatus").AppearanceCell.BackColor = White
-                    Case itm0200
-                        gv.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        gv.Columns("DoorArmStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                    Case Else
-                        gv.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                        gv.Columns("DoorArmStatus").AppearanceCell.BackColor = lbViewTitle.BackColor
-                End Select
+                ' The status cells are styled per cell in gvDoorStatus_RowCellStyle. Only the
+                ' itmucom2 relay state also colours the whole row.
+                If v3 = itmucom2 Then
+                    e.Appearance.ForeColor = Red
+                    e.Appearance.BackColor = White
+                End If
                 'add special 20140422
                 If v1 = itm0201 And v2 <> itm0150 And v3 <> itm0160 Then
-                    gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    gv.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    gv.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-
                     e.Appearance.BackColor = Color.Red
                 End If
                 If v2 = itm0151 And v3 = itm0160 Then
-                    gv.Columns("DoorContactStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    gv.Columns("DoorRelayStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-                    gv.Columns("DoorArmStatus").AppearanceCell.ForeColor = lbViewTitle.ForeColor
-
                     e.Appearance.BackColor = Color.Red
+                End If
+            End If
+
+        Catch ex As Exception
+
+        End Try
+    End Sub
+    Private Sub gvDoorStatus_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs)
+        Try
+            Dim gv As GridView = CType(sender, GridView)
+            Dim v1, v2, v3 As String
+
+            If e.RowHandle >= 0 Then
+
+                v2 = gv.GetRowCellDisplayText(e.RowHandle, gv.Columns("DoorContactStatus"))
+                v3 = gv.GetRowCellDisplayText(e.RowHandle, gv.Columns("DoorRelayStatus"))
+                v1 = gv.GetRowCellDisplayText(e.RowHandle, gv.Columns("DoorArmStatus"))
+                ' Styling is decided from display text, so a status text that matches no itm
+                ' string takes the title label's colours.
+                Select Case e.Column.FieldName
+                    Case "DoorContactStatus"
+                        Select Case v2
+                            Case itm0150 'normal
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itm0151 'open
+                                e.Appearance.ForeColor = Red
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itm0152 'alarm
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = Red
+                            Case itm0153 'short
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = Red
+                            Case Else
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                        End Select
+                    Case "DoorRelayStatus"
+                        Select Case v3
+                            Case itm0160
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itm0161
+                                e.Appearance.ForeColor = Red
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case itmucom1
+                                e.Appearance.ForeColor = DodgerBlue
+                                e.Appearance.BackColor = White
+                            Case itmucom2
+                                e.Appearance.ForeColor = Red
+                                e.Appearance.BackColor = White
+                            Case "Err"
+                                e.Appearance.ForeColor = Red
+                                e.Appearance.BackColor = White
+                            Case Else
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                        End Select
+                    Case "DoorArmStatus"
+                        Select Case v1
+                            Case itm0201
+                                e.Appearance.ForeColor = Orange
+                                e.Appearance.BackColor = White
+                            Case itm0200
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                            Case Else
+                                e.Appearance.ForeColor = lbViewTitle.ForeColor
+                                e.Appearance.BackColor = lbViewTitle.BackColor
+                        End Select
+                    Case Else
+                        Exit Sub
+                End Select
+                'add special 20140422: on a row that RowStyle paints red, the text falls back to
+                'the title colour.
+                If (v1 = itm0201 And v2 <> itm0150 And v3 <> itm0160) Or (v2 = itm0151 And v3 = itm0160) Then
+                    e.Appearance.ForeColor = lbViewTitle.ForeColor
                 End If
             End If
 
