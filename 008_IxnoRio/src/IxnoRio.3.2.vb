@@ -111,7 +111,7 @@ Partial Public Class IxnoRio
             Dim gv As GridView = CType(sender, GridView)
             Dim v1, v2, v3 As String
 
-            If e.RowHandle >= 0 Then
+            If e.RowHandle >= 0 And (e.Column.FieldName = "DoorContactStatus" Or e.Column.FieldName = "DoorRelayStatus" Or e.Column.FieldName = "DoorArmStatus") Then
 
                 v2 = gv.GetRowCellDisplayText(e.RowHandle, gv.Columns("DoorContactStatus"))
                 v3 = gv.GetRowCellDisplayText(e.RowHandle, gv.Columns("DoorRelayStatus"))
@@ -170,8 +170,6 @@ Partial Public Class IxnoRio
                                 e.Appearance.ForeColor = lbViewTitle.ForeColor
                                 e.Appearance.BackColor = lbViewTitle.BackColor
                         End Select
-                    Case Else
-                        Exit Sub
                 End Select
                 'add special 20140422: on a row that RowStyle paints red, the text falls back to
                 'the title colour.

@@ -131,7 +131,7 @@ Partial Public Class IxnoRio
         Try
             Dim View As GridView = sender
 
-            If e.RowHandle >= 0 Then
+            If e.RowHandle >= 0 And (e.Column.FieldName = "DoorContactStatus" Or e.Column.FieldName = "DoorRelayStatus" Or e.Column.FieldName = "DoorArmStatus") Then
                 Dim sDcStatus As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorContactStatus"))
                 Dim sRelayStatus As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorRelayStatus"))
                 Dim sDoorArmStatus As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorArmStatus"))
@@ -191,8 +191,6 @@ Partial Public Class IxnoRio
                                 e.Appearance.ForeColor = lbViewTitle.ForeColor
                                 e.Appearance.BackColor = lbViewTitle.BackColor
                         End Select
-                    Case Else
-                        Exit Sub
                 End Select
 
                 ' On a row that gvDoorStatus_RowStyle paints red, the status cells' text falls

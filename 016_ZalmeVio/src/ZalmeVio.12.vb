@@ -55,7 +55,7 @@ Partial Public Class ZalmeVio
             Dim DoorRelayStatusText As String
             Dim DoorArmStatusText As String
 
-            If e.RowHandle >= 0 Then
+            If e.RowHandle >= 0 And (e.Column.FieldName = "DoorContactStatus" Or e.Column.FieldName = "DoorRelayStatus" Or e.Column.FieldName = "DoorArmStatus") Then
                 DoorContactStatusText = aGridView.GetRowCellDisplayText(e.RowHandle, aGridView.Columns("DoorContactStatus"))
                 DoorRelayStatusText = aGridView.GetRowCellDisplayText(e.RowHandle, aGridView.Columns("DoorRelayStatus"))
                 DoorArmStatusText = aGridView.GetRowCellDisplayText(e.RowHandle, aGridView.Columns("DoorArmStatus"))
@@ -101,8 +101,6 @@ Partial Public Class ZalmeVio
                             Case Else
                                 e.Appearance.ForeColor = lbMapViewTitle.ForeColor
                         End Select
-                    Case Else
-                        Exit Sub
                 End Select
 
                 ' On a row that RowStyle paints red, the cell texts fall back to the title colour

@@ -284,7 +284,7 @@ Partial Public Class CalvaLix
             Dim View As GridView = CType(sender, GridView)
 
             ' Negative handles are not data rows, so they are skipped.
-            If e.RowHandle >= 0 Then
+            If e.RowHandle >= 0 And (e.Column.FieldName = "DoorContactStatus" Or e.Column.FieldName = "DoorRelayStatus" Or e.Column.FieldName = "DoorArmStatus") Then
 
                 Dim _DoorContactStatusColor As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorContactStatus"))
                 Dim _DoorRelayStatusColor As String = View.GetRowCellDisplayText(e.RowHandle, View.Columns("DoorRelayStatus"))
@@ -342,8 +342,6 @@ Partial Public Class CalvaLix
                                 e.Appearance.ForeColor = lbViewTitle.ForeColor
                                 e.Appearance.BackColor = lbViewTitle.BackColor
                         End Select
-                    Case Else
-                        Exit Sub
                 End Select
 
                 ' On a row that gvDoorStatus_RowStyle turns red, the status cells take the title
