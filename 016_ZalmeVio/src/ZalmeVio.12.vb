@@ -315,21 +315,15 @@ Partial Public Class ZalmeVio
                                         ' this form type's namespace, so the PNG files must be
                                         ' embedded there.
                                         pePtr.Image = New Bitmap(Me.GetType(), "DCLL.png")
-                                        If OldImage IsNot Nothing Then OldImage.Dispose()
-                                        Exit For
                                     Case "1"  '//01 通電 
                                         pePtr.Image = New Bitmap(Me.GetType(), "DCLU.png")
-                                        If OldImage IsNot Nothing Then OldImage.Dispose()
-                                        Exit For
                                     Case "2"  '//20 通電 
                                         pePtr.Image = New Bitmap(Me.GetType(), "DCLU.png")
-                                        If OldImage IsNot Nothing Then OldImage.Dispose()
-                                        Exit For
                                     Case Else
                                         pePtr.Image = New Bitmap(Me.GetType(), "DCLL.png")
-                                        If OldImage IsNot Nothing Then OldImage.Dispose()
-                                        Exit For
                                 End Select
+                                If OldImage IsNot Nothing Then OldImage.Dispose()
+                                Exit For
                             End If
                         End If
                     Next
