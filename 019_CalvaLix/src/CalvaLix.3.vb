@@ -271,7 +271,6 @@ Partial Public Class CalvaLix
                 picControl.Image = System.Drawing.Image.FromStream(mstmImageStream)
             End If
             dtrImage.Close()
-            Conn.Close()
         Catch ex As Exception
         Finally
             Conn.Close()
