@@ -5,7 +5,7 @@ Partial Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart24()
+    Private Sub InitializeComponentBatchImportLayout()
         Me.lblBatchModiTitle.Control = Me.cbeBatchModiTitle
         Me.lblBatchModiTitle.CustomizationFormText = "LayoutControlItem60"
         Me.lblBatchModiTitle.Location = New System.Drawing.Point(27, 48)

@@ -5,7 +5,7 @@ Partial Public Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart10()
+    Private Sub InitializeComponentBatchRegisterAndTimeIntervalEditors()
         Me.clbBatchCardHolderList.StyleController = Me.LayoutControlCardHolder
         Me.clbBatchCardHolderList.TabIndex = 181
         '

@@ -5,7 +5,7 @@ Partial Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeComponentBatchReportGrids()
         Dim GridLevelNode12 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
         CType(Me.EmptySpaceItem55, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.EmptySpaceItem56, System.ComponentModel.ISupportInitialize).BeginInit()

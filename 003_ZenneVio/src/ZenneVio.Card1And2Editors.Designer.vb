@@ -5,7 +5,7 @@ Partial Public Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart12()
+    Private Sub InitializeComponentCard1And2Editors()
         Me.deExpirationDate2.Size = New System.Drawing.Size(282, 20)
         Me.deExpirationDate2.StyleController = Me.LayoutControlCardHolder
         Me.deExpirationDate2.TabIndex = 36

@@ -3,7 +3,7 @@ Partial Class ZenneVio
 
     'Do not modify or move the following method. It is required for designer compatibility.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart16()
+    Private Sub InitializeComponentCard1And2Layout()
         '
         'LayoutControlItem111
         '

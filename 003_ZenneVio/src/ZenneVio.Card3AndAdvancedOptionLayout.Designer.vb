@@ -2,7 +2,7 @@ Partial Public Class ZenneVio
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart17()
+    Private Sub InitializeComponentCard3AndAdvancedOptionLayout()
         '
         'LayoutControlItem33
         '

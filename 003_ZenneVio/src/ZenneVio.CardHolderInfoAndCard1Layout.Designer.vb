@@ -10,7 +10,7 @@ Partial Public Class ZenneVio
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart15()
+    Private Sub InitializeComponentCardHolderInfoAndCard1Layout()
         ' 
         ' tcgCardholder
         ' 

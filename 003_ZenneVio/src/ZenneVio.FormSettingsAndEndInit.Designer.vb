@@ -5,7 +5,7 @@ Partial Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart25()
+    Private Sub InitializeComponentFormSettingsAndEndInit()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ZenneVio))
         Me.LayoutControlItem83.Size = New System.Drawing.Size(200, 26)
         Me.LayoutControlItem83.Text = "LayoutControlItem83"

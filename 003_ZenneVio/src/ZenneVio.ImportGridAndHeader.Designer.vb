@@ -5,7 +5,7 @@ Partial Public Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentImportGridAndHeader()
         Me.gvCardHolderImportList.Appearance.FocusedCell.Options.UseFont = True
         Me.gvCardHolderImportList.Appearance.FocusedRow.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.gvCardHolderImportList.Appearance.FocusedRow.Options.UseFont = True

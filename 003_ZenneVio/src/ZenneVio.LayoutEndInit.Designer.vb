@@ -5,7 +5,7 @@ Partial Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart26()
+    Private Sub InitializeComponentLayoutEndInit()
         CType(Me.EmptySpaceItem61, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EmptySpaceItem51, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.tabAdvancedOptionNew, System.ComponentModel.ISupportInitialize).EndInit()

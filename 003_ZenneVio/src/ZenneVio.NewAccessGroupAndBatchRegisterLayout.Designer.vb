@@ -5,7 +5,7 @@ Partial Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart22()
+    Private Sub InitializeComponentNewAccessGroupAndBatchRegisterLayout()
         Me.LayoutControlItem44.TextVisible = False
         Me.lbAccessRightMemo.AppearanceItemCaption.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbAccessRightMemo.AppearanceItemCaption.Options.UseFont = True

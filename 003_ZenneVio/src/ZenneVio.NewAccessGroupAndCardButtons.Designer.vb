@@ -56,7 +56,7 @@ Partial Public Class ZenneVio
 
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart8()
+    Private Sub InitializeComponentNewAccessGroupAndCardButtons()
         CType(Me.gvAccessRightListNew.Appearance, DevExpress.XtraGrid.Views.Base.ColumnViewAppearances).ViewCaption.Options.UseFont = True
         Me.gvAccessRightListNew.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn37, Me.GridColumn38, Me.GridColumn39, Me.GridColumn40})
         Me.gvAccessRightListNew.GridControl = Me.grdAccessRightListNew

@@ -5,7 +5,7 @@ Partial Public Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart19()
+    Private Sub InitializeComponentNewCard1And2Layout()
         'LayoutControlItem117
         Me.LayoutControlItem117.CustomizationFormText = "LayoutControlItem117"
         Me.LayoutControlItem117.Location = New System.Drawing.Point(646, 237)

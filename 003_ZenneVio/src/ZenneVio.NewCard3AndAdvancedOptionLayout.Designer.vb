@@ -5,7 +5,7 @@ Partial Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart20()
+    Private Sub InitializeComponentNewCard3AndAdvancedOptionLayout()
         Me.EmptySpaceItem50.CustomizationFormText = "EmptySpaceItem50"
         Me.EmptySpaceItem50.Location = New System.Drawing.Point(646, 293)
         Me.EmptySpaceItem50.MaxSize = New System.Drawing.Size(23, 24)

@@ -5,7 +5,7 @@ Partial Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart18()
+    Private Sub InitializeComponentNewCardHolderInfoAndCard1Layout()
         '
         'EmptySpaceItem23
         '

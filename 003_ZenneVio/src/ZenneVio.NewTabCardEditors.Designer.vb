@@ -5,7 +5,7 @@ Partial Public Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeComponentNewTabCardEditors()
         Me.LayoutControlCardHolder.Controls.Add(Me.grSearchList)
         Me.LayoutControlCardHolder.Controls.Add(Me.tbSearch)
         Me.LayoutControlCardHolder.Controls.Add(Me.btSearch)

@@ -5,7 +5,7 @@ Partial Class ZenneVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart7()
+    Private Sub InitializeComponentNewTabPersonEditors()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ZenneVio))
         Me.tbPersonNationalityNew.Location = New System.Drawing.Point(134, 346)
         Me.tbPersonNationalityNew.Name = "tbPersonNationalityNew"

@@ -2,7 +2,7 @@ Partial Class ZenneVio
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart14()
+    Private Sub InitializeComponentPersonEditorsAndSearchTab()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ZenneVio))
         Me.cbPersonCardMode1.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cbPersonCardMode1.Properties.AppearanceDropDown.Options.UseFont = True

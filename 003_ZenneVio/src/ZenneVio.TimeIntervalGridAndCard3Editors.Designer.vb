@@ -2,7 +2,7 @@ Partial Class ZenneVio
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart11()
+    Private Sub InitializeComponentTimeIntervalGridAndCard3Editors()
         Me.BandedGridColumn16.AppearanceCell.Options.UseFont = True
         Me.BandedGridColumn16.AppearanceHeader.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.BandedGridColumn16.AppearanceHeader.Options.UseFont = True
