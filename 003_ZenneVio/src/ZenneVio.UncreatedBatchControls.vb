@@ -1,8 +1,9 @@
 Partial Public Class ZenneVio
     Inherits DevExpress.XtraEditors.XtraForm
 
-    ' The controls ZenneVio.V2.Designer.vb puts in its layout items, which nothing creates: the items are given
-    ' their controls again by the other designer parts (ZenneVio.21-23.Designer.vb).
+    ' The controls ZenneVio.BatchTabsFirstLayout.Designer.vb puts in its layout items, which nothing creates: the items
+    ' are given their controls again by the other designer parts (ZenneVio.BatchModifyLayout,
+    ' BatchImportLayout and FormSettingsAndEndInit .Designer.vb).
     Friend WithEvents btnClearAllController As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnSelectAllController As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnInvertSelectController As DevExpress.XtraEditors.SimpleButton
