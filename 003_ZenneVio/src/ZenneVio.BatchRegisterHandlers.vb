@@ -23,21 +23,20 @@ Partial Public Class ZenneVio
         Dim dsSourceData As New DataSet
         Dim dtPersonData As New DataTable
         Dim dtCardholderData As New DataTable
-        Dim tmpMaxRow1 As Integer
         Dim MRow As Integer
         Dim nCardHolderList As Integer
-        Dim Bcheck As Boolean
-        Dim Bcheck2 As Boolean
+        Dim bAllSelect As Boolean
+        Dim bAnySelect As Boolean
         Dim SearchItemAtt As String = ""
         Dim tmpRegDateEnd As String
         Dim tmpRegDateStart As String
         Dim strAccessRightID As String
         Dim strSQL As String
         Dim nI As Integer
-        Dim RealIndexBatchListHoliday() As Integer
+        Dim CheckedNameIndices() As Integer
 
 		' Gives the array one slot so it is never Nothing when no name filter is built.
-		ReDim RealIndexBatchListHoliday(0)
+		ReDim CheckedNameIndices(0)
 
 		Cursor.Current = Cursors.WaitCursor
 
@@ -49,19 +48,19 @@ Partial Public Class ZenneVio
 			If clbBatchCardHolderList.CheckedItemsCount <> 0 Then
 				' Item 0 acts as the "all" entry. When it is checked, no name filter is added and
 				' the index array stays at its single default slot.
-				Bcheck = IIf(clbBatchCardHolderList.Items(0).CheckState = CheckState.Checked, True, False)
-				Bcheck2 = IIf(clbBatchCardHolderList.CheckedItemsCount <> 0, True, False)
+				bAllSelect = IIf(clbBatchCardHolderList.Items(0).CheckState = CheckState.Checked, True, False)
+				bAnySelect = IIf(clbBatchCardHolderList.CheckedItemsCount <> 0, True, False)
 
-				If Bcheck = False And Bcheck2 Then
+				If bAllSelect = False And bAnySelect Then
 					' Item 0 is unchecked in this branch, so CheckedItemsCount equals the number
 					' of checked names and every slot gets filled. Example: items 2 and 5 checked
 					' gives a count of 2 and the array {2, 5}.
-					ReDim RealIndexBatchListHoliday(clbBatchCardHolderList.CheckedItemsCount - 1)
+					ReDim CheckedNameIndices(clbBatchCardHolderList.CheckedItemsCount - 1)
 					MRow = 0
 
 					For nCardHolderList = 1 To clbBatchCardHolderList.ItemCount - 1
 						If clbBatchCardHolderList.Items(nCardHolderList).CheckState = CheckState.Checked Then
-							RealIndexBatchListHoliday(MRow) = nCardHolderList
+							CheckedNameIndices(MRow) = nCardHolderList
 							MRow = MRow + 1
 						End If
 					Next
@@ -97,14 +96,13 @@ Partial Public Class ZenneVio
 
 			If cbeBatchCHRDepartment.Text <> "" Then SearchItemAtt = SearchItemAtt + " AND Data_Person.DepartmentName = N'" & cbeBatchCHRDepartment.Text.Trim.Replace("'", "''") & "'"
 
-			If Bcheck = False And Bcheck2 Then
-				tmpMaxRow1 = 0
+			If bAllSelect = False And bAnySelect Then
 				SearchItemAtt = SearchItemAtt + " AND ("
 				' The names are ORed inside their own parentheses so they do not bind with the
 				' surrounding ANDs. Example: AND (PersonLastName = N'A' OR PersonLastName = N'B').
-				For nI = 0 To RealIndexBatchListHoliday.GetLength(0) - 1
+				For nI = 0 To CheckedNameIndices.GetLength(0) - 1
 					If nI > 0 Then SearchItemAtt = SearchItemAtt + " OR "
-					SearchItemAtt = SearchItemAtt + "Data_Person.PersonLastName = N'" & clbBatchCardHolderList.Items(RealIndexBatchListHoliday(nI)).ToString.Replace("'", "''") & "'"
+					SearchItemAtt = SearchItemAtt + "Data_Person.PersonLastName = N'" & clbBatchCardHolderList.Items(CheckedNameIndices(nI)).ToString.Replace("'", "''") & "'"
 				Next
 				SearchItemAtt = SearchItemAtt + ")"
 			End If
