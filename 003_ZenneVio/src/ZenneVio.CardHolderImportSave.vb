@@ -91,7 +91,7 @@ Partial Public Class ZenneVio
                             End If
 
                             gvCardHolderImportList.SetRowCellValue(nRow, "Status", msg0504)
-                            If m_AccessGroupFuncEnable = False Then CardHolderCommonFunctions.MakeRegisterCardHolderData(strPersonID, "", " (" & CStr(FormatPercent(CDbl((nRow + 1) / gvCardHolderImportList.DataRowCount))) & ") - (" & CStr(nRow + 1) + "/" + CStr(gvCardHolderImportList.DataRowCount) + ")")
+                            If m_AccessGroupFuncEnable = False Then CardHolderCommonFunctions.MakeRegisterCardHolderData(strPersonID, "", " (" & FormatPercent(CDbl((nRow + 1) / gvCardHolderImportList.DataRowCount)) & ") - (" & CStr(nRow + 1) + "/" + CStr(gvCardHolderImportList.DataRowCount) + ")")
 
                             Dim logContent As String
                             logContent = strPersonID + " - " + strPersonName + " - " + strCompanyName + " - " + strDepartmentName + " - " + strTitleName
@@ -104,7 +104,7 @@ Partial Public Class ZenneVio
                     End If
                 End If
 
-                dlg.Caption = msg0903 & " (" & CStr(FormatPercent(CDbl((nRow + 1) / gvCardHolderImportList.DataRowCount))) & ") - (" & CStr(nRow + 1) + "/" + CStr(gvCardHolderImportList.DataRowCount) + ")"
+                dlg.Caption = msg0903 & " (" & FormatPercent(CDbl((nRow + 1) / gvCardHolderImportList.DataRowCount)) & ") - (" & CStr(nRow + 1) + "/" + CStr(gvCardHolderImportList.DataRowCount) + ")"
             Next
 
             Try
