@@ -2,7 +2,7 @@ Partial Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentAreaAlarmLevelEditors()
         Me.btRdOutputOPMgnt.Text = "Output Operating Setup by Reader/Input"
         Me.btOuFloorMngt.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
         Me.btOuFloorMngt.Appearance.Options.UseFont = True

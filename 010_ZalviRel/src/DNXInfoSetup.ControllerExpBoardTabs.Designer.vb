@@ -13,7 +13,7 @@ Partial Public Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart7()
+    Private Sub InitializeComponentControllerExpBoardTabs()
         '
         'lbCoDoorControlType
         '

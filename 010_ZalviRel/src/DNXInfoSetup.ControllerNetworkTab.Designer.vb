@@ -2,7 +2,7 @@ Partial Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeComponentControllerNetworkTab()
         '
         'btRdSave
         '

@@ -5,7 +5,7 @@ Partial Class DNXInfoSetup
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart8()
+    Private Sub InitializeComponentDoorReaderTabs()
         Me.lbDrEntryReader.AppearanceItemCaption.Options.UseFont = True
         Me.lbDrEntryReader.AppearanceItemCaption.Options.UseForeColor = True
         Me.lbDrEntryReader.Control = Me.cbeDrEntryReader

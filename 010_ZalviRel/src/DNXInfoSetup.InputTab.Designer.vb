@@ -5,7 +5,7 @@ Partial Class DNXInfoSetup
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart10()
+    Private Sub InitializeComponentInputTab()
         Me.lbRdIrisPassword.AppearanceItemCaption.Options.UseFont = True
         Me.lbRdIrisPassword.AppearanceItemCaption.Options.UseForeColor = True
         Me.lbRdIrisPassword.Control = Me.teRdIrisPassword

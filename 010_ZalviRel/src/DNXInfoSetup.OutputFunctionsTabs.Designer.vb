@@ -5,7 +5,7 @@ Partial Public Class DNXInfoSetup
     Inherits XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart11()
+    Private Sub InitializeComponentOutputFunctionsTabs()
         '
         'tabOutput
         '

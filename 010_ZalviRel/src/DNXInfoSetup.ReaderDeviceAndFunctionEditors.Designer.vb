@@ -5,7 +5,7 @@ Partial Class DNXInfoSetup
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeComponentReaderDeviceAndFunctionEditors()
         Me.teRdFingerprintDeviceID.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.teRdFingerprintDeviceID.Properties.Appearance.Options.UseFont = True
         Me.teRdFingerprintDeviceID.Properties.MaxLength = 9

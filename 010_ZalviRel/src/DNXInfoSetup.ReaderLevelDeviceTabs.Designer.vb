@@ -2,7 +2,7 @@ Partial Class DNXInfoSetup
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart9()
+    Private Sub InitializeComponentReaderLevelDeviceTabs()
         Me.lbRdTryoutCount.Location = New System.Drawing.Point(0, 160)
         Me.lbRdTryoutCount.Name = "lbRdTryoutCount"
         Me.lbRdTryoutCount.Size = New System.Drawing.Size(604, 24)

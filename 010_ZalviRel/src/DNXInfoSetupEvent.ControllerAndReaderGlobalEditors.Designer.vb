@@ -2,7 +2,7 @@ Partial Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentControllerAndReaderGlobalEditors()
         Me.gvCoGlobalOP.Appearance.FooterPanel.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.gvCoGlobalOP.Appearance.FooterPanel.Options.UseFont = True
         Me.gvCoGlobalOP.Appearance.GroupButton.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)

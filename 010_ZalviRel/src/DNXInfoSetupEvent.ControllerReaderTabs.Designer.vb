@@ -5,7 +5,7 @@ Partial Class DNXInfoSetupEvent
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeComponentControllerReaderTabs()
         Me.tabGrpDevices.AppearanceTabPage.HeaderHotTracked.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.tabGrpDevices.AppearanceTabPage.HeaderHotTracked.Options.UseFont = True
         Me.tabGrpDevices.CustomizationFormText = "TabbedControlGroup1"

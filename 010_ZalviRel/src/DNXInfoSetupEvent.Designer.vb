@@ -628,14 +628,14 @@ Partial Class DNXInfoSetupEvent
         Me.btRdUpload.StyleController = Me.LayoutControlDeviceEventOP
         Me.btRdUpload.TabIndex = 223
         Me.btRdUpload.Text = "Upload"
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
-        Me.InitializeComponentPart6()
-        Me.InitializeComponentPart7()
-        Me.InitializeComponentPart8()
-        Me.InitializeComponentPart9()
+        Me.InitializeComponentEventTypeGridsAndInputGlobalLink()
+        Me.InitializeComponentLocalOPEditors()
+        Me.InitializeComponentControllerAndReaderGlobalEditors()
+        Me.InitializeComponentInputGlobalOPAndTrees()
+        Me.InitializeComponentControllerReaderTabs()
+        Me.InitializeComponentReaderGlobalInputTabs()
+        Me.InitializeComponentInputLinkTabsAndForm()
+        Me.InitializeComponentEndInit()
     End Sub
 
 End Class

@@ -5,7 +5,7 @@ Partial Class DNXInfoSetupEvent
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart9()
+    Private Sub InitializeComponentEndInit()
         CType(Me.teInLocalOutputName.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cbeRdLocalOPCount.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cbeRdLocalOPTimeOFF.Properties, System.ComponentModel.ISupportInitialize).EndInit()

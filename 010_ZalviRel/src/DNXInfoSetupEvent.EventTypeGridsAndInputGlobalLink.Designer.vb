@@ -2,7 +2,7 @@ Partial Class DNXInfoSetupEvent
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeComponentEventTypeGridsAndInputGlobalLink()
         '
         'grdInputEventType
         '

@@ -15,7 +15,7 @@ Partial Public Class DNXInfoSetupEvent
     ''' </summary>
     ''' <remarks></remarks>
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeComponentInputGlobalOPAndTrees()
         Dim icbeInGlobalOutput_ValidationRule As DevExpress.XtraEditors.DXErrorProvider.ConditionValidationRule
         Me.cbeRdGlobalOutput.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cbeRdGlobalOutput.Properties.AppearanceDropDown.Options.UseFont = True

@@ -5,7 +5,7 @@ Partial Class DNXInfoSetupEvent
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart8()
+    Private Sub InitializeComponentInputLinkTabsAndForm()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DNXInfoSetupEvent))
         Me.tabInLocalLinkOPSetup.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.lbInLocalLinkOutputName, Me.lbInLocalLinkOPMode, Me.lbInLocalLinkOPTimeON, Me.lbInLocalLinkOPTimeOFF, Me.lbInLocalLinkOPCount, Me.LayoutControlItem98, Me.EmptySpaceItem20, Me.lbInLocalLinkOPList})
         Me.tabInLocalLinkOPSetup.Location = New System.Drawing.Point(0, 0)

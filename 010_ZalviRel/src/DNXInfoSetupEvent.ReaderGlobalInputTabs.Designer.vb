@@ -5,7 +5,7 @@ Partial Class DNXInfoSetupEvent
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart7()
+    Private Sub InitializeComponentReaderGlobalInputTabs()
         Me.LayoutControlItem31.TextVisible = False
         Me.EmptySpaceItem11.AllowHotTrack = False
         Me.EmptySpaceItem11.CustomizationFormText = "EmptySpaceItem11"

@@ -5,7 +5,7 @@ Partial Class DNXInfoSetupFunc
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart12()
+    Private Sub InitializeComponentArmDisarmTabAndForm()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DNXInfoSetupFunc))
         LayoutControlItem5.TextVisible = False
         grpFuGADARelatedInputs.AppearanceGroup.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -5,7 +5,7 @@ Partial Class DNXInfoSetupFunc
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeComponentHeaderAndOutputSetUpGrids()
         Dim LevelNode31 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
         Dim LevelNode32 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
         Me.GridView1.Appearance.ColumnFilterButton.Font = New System.Drawing.Font("Tahoma", 8.25!)

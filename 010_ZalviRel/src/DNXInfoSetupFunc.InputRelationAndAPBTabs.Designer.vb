@@ -2,7 +2,7 @@ Partial Class DNXInfoSetupFunc
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart9()
+    Private Sub InitializeComponentInputRelationAndAPBTabs()
         '
         'lblFireGroupCodeList1
         '

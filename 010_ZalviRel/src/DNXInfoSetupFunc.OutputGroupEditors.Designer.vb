@@ -5,7 +5,7 @@ Partial Class DNXInfoSetupFunc
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentOutputGroupEditors()
         Me.grdFuOutputSetUpOutputListOfOutputSetUpLocal.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.riOSLOutputMode, Me.riOSLOutputONTime, Me.riOSLOutputOFFTime, Me.riOSLOutputOperationCount})
         Me.grdFuOutputSetUpOutputListOfOutputSetUpLocal.Size = New System.Drawing.Size(371, 200)
         Me.grdFuOutputSetUpOutputListOfOutputSetUpLocal.TabIndex = 261

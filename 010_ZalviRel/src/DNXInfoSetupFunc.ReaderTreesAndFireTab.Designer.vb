@@ -5,7 +5,7 @@ Partial Class DNXInfoSetupFunc
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart8()
+    Private Sub InitializeComponentReaderTreesAndFireTab()
 
         Me.gvFuGADARelatedReaders.Appearance.ColumnFilterButtonActive.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.gvFuGADARelatedReaders.Appearance.ColumnFilterButtonActive.Options.UseFont = True
