@@ -560,7 +560,7 @@ Partial Public Class DNXInfoSetupEvent
 
     End Sub
 
-    Private Sub cbeCoGlobalOutputID_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbeCoGlobalOutput.SelectedIndexChanged
+    Private Sub cbeCoGlobalOutput_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbeCoGlobalOutput.SelectedIndexChanged
         Dim gDeviceID As String
         Dim gBoardName As String
         Dim gNewValue As String

@@ -241,7 +241,7 @@ Partial Public Class DNXInfoSetupFunc
     ''' <summary>
     ''' Swallowing every key press means a group code can be picked from the list but not typed.
     ''' </summary>
-    Private Sub cmbGroupCode_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbFireGroupCode.KeyPress
+    Private Sub cmbFireGroupCode_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbFireGroupCode.KeyPress
         e.Handled = True
     End Sub
 

@@ -54,7 +54,7 @@ Partial Public Class DNXInfoSetupFunc
     ''' <summary>
     ''' Selecting a group node fills the code and name fields and shows that group's outputs.
     ''' </summary>
-    Private Sub tvwFuOutputGroupGroupList_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvwFuOutputGroupList.AfterSelect
+    Private Sub tvwFuOutputGroupList_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvwFuOutputGroupList.AfterSelect
         Dim strControllerCode As String
         Dim strGroupCode As String
         Dim strGroupDesc As String
@@ -76,7 +76,7 @@ Partial Public Class DNXInfoSetupFunc
         End If
     End Sub
 
-    Private Sub cmbGroupCode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFireGroupCode.SelectedIndexChanged
+    Private Sub cmbFireGroupCode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFireGroupCode.SelectedIndexChanged
         DisplayFireDoorGroupInGrid()
     End Sub
 
@@ -112,11 +112,11 @@ Partial Public Class DNXInfoSetupFunc
         RemoveDoorOfFireGroup()
     End Sub
 
-    Private Sub grdDoorList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdFuDoorLockListInFireDoorGroupSetting.DoubleClick
+    Private Sub grdFuDoorLockListInFireDoorGroupSetting_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdFuDoorLockListInFireDoorGroupSetting.DoubleClick
         AddDoorLockOfFireGroup()
     End Sub
 
-    Private Sub grdAccessGroupList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdFuDoorLockListOfFireDoorGroup.DoubleClick
+    Private Sub grdFuDoorLockListOfFireDoorGroup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdFuDoorLockListOfFireDoorGroup.DoubleClick
         RemoveDoorOfFireGroup()
     End Sub
 
@@ -274,11 +274,11 @@ Partial Public Class DNXInfoSetupFunc
         newfrmCommunicationStatus.Show(Me)
     End Sub
 
-    Private Sub cmbOutputGroupCode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbInputRelationOutputGroupCode.SelectedIndexChanged
+    Private Sub cmbInputRelationOutputGroupCode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbInputRelationOutputGroupCode.SelectedIndexChanged
         DisplayInputRelationOutputGroupInGrid()
     End Sub
 
-    Private Sub cmbOutputGroupCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbInputRelationOutputGroupCode.KeyPress
+    Private Sub cmbInputRelationOutputGroupCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbInputRelationOutputGroupCode.KeyPress
         ' Typed keys are discarded, so a group code can only be picked from the list.
         e.Handled = True
     End Sub
@@ -411,7 +411,7 @@ Partial Public Class DNXInfoSetupFunc
         ShowGlobalAntipassbackReaders(strReader)
     End Sub
 
-    Private Sub cbeFuGADAReader_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbeFuGADAGroup.SelectedValueChanged
+    Private Sub cbeFuGADAGroup_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbeFuGADAGroup.SelectedValueChanged
         Dim strReader As String
 
         strReader = Me.cbeFuGADAGroup.Text

@@ -352,7 +352,7 @@ Partial Public Class DNXInfoSetupFunc
     ''' runs before the grid setup, which copies text from fields such as grdColOutput and itm0061.
     ''' Grids are configured before the tree lists are loaded.
     ''' </summary>
-    Private Sub ZENMELINInfoSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ZENMELINInfoSetupFunc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DevExpress.UserSkins.BonusSkins.Register()
 
         Me.Text = "Device Information Management :: VantagePoint"
@@ -511,7 +511,7 @@ Partial Public Class DNXInfoSetupFunc
 
             ' Invoked directly so the same refresh runs on tree selection. It receives the tree's
             ' sender and TreeViewEventArgs, not those of the combo.
-            cbeFuGADAReader_SelectedValueChanged(sender, e)
+            cbeFuGADAGroup_SelectedValueChanged(sender, e)
 
         End If
 
