@@ -240,40 +240,40 @@ Partial Public Class DNXInfoSetupEvent
     End Sub
 
     Private Sub DisplaySelectedDeviceData(ByVal strDeviceName As String)
-        Dim cmd As OleDbDataReader
+        Dim rd As OleDbDataReader
         Dim strSQL As String
 
         ' The controller tab items are reloaded before the fields are filled, so the type text is
         ' set against a fresh list.
         LoadControllerTabItemList()
         strSQL = "SELECT * FROM System_Device WHERE DeviceName = N'" & EscapeSql(strDeviceName) & "'"
-        cmd = DatabaseHelper.cmdExcuteReader(strSQL)
-        If (Not cmd Is Nothing) Then
+        rd = DatabaseHelper.cmdExcuteReader(strSQL)
+        If (Not rd Is Nothing) Then
             ' If several rows match the name, the fields show the last one read.
-            While cmd.Read()
-                cbeCoBoardType.Text = Trim(cmd("DeviceType").ToString())
-                teCoBoardName.Text = Trim(cmd("DeviceName").ToString())
+            While rd.Read()
+                cbeCoBoardType.Text = Trim(rd("DeviceType").ToString())
+                teCoBoardName.Text = Trim(rd("DeviceName").ToString())
             End While
-            cmd.Close()
+            rd.Close()
         End If
 
         gvSystemEventType.SelectRow(0)
     End Sub
 
     Private Sub DisplaySelectedReaderData(ByVal strReaderName As String)
-        Dim cmd As OleDbDataReader
+        Dim rd As OleDbDataReader
         Dim strSQL As String
         Dim strDeviceID As String = ""
 
         strSQL = "SELECT * FROM System_Device_Reader WHERE ReaderName = N'" & EscapeSql(strReaderName) & "'"
-        cmd = DatabaseHelper.cmdExcuteReader(strSQL)
-        If (Not cmd Is Nothing) Then
-            While cmd.Read()
-                strDeviceID = Trim(cmd("DeviceID").ToString())
-                cbeReaderID.Text = Trim(cmd("ReaderID").ToString())
-                teReaderName.Text = Trim(cmd("ReaderName").ToString())
+        rd = DatabaseHelper.cmdExcuteReader(strSQL)
+        If (Not rd Is Nothing) Then
+            While rd.Read()
+                strDeviceID = Trim(rd("DeviceID").ToString())
+                cbeReaderID.Text = Trim(rd("ReaderID").ToString())
+                teReaderName.Text = Trim(rd("ReaderName").ToString())
             End While
-            cmd.Close()
+            rd.Close()
 
             gvReaderEventType.SelectRow(0)
         End If
@@ -281,23 +281,23 @@ Partial Public Class DNXInfoSetupEvent
 
     Private Sub DisplaySelectedInputData(ByVal strInputName As String)
         Dim strSQL As String
-        Dim cmd As OleDbDataReader
+        Dim rd As OleDbDataReader
         Dim strInputStatusType As String
 
         strSQL = "SELECT * FROM System_Device_Input WHERE InputName = N'" & EscapeSql(strInputName) & "'"
-        cmd = DatabaseHelper.cmdExcuteReader(strSQL)
-        If (Not cmd Is Nothing) Then
-            While cmd.Read()
-                m_DeviceID = Trim(cmd("DeviceID").ToString())
-                m_InputID = Trim(cmd("InputID").ToString())
+        rd = DatabaseHelper.cmdExcuteReader(strSQL)
+        If (Not rd Is Nothing) Then
+            While rd.Read()
+                m_DeviceID = Trim(rd("DeviceID").ToString())
+                m_InputID = Trim(rd("InputID").ToString())
                 m_InputName = strInputName
                 cbeInputID.Text = m_InputID
                 teInputName.Text = m_InputName
                 ' InputType must be a number within the range of cbeInType's items; a non-numeric
                 ' value makes CInt throw.
-                cbeInType.SelectedIndex = CInt(Trim(cmd("InputType").ToString()))
+                cbeInType.SelectedIndex = CInt(Trim(rd("InputType").ToString()))
                 ' InputStatusType must not be DBNull here, as CStr cannot convert it.
-                strInputStatusType = CStr(cmd("InputStatusType"))
+                strInputStatusType = CStr(rd("InputStatusType"))
                 ' Status type "0" offers eight event types (0 to 7); any other value offers two (0
                 ' and 1). itmie4 therefore needs at least eight entries.
                 If strInputStatusType = "0" Then
@@ -322,7 +322,7 @@ Partial Public Class DNXInfoSetupEvent
                 End If
 
             End While
-            cmd.Close()
+            rd.Close()
         End If
 
         gvInputEventType.SelectRow(0)
@@ -461,7 +461,7 @@ Partial Public Class DNXInfoSetupEvent
 
     Private Sub UploadDataToDevice(ByVal strSystemWorkID As String, ByVal strDeviceID As String, ByVal strDeviceIPAddress As String)
         Dim strSQL As String = ""
-        Dim cmd As OleDbDataReader
+        Dim rd As OleDbDataReader
         Dim cmdInput As OleDbDataReader
         Dim localIP As IPHostEntry
         Dim strEventID As String
@@ -492,17 +492,17 @@ Partial Public Class DNXInfoSetupEvent
         strSQL = "SELECT DISTINCT EventType, EventID, EventNo FROM System_Device_Event_Local_Output_Time"
         strSQL = strSQL & " WHERE SystemWorkID = N'" & EscapeSql(strSystemWorkID) & "' AND DeviceID = N'" & EscapeSql(strDeviceID) & "'"
         strSQL = strSQL & " ORDER BY EventType, EventID, EventNo"
-        cmd = DatabaseHelper.cmdExcuteReader(strSQL)
+        rd = DatabaseHelper.cmdExcuteReader(strSQL)
 
         ' Each event row is queued as IOD0. The FLW0 row naming IOD0 follows only after all of
         ' them.
-        While cmd.Read()
-            strEventType = cmd("EventType").ToString()
-            strEventID = cmd("EventID").ToString()
-            strEventNo = cmd("EventNo").ToString()
+        While rd.Read()
+            strEventType = rd("EventType").ToString()
+            strEventID = rd("EventID").ToString()
+            strEventNo = rd("EventNo").ToString()
             CommunicationFunctions.InsertUploadDataToDevice(strSystemWorkID, strDeviceID, m_LocalIPAddress, strDeviceIPAddress, "IOD0", strEventType, strEventID, strEventNo, "", "", "", "SW")
         End While
-        cmd.Close()
+        rd.Close()
         CommunicationFunctions.InsertUploadDataToDevice(strSystemWorkID, strDeviceID, m_LocalIPAddress, strDeviceIPAddress, "FLW0", "IOD0", "", "", "", "", "", "SW")
 
 

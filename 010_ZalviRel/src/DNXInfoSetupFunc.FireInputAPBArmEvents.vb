@@ -19,21 +19,21 @@ Partial Public Class DNXInfoSetupFunc
         Dim p_nodePath As String
         p_nodePath = tvwFuOutputSetUpList.SelectedNode.FullPath.ToString
 
-        Dim test0 As String()
+        Dim pathParts As String()
         ' The full path is split on ":" and a setup node must give exactly five parts. Parts 0, 2
         ' and 4 are the controller, setup code and description, so "A:B:C:D:E" loads controller A,
         ' code C and name E. A ":" inside a node's text adds a part, and that node is then
         ' skipped.
-        test0 = p_nodePath.Split(":")
+        pathParts = p_nodePath.Split(":")
 
-        If test0.Count = 5 Then
-            strControllerCode = test0(0).ToString.Trim
+        If pathParts.Count = 5 Then
+            strControllerCode = pathParts(0).ToString.Trim
             ' The controller is looked up in System_Device by its DeviceName, so names must be
             ' unique there for the right IDs to come back.
             strSystemWorkID = getFieldValue("SystemWorkID", "System_Device", "DeviceName", strControllerCode)
             strDeviceID = getFieldValue("DeviceID", "System_Device", "DeviceName", strControllerCode)
-            strSetupCode = test0(2).ToString.Trim
-            strSetupDesc = test0(4).ToString.Trim
+            strSetupCode = pathParts(2).ToString.Trim
+            strSetupDesc = pathParts(4).ToString.Trim
 
             Me.cmbFuOutputSetUpController.Text = strControllerCode
 
@@ -61,14 +61,14 @@ Partial Public Class DNXInfoSetupFunc
         Dim p_nodePath As String
         p_nodePath = tvwFuOutputGroupList.SelectedNode.FullPath.ToString
 
-        Dim test0 As String()
-        test0 = p_nodePath.Split(":")
+        Dim pathParts As String()
+        pathParts = p_nodePath.Split(":")
 
         ' A group node must split into exactly three parts. Part 0 fills the code combo and part 2
         ' fills the name. Nodes at other depths do nothing.
-        If test0.Count = 3 Then
-            strControllerCode = test0(0).ToString.Trim
-            strGroupDesc = test0(2).ToString.Trim
+        If pathParts.Count = 3 Then
+            strControllerCode = pathParts(0).ToString.Trim
+            strGroupDesc = pathParts(2).ToString.Trim
             Me.cmbFuOutputGroupCode.Text = strControllerCode
             Me.txtFuOutputGroupName.Text = strGroupDesc
 
