@@ -14,14 +14,11 @@ Partial Public Class DNXInfoSetup
 
     Private Sub tvwDeviceList_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvwDeviceList.AfterSelect
         Dim SplitStr() As String
-        Dim TempText As String
         Dim LongTxt As String
 
         Dim LongTextSplit() As String
 
-        TempText = tvwDeviceList.SelectedNode.FullPath.ToString
-
-        LongTxt = TempText
+        LongTxt = tvwDeviceList.SelectedNode.FullPath.ToString
         ' FullPath joins the node texts with the tree's path separator, so the number of parts is
         ' the depth of the selected node. One part is a controller, two is a child of a
         ' controller, and four is a device under a category node. A node text containing a
