@@ -1,4 +1,0 @@
-Partial Class BrabeLix
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
