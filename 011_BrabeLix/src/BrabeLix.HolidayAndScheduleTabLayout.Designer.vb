@@ -5,7 +5,7 @@ Partial Class BrabeLix
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart7()
+    Private Sub InitializeComponentHolidayAndScheduleTabLayout()
         Me.EmptySpaceItem27.TextSize = New System.Drawing.Size(0, 0)
         '
         'lbHM_12

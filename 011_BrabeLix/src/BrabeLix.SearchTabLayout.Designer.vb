@@ -2,7 +2,7 @@ Partial Class BrabeLix
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeComponentSearchTabLayout()
         '
         ' gvSearchList
         '

@@ -716,14 +716,14 @@ Partial Public Class BrabeLix
         Me.LayoutControl1.Controls.Add(Me.dtTAReportEndDate)
         Me.LayoutControl1.Controls.Add(Me.dtTAReportStartDate)
         Me.LayoutControl1.Controls.Add(Me.grdTAReport1)
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
-        InitializeComponentPart7()
-        InitializeComponentPart8()
-        InitializeComponentPart9()
+        InitializeComponentReportAndGenerationControls()
+        InitializeComponentExceptionScheduleHolidayControls()
+        InitializeComponentTimeRuleAndSearchControls()
+        InitializeComponentSearchTabLayout()
+        InitializeComponentTimeRuleTabLayout()
+        InitializeComponentHolidayAndScheduleTabLayout()
+        InitializeComponentGenerationReportExceptionTabLayout()
+        InitializeComponentExceptionListAndForm()
     End Sub
 #End Region
 
