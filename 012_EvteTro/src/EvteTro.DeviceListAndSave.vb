@@ -275,11 +275,11 @@ Partial Public Class EvteTro
                             Throw
                         End Try
 
-                        Dim str As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName())
+                        Dim hostEntry As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName())
 
-                        For i As Integer = 0 To str.AddressList.Length - 1
-                            If str.AddressList(i).AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork Then
-                                strLocalIPAddress = str.AddressList(i).ToString
+                        For i As Integer = 0 To hostEntry.AddressList.Length - 1
+                            If hostEntry.AddressList(i).AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork Then
+                                strLocalIPAddress = hostEntry.AddressList(i).ToString
                                 Exit For
                             End If
                         Next i
@@ -425,15 +425,13 @@ Partial Public Class EvteTro
     ''' device.
     ''' </summary>
     Private Sub AddSearchedDeviceItem()
-        Dim Ret As Boolean
         Dim SrcIdx As Integer
         SrcIdx = gvSearched.GetDataSourceRowIndex(gvSearched.FocusedRowHandle)
 
         ' Negative when no data row has focus.
         If SrcIdx < 0 Then Exit Sub
 
-        Ret = bDuplicateDeviceItem()
-        If Ret Then
+        If bDuplicateDeviceItem() Then
             MsgBox(msg0005, MsgBoxStyle.Information, "VantagePoint")
             Exit Sub
         End If

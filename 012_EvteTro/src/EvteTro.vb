@@ -160,7 +160,7 @@ Partial Public Class EvteTro
         libExe = Shell(Application.StartupPath & "\CyteTecon.exe", AppWinStyle.NormalFocus)
     End Sub
 
-    Private Sub EvteTroForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub EvteTro_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
     End Sub
 
