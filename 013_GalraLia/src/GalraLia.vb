@@ -25,7 +25,7 @@ Partial Public Class GalraLia
 
 #Region "Mouse clicking events"
 
-    Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub GalraLia_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If mExit = False Then
             NotifyIcon.Visible = True
             NotifyIcon.BalloonTipText = "Access Control System - Fingerprint Communication Server (UC)"
@@ -214,7 +214,7 @@ Partial Public Class GalraLia
         Me.lbxMessage.Items.Clear()
     End Sub
 
-    Private Sub UCSCOMObj_EventTerminalConnected(ByVal connectedTerminalID As Integer, ByVal TerminalIP As String) Handles ucsAPI.EventTerminalConnected
+    Private Sub ucsAPI_EventTerminalConnected(ByVal connectedTerminalID As Integer, ByVal TerminalIP As String) Handles ucsAPI.EventTerminalConnected
         lbxConnMessage.Items.Add("<-- Event Terminal Connected")
         lbxConnMessage.Items.Add(String.Format("   + Terminal ID: {0}", connectedTerminalID))
         lbxConnMessage.Items.Add(String.Format("   + Terminal IP: {0}", TerminalIP))
@@ -247,7 +247,7 @@ Partial Public Class GalraLia
         RemoveMessage()
     End Sub
 
-    Private Sub UCSCOMObj_EventTerminalDisconnected(ByVal TerminalID As Integer) Handles ucsAPI.EventTerminalDisconnected
+    Private Sub ucsAPI_EventTerminalDisconnected(ByVal TerminalID As Integer) Handles ucsAPI.EventTerminalDisconnected
         lbxConnMessage.Items.Add("<-- Complete Terminal Disconnected")
         lbxConnMessage.Items.Add(String.Format("   + Terminal ID: {0}", TerminalID))
         lbxConnMessage.Items.Add(String.Format("   + Error Code: {0}", ucsAPI.ErrorCode))
