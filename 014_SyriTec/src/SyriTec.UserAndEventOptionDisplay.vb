@@ -64,9 +64,9 @@ Partial Public Class SyriTec
         dsUserAccount.Tables.Add(dtUserDetail)
         dsUserAccount.Relations.Add("ApplicationList", dtUserMaster.Columns("UserID"), dtUserDetail.Columns("UserID"))
 
-        Dim ir As Integer
-        Dim vi As GridView
-        Dim ai As Integer
+        Dim userRow As Integer
+        Dim applicationView As GridView
+        Dim applicationRow As Integer
         Dim app As Object
         Dim strApp As String
 
@@ -117,15 +117,15 @@ Partial Public Class SyriTec
 
         '사용자 별 할당 Application List 표시...
         gvUserList.BeginUpdate()
-        For ir = 0 To gvUserList.RowCount - 1
-            gvUserList.ExpandMasterRow(ir, 0)
-            vi = DirectCast(gvUserList.GetDetailView(ir, 0), DevExpress.XtraGrid.Views.Grid.GridView)
+        For userRow = 0 To gvUserList.RowCount - 1
+            gvUserList.ExpandMasterRow(userRow, 0)
+            applicationView = DirectCast(gvUserList.GetDetailView(userRow, 0), DevExpress.XtraGrid.Views.Grid.GridView)
 
             Try
-                For ai = 0 To vi.RowCount - 1
-                    vi.ExpandMasterRow(ai, 0)
+                For applicationRow = 0 To applicationView.RowCount - 1
+                    applicationView.ExpandMasterRow(applicationRow, 0)
 
-                    app = vi.GetRowCellValue(ai, "UserApplicationName")
+                    app = applicationView.GetRowCellValue(applicationRow, "UserApplicationName")
                     Select Case app
                         Case "0" : strApp = itm0101                                        'EP
                         Case "1" : strApp = itm0102                                        'ME
@@ -141,7 +141,7 @@ Partial Public Class SyriTec
                         Case Else : strApp = itm0101                                       '기타 Application...
                     End Select
 
-                    vi.SetRowCellValue(ai, "UserApplicationName", strApp)                   'Grid에 표시할 Application 설명...
+                    applicationView.SetRowCellValue(applicationRow, "UserApplicationName", strApp)                   'Grid에 표시할 Application 설명...
                 Next
             Catch ex As Exception
 
@@ -302,11 +302,11 @@ Partial Public Class SyriTec
             EnableUserAccount()                                     'User Account 입력란 Enable
 
             ' Get the ID that is associated with the focused row.
-            Dim val As String
-            val = gvUserList.GetRowCellValue(gvUserList.FocusedRowHandle, gvUserList.Columns.Item(1)).ToString
+            Dim strUserID As String
+            strUserID = gvUserList.GetRowCellValue(gvUserList.FocusedRowHandle, gvUserList.Columns.Item(1)).ToString
 
-            ShowUserAccountApplicationList(val)
-            ShowUserAccountAuthList(val)
+            ShowUserAccountApplicationList(strUserID)
+            ShowUserAccountAuthList(strUserID)
 
             ValidCheckUserAccount()
 
