@@ -702,9 +702,9 @@ Partial Class ZalmeVio
         Me.gvMapMoOutput.Appearance.FocusedCell.Options.UseFont = True
         Me.gvMapMoOutput.Appearance.FocusedRow.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.gvMapMoOutput.Appearance.FocusedRow.Options.UseFont = True
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
+        Me.InitializeComponentDeviceGrids()
+        Me.InitializeComponentEditorsAndMonitoringTab()
+        Me.InitializeComponentEventStatusAndDefinitionTab()
+        Me.InitializeComponentContextMenus()
     End Sub
 End Class

@@ -5,7 +5,7 @@ Partial Class ZalmeVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeComponentDeviceGrids()
         '
         'gvMapMoOutput
         '

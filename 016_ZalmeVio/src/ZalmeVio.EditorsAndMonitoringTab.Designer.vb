@@ -5,7 +5,7 @@ Partial Class ZalmeVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeComponentEditorsAndMonitoringTab()
         Me.gvMapDefDoorLock.Appearance.GroupFooter.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.gvMapDefDoorLock.Appearance.GroupFooter.Options.UseFont = True
         Me.gvMapDefDoorLock.Appearance.GroupPanel.Font = New System.Drawing.Font("Tahoma", 8.25!)

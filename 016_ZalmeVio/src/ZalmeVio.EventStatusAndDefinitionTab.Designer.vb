@@ -5,7 +5,7 @@ Partial Class ZalmeVio
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentEventStatusAndDefinitionTab()
         Me.tabMapMoInputDevice.CustomizationFormText = "LayoutControlGroup24"
         Me.tabMapMoInputDevice.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem15})
         Me.tabMapMoInputDevice.Location = New System.Drawing.Point(0, 0)
