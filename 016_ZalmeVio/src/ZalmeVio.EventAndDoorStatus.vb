@@ -387,8 +387,8 @@ Partial Public Class ZalmeVio
         Dim iDoorName As Object
         Dim iExpBoardType As Object
         Dim iExpBoardIndex As Object
-        Dim sWSR As String = ""
-        Dim MSS As String = ""
+        Dim sContactStatus As String = ""
+        Dim sRelayStatus As String = ""
         Dim DI As String = ""
         Dim sArm As String = ""
         Dim ArmDI As String
@@ -423,17 +423,17 @@ Partial Public Class ZalmeVio
                 ' expansion board type or index are skipped.
                 If iSystemWorkID = paSystemWorkID And iDeviceID = paDeviceID And iExpBoardType = "" And iExpBoardIndex = "" Then
 
-                    sWSR = ""
-                    MSS = ""
+                    sContactStatus = ""
+                    sRelayStatus = ""
 
                     Try
 
                         ' DoorContact is 1-based. Contact 3 reads character index 2 of the input
                         ' string. A bad or out-of-range number skips the contact column for that
                         ' row.
-                        sWSR = arLogMainInput4Status(CInt(iDoorContact) - 1)
+                        sContactStatus = arLogMainInput4Status(CInt(iDoorContact) - 1)
 
-                        Select Case sWSR
+                        Select Case sContactStatus
                             Case "0" '門關閉
                                 DI = itm0150
                             Case "1" '門開啟
@@ -456,9 +456,9 @@ Partial Public Class ZalmeVio
 
                         ' DoorRelay is 1-based in the same way. Relay 1 reads the first character
                         ' of the output string.
-                        MSS = arLogMainOutputStatus(CInt(iDoorRelay) - 1)
+                        sRelayStatus = arLogMainOutputStatus(CInt(iDoorRelay) - 1)
 
-                        Select Case MSS
+                        Select Case sRelayStatus
                             Case "0"
                                 DI = itm0160 '重置
                             Case "1" '開啟
@@ -517,9 +517,9 @@ Partial Public Class ZalmeVio
 
                                 If iSystemWorkID = iDoorName Then
                                     Dim oldImage As System.Drawing.Image = .Image
-                                    If sWSR = "2" Then
+                                    If sContactStatus = "2" Then
                                         .Image = New Bitmap(Me.GetType, "INP_CUT.png")
-                                    ElseIf sWSR = "3" Then
+                                    ElseIf sContactStatus = "3" Then
                                         .Image = New Bitmap(Me.GetType, "INP_SHRT.png")
                                     Else
 
@@ -527,7 +527,7 @@ Partial Public Class ZalmeVio
                                     ' The icon key is the contact character followed by the relay
                                     ' character. For example, "10" is contact "1" with relay "0".
                                     ' Unlisted pairs fall back to DCLL.png.
-                                    Select Case sWSR & MSS
+                                    Select Case sContactStatus & sRelayStatus
                                         Case "00"
                                             .Image = New Bitmap(Me.GetType, "DCLL.png")
                                         Case "10"

@@ -26,7 +26,7 @@ Partial Public Class ZalmeVio
         Dim paDeviceIP As String
         Dim paSystemWorkID As String
 
-        Dim MyMacServer As String = ""
+        Dim myHostIPAddress As String = ""
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
         Dim HostEntry As System.Net.IPHostEntry
@@ -36,7 +36,7 @@ Partial Public Class ZalmeVio
         ' the host has only IPv6 addresses, it stays an empty string.
         For i = 0 To HostEntry.AddressList.Length - 1
             If HostEntry.AddressList(i).AddressFamily = AddressFamily.InterNetwork Then
-                MyMacServer = HostEntry.AddressList(i).ToString
+                myHostIPAddress = HostEntry.AddressList(i).ToString
                 Exit For
             End If
         Next i
@@ -59,8 +59,8 @@ Partial Public Class ZalmeVio
                 paDeviceIP = getFieldValue("DeviceIP", "System_Device", "DeviceID", paDeviceID)
                 ' RSTART goes out for every row, even one with an empty ID. Only the CTR6 upload
                 ' below is skipped in that case.
-                Call CommunicationFunctions.CommunicationModuleControl(MyMacServer, paDeviceIP, "RSTART", paSystemWorkID, paDeviceID)
-                If paSystemWorkID <> "" And paDeviceID <> "" Then Call CommunicationFunctions.InsertUploadDataToDevice(paSystemWorkID, paDeviceID, MyMacServer, paDeviceIP, "CTR6", "", "", "", "", "", "", "SW")
+                Call CommunicationFunctions.CommunicationModuleControl(myHostIPAddress, paDeviceIP, "RSTART", paSystemWorkID, paDeviceID)
+                If paSystemWorkID <> "" And paDeviceID <> "" Then Call CommunicationFunctions.InsertUploadDataToDevice(paSystemWorkID, paDeviceID, myHostIPAddress, paDeviceIP, "CTR6", "", "", "", "", "", "", "SW")
             Loop
             Finally
                 rsDevice.Close()
