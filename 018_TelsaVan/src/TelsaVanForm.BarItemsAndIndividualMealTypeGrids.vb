@@ -38,7 +38,7 @@ Partial Public Class TelsaVanForm
 
 #Region " Windows Form Designer generated code "
 
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart2()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentBarItemsAndIndividualMealTypeGrids()
         Dim GridLevelNode1 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode
         Dim GridLevelNode2 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode
         '

@@ -690,11 +690,11 @@ Partial Class TelsaVanForm
         'iPaste
         '
         Me.iPaste.Caption = "&Paste"
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
-        Me.InitializeComponentPart6()
+        Me.InitializeComponentBarItemsAndIndividualMealTypeGrids()
+        Me.InitializeComponentIndividualDateAndMealTypeGrids()
+        Me.InitializeComponentTitlePanelAndEditors()
+        Me.InitializeComponentReportAndSetupTabLayout()
+        Me.InitializeComponentMonitoringGroupAndFormProperties()
     End Sub
 
 End Class

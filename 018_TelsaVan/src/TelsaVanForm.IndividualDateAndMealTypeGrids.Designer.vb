@@ -5,7 +5,7 @@ Partial Public Class TelsaVanForm
     '''    GUI Builder will build it
     '''</summary>
     <System.Diagnostics.DebuggerStepThrough()> _
-     Private Sub InitializeComponentPart3()
+     Private Sub InitializeComponentIndividualDateAndMealTypeGrids()
         Dim GridLevelNode18 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
         Dim GridLevelNode19 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
         Dim GridLevelNode20 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()

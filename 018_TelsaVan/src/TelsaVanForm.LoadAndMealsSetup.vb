@@ -203,7 +203,7 @@ Partial Public Class TelsaVanForm
 
     End Sub
 
-    Private Sub RenviTo_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub TelsaVanForm_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs)
 
     End Sub
 #Region "Left Panel"

@@ -14,7 +14,7 @@ Partial Public Class TelsaVanForm
 
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeComponentMonitoringGroupAndFormProperties()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(TelsaVanForm))
         Me.LayoutControlItem8.Size = New System.Drawing.Size(60, 14)
         Me.LayoutControlItem8.TextSize = New System.Drawing.Size(60, 13)

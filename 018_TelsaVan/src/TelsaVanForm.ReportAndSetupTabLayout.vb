@@ -2,7 +2,7 @@ Partial Public Class TelsaVanForm
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeComponentReportAndSetupTabLayout()
         Me.dtMealReportStartDate.Name = "dtMealReportStartDate"
         Me.dtMealReportStartDate.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtMealReportStartDate.Properties.Appearance.ForeColor = System.Drawing.Color.OrangeRed

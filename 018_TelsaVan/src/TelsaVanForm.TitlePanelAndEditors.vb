@@ -6,7 +6,7 @@ Partial Public Class TelsaVanForm
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentTitlePanelAndEditors()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(TelsaVanForm))
         Me.gvMealReportByMealType1.Appearance.ViewCaption.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.gvMealReportByMealType1.Appearance.ViewCaption.Options.UseFont = True
