@@ -17,7 +17,7 @@ Partial Public Class frmDNXFWDN
 #Region "Network management region"
 #End Region
 
-    Private Sub btnIPSetup_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIPSetup.Click
+    Private Sub btnIPSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIPSetup.Click
         ' All seven fields are required, the password with 8 characters. A blank or short one
         ' returns without a message.
         If txtIP.Text.Trim = "" Or txtGateway.Text.Trim = "" Or txtSubnetMask.Text.Trim = "" Or txtMacAddress.Text.Trim = "" Or txtPort.Text.Trim = "" Or txtWebPort.Text.Trim = "" Or txtWebPassword.Text.Trim.Length < 8 Then Return
@@ -138,7 +138,7 @@ Partial Public Class frmDNXFWDN
     End Sub
 
     ''' <summary>
-    ''' This builds the same 56-byte datagram as btnIPSetup_Click_1, but with "Mac_istControl"
+    ''' This builds the same 56-byte datagram as btnIPSetup_Click, but with "Mac_istControl"
     ''' and the device type from strDeviceType. It is sent straight to the typed IP, not
     ''' broadcast.
     ''' </summary>
@@ -392,11 +392,7 @@ Partial Public Class frmDNXFWDN
         End If
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handles btnNewSetNetworkInfo. btnIPSetup is handled by
-    ''' btnIPSetup_Click_1.
-    ''' </summary>
-    Private Sub btnIPSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewSetNetworkInfo.Click
+    Private Sub btnNewSetNetworkInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewSetNetworkInfo.Click
         SetNetworkInfo("SNI0")
     End Sub
 
@@ -419,7 +415,7 @@ Partial Public Class frmDNXFWDN
         End Try
     End Sub
 
-    Private Sub btnSetProductCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewSetNetMacOem.Click
+    Private Sub btnNewSetNetMacOem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewSetNetMacOem.Click
         ' This takes the same path as btnNewSetNetworkInfo, and only the code passed differs.
         SetNetworkInfo("SNI1")
     End Sub
