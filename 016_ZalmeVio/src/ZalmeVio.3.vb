@@ -1,4 +1,0 @@
-Partial Public Class ZalmeVio
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
