@@ -6,7 +6,7 @@ Imports CyteTec
 Public Class CommModuleFixture
     Implements IDisposable
 
-    Public Const NAME As String = "h6cyt"
+    Public Const NAME As String = "cytetec"
     Public Const IP As String = "10.197.6.2"
     Public Const MAC As String = "00-1E-06-00-00-06"
     Public ReadOnly Root As String = IO.Path.GetFullPath(TestDatabase.OutputFolder() & "/..")

@@ -1,12 +1,12 @@
 Imports CyteTec
 
-' Test fixture: the controller stand-in in a network namespace of its own (h18ixn, 10.197.18.2, TCP port 5000),
+' Test fixture: the controller stand-in in a network namespace of its own (ixnorio, 10.197.18.2, TCP port 5000),
 ' and the comm module of controller 1, run in the tests' process on the tests' database, which sends it the
 ' commands the form queues.
 Public Class ControllerStandIn
     Implements IDisposable
 
-    Public Const NAME As String = "h18ixn"
+    Public Const NAME As String = "ixnorio"
     Private ReadOnly Root As String = IO.Path.GetFullPath(DeviceControl.OutputFolder() & "/..")
 
     Public Sub New()

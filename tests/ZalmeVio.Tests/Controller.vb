@@ -1,13 +1,13 @@
 Imports System.Reflection
 
-' Test helper: the controller stand-in in a network namespace of these tests' own (h19map, 10.197.19.0/24), and
+' Test helper: the controller stand-in in a network namespace of these tests' own (zalmevio, 10.197.19.0/24), and
 ' the comm module (004) connected to it in this process as CyteTec.exe runs it, on the tests' database (its
 ' module and members are the program's own, so they are reached by reflection). Runs as root; take
 ' /tmp/suite.lock around it (UDP 1973 and the namespaces are the machine's).
 Public Class Controller
     Implements IDisposable
 
-    Public Const NAME As String = "h19map"
+    Public Const NAME As String = "zalmevio"
     Public Const IP As String = "10.197.19.2"
 
     Private ReadOnly commModule As CyteTec.CyteTecModuleForm

@@ -59,7 +59,7 @@ Public Class GraphicMapTests
 
     <Fact>
     Public Sub DefinesAMapFromTheFloorsDevicesAndShowsItAgain()
-        Dim plan As String = IO.Path.Combine(IO.Path.GetTempPath(), "h19-plan.png")
+        Dim plan As String = IO.Path.Combine(IO.Path.GetTempPath(), "zalmevio-plan.png")
         IO.File.WriteAllBytes(plan, Map.Png(200, 100))
         form = Map.Open("admin", "admin")
         form.TabbedControlGroup2.SelectedTabPage = form.tabMapDefinition

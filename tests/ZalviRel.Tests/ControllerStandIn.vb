@@ -6,7 +6,7 @@ Friend Class ControllerStandIn
     Implements IDisposable
 
     Friend Const IP As String = "10.197.15.2"
-    Private Const Name As String = "h15"
+    Private Const Name As String = "zalvirel"
 
     Friend Sub New(ByVal ParamArray options As String())
         Run("down " & Name)

@@ -277,7 +277,7 @@ Public Class DeviceScreenTests
 
                 Assert.True(WaitFor(Function() Rows("SELECT PacketStatus FROM Comm_Send_Packet").All(Function(r) r = "SC"), 60))
                 Assert.Equal({"CTR4", "CTR4"}, Rows("SELECT PacketCommand FROM Comm_Send_Packet"))
-                Assert.Equal(2, IO.File.ReadAllLines("/tmp/controller-h15/controller.log").Count(Function(l) l.Contains(" > CTR4 ")))
+                Assert.Equal(2, IO.File.ReadAllLines("/tmp/controller-zalvirel/controller.log").Count(Function(l) l.Contains(" > CTR4 ")))
             Finally
                 main.Kill()
                 CommunicationFunctions.KillCommModule()

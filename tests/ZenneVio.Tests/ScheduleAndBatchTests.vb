@@ -366,7 +366,7 @@ Public Class ScheduleAndBatchTests
     Public Sub ImportsHoldersFromACsvFileWithTheirNewCompanies()
         Seed("INSERT INTO Data_AccessRight_Master (AccessRightID, AccessRightName) VALUES (N'001', N'Staff')", "INSERT INTO Data_Company (CompanyName) VALUES (N'Acme')")
         StartOnTab(Function(f) f.tabBatchProcess)
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "h13-import.csv")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "zennevio-import.csv")
         IO.File.WriteAllText(file, "3001,Cara Moss,Acme,Sales,Clerk,44444444,20301231,,first" & vbLf & "3002,Dan Roe,Newco,Works,,55555555,,1234," & vbLf)
         ImportFile(file)
         Assert.Equal("1 3001 Cara Moss Acme Sales Clerk 44444444 20301231 0000 All Doors first ", ImportRow(0))
@@ -386,7 +386,7 @@ Public Class ScheduleAndBatchTests
     <Fact>
     Public Sub ImportsTheRowsOfAWorkbooksFirstSheetAndRefusesAFileThatIsNone()
         StartOnTab(Function(f) f.tabBatchProcess)
-        Dim book As String = IO.Path.Combine(IO.Path.GetTempPath(), "h13-import.xlsx")
+        Dim book As String = IO.Path.Combine(IO.Path.GetTempPath(), "zennevio-import.xlsx")
         WriteWorkbook(book, {"4001", "Eve Park", "Acme", "Sales", "", 66666666, "", "4321", "temp"}, {"4002", "Finn Holt", "", "", "", 77777777, "", "", ""})
         ImportFile(book)
         Assert.Equal({"1 4001 Eve Park Acme Sales  66666666  4321 All Doors temp ", "2 4002 Finn Holt    77777777  0000 All Doors  "}, {ImportRow(0), ImportRow(1)})
@@ -395,7 +395,7 @@ Public Class ScheduleAndBatchTests
         ' Mono's file dialog keeps its last answer (OK) and may close at once when shown again: the next file in a new start.
         CardHolders.Close(form)
         StartOnTab(Function(f) f.tabBatchProcess)
-        Dim notABook As String = IO.Path.Combine(IO.Path.GetTempPath(), "h13-notabook.xlsx")
+        Dim notABook As String = IO.Path.Combine(IO.Path.GetTempPath(), "zennevio-notabook.xlsx")
         IO.File.WriteAllText(notABook, "ID,Name")
         ImportFile(notABook)
         Assert.Single(messages)
@@ -405,7 +405,7 @@ Public Class ScheduleAndBatchTests
     <Fact>
     Public Sub ImportsThePhotosNamedByTheHoldersIDs()
         SeedHolders("1001|Ann Lee|Acme|Sales|11111111", "1002|Bob Day|Acme|Sales|22222222")
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "h13-photos")
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "zennevio-photos")
         IO.Directory.CreateDirectory(folder)
         Using photo As New Drawing.Bitmap(8, 8)
             photo.Save(IO.Path.Combine(folder, "1002.png"), Drawing.Imaging.ImageFormat.Png)
