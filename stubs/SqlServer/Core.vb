@@ -26,12 +26,12 @@ Namespace SqlServer
                 _connectionString = If(value, "")
                 Dim builder As New DbConnectionStringBuilder()
                 builder.ConnectionString = _connectionString
-                _database = Value_(builder, "Initial Catalog", "Database")
-                _server = Value_(builder, "Data Source", "Server", "Address", "Addr", "Network Address")
+                _database = FirstValue(builder, "Initial Catalog", "Database")
+                _server = FirstValue(builder, "Data Source", "Server", "Address", "Addr", "Network Address")
             End Set
         End Property
 
-        Private Shared Function Value_(ByVal builder As DbConnectionStringBuilder, ByVal ParamArray keys As String()) As String
+        Private Shared Function FirstValue(ByVal builder As DbConnectionStringBuilder, ByVal ParamArray keys As String()) As String
             For Each key As String In keys
                 Dim v As Object = Nothing
                 If builder.TryGetValue(key, v) Then Return Convert.ToString(v)

@@ -293,15 +293,15 @@ Namespace SqlServer
                     item.RemoveAt(1)
                 End If
                 If item.Count <> 1 OrElse (item(0).Kind <> TokenKind.Word AndAlso item(0).Kind <> TokenKind.Quoted) OrElse item(0).Is_("DISTINCT", "TOP", "*") Then Return ""
-                columns.Add(Q(item(0).Text))
-                names.Add(Q(If(alias_, item(0).Text)))
+                columns.Add(QuoteName(item(0).Text))
+                names.Add(QuoteName(If(alias_, item(0).Text)))
                 item.Clear()
             Next
             Dim match As String = String.Join(" AND ", columns.Select(Function(c, i) c & " IS OLD." & names(i)))
-            Return ";" & vbLf & "CREATE TRIGGER " & Q(view & "_delete") & " INSTEAD OF DELETE ON " & Q(view) & " BEGIN DELETE FROM " & Q(table) & " WHERE " & match & "; END;" & vbLf &
-                "CREATE TRIGGER " & Q(view & "_update") & " INSTEAD OF UPDATE ON " & Q(view) & " BEGIN UPDATE " & Q(table) & " SET " &
+            Return ";" & vbLf & "CREATE TRIGGER " & QuoteName(view & "_delete") & " INSTEAD OF DELETE ON " & QuoteName(view) & " BEGIN DELETE FROM " & QuoteName(table) & " WHERE " & match & "; END;" & vbLf &
+                "CREATE TRIGGER " & QuoteName(view & "_update") & " INSTEAD OF UPDATE ON " & QuoteName(view) & " BEGIN UPDATE " & QuoteName(table) & " SET " &
                 String.Join(", ", columns.Select(Function(c, i) c & " = NEW." & names(i))) & " WHERE " & match & "; END;" & vbLf &
-                "CREATE TRIGGER " & Q(view & "_insert") & " INSTEAD OF INSERT ON " & Q(view) & " BEGIN INSERT INTO " & Q(table) & " (" & String.Join(", ", columns) &
+                "CREATE TRIGGER " & QuoteName(view & "_insert") & " INSTEAD OF INSERT ON " & QuoteName(view) & " BEGIN INSERT INTO " & QuoteName(table) & " (" & String.Join(", ", columns) &
                 ") VALUES (" & String.Join(", ", names.Select(Function(n) "NEW." & n)) & "); END"
         End Function
 
@@ -377,7 +377,7 @@ Namespace SqlServer
             Return d
         End Function
 
-        Private Shared Function Q(ByVal name As String) As String
+        Private Shared Function QuoteName(ByVal name As String) As String
             Return """" & name.Replace("""", """""") & """"
         End Function
 
