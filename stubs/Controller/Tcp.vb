@@ -2,7 +2,7 @@
 Module Tcp
 
     ''' <summary>
-    ''' One connection. Frames (§7.1 of the protocol notes): 0 STX, 1-2 size S = 27 + N, 3-4 payload size N,
+    ''' One connection. Frames: 0 STX, 1-2 size S = 27 + N, 3-4 payload size N,
     ''' 5 controller ID, 6-9 device type reversed, 10-11 version, 12-17 MAC, 18-19 "ST" reversed, 20-23 command
     ''' reversed, 24-25 single record size, 26-27 record count, 28 payload, then 00 01 03. S + 4 bytes in all.
     ''' </summary>

@@ -28,7 +28,7 @@ Public Class TimeAttendanceTests
         messages.Dispose()
     End Sub
 
-    ' Job 1: the start logs in with the arguments, seeds the exception codes of an empty table and logs the login.
+    ' The start logs in with the arguments, seeds the exception codes of an empty table and logs the login.
     <Fact>
     Public Sub StartsLoggedInWithItsArgumentsAndSeedsTheExceptionCodes()
         form = TimeAttendance.Start("admin", "admin")
@@ -52,7 +52,7 @@ Public Class TimeAttendanceTests
         Assert.Equal({"admin|Login"}, Rows("SELECT ConLog_ID, ConLog_ConType FROM App_Connect_Log"))
     End Sub
 
-    ' Job 1: a user without the time and attendance permission (9) is refused at the start: the message, then the end.
+    ' A user without the time and attendance permission (9) is refused at the start: the message, then the end.
     <Fact>
     Public Sub RefusesAUserWithoutTheTimeAndAttendancePermission()
         Global.SqlServer.Database.RunScript(DatabaseName, "INSERT INTO Security_User_Master (UserID, UserName, UserPassword, UserAdmin, UserType) VALUES (N'op', N'Operator', N'pw', N'0', N'0')" & vbLf &
@@ -78,7 +78,7 @@ Public Class TimeAttendanceTests
         Assert.Empty(Rows("SELECT ExceptionWorkID FROM Time_ExceptionCode"))
     End Sub
 
-    ' Job 2: a search by type and keyword; a double-click opens the hit on its own tab.
+    ' A search by type and keyword; a double-click opens the hit on its own tab.
     <Fact>
     Public Sub SearchesByTypeAndKeywordAndOpensAHitOnItsTab()
         form = TimeAttendance.Start("admin", "admin")
@@ -102,7 +102,7 @@ Public Class TimeAttendanceTests
         Assert.Equal({"Founding Day"}, Shown(form.gvHolidayList, "strHolidayName"))
     End Sub
 
-    ' Job 3: a new rule in free mode is saved, a second rule of that name refused, a fixed rule saved and deleted.
+    ' A new rule in free mode is saved, a second rule of that name refused, a fixed rule saved and deleted.
     <Fact>
     Public Sub SavesATimeRuleRefusesItsNameTwiceAndDeletesOne()
         form = TimeAttendance.Start("admin", "admin")
@@ -137,7 +137,7 @@ Public Class TimeAttendanceTests
         Assert.Equal("", form.tbTimeRuleName.Text)
     End Sub
 
-    ' Job 3: after the loaded rule is deleted, or a search hit that is gone is opened, the rule filled in is saved as a
+    ' After the loaded rule is deleted, or a search hit that is gone is opened, the rule filled in is saved as a
     ' new rule, and the rule saved before stays.
     <Fact>
     Public Sub ARuleFilledInAfterADeleteOrAGoneHitIsSavedAsANewRule()
@@ -161,7 +161,7 @@ Public Class TimeAttendanceTests
         Assert.Equal({"1|Day shift", "2|Night", "3|Late"}, Rows("SELECT TimeRuleID, TimeRuleName FROM Time_TimeRule ORDER BY TimeRuleID"))
     End Sub
 
-    ' Job 4: dates are added (one twice is refused) and removed; the group is saved and deleted.
+    ' Dates are added (one twice is refused) and removed; the group is saved and deleted.
     <Fact>
     Public Sub SavesAHolidayGroupOfDatesAndDeletesIt()
         form = TimeAttendance.Start("admin", "admin")
@@ -191,7 +191,7 @@ Public Class TimeAttendanceTests
         Assert.Equal({"1"}, Rows("SELECT DISTINCT TimeWorkOffID FROM Time_WorkOffDay"))
     End Sub
 
-    ' Job 5: a rule for each weekday and holidays, a holiday group and its persons (one already on another schedule
+    ' A rule for each weekday and holidays, a holiday group and its persons (one already on another schedule
     ' is refused); saved, then deleted.
     <Fact>
     Public Sub SavesAWeeklyScheduleWithItsPersonsAndDeletesIt()
@@ -225,7 +225,7 @@ Public Class TimeAttendanceTests
         Assert.Equal({"9|P3"}, Rows("SELECT TimeWorkSchID, PersonID FROM Time_PersonWorkSch"))
     End Sub
 
-    ' Job 6: persons found by name (none, one, or one of several through the person search), each with a code and a
+    ' Persons found by name (none, one, or one of several through the person search), each with a code and a
     ' date; the exception is saved and deleted.
     <Fact>
     Public Sub SavesAWorkExceptionOfPersonsFoundByNameAndDeletesIt()
@@ -273,7 +273,7 @@ Public Class TimeAttendanceTests
         Assert.Empty(Rows("SELECT * FROM Time_ExceptionWork"))
     End Sub
 
-    ' Job 6: the codes dialog adds a code (a name twice is refused), renames one and deletes one; the tab lists them.
+    ' The codes dialog adds a code (a name twice is refused), renames one and deletes one; the tab lists them.
     <Fact>
     Public Sub TheCodesDialogAddsRenamesAndDeletesCodes()
         form = TimeAttendance.Start("admin", "admin")
@@ -305,7 +305,7 @@ Public Class TimeAttendanceTests
                      form.cbWorkExceptionCode.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
     End Sub
 
-    ' Job 7: the work data of a week from the scans, the schedule, its holiday group and an exception; nothing to
+    ' The work data of a week from the scans, the schedule, its holiday group and an exception; nothing to
     ' generate while no one has a schedule.
     <Fact>
     Public Sub GeneratesTheWorkDataOfADateRangeFromTheScans()
@@ -339,7 +339,7 @@ Public Class TimeAttendanceTests
         Assert.Equal(5, form.gvTAResult.DataRowCount)
     End Sub
 
-    ' Job 8: the report of a date range by result type, department and name; rows coloured by result; its preview.
+    ' The report of a date range by result type, department and name; rows coloured by result; its preview.
     <Fact>
     Public Sub ReportsTheWorkDataByResultTypeAndPersonAndPreviewsIt()
         form = TimeAttendance.Start("admin", "admin")
@@ -381,7 +381,7 @@ Public Class TimeAttendanceTests
         Assert.Empty(messages)
     End Sub
 
-    ' Job 9: Logout asks, then shows the Login dialog; Exit asks (No keeps the program open), saves the report
+    ' Logout asks, then shows the Login dialog; Exit asks (No keeps the program open), saves the report
     ' grid's layout and logs the logout.
     <Fact>
     Public Sub LogsOutThroughTheLoginDialogAndExitsSavingTheReportLayout()
