@@ -4,7 +4,7 @@ Imports System.Threading
 Imports System.Text
 Imports System.Collections.Generic
 
-Module mobAsyncClientSocket
+Module modAsyncClientSocket
     Public byteResponse As Byte()
     Public connectDone As New ManualResetEvent(False)
     Public sendDone As New ManualResetEvent(False)

@@ -99,7 +99,7 @@ Module modDeviceInfo
             Dim myIP As Net.IPAddress
             Dim myStringIP As String
             'Now just send GNI0 protocol type with 255 at the rest.
-            myIP = Net.IPAddress.Parse(mobAsyncClientSocket.gIP)
+            myIP = Net.IPAddress.Parse(modAsyncClientSocket.gIP)
             myStringIP = Convert.ToString(myIP)
             'Send the data to specific remote IP adress
             myUDPClient.Send(buffer, buffer.Length, myStringIP, server_port)
@@ -116,7 +116,7 @@ Module modDeviceInfo
             Dim myIP As Net.IPAddress
             Dim myStringIP As String
             'Now just send "Get_istControl" to ALL devices.
-            myIP = Net.IPAddress.Parse(mobAsyncClientSocket.gIP)
+            myIP = Net.IPAddress.Parse(modAsyncClientSocket.gIP)
             myStringIP = Convert.ToString(myIP)
             'Send the data to specific remote IP adress
             myUDPClient.Send(buffer, buffer.Length, myStringIP, server_port)
@@ -497,7 +497,7 @@ Module modDeviceInfo
             UpdateDeviceInfo(myDevice)
             ' This is set only after a complete parse and database call. It holds the dotted form,
             ' for example "01.04.0".
-            mobAsyncClientSocket.gFirmwareVer = myDevice.strSoftwareVersion
+            modAsyncClientSocket.gFirmwareVer = myDevice.strSoftwareVersion
         Catch ex As Exception
         End Try
     End Sub
@@ -658,7 +658,7 @@ Module modDeviceInfo
             'Check protocol
             myDevice.strNewProtocol = "1"
             UpdateDeviceInfo(myDevice)
-            mobAsyncClientSocket.gFirmwareVer = myDevice.strSoftwareVersion
+            modAsyncClientSocket.gFirmwareVer = myDevice.strSoftwareVersion
 
         Catch ex As Exception
         End Try

@@ -21,7 +21,7 @@ Partial Module modMakePacket
         ' For CD4X and CD2S the upper bound 100 gives a 101-byte record. Every other value,
         ' including an empty or unknown device type, gets the 129-byte layout. The short layout
         ' has four fewer count slots and four fewer group pairs.
-        If mobAsyncClientSocket.gDeviceType = "CD4X" Or mobAsyncClientSocket.gDeviceType = "CD2S" Then
+        If modAsyncClientSocket.gDeviceType = "CD4X" Or modAsyncClientSocket.gDeviceType = "CD2S" Then
             ReDim FinalPacket(100)
         Else
             ReDim FinalPacket(128)
@@ -127,7 +127,7 @@ Partial Module modMakePacket
         ' This test must give the same answer as the one that sized the array. The long branch
         ' writes up to index 128, so a 101-byte array reaching it would throw
         ' IndexOutOfRangeException.
-        If mobAsyncClientSocket.gDeviceType = "CD4X" Or mobAsyncClientSocket.gDeviceType = "CD2S" Then
+        If modAsyncClientSocket.gDeviceType = "CD4X" Or modAsyncClientSocket.gDeviceType = "CD2S" Then
             ' Short layout: four count slots of 5 bytes each (a use flag, then a four-byte count)
             ' at 73 to 92, then four use and output-number pairs at 93 to 100. 73 + 4 * 5 + 4 * 2
             ' = 101. byteCountUse, uintCountValue, byteGroupUse and byteGroupOutputNum each need
@@ -254,7 +254,7 @@ Partial Module modMakePacket
         Dim itemListCount As Integer = myPacketIDRegistration1List.Count
         Dim PacketSize As Integer
 
-        If mobAsyncClientSocket.gDeviceType = "CD4X" Or mobAsyncClientSocket.gDeviceType = "CD2S" Then
+        If modAsyncClientSocket.gDeviceType = "CD4X" Or modAsyncClientSocket.gDeviceType = "CD2S" Then
             PacketSize = 101
         Else
             PacketSize = 129
@@ -356,7 +356,7 @@ Partial Module modMakePacket
             ' The device type is read again for every record and must agree with the PacketSize
             ' chosen above. Otherwise a long-layout record written at a 101-byte stride runs into
             ' the next record and past the end of the array.
-            If mobAsyncClientSocket.gDeviceType = "CD4X" Or mobAsyncClientSocket.gDeviceType = "CD2S" Then
+            If modAsyncClientSocket.gDeviceType = "CD4X" Or modAsyncClientSocket.gDeviceType = "CD2S" Then
                 FinalPacket(PacketSize * index + 73) = myPacketIDRegistration1List(index).byteCountUse(0)
                 tempbyte = System.BitConverter.GetBytes(myPacketIDRegistration1List(index).uintCountValue(0))
                 FinalPacket(PacketSize * index + 74) = tempbyte(0)

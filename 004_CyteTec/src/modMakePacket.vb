@@ -279,7 +279,7 @@ Partial Module modMakePacket
 
         ' gDeviceType needs at least four characters or indexing throws. They are written last
         ' character first, and "ST" and the command below are reversed the same way.
-        myPacketHeader.chrSetDeviceType = mobAsyncClientSocket.gDeviceType.ToCharArray
+        myPacketHeader.chrSetDeviceType = modAsyncClientSocket.gDeviceType.ToCharArray
         byteHeaderIncludedData(6) = Asc(myPacketHeader.chrSetDeviceType(3))
         byteHeaderIncludedData(7) = Asc(myPacketHeader.chrSetDeviceType(2))
         byteHeaderIncludedData(8) = Asc(myPacketHeader.chrSetDeviceType(1))

@@ -1674,8 +1674,8 @@ Partial Module modParsePacket
                         ' 12 gives "ER0012".
                         If strErrorName <> "OK" Then
                             ' The log key is made of the work ID, device ID, IP and port held by
-                            ' mobAsyncClientSocket at the moment of parsing.
-                            SaveCommLog(mobAsyncClientSocket.gSystemWorkID & "-" & mobAsyncClientSocket.gDeviceID & " " & mobAsyncClientSocket.gIP & ":" & mobAsyncClientSocket.gPort, "EVC1 command error : " & strErrorName & strErrorCode)
+                            ' modAsyncClientSocket at the moment of parsing.
+                            SaveCommLog(modAsyncClientSocket.gSystemWorkID & "-" & modAsyncClientSocket.gDeviceID & " " & modAsyncClientSocket.gIP & ":" & modAsyncClientSocket.gPort, "EVC1 command error : " & strErrorName & strErrorCode)
                         End If
                     End If
 
@@ -1690,7 +1690,7 @@ Partial Module modParsePacket
             ' its full text and then swallowed, so the caller never sees a failure. Each branch
             ' builds the whole record before inserting it, so a read that fails part-way stores
             ' nothing for that packet.
-            SaveCommLog(mobAsyncClientSocket.gSystemWorkID & "-" & mobAsyncClientSocket.gDeviceID & " " & mobAsyncClientSocket.gIP & ":" & mobAsyncClientSocket.gPort, ex.ToString)
+            SaveCommLog(modAsyncClientSocket.gSystemWorkID & "-" & modAsyncClientSocket.gDeviceID & " " & modAsyncClientSocket.gIP & ":" & modAsyncClientSocket.gPort, ex.ToString)
         End Try
 
 

@@ -29,11 +29,11 @@ Public Class CommModuleFixture
              "IDAccessRightID5=", "IDAccessRightID6=", "IDAccessRightID7=", "IDAccessRightID8=", "IDAccessRightID9=", "IDAccessRightID10=")
 
         ' The module's arguments: IP, port, SystemWorkID, DeviceID, device type.
-        mobAsyncClientSocket.gIP = IP
-        mobAsyncClientSocket.gPort = "5000"
-        mobAsyncClientSocket.gSystemWorkID = "1"
-        mobAsyncClientSocket.gDeviceID = "1"
-        mobAsyncClientSocket.gDeviceType = "CD4X"
+        modAsyncClientSocket.gIP = IP
+        modAsyncClientSocket.gPort = "5000"
+        modAsyncClientSocket.gSystemWorkID = "1"
+        modAsyncClientSocket.gDeviceID = "1"
+        modAsyncClientSocket.gDeviceType = "CD4X"
         Form = New CyteTecModuleForm
         Form.StartCommunication()
         Connect()
@@ -45,7 +45,7 @@ Public Class CommModuleFixture
     Public Sub Connect()
         WaitFor(Function()
                     Form.CheckConnection()
-                    Return mobAsyncClientSocket.socketConnection
+                    Return modAsyncClientSocket.socketConnection
                 End Function)
         Form.CheckConnection()
     End Sub
@@ -121,7 +121,7 @@ Public Class CommModuleFixture
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        mobAsyncClientSocket.Disconnect()
+        modAsyncClientSocket.Disconnect()
         DatabaseHelper.DisconnectDatabase()
         Script("down", NAME)
     End Sub

@@ -170,15 +170,15 @@ Public Class CommModuleTests
     Public Sub ReachesAControllerOnAHighPortWhoseReplyComesInTwoReads()
         Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 40000)
         listener.Start()
-        mobAsyncClientSocket.gIP = "127.0.0.1"
-        mobAsyncClientSocket.gPort = "40000"
+        modAsyncClientSocket.gIP = "127.0.0.1"
+        modAsyncClientSocket.gPort = "40000"
         Try
             ' The flag still holds the last test's connection until this one is made.
-            mobAsyncClientSocket.socketConnection = False
-            mobAsyncClientSocket.Connect(mobAsyncClientSocket.gIP, mobAsyncClientSocket.gPort)
+            modAsyncClientSocket.socketConnection = False
+            modAsyncClientSocket.Connect(modAsyncClientSocket.gIP, modAsyncClientSocket.gPort)
             Using controller As Net.Sockets.TcpClient = listener.AcceptTcpClient()
                 controller.ReceiveTimeout = 10000
-                CommModuleFixture.WaitFor(Function() mobAsyncClientSocket.socketConnection)
+                CommModuleFixture.WaitFor(Function() modAsyncClientSocket.socketConnection)
                 Dim result As Task(Of String) = Task.Run(Function() modParsePacket.ParseCommon("CTR6"))
                 Dim command(30) As Byte
                 Dim intRead As Integer = 0
@@ -193,9 +193,9 @@ Public Class CommModuleTests
                 Assert.Equal("OK0000", result.Result)
             End Using
         Finally
-            mobAsyncClientSocket.gIP = CommModuleFixture.IP
-            mobAsyncClientSocket.gPort = "5000"
-            mobAsyncClientSocket.Disconnect()
+            modAsyncClientSocket.gIP = CommModuleFixture.IP
+            modAsyncClientSocket.gPort = "5000"
+            modAsyncClientSocket.Disconnect()
             listener.Stop()
         End Try
     End Sub
@@ -204,8 +204,8 @@ Public Class CommModuleTests
     Public Sub DiscoveryByUdpAndTcpUpdatesTheDevice()
         ' With the TCP port wrong, only the UDP search (GNI0 to port 1973) can fill the row.
         CommModuleFixture.Execute("UPDATE System_Device SET DeviceMAC = '', FirmwareVersion = ''")
-        mobAsyncClientSocket.gPort = "5001"
-        mobAsyncClientSocket.Disconnect()
+        modAsyncClientSocket.gPort = "5001"
+        modAsyncClientSocket.Disconnect()
         Try
             CommModuleFixture.WaitFor(Function()
                                           F.Form.CheckConnection()
@@ -213,7 +213,7 @@ Public Class CommModuleTests
                                       End Function)
             Assert.Equal("01040", CommModuleFixture.Value("SELECT FirmwareVersion FROM System_Device"))
         Finally
-            mobAsyncClientSocket.gPort = "5000"
+            modAsyncClientSocket.gPort = "5000"
         End Try
 
         ' Connected again, the module reads GNI0 over TCP.

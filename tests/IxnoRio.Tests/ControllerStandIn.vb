@@ -18,16 +18,16 @@ Public Class ControllerStandIn
     ''' Connects the comm module to the controller, as its start does (the form's database must be open).
     ''' </summary>
     Public Sub ConnectModule()
-        mobAsyncClientSocket.gIP = DeviceControl.ControllerIP
-        mobAsyncClientSocket.gPort = "5000"
-        mobAsyncClientSocket.gSystemWorkID = "1"
-        mobAsyncClientSocket.gDeviceID = "1"
-        mobAsyncClientSocket.gDeviceType = "CD4X"
+        modAsyncClientSocket.gIP = DeviceControl.ControllerIP
+        modAsyncClientSocket.gPort = "5000"
+        modAsyncClientSocket.gSystemWorkID = "1"
+        modAsyncClientSocket.gDeviceID = "1"
+        modAsyncClientSocket.gDeviceType = "CD4X"
         Dim commModule As New CyteTecModuleForm
         commModule.StartCommunication()
         DeviceControl.WaitFor(Function()
                                   commModule.CheckConnection()
-                                  Return mobAsyncClientSocket.socketConnection
+                                  Return modAsyncClientSocket.socketConnection
                               End Function)
         commModule.CheckConnection()
         mModule = commModule
@@ -50,7 +50,7 @@ Public Class ControllerStandIn
 
     Public Sub DisconnectModule()
         If mModule Is Nothing Then Return
-        mobAsyncClientSocket.Disconnect()
+        modAsyncClientSocket.Disconnect()
         mModule.Dispose()
         mModule = Nothing
     End Sub

@@ -11,7 +11,7 @@ Public Class Controller
     Public Const IP As String = "10.197.19.2"
 
     Private ReadOnly commModule As CyteTec.CyteTecModuleForm
-    Private ReadOnly socket As Type = GetType(CyteTec.CyteTecModuleForm).Assembly.GetType("CyteTec.mobAsyncClientSocket")
+    Private ReadOnly socket As Type = GetType(CyteTec.CyteTecModuleForm).Assembly.GetType("CyteTec.modAsyncClientSocket")
 
     ''' <summary>
     ''' Starts the controller and connects the comm module to it; the program's database connection must be open.
