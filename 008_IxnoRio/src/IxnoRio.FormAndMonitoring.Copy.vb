@@ -203,7 +203,7 @@ Partial Public Class IxnoRio
     ''' Logs the user in, loads texts, checks permission and fills the four lists before the timer
     ''' starts. The timer must start last, because CheckCommStatus depends on the lists being built.
     ''' </summary>
-    Private Sub CalvaLix_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub IxnoRio_Load(ByVal sender As Object, ByVal e As EventArgs)
         BonusSkins.Register()
         Text = "Device Monitoring & Control :: VantagePoint"
 
@@ -268,7 +268,7 @@ Partial Public Class IxnoRio
         WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub CalvaLix_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub IxnoRio_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
     End Sub
 
     ''' <summary>

@@ -213,7 +213,7 @@ Partial Public Class IxnoRio
 
     Private Sub IxnoRio_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SaveGridLayout()
-        ' This Logout entry pairs with the Login entry written in CalvaLix_Load. The grid
+        ' This Logout entry pairs with the Login entry written in IxnoRio_Load. The grid
         ' layout is saved and the log written before the database connection is dropped.
         SaveConnectionLog(gLoginID, lbViewTitle.Text, "Logout", "")
         DisconnectDatabase()
@@ -222,7 +222,7 @@ Partial Public Class IxnoRio
     '---------------------------------------------------------------
     'Form Load Method
     '---------------------------------------------------------------
-    Private Sub CalvaLix_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub IxnoRio_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         BonusSkins.Register() 'User Skin Control
         Me.Text = "Device Monitoring & Control :: VantagePoint"
@@ -289,13 +289,13 @@ Partial Public Class IxnoRio
         Me.WindowState = FormWindowState.Maximized
 
     End Sub
-    Private Sub CalvaLix_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub IxnoRio_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs)
 
     End Sub
 
     Private Sub lkDataRefresh_Click(sender As System.Object, e As System.EventArgs) Handles lkDataRefresh.Click
 
-        ' Authority is reloaded before the lists are rebuilt, as in CalvaLix_Load.
+        ' Authority is reloaded before the lists are rebuilt, as in IxnoRio_Load.
         UserAccountAuthorityList(gLoginID)
 
 
