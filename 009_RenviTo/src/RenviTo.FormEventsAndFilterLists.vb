@@ -212,7 +212,7 @@ Partial Public Class RenviTo
 
 #End Region
 
-    Private Sub RenviTos_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub RenviTo_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' The bonus skins must be registered before any of them can be applied to the form.
         DevExpress.UserSkins.BonusSkins.Register()
