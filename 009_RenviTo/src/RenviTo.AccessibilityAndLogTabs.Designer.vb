@@ -2,7 +2,7 @@ Partial Class RenviTo
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart8()
+    Private Sub InitializeComponentAccessibilityAndLogTabs()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(RenviTo))
         '
         'grCHReportAccessRight

@@ -725,13 +725,13 @@ Partial Class RenviTo
         Me.gvCardCardHolderList.Appearance.OddRow.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.gvCardCardHolderList.Appearance.OddRow.Options.UseFont = True
         Me.gvCardCardHolderList.Appearance.Preview.Font = New System.Drawing.Font("Tahoma", 8.25!)
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
-        InitializeComponentPart7()
-        InitializeComponentPart8()
-        InitializeComponentPart9()
+        InitializeComponentMenuBarAndAllowedGrids()
+        InitializeComponentAccessRightGridsAndTopPanel()
+        InitializeComponentLogAndAccessibilityEditors()
+        InitializeComponentCardHolderReportEditors()
+        InitializeComponentEventReportEditors()
+        InitializeComponentEventAndCardHolderTabs()
+        InitializeComponentAccessibilityAndLogTabs()
+        InitializeComponentFormProperties()
     End Sub
 End Class

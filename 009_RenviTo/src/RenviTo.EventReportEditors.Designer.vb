@@ -2,7 +2,7 @@ Partial Public Class RenviTo
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeComponentEventReportEditors()
         '
         'grdCardHolderReport
         '

@@ -2,7 +2,7 @@ Partial Class RenviTo
     Inherits DevExpress.XtraEditors.XtraForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentLogAndAccessibilityEditors()
         '
         'lkExit
         '
