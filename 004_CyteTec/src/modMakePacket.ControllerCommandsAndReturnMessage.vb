@@ -139,7 +139,7 @@ Partial Module modMakePacket
             ' DeviceGlobalID is 1-based: global ID 1 fills slot 0. It must be at least 1.
             ControllerID = CInt(rdoRecordset("DeviceGlobalID").ToString) - 1
 
-            resultIP = CType(rdoRecordset("DeviceIP").ToString, String).Split("."c)
+            resultIP = rdoRecordset("DeviceIP").ToString.Split("."c)
 
             ' A row with a global ID above 100 is skipped; later rows are still read.
             If ControllerID > 99 Then Continue Do
