@@ -40,7 +40,7 @@ Module modAsyncClientSocket
         ' Size of receive buffer.
         Public Const BufferSize As Integer = 4096
         ' Receive buffer.
-        Public buffer(4096) As Byte
+        Public buffer(BufferSize) As Byte
         ' Received data string.
         Public sb As New StringBuilder
         ' Bytes received so far for this reply.
