@@ -302,9 +302,9 @@ Public Class ZENMELINDatabaseBackup
         mStrBackupEnable = CStr(IIf(cbeBackupEnable.Text = itmEnable, "1", "0"))
 
         ' Empty editors fall back to 90 days here, not to the 180 used for first-run defaults.
-        mIntBackupCycle = CInt(IIf(cbeBackupCycle.Text = "", 90, CInt(cbeBackupCycle.Text)))
+        mIntBackupCycle = CInt(If(cbeBackupCycle.Text = "", 90, CInt(cbeBackupCycle.Text)))
         mStrBackupTime = CStr(IIf(teBackupTime.Text = "", "03:00:00", Format(teBackupTime.Time, "HH:mm:ss")))
-        mIntExpiredLogDays = CInt(IIf(cbeExpireLogsDays.Text = "", 90, CInt(cbeExpireLogsDays.Text)))
+        mIntExpiredLogDays = CInt(If(cbeExpireLogsDays.Text = "", 90, CInt(cbeExpireLogsDays.Text)))
         mStrBackupLocation = CStr(IIf(teBackupLocation.Text = "", "C:\", teBackupLocation.Text))
         ' Eight-character yyyyMMdd fits the nvarchar(8) date columns and keeps the text comparison
         ' in CheckDatabaseAutoBackup valid.
