@@ -544,7 +544,6 @@ Partial Public Class GalraLia
                 hasCard = 1
                 lbxMessage.Items.Add(String.Format("   +Matching Success."))
             End If
-            szTextEnrolledFIR = inputFir
         End If
         lbxMessage.Items.Add(String.Format("   +ErrorCode:{0}", ucsAPI.ErrorCode))
         lbxMessage.Items.Add(String.Format("   +TerminalID:{0}", TerminalID))

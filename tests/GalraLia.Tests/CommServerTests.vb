@@ -149,6 +149,29 @@ Public Class CommServerTests
         End Using
     End Sub
 
+    ' A terminal's one-to-one verification (its event handler, called as the SDK raises it) is matched against the
+    ' finger enrolled from the terminal: another finger is refused each time it is given, the enrolled one let in.
+    <Fact>
+    Public Sub VerifiesEachFingerOneToOneAgainstTheEnrolledFinger()
+        StartListening()
+        Using terminal As New Terminal(7)
+            Assert.True(WaitFor(Function() form.txtTerminalID.Text = "7"))
+            terminal.Send("FINGER 1 AQID BAUG")
+            Assert.True(WaitFor(Function() Items(form.lbxMessage).Contains("<-- Event Finger Image Data")))
+            Click(form.btnAddUser)
+            Click(form.btnEnrollFromTerminal)
+            Assert.StartsWith("Template Length: ", form.meFingerprintTemplate.Text)
+
+            Dim verify As Reflection.MethodInfo = GetType(Global.GalraLia.GalraLia).GetMethod("ucsAPI_EventVerifyFinger1to1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            For Each finger As Byte() In {New Byte() {9, 9, 9}, New Byte() {9, 9, 9}, New Byte() {1, 2, 3}}
+                verify.Invoke(form, New Object() {7, 2001, 1, 5, 0, finger})
+            Next
+
+            Assert.True(WaitFor(Function() terminal.Lines.Length = 3))
+            Assert.Equal({"access=0", "access=0", "access=1"}, terminal.Lines.Select(Function(l) l.Split(";"c)(3)))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub HidesToTheTrayOnExitAndShowsAgainFromTheIcon()
         StartListening()
