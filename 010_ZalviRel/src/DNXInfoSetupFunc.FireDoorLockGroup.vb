@@ -79,12 +79,14 @@ Partial Public Class DNXInfoSetupFunc
                 Loop
             End If
             dr.Close()
-            ' The group code is not part of this filter, so any group already bound to this input,
-            ' including the one being edited, makes the result False.
+            ' Any other group already bound to this input makes the result False; the group being
+            ' saved, stored under the same code, is left out.
             SQL = "SELECT * FROM Fire_Alarm_Door_Group_Code"
             SQL = SQL & "  WHERE SystemWorkID = N'" & Replace(strSystemWorkID, "'", "''") & "' AND DeviceID = N'" & Replace(strDeviceID, "'", "''") & "' AND InputID = N'" & Replace(strInputID, "'", "''") & "' AND InputStatusType = N'" & Replace(strInputStatusType, "'", "''") & "'"
 
-            dr = cmdExcuteReader(SQL)
+            Dim cmd As New OleDbCommand(SQL & " AND FireAlarmCode <> ?", gDatabaseConnection)
+            cmd.Parameters.AddWithValue("@FireAlarmCode", cmbFireGroupCode.Text)
+            dr = cmd.ExecuteReader()
             If dr.HasRows Then
                 Do While dr.Read
                     blnReturn = False

@@ -83,6 +83,15 @@ Partial Public Class DNXInfoSetupFunc
     Private Sub btnFireDoorGroupSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFireDoorLockGroupSave.Click
         Dim bResult As Boolean
 
+        ' The save's checks run first, so a save they refuse leaves the stored group as it was.
+        If Not ValidCheckFireDoorLockGroup() Then
+            Exit Sub
+        ElseIf Me.cmbFireInputDevice.Text <> "" AndAlso Not ValidCheckFireInputDevice(Me.cmbFireInputDevice.Text) Then
+            MsgBox(msg1801, MsgBoxStyle.Exclamation, "VantagePoint")
+            Me.cmbFireInputDevice.Focus()
+            Exit Sub
+        End If
+
         ' The existing group is deleted before saving so the save replaces it rather than adding
         ' to it. The delete result is overwritten, so only the save result decides the tree reload
         ' and the message.

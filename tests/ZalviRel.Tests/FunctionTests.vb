@@ -149,6 +149,35 @@ Public Class FunctionTests
     End Sub
 
     <Fact>
+    Public Sub AStoredFireDoorGroupStaysWhenItsSaveIsRefused()
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device_Input SET InputType = N'3' WHERE InputName = N'Lobby_Input.07_ExitButton'")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Fire_Alarm_Door_Group_Code (FireAlarmCode, FireAlarmName, SystemWorkID, DeviceID, InputID, InputStatusType) VALUES (N'8', N'West', N'1', N'001', N'7', N'0'), (N'9', N'East', N'', N'', N'', N'')")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Fire_Alarm_Door_Group_List (FireAlarmCode, SystemWorkID, DeviceID, OutputID) VALUES (N'8', N'1', N'001', N'1'), (N'9', N'1', N'002', N'2')")
+        Dim stored As String() = {"8|West|001|7", "9|East||"}
+        InDialog(Sub(f)
+                     f.tvwFuFireDoorLockGroupList.SelectedNode = f.tvwFuFireDoorLockGroupList.Nodes(1).Nodes(0)
+                     Assert.Equal("East", f.txtFireDoorLockGroupName.Text)
+
+                     ' Without a name, or with the input of the other group, the save is refused and both groups stay stored.
+                     f.txtFireDoorLockGroupName.Text = ""
+                     Click(f.btnFireDoorLockGroupSave)
+                     Assert.Equal(" ", f.ErrorProvider.GetError(f.txtFireDoorLockGroupName))
+                     f.txtFireDoorLockGroupName.Text = "East"
+                     f.cmbFireInputDevice.Text = "Lobby_Input.07_ExitButton"
+                     Click(f.btnFireDoorLockGroupSave)
+                     Assert.Equal({"This input already triggers another group."}, messages.ToArray())
+                     Assert.Equal(stored, Rows("SELECT FireAlarmCode, FireAlarmName, DeviceID, InputID FROM Fire_Alarm_Door_Group_Code ORDER BY FireAlarmCode"))
+                     Assert.Equal({"8|001|1", "9|002|2"}, Rows("SELECT FireAlarmCode, DeviceID, OutputID FROM Fire_Alarm_Door_Group_List ORDER BY FireAlarmCode"))
+
+                     ' The group that holds the input saves again with it.
+                     f.tvwFuFireDoorLockGroupList.SelectedNode = f.tvwFuFireDoorLockGroupList.Nodes(0).Nodes(0)
+                     Click(f.btnFireDoorLockGroupSave)
+                     Assert.Equal("The data has been saved.", messages.Last())
+                     Assert.Equal(stored, Rows("SELECT FireAlarmCode, FireAlarmName, DeviceID, InputID FROM Fire_Alarm_Door_Group_Code ORDER BY FireAlarmCode"))
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InputRelatedOutputGroupTakesTheModesPickedInTheGridAndIsDeleted()
         InDialog(Sub(f)
                      f.TabbedControlGroup3.SelectedTabPage = f.tabOutputGroupOnInputEvent
