@@ -295,6 +295,15 @@ Partial Public Class DNXInfoSetupFunc
     Private Sub btnInputDeviceOutputGroupSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInputRelationOutputGroupSave.Click
         Dim bIsSuccessful As Boolean
 
+        ' As for fire groups, the save's checks run before the stored group is removed.
+        If Not ValidCheckInputRelationOutputGroup() Then
+            Exit Sub
+        ElseIf cmbInputRelationOutputGroupInputDevice.Text <> "" AndAlso Not ValidCheckInputDeviceInOutputGroup(cmbInputRelationOutputGroupInputDevice.Text) Then
+            MsgBox(msg1801, MsgBoxStyle.Exclamation + MsgBoxStyle.ApplicationModal, "VantagePoint")
+            cmbInputRelationOutputGroupInputDevice.Focus()
+            Exit Sub
+        End If
+
         ' The same rule applies here. The old group is removed first, and only the save result
         ' controls the reload and the message.
         bIsSuccessful = DeleteInputRelationOutputGroup()

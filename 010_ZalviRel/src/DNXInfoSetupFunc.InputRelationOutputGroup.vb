@@ -258,8 +258,8 @@ Partial Public Class DNXInfoSetupFunc
     End Function
 
     ''' <summary>
-    ''' Returns False when a stored group already uses the same SystemWorkID, DeviceID, InputID and
-    ''' InputStatusType as the named input.
+    ''' Returns False when another stored group already uses the same SystemWorkID, DeviceID, InputID
+    ''' and InputStatusType as the named input; the group stored under the code being saved is left out.
     ''' </summary>
     Private Function ValidCheckInputDeviceInOutputGroup(ByVal paOutputGroupInputDevice As String) As Boolean
 
@@ -289,7 +289,9 @@ Partial Public Class DNXInfoSetupFunc
 
             strSQLCmd = "SELECT * FROM Input_Relation_Output_Group_Code"
             strSQLCmd &= "  WHERE SystemWorkID = N'" & Replace(strSystemWorkID, "'", "''") & "' AND DeviceID = N'" & Replace(strOutputGroupInputDeviceID, "'", "''") & "' AND InputID = N'" & Replace(strOutputGroupInputDeviceInputID, "'", "''") & "' AND InputStatusType = N'" & Replace(strOutputGroupInputDeviceInputStatusType, "'", "''") & "'"
-            Dim myReader2 As OleDbDataReader = DatabaseHelper.cmdExcuteReader(strSQLCmd)
+            Dim cmd As New OleDbCommand(strSQLCmd & " AND InputRelationOutputGroupCode <> ?", DatabaseHelper.gDatabaseConnection)
+            cmd.Parameters.AddWithValue("@InputRelationOutputGroupCode", cmbInputRelationOutputGroupCode.Text)
+            Dim myReader2 As OleDbDataReader = cmd.ExecuteReader()
             ' Any matching row makes the input count as taken; the loop only drains the reader.
             If myReader2.HasRows Then
                 While myReader2.Read = True

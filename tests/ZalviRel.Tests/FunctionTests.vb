@@ -206,6 +206,14 @@ Public Class FunctionTests
                      f.tvwFuInputRelationOutputGroupList.SelectedNode = f.tvwFuInputRelationOutputGroupList.Nodes(0)
                      Assert.Equal("Alarm", f.txtInputRelationOutputGroupName.Text)
                      Assert.Equal({"Off", "Blink"}, Column(f.gvFuInputRelationOutputListOfOutputGroup, 3))
+                     ' Saved again without a name, it is refused and stays stored; with its name and its own input it saves.
+                     f.txtInputRelationOutputGroupName.Text = ""
+                     Click(f.btnInputRelationOutputGroupSave)
+                     Assert.Equal({"2|Alarm"}, Rows("SELECT InputRelationOutputGroupCode, InputRelationOutputGroupName FROM Input_Relation_Output_Group_Code"))
+                     Assert.Equal("2", Scalar("SELECT COUNT(*) FROM Input_Relation_Output_Group_List"))
+                     f.txtInputRelationOutputGroupName.Text = "Alarm"
+                     Click(f.btnInputRelationOutputGroupSave)
+                     Assert.Equal({"The data has been saved.", "The data has been saved."}, messages.ToArray())
                      Click(f.btnInputRelationOutputGroupDelete)
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Input_Relation_Output_Group_Code"))
                      Assert.Equal("0", Scalar("SELECT COUNT(*) FROM Input_Relation_Output_Group_List"))
