@@ -103,6 +103,18 @@ Partial Public Class SyriTec
 
             Dim ObjLogin As New CyteTecon.Login
             ObjLogin.ShowDialog(Me)
+
+            If CommonFunctions.CheckUserAccountPermissioin(Common.gLoginID, AccessRightCode.frmManagement) = False Then
+                DatabaseHelper.DisconnectDatabase()
+                MsgBox(msgUserPermissionDeny, MsgBoxStyle.Exclamation, "VantagePoint")
+                End
+            End If
+
+            If CommonFunctions.CheckUserAdministrator(Common.gLoginID) = False Then
+                DatabaseHelper.DisconnectDatabase()
+                MsgBox(msgAdminPermissionDeny, MsgBoxStyle.Exclamation, "VantagePoint")
+                End
+            End If
         End If
 
     End Sub

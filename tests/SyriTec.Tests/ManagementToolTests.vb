@@ -90,6 +90,30 @@ Public Class ManagementToolTests
         Assert.True(CommonFunctions.CheckUserAdministrator("admin"))
     End Sub
 
+    ' A user who logs in anew after Logout passes the same gates: one given the management tools but not an
+    ' administrator is refused, and the refusal ends the program (End) once its message is answered: the message
+    ' box is left here by ending the click instead, where End would run.
+    <Fact>
+    Public Sub RefusesANonAdministratorWhoLogsInAfterLogout()
+        form = ManagementTool.Start("admin", "admin")
+        EnterNewUser("user6", "pw", 6)
+        form.cbeUserType.SelectedIndex = 0
+        Click(form.btUserSave)
+        messages.Clear()
+
+        LogInWhenAsked("user6", "pw")
+        messages.Answered = Sub(text) If text = "Only an administrator can use this program." Then Threading.Thread.CurrentThread.Abort()
+        Try
+            Click(form.lkLogout)
+        Catch ex As Threading.ThreadAbortException
+            Threading.Thread.ResetAbort()
+        End Try
+
+        Assert.Equal("user6", Common.gLoginID)
+        Assert.Equal({"Do you want to log out?", "Only an administrator can use this program."}, messages.ToArray())
+        Assert.Equal(ConnectionState.Closed, DatabaseHelper.gDatabaseConnection.State)
+    End Sub
+
     <Fact>
     Public Sub SavesANewUserWhoCanThenLogIn()
         form = ManagementTool.Start("admin", "admin")
