@@ -1108,7 +1108,7 @@ Partial Public Class RenviTo
                 ' The level name must match the relation name at 920. That way the grid uses
                 ' gvAllowedCardHolderList to show the child rows of that relation.
                 grdAllowedCardHolderReport.LevelTree.Nodes.Add("CardHolderList", gvAllowedCardHolderList)
-                gvAllowedCardHolderList.PopulateColumns(dataSetReport.Tables("DoorName"))
+                gvAllowedCardHolderList.PopulateColumns(dataSetReport.Tables(1))
                 gridView = gvAllowedDoorList
                 gridView.OptionsBehavior.Editable = False
                 ' Columns are addressed by position, so the view needs at least six columns. The
