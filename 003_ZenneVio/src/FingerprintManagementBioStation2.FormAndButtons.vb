@@ -143,7 +143,7 @@ Partial Public Class FingerprintManagementBioStation2
         ' when that delete succeeds.
         bSuccess = DeleteEnrollData(tbEnrollNumber.Text, tbEmployeeID.Text, tbName.Text, tbCardNo.Text)
         If bSuccess = True Then
-            Dim bChecked As Boolean = IIf(ceEnrFingerprint1.Checked = False And ceEnrFingerprint1.Checked = False, False, True)
+            Dim bChecked As Boolean = IIf(ceEnrFingerprint1.Checked = False And ceEnrFingerprint2.Checked = False, False, True)
             ' itmAll is the same text placed first in the batch reader list.
             bSuccess = SetEnrollData(tbEmployeeID.Text, tbName.Text, tbCardNo.Text, tbEnrollNumber.Text, tbEnrollPassword.Text, itmAll, bChecked)
         End If
