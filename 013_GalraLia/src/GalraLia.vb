@@ -441,7 +441,7 @@ Partial Public Class GalraLia
             hasCard = 0
         End If
 
-        Dim valueCreateTime As String = DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss")
+        Dim valueCreateTime As String = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
 
         lbxMessage.Items.Add("<--EventVerifyCard")
         lbxMessage.Items.Add(String.Format("   +ErrorCode:{0}", ucsAPI.ErrorCode))
@@ -502,7 +502,7 @@ Partial Public Class GalraLia
         lbxMessage.Items.Add(String.Format("   +Antipassback Level:{0}", AntipassbackLevel))
         lbxMessage.Items.Add(String.Format("   +FingerData:{0}", FingerData))
 
-        valueCreateTime = DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss")
+        valueCreateTime = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
 
         serverAuthentication.SetAuthType(isAndOperation, hasFingerprint, hasFPCard, hasPassword, hasCard2, hasCardID)
 
@@ -553,7 +553,7 @@ Partial Public Class GalraLia
         lbxMessage.Items.Add(String.Format("   +Antipassback Level:{0}", AntipassbackLevel))
         lbxMessage.Items.Add(String.Format("   +FingerData:{0}", FingerData))
 
-        valueCreateTime = DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss")
+        valueCreateTime = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
 
         serverAuthentication.SendAuthResultToTerminal(TerminalID, 1, 1, 0, hasCard, valueCreateTime, returnResult)
     End Sub
