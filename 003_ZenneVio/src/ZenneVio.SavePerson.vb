@@ -36,11 +36,13 @@ Partial Public Class ZenneVio
 
         ' The three stored card numbers are read before anything is written. The replaced-card
         ' checks and the iris UPDATE compare against these values, so moving this read after the
-        ' Data_Person_Cardholder updates would make every card look unchanged. The lookup uses the
-        ' ID typed in the form, and no row yields "".
-        m_CardHolderCard1 = getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & EscapeSqlText(Trim(tbPersonID.Text)) & "' AND IDIndex = '1'")
-        m_CardHolderCard2 = getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & EscapeSqlText(Trim(tbPersonID.Text)) & "' AND IDIndex = '2'")
-        m_CardHolderCard3 = getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & EscapeSqlText(Trim(tbPersonID.Text)) & "' AND IDIndex = '3'")
+        ' Data_Person_Cardholder updates would make every card look unchanged. An edit looks the
+        ' cards up under the ID they are stored under (strGlobalPersonID), even when the form's ID
+        ' was changed; a new person under the ID typed in the form. No row yields "".
+        Dim strStoredPersonID As String = If(bPersonNew = True, Trim(tbPersonID.Text), strGlobalPersonID)
+        m_CardHolderCard1 = getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & EscapeSqlText(strStoredPersonID) & "' AND IDIndex = '1'")
+        m_CardHolderCard2 = getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & EscapeSqlText(strStoredPersonID) & "' AND IDIndex = '2'")
+        m_CardHolderCard3 = getFieldValueWhere("IDRF", "Data_Person_Cardholder", "PersonID = N'" & EscapeSqlText(strStoredPersonID) & "' AND IDIndex = '3'")
 
         Dim strPersonID As String
         Dim strPersonFullName As String

@@ -224,6 +224,31 @@ Public Class CardHolderTests
         Assert.Equal({"admin|1001|Save"}, Rows("SELECT Cardholder_Mngt_UserID, Cardholder_Mngt_CardholderID, Cardholder_Mngt_Type FROM App_Cardholder_Mngt_Log"))
     End Sub
 
+    ' On the plain tabs, the ID and card 1 changed in one save: the old card is still deleted from the controllers
+    ' under the old ID, and the holder's iris row follows to the new ID and card.
+    <Fact>
+    Public Sub QueuesTheDeleteOfTheOldCardWhenTheIdChangesOnThePlainTabs()
+        DatabaseHelper.ConnectDatabase()
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device SET FirmwareVersion = N'02000'")
+        form = CardHolders.Start("admin", "admin")
+        Click(form.btPersonNew)
+        form.tbPersonID.Text = "1001"
+        form.tbPersonName.Text = "Ann Lee"
+        form.tbPersonCardNo1.Text = "12345678"
+        form.tbPersonPassword1.Text = "1234"
+        Click(form.btPersonSave)
+        DatabaseHelper.cmdExcuteNonQuery("DELETE FROM Comm_Send_Packet")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Data_Person_Iris (PersonID, IDRF) VALUES (N'1001', N'12345678')")
+
+        form.tbPersonID.Text = "1002"
+        form.tbPersonCardNo1.Text = "11112222"
+        Click(form.btPersonSave)
+
+        Assert.Equal({"1002|1|11112222"}, Rows("SELECT PersonID, IDIndex, IDRF FROM Data_Person_Cardholder WHERE IDRF <> ''"))
+        Assert.Equal({"IDD0|1001|12345678"}, Rows("SELECT PacketCommand, PacketData1, PacketData2 FROM Comm_Send_Packet WHERE PacketCommand = 'IDD0'"))
+        Assert.Equal({"1002|11112222"}, Rows("SELECT PersonID, IDRF FROM Data_Person_Iris"))
+    End Sub
+
     <Fact>
     Public Sub AddsACompanyDepartmentAndTitleThatTheCombosThenOffer()
         form = CardHolders.Start("admin", "admin")
