@@ -258,37 +258,35 @@ Partial Public Class ZenneVio
                 End If
             End If
         Else
-            ' When the ID is changed, only the new ID is checked for duplicates on this path. Card
-            ' numbers are not checked.
+            ' When the ID is changed, the new ID is also checked for duplicates. The card checks
+            ' below run whether or not the ID has changed.
             If strGlobalPersonID <> strPersonID Then
                 If CheckPersonIDDuplicate(strPersonID) = True Then
                     'Person ID Duplicate, entering other Personal ID.
                     MsgBox(msg0014, MsgBoxStyle.Exclamation, "VantagePoint")
                     Exit Function
                 End If
-            Else
-                'In this case, Personal ID is not changed
-                If strTempCard(0) <> "" And CheckCardHolderID(strTempCard(0)) <> "" And CheckCardHolderID(strTempCard(0)) <> strGlobalPersonID Then
-                    '20170113 - Added CheckCardHolderID(strTempCard(0)) <> strGlobalPersonID
-                    'CardNumber Duplicate
-                    MsgBox(tabAccessCard1.Text & " : " & msg0032, MsgBoxStyle.Exclamation, "VantagePoint")
-                    Exit Function
-                End If
-                If strTempCard(1) <> "" And CheckCardHolderID(strTempCard(1)) <> "" And CheckCardHolderID(strTempCard(1)) <> strGlobalPersonID Then
-                    '20170113 - Added CheckCardHolderID(strTempCard(1)) <> strGlobalPersonID
+            End If
+            If strTempCard(0) <> "" And CheckCardHolderID(strTempCard(0)) <> "" And CheckCardHolderID(strTempCard(0)) <> strGlobalPersonID Then
+                '20170113 - Added CheckCardHolderID(strTempCard(0)) <> strGlobalPersonID
+                'CardNumber Duplicate
+                MsgBox(tabAccessCard1.Text & " : " & msg0032, MsgBoxStyle.Exclamation, "VantagePoint")
+                Exit Function
+            End If
+            If strTempCard(1) <> "" And CheckCardHolderID(strTempCard(1)) <> "" And CheckCardHolderID(strTempCard(1)) <> strGlobalPersonID Then
+                '20170113 - Added CheckCardHolderID(strTempCard(1)) <> strGlobalPersonID
 
-                    'CardNumber Duplicate
-                    MsgBox(tabAccessCard2.Text & " : " & msg0032, MsgBoxStyle.Exclamation, "VantagePoint")
-                    Exit Function
+                'CardNumber Duplicate
+                MsgBox(tabAccessCard2.Text & " : " & msg0032, MsgBoxStyle.Exclamation, "VantagePoint")
+                Exit Function
 
-                End If
-                If strTempCard(2) <> "" And CheckCardHolderID(strTempCard(2)) <> "" And CheckCardHolderID(strTempCard(2)) <> strGlobalPersonID Then
-                    '20170113 - Added CheckCardHolderID(strTempCard(2)) <> strGlobalPersonID
-                    'CardNumber Duplicate
-                    MsgBox(tabAccessCard3.Text & " : " & msg0032, MsgBoxStyle.Exclamation, "VantagePoint")
-                    Exit Function
+            End If
+            If strTempCard(2) <> "" And CheckCardHolderID(strTempCard(2)) <> "" And CheckCardHolderID(strTempCard(2)) <> strGlobalPersonID Then
+                '20170113 - Added CheckCardHolderID(strTempCard(2)) <> strGlobalPersonID
+                'CardNumber Duplicate
+                MsgBox(tabAccessCard3.Text & " : " & msg0032, MsgBoxStyle.Exclamation, "VantagePoint")
+                Exit Function
 
-                End If
             End If
         End If
 

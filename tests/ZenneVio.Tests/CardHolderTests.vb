@@ -249,6 +249,31 @@ Public Class CardHolderTests
         Assert.Equal({"1002|11112222"}, Rows("SELECT PersonID, IDRF FROM Data_Person_Iris"))
     End Sub
 
+    ' On the plain tabs, an edit that changes the ID is refused, as one that keeps it, when card 1 is another holder's.
+    <Fact>
+    Public Sub RefusesAnotherHoldersCardWhenTheIdChangesOnThePlainTabs()
+        DatabaseHelper.ConnectDatabase()
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device SET FirmwareVersion = N'02000'")
+        form = CardHolders.Start("admin", "admin")
+        For Each holder As String() In {({"1001", "Ann Lee", "12345678"}), ({"1002", "Bob Day", "22223333"})}
+            Click(form.btPersonNew)
+            form.tbPersonID.Text = holder(0)
+            form.tbPersonName.Text = holder(1)
+            form.tbPersonCardNo1.Text = holder(2)
+            form.tbPersonPassword1.Text = "1234"
+            Click(form.btPersonSave)
+        Next
+        messages.Clear()
+
+        form.tbPersonID.Text = "1003"
+        form.tbPersonCardNo1.Text = "12345678"
+        Click(form.btPersonSave)
+
+        Assert.Equal(1, messages.Count)
+        Assert.EndsWith(" : This card number is already registered.", messages(0))
+        Assert.Equal({"1001|12345678", "1002|22223333"}, Rows("SELECT PersonID, IDRF FROM Data_Person_Cardholder WHERE IDRF <> '' ORDER BY PersonID"))
+    End Sub
+
     <Fact>
     Public Sub AddsACompanyDepartmentAndTitleThatTheCombosThenOffer()
         form = CardHolders.Start("admin", "admin")
