@@ -16,11 +16,12 @@ Partial Public Class ZenneVio
 #Region "CardHolder Batch Import"
 
     ''' <summary>
-    ''' Paints import-grid cells to flag bad fields. An empty required field gets a red background
-    ''' and an out-of-rule value gets red text. The label's colours serve as the normal colours to
-    ''' restore.
+    ''' Paints each import-grid cell to flag its row's bad field. An empty required field gets a red
+    ''' background and an out-of-rule value gets red text. The label's colours serve as the normal
+    ''' colours. Only the painted cell's appearance is set, so one row's flags do not colour the
+    ''' other rows of the column.
     ''' </summary>
-    Private Sub gvCardHolderImportList_RowStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles gvCardHolderImportList.RowStyle
+    Private Sub gvCardHolderImportList_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles gvCardHolderImportList.RowCellStyle
         Try
             Dim view As GridView = CType(sender, GridView)
             ' Negative handles are not data rows (group rows, the new-item row), so they get no
@@ -28,7 +29,7 @@ Partial Public Class ZenneVio
             If e.RowHandle >= 0 Then
                 Dim bPass As Boolean = True
                 ' The column lookups use field names. If a column is missing, the outer Catch ends
-                ' styling for the row silently.
+                ' styling for the cell silently.
                 Dim strPersonID As String = Trim(view.GetRowCellDisplayText(e.RowHandle, view.Columns("PersonID")))
                 Dim strPersonName As String = Trim(view.GetRowCellDisplayText(e.RowHandle, view.Columns("PersonName")))
                 Dim strIDRF As String = Trim(view.GetRowCellDisplayText(e.RowHandle, view.Columns("IDRF")))
@@ -37,111 +38,115 @@ Partial Public Class ZenneVio
                 Dim strStatus As String = Trim(view.GetRowCellDisplayText(e.RowHandle, view.Columns("Status")))
                 Dim strIDAccessRight As String = Trim(view.GetRowCellDisplayText(e.RowHandle, view.Columns("IDAccessRight")))
 
-                If strPersonID = "" Then
-                    view.Columns("PersonID").AppearanceCell.BackColor = Color.Red
-                Else
-                    ' Check Record Length. Record Length <= 30
-                    If strPersonID.Length > 30 Then
-                        view.Columns("PersonID").AppearanceCell.ForeColor = Color.Red
-                    Else
-                        view.Columns("PersonID").AppearanceCell.ForeColor = lbCardholderTitle.ForeColor
-                        view.Columns("PersonID").AppearanceCell.BackColor = lbCardholderTitle.BackColor
-                    End If
-                End If
-
-                If strPersonName = "" Then
-                    view.Columns("PersonName").AppearanceCell.BackColor = Color.Red
-                Else
-                    ' Check Record Length. Record Length <= 50
-                    If strPersonName.Length > 50 Then
-                        view.Columns("PersonName").AppearanceCell.ForeColor = Color.Red
-                    Else
-                        view.Columns("PersonName").AppearanceCell.ForeColor = lbCardholderTitle.ForeColor
-                        view.Columns("PersonName").AppearanceCell.BackColor = lbCardholderTitle.BackColor
-                    End If
-                End If
-
-                If strIDRF = "" Then
-                    view.Columns("IDRF").AppearanceCell.BackColor = Color.Red
-                Else
-                    ' IsNumeric also accepts signs, decimal points and exponents, so this is not a
-                    ' digits-only test. Or evaluates both sides, which is harmless because Length
-                    ' cannot fail on a non-empty string.
-                    If Not IsNumeric(strIDRF) Or strIDRF.Length > 20 Then
-                        view.Columns("IDRF").AppearanceCell.ForeColor = Color.Red
-                    Else
-                        view.Columns("IDRF").AppearanceCell.ForeColor = lbCardholderTitle.ForeColor
-                        view.Columns("IDRF").AppearanceCell.BackColor = lbCardholderTitle.BackColor
-                    End If
-                End If
-
-                If strIDPassword = "" Then
-                    view.Columns("IDPassword").AppearanceCell.BackColor = Color.Red
-                Else
-                    ' The row password must be exactly 4 numeric characters.
-                    If Not IsNumeric(strIDPassword) Or Not strIDPassword.Length = 4 Then
-                        view.Columns("IDPassword").AppearanceCell.ForeColor = Color.Red
-                    Else
-                        view.Columns("IDPassword").AppearanceCell.ForeColor = lbCardholderTitle.ForeColor
-                        view.Columns("IDPassword").AppearanceCell.BackColor = lbCardholderTitle.BackColor
-                    End If
-                End If
-
-                Try
-                    ' An empty expiry date counts as valid here and gets the normal colours.
-                    If strExpiryDate = "" Then
-                        view.Columns("ExpiryDate").AppearanceCell.ForeColor = lbCardholderTitle.ForeColor
-                        view.Columns("ExpiryDate").AppearanceCell.BackColor = lbCardholderTitle.BackColor
-                    Else
-                        If Not IsNumeric(strExpiryDate) Or Not strExpiryDate.Length = 8 Then
-                            view.Columns("ExpiryDate").AppearanceCell.ForeColor = Color.Red
+                ' Only the cell being painted is styled; each field's rules colour its own column's cell.
+                Select Case e.Column.FieldName
+                    Case "PersonID"
+                        If strPersonID = "" Then
+                            e.Appearance.BackColor = Color.Red
                         Else
-                            ' Dates are compared as yyyyMMdd numbers, so numeric order equals date
-                            ' order: 20240315 < 20240401. Values after 20501231 or before today's
-                            ' date are marked red.
-                            If CType(strExpiryDate, Long) > 20501231 Or CType(strExpiryDate, Long) < CType(Format(Now.Date, "yyyyMMdd"), Long) Then
-                                view.Columns("ExpiryDate").AppearanceCell.ForeColor = Color.Red
+                            ' Check Record Length. Record Length <= 30
+                            If strPersonID.Length > 30 Then
+                                e.Appearance.ForeColor = Color.Red
                             Else
-                                ' The numeric range check accepts 20241399, so month (digits 5-6)
-                                ' must also be checked for 01 to 12.
-                                If strExpiryDate.Length = 8 And (CType(Mid(strExpiryDate, 5, 2), Long) > 12 Or CType(Mid(strExpiryDate, 5, 2), Long) < 1) Then
-                                    view.Columns("ExpiryDate").AppearanceCell.ForeColor = Color.Red
-                                    ' Jumping to xxx skips the normal-colour reset below, so the
-                                    ' red text stays.
-                                    GoTo xxx
-                                End If
-
-                                ' Day (digits 7-8) is checked only against 1 to 31, not against
-                                ' the length of the month.
-                                If strExpiryDate.Length = 8 And (CType(Mid(strExpiryDate, 7, 2), Long) > 31 Or CType(Mid(strExpiryDate, 7, 2), Long) < 1) Then
-                                    view.Columns("ExpiryDate").AppearanceCell.ForeColor = Color.Red
-                                    GoTo xxx
-                                End If
-                                view.Columns("ExpiryDate").AppearanceCell.ForeColor = lbCardholderTitle.ForeColor
-                                view.Columns("ExpiryDate").AppearanceCell.BackColor = lbCardholderTitle.BackColor
+                                e.Appearance.ForeColor = lbCardholderTitle.ForeColor
+                                e.Appearance.BackColor = lbCardholderTitle.BackColor
                             End If
                         End If
-                    End If
-                Catch ex As Exception
-                    ' A conversion that throws, such as CType on a value IsNumeric accepted but
-                    ' Long cannot hold, is also shown as invalid.
-                    view.Columns("ExpiryDate").AppearanceCell.ForeColor = Color.Red
-                End Try
+                    Case "PersonName"
+                        If strPersonName = "" Then
+                            e.Appearance.BackColor = Color.Red
+                        Else
+                            ' Check Record Length. Record Length <= 50
+                            If strPersonName.Length > 50 Then
+                                e.Appearance.ForeColor = Color.Red
+                            Else
+                                e.Appearance.ForeColor = lbCardholderTitle.ForeColor
+                                e.Appearance.BackColor = lbCardholderTitle.BackColor
+                            End If
+                        End If
+                    Case "IDRF"
+                        If strIDRF = "" Then
+                            e.Appearance.BackColor = Color.Red
+                        Else
+                            ' IsNumeric also accepts signs, decimal points and exponents, so this is not a
+                            ' digits-only test. Or evaluates both sides, which is harmless because Length
+                            ' cannot fail on a non-empty string.
+                            If Not IsNumeric(strIDRF) Or strIDRF.Length > 20 Then
+                                e.Appearance.ForeColor = Color.Red
+                            Else
+                                e.Appearance.ForeColor = lbCardholderTitle.ForeColor
+                                e.Appearance.BackColor = lbCardholderTitle.BackColor
+                            End If
+                        End If
+                    Case "IDPassword"
+                        If strIDPassword = "" Then
+                            e.Appearance.BackColor = Color.Red
+                        Else
+                            ' The row password must be exactly 4 numeric characters.
+                            If Not IsNumeric(strIDPassword) Or Not strIDPassword.Length = 4 Then
+                                e.Appearance.ForeColor = Color.Red
+                            Else
+                                e.Appearance.ForeColor = lbCardholderTitle.ForeColor
+                                e.Appearance.BackColor = lbCardholderTitle.BackColor
+                            End If
+                        End If
+                    Case "ExpiryDate"
+                        Try
+                            ' An empty expiry date counts as valid here and gets the normal colours.
+                            If strExpiryDate = "" Then
+                                e.Appearance.ForeColor = lbCardholderTitle.ForeColor
+                                e.Appearance.BackColor = lbCardholderTitle.BackColor
+                            Else
+                                If Not IsNumeric(strExpiryDate) Or Not strExpiryDate.Length = 8 Then
+                                    e.Appearance.ForeColor = Color.Red
+                                Else
+                                    ' Dates are compared as yyyyMMdd numbers, so numeric order equals date
+                                    ' order: 20240315 < 20240401. Values after 20501231 or before today's
+                                    ' date are marked red.
+                                    If CType(strExpiryDate, Long) > 20501231 Or CType(strExpiryDate, Long) < CType(Format(Now.Date, "yyyyMMdd"), Long) Then
+                                        e.Appearance.ForeColor = Color.Red
+                                    Else
+                                        ' The numeric range check accepts 20241399, so month (digits 5-6)
+                                        ' must also be checked for 01 to 12.
+                                        If strExpiryDate.Length = 8 And (CType(Mid(strExpiryDate, 5, 2), Long) > 12 Or CType(Mid(strExpiryDate, 5, 2), Long) < 1) Then
+                                            e.Appearance.ForeColor = Color.Red
+                                            ' Jumping to xxx skips the normal-colour reset below, so the
+                                            ' red text stays.
+                                            GoTo xxx
+                                        End If
+
+                                        ' Day (digits 7-8) is checked only against 1 to 31, not against
+                                        ' the length of the month.
+                                        If strExpiryDate.Length = 8 And (CType(Mid(strExpiryDate, 7, 2), Long) > 31 Or CType(Mid(strExpiryDate, 7, 2), Long) < 1) Then
+                                            e.Appearance.ForeColor = Color.Red
+                                            GoTo xxx
+                                        End If
+                                        e.Appearance.ForeColor = lbCardholderTitle.ForeColor
+                                        e.Appearance.BackColor = lbCardholderTitle.BackColor
+                                    End If
+                                End If
+                            End If
+                        Catch ex As Exception
+                            ' A conversion that throws, such as CType on a value IsNumeric accepted but
+                            ' Long cannot hold, is also shown as invalid.
+                            e.Appearance.ForeColor = Color.Red
+                        End Try
 xxx:
-
-                If strIDAccessRight = "" Then
-                    view.Columns("IDAccessRight").AppearanceCell.BackColor = Color.Red
-                Else
-                    view.Columns("IDAccessRight").AppearanceCell.BackColor = lbCardholderTitle.BackColor
-                End If
-
-                ' The status text is red only when it equals one of the error texts in msg0501,
-                ' msg0502, msg0503 or msg0505.
-                If strStatus = msg0501 Or strStatus = msg0502 Or strStatus = msg0503 Or strStatus = msg0505 Then
-                    view.Columns("Status").AppearanceCell.ForeColor = Color.Red
-                Else
-                    view.Columns("Status").AppearanceCell.ForeColor = lbCardholderTitle.ForeColor
-                End If
+                    Case "IDAccessRight"
+                        If strIDAccessRight = "" Then
+                            e.Appearance.BackColor = Color.Red
+                        Else
+                            e.Appearance.BackColor = lbCardholderTitle.BackColor
+                        End If
+                    Case "Status"
+                        ' The status text is red only when it equals one of the error texts in msg0501,
+                        ' msg0502, msg0503 or msg0505.
+                        If strStatus = msg0501 Or strStatus = msg0502 Or strStatus = msg0503 Or strStatus = msg0505 Then
+                            e.Appearance.ForeColor = Color.Red
+                        Else
+                            e.Appearance.ForeColor = lbCardholderTitle.ForeColor
+                        End If
+                End Select
 
             End If
         Catch ex As Exception

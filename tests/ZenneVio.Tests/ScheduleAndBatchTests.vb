@@ -383,6 +383,23 @@ Public Class ScheduleAndBatchTests
         Assert.Equal({"BatchImport|3001", "BatchImport|3002"}, Rows("SELECT Cardholder_Mngt_Type, Cardholder_Mngt_CardholderID FROM App_Cardholder_Mngt_Log ORDER BY Cardholder_Mngt_CardholderID"))
     End Sub
 
+    ' Each imported row's cell shows its own flag: after a row with an empty card number, the next row's card that is
+    ' no number has red text on the normal background, not the empty card's red background.
+    <Fact>
+    Public Sub MarksEachImportedCardCellByItsOwnRow()
+        StartOnTab(Function(f) f.tabBatchProcess)
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "zennevio-import-marks.csv")
+        IO.File.WriteAllText(file, "3001,Cara Moss,,,,,,," & vbLf & "3002,Dan Roe,,,,12AB,,," & vbLf)
+        ImportFile(file)
+
+        Dim emptyCard As DataGridViewCellStyle = PaintedStyle(form.grdCardHolderImportList, 0, "IDRF")
+        Dim noNumber As DataGridViewCellStyle = PaintedStyle(form.grdCardHolderImportList, 1, "IDRF")
+
+        Assert.Equal(Color.Red, emptyCard.BackColor)
+        Assert.Equal(Color.Red, noNumber.ForeColor)
+        Assert.NotEqual(Color.Red, noNumber.BackColor)
+    End Sub
+
     <Fact>
     Public Sub ImportsTheRowsOfAWorkbooksFirstSheetAndRefusesAFileThatIsNone()
         StartOnTab(Function(f) f.tabBatchProcess)
@@ -460,6 +477,15 @@ Public Class ScheduleAndBatchTests
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rows, New Object() {New DataGridViewCellEventArgs(cell.ColumnIndex, row)})
         Application.DoEvents()
     End Sub
+
+    ' The colours a grid's cell is painted in, as the grid formats the cell when it paints it.
+    Private Shared Function PaintedStyle(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal row As Integer, ByVal fieldName As String) As DataGridViewCellStyle
+        Dim rows As DataGridView = grid.Controls.OfType(Of DataGridView)().First()
+        Dim column As DataGridViewColumn = rows.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = fieldName)
+        Dim e As New DataGridViewCellFormattingEventArgs(column.Index, row, rows.Rows(row).Cells(column.Index).Value, GetType(String), New DataGridViewCellStyle())
+        GetType(DataGridView).GetMethod("OnCellFormatting", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(DataGridViewCellFormattingEventArgs)}, Nothing).Invoke(rows, New Object() {e})
+        Return e.CellStyle
+    End Function
 
     ' A click on a row of a grid: it becomes the focused and the selected row.
     Private Shared Sub ClickRow(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal row As Integer)
