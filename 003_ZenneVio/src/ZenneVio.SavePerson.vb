@@ -387,8 +387,7 @@ Partial Public Class ZenneVio
 
         Else
             ' Rows are matched on strGlobalPersonID, the ID before editing, so the SET can rename
-            ' PersonID. The registration date, expiration date and ETC are written only on insert
-            ' and are left unchanged here.
+            ' PersonID. The expiration date is written only on insert and is left unchanged here.
             strSQL = "UPDATE Data_Person"
             strSQL = strSQL & " SET PersonID = N'" & EscapeSqlText(strPersonID) & "',"
             strSQL = strSQL & " PersonLastName = N'" & EscapeSqlText(strPersonFullName) & "',"
@@ -412,7 +411,9 @@ Partial Public Class ZenneVio
             ' goes to PersonAddress.
             strSQL = strSQL & " PersonNationality = N'',"
             strSQL = strSQL & " PersonAddress = N'" & EscapeSqlText(strPersonNationality) & "',"
+            strSQL = strSQL & " PersonETC = N'" & EscapeSqlText(strPersonETC) & "',"
             strSQL = strSQL & " PersonMemo = N'" & EscapeSqlText(strPersonMemo) & "',"
+            strSQL = strSQL & " PersonRegistrationDate = N'" & EscapeSqlText(strPersonRegistrationDate) & "',"
             strSQL = strSQL & " LastUpdateDateTime = N'" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "',"
             strSQL = strSQL & " LastUpdateLoginID = N'" & EscapeSqlText(gLoginID) & "',"
             strSQL = strSQL & " LastUpdateIP = N'192.0.0.1'"

@@ -347,8 +347,8 @@ Partial Public Class ZenneVio
             strSQL = strSQL & "N'" & CyteTecon.Common.gLocalIP & "')"
 
         Else
-            ' Registration and expiration dates are written only by the INSERT branch. Updating an
-            ' existing person leaves both unchanged.
+            ' The expiration date is written only by the INSERT branch. Updating an existing person
+            ' leaves it unchanged.
             strSQL = "UPDATE Data_Person"
             strSQL = strSQL & " SET PersonID = N'" & sqlValue(strPersonID) & "',"
             strSQL = strSQL & " PersonLastName = N'" & sqlValue(strPersonFullName) & "',"
@@ -370,6 +370,7 @@ Partial Public Class ZenneVio
             strSQL = strSQL & " PersonETC = N'" & sqlValue(strPersonETC) & "',"
             strSQL = strSQL & " PersonAddress = N'" & sqlValue(strPersonNationality) & "',"
             strSQL = strSQL & " PersonMemo = N'" & sqlValue(strPersonMemo) & "',"
+            strSQL = strSQL & " PersonRegistrationDate = N'" & sqlValue(strPersonRegistrationDate) & "',"
             strSQL = strSQL & " LastUpdateDateTime = N'" & Format(Now(), "yyyy-MM-dd HH:mm:ss") & "',"
             strSQL = strSQL & " LastUpdateLoginID = N'" & CyteTecon.Common.gLoginID & "',"
             strSQL = strSQL & " LastUpdateIP = N'" & CyteTecon.Common.gLocalIP & "'"

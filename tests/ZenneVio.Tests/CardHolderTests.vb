@@ -168,7 +168,8 @@ Public Class CardHolderTests
         Assert.Equal({"IDD0|1001|12345678", "IDR1|1|11112222"}, Rows("SELECT PacketCommand, PacketData1, PacketData2 FROM Comm_Send_Packet ORDER BY PacketIDX"))
     End Sub
 
-    ' The ID and card 1 changed in one save: the old card is still deleted from the controllers, under the old ID.
+    ' The ID, card 1 and registration date changed in one save: the old card is still deleted from the controllers,
+    ' under the old ID, and the new date is kept.
     <Fact>
     Public Sub QueuesTheDeleteOfTheOldCardWhenTheIdChangesToo()
         form = CardHolders.Start("admin", "admin")
@@ -178,9 +179,11 @@ Public Class CardHolderTests
 
         form.tbPersonIDNew.Text = "1002"
         form.tbPersonCardNo1New.Text = "11112222"
+        form.deRegistrationDateNew.EditValue = New Date(2024, 3, 5)
         Click(form.btPersonSaveNew)
 
         Assert.Equal({"1002|1|11112222"}, Rows("SELECT PersonID, IDIndex, IDRF FROM Data_Person_Cardholder WHERE IDRF <> ''"))
+        Assert.Equal({"20240305"}, Rows("SELECT PersonRegistrationDate FROM Data_Person"))
         Assert.Equal({"IDD0|1001|12345678", "IDR1|1|11112222"}, Rows("SELECT PacketCommand, PacketData1, PacketData2 FROM Comm_Send_Packet ORDER BY PacketIDX"))
     End Sub
 
@@ -224,8 +227,9 @@ Public Class CardHolderTests
         Assert.Equal({"admin|1001|Save"}, Rows("SELECT Cardholder_Mngt_UserID, Cardholder_Mngt_CardholderID, Cardholder_Mngt_Type FROM App_Cardholder_Mngt_Log"))
     End Sub
 
-    ' On the plain tabs, the ID and card 1 changed in one save: the old card is still deleted from the controllers
-    ' under the old ID, and the holder's iris row follows to the new ID and card.
+    ' On the plain tabs, the ID, card 1, ETC and registration date changed in one save: the old card is still deleted
+    ' from the controllers under the old ID, the holder's iris row follows to the new ID and card, and the new ETC and
+    ' date are kept.
     <Fact>
     Public Sub QueuesTheDeleteOfTheOldCardWhenTheIdChangesOnThePlainTabs()
         DatabaseHelper.ConnectDatabase()
@@ -242,11 +246,14 @@ Public Class CardHolderTests
 
         form.tbPersonID.Text = "1002"
         form.tbPersonCardNo1.Text = "11112222"
+        form.tbPersonETC.Text = "Night shift"
+        form.deRegistrationDate.EditValue = New Date(2024, 3, 5)
         Click(form.btPersonSave)
 
         Assert.Equal({"1002|1|11112222"}, Rows("SELECT PersonID, IDIndex, IDRF FROM Data_Person_Cardholder WHERE IDRF <> ''"))
         Assert.Equal({"IDD0|1001|12345678"}, Rows("SELECT PacketCommand, PacketData1, PacketData2 FROM Comm_Send_Packet WHERE PacketCommand = 'IDD0'"))
         Assert.Equal({"1002|11112222"}, Rows("SELECT PersonID, IDRF FROM Data_Person_Iris"))
+        Assert.Equal({"Night shift|20240305"}, Rows("SELECT PersonETC, PersonRegistrationDate FROM Data_Person"))
     End Sub
 
     ' On the plain tabs, an edit that changes the ID is refused, as one that keeps it, when card 1 is another holder's.
