@@ -198,7 +198,7 @@ Partial Public Class FingerprintManagementBioStation
 #Region "Other Function Sub"
     Private Sub UpdateUserInfo(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim customID As Integer
-        Dim cardID As Integer
+        Dim cardID As String
         Dim enrNo As UInteger = 0
         Try
             enrNo = UInteger.Parse(tbEnrollNumber.Text)
@@ -208,14 +208,13 @@ Partial Public Class FingerprintManagementBioStation
 
         End Try
 
-        ' The card number must be exactly 8 characters. The first 3 become cardID. The last 5 are
-        ' read as decimal, written as hex text, and that text is read back as a decimal Integer.
-        ' So "00100100" gives cardID 1 and customID 64 (100 is hex "64"). A hex result containing
-        ' A–F, such as from 255 ("FF"), makes the conversion throw.
+        ' The card number must be exactly 8 characters, split as registering splits it: the first 3
+        ' become customID, the last 5 are read as decimal and written as hex text for cardID, which
+        ' is parsed back as hex below. So "12345678" gives customID 123 and cardID "B26E" (45678).
         If Me.tbCardNo.Text.Length = 8 Then
 
-            cardID = CType(Mid(Me.tbCardNo.Text, 1, 3), Integer)
-            customID = CType(Hex(CType(Mid(Me.tbCardNo.Text, 4, 5), Integer)), Integer)
+            customID = CType(Mid(Me.tbCardNo.Text, 1, 3), Integer)
+            cardID = Hex(CType(Mid(Me.tbCardNo.Text, 4, 5), Integer))
         Else
             MessageBox.Show("Invalid Card Type", "Error")
             Return
@@ -256,16 +255,14 @@ Partial Public Class FingerprintManagementBioStation
                 userHdr.expireDateTime = 2556117645
                 userHdr.authMode = 0
                 Try
-                    ' cardID's decimal digits are read again as hex, so cardID 123 is stored as
-                    ' 0x123 = 291. Digits only reach this point, so the parse only fails on an
-                    ' out-of-range value.
+                    ' cardID is hex text of at most five digits, so this parse does not fail.
                     userHdr.cardID = UInteger.Parse(cardID, System.Globalization.NumberStyles.HexNumber)
                 Catch
                     userHdr.cardID = 0
                 End Try
                 Try
-                    ' CByte overflows above 255 and the catch stores 0. For example, "00100768"
-                    ' gives 768, then hex "300", then 300, which overflows, so customID becomes 0.
+                    ' CByte overflows above 255 and the catch stores 0. For example, "30012345"
+                    ' gives 300, which overflows, so customID becomes 0.
                     userHdr.customID = CByte(Integer.Parse(customID))
                 Catch
                     userHdr.customID = 0

@@ -210,6 +210,23 @@ Public Class EnrolmentTests
         Assert.NotNull(CardHolders.OpenForm(Of CommunicationStatus)())
     End Sub
 
+    ' A user's card rewritten on the terminal from the form's card number: the first three digits are the custom ID,
+    ' the last five the card ID, as registering splits them.
+    <Fact>
+    Public Sub UpdatesTheUsersCardOnTheBioStationTerminal()
+        Dim terminal As Reader = AddReader("BioStation", 1)
+        StartWithHolder()
+        Click(form.btFingerMngmt1New)
+        Dim bs As Global.ZenneVio.FingerprintManagementBioStation = CardHolders.OpenForm(Of Global.ZenneVio.FingerprintManagementBioStation)()
+        terminal.User("1")
+        Assert.True(bs.ConnectDevice(terminal.IPAddress, CStr(terminal.Port), "1", "0"))
+        bs.tbCardNo.Text = "12300010"
+
+        bs.GetType().GetMethod("UpdateUserInfo", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(bs, {Nothing, EventArgs.Empty})
+
+        Assert.Equal("123:10", terminal.Users("1").Card)
+    End Sub
+
     ' The batch tab's fingerprint button asks for a search first; after one, its form sends the searched holders to the
     ' terminals and deletes all from them.
     <Fact>
