@@ -1047,6 +1047,7 @@ Module modWorkDataGeneration
         Else
             blnAdd = False
         End If
+        readerGeneratedData.Close()
 
         ' WorkingDateString holds yyyyMMdd, and the range deletes and queries filter on it.
         ' WorkingDate keeps the culture-formatted text.
