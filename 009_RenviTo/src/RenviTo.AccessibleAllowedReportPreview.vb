@@ -883,7 +883,7 @@ Partial Public Class RenviTo
                                               "     Data_AccessRight_Detail.TimescheduleID AS TimescheduleID, System_Timeschedule_Master.TimescheduleName AS TimescheduleName, Data_AccessRight_Detail.AccessRightID AS AccessRightID, Data_Person_Cardholder.IDAccessRightID2 AS IDAccessRightID, Data_AccessRight_Master.AccessRightName AS AccessRightName"
                 strSQLString = strSQLString + " FROM"
                 ' This is slot 1 of the door-first detail. Its joins must stay the same as those
-                ' of the header part for the same slot, so that every detail DoorName exists in
+                ' of the header part for the same slot, so that every detail door exists in
                 ' the header.
                 strSQLString = strSQLString + "     System_Timeschedule_Master AS System_Timeschedule_Master RIGHT OUTER JOIN Data_AccessRight_Detail AS Data_AccessRight_Detail INNER JOIN Data_AccessRight_Master AS Data_AccessRight_Master ON Data_AccessRight_Detail.AccessRightID = Data_AccessRight_Master.AccessRightID LEFT OUTER JOIN Data_Person_Cardholder AS Data_Person_Cardholder ON" & _
                                               "     Data_AccessRight_Detail.AccessRightID = Data_Person_Cardholder.IDAccessRightID1 LEFT OUTER JOIN Data_Person AS Data_Person ON Data_Person_Cardholder.PersonID = Data_Person.PersonID ON System_Timeschedule_Master.TimescheduleID = Data_AccessRight_Detail.TimescheduleID RIGHT OUTER JOIN System_Device_Door AS System_Device_Door" & _
@@ -908,7 +908,7 @@ Partial Public Class RenviTo
                                               "     Data_AccessRight_Detail.TimescheduleID AS TimescheduleID, System_Timeschedule_Master.TimescheduleName AS TimescheduleName, Data_AccessRight_Detail.AccessRightID AS AccessRightID, Data_Person_Cardholder.IDAccessRightID2 AS IDAccessRightID, Data_AccessRight_Master.AccessRightName AS AccessRightName"
                 strSQLString = strSQLString + " FROM"
                 ' This is slot 2 of the door-first detail. It must keep the same joins as the
-                ' door-first header part for slot 2, so that every detail DoorName exists in the
+                ' door-first header part for slot 2, so that every detail door exists in the
                 ' header.
                 strSQLString = strSQLString + "     System_Timeschedule_Master AS System_Timeschedule_Master RIGHT OUTER JOIN Data_AccessRight_Detail AS Data_AccessRight_Detail INNER JOIN Data_AccessRight_Master AS Data_AccessRight_Master ON Data_AccessRight_Detail.AccessRightID = Data_AccessRight_Master.AccessRightID LEFT OUTER JOIN Data_Person_Cardholder AS Data_Person_Cardholder ON" & _
                                               "     Data_AccessRight_Detail.AccessRightID = Data_Person_Cardholder.IDAccessRightID2 LEFT OUTER JOIN Data_Person AS Data_Person ON Data_Person_Cardholder.PersonID = Data_Person.PersonID ON System_Timeschedule_Master.TimescheduleID = Data_AccessRight_Detail.TimescheduleID RIGHT OUTER JOIN System_Device_Door AS System_Device_Door" & _
@@ -1092,12 +1092,12 @@ Partial Public Class RenviTo
                 '// Add DataTable to DataSet
                 dataSetReport.Tables.Add(dataTableHeader)
                 dataSetReport.Tables.Add(dataTableDetail)
-                ' The same constraints apply here on DoorName. Each door name must be unique among
-                ' the header rows; two doors with the same name on different devices would make
-                ' Add throw. Every detail DoorName must also appear in the header. The detail
-                ' applies the same object filters as the header plus more, so its door names stay
+                ' The same constraints apply here on the door key (SystemWorkID, DeviceID, DoorID).
+                ' Each door is one header row, so doors with the same name on different devices
+                ' stay apart. Every detail door must also appear in the header. The detail
+                ' applies the same object filters as the header plus more, so its doors stay
                 ' a subset.
-                dataSetReport.Relations.Add("CardHolderList", dataTableHeader.Columns.Item("DoorName"), dataTableDetail.Columns.Item("DoorName"))
+                dataSetReport.Relations.Add("CardHolderList", New DataColumn() {dataTableHeader.Columns.Item("SystemWorkID"), dataTableHeader.Columns.Item("DeviceID"), dataTableHeader.Columns.Item("DoorID")}, New DataColumn() {dataTableDetail.Columns.Item("SystemWorkID"), dataTableDetail.Columns.Item("DeviceID"), dataTableDetail.Columns.Item("DoorID")})
                 lcAccessibleDoorsGrid.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
                 lcAllowedCardHoldersGrid.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
 

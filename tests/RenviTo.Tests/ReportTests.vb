@@ -156,6 +156,15 @@ Public Class ReportTests
         Assert.Equal({"Back", "Front"}, Shown(doors, "DoorName"))
         Assert.Equal({"Kim|1001", "Lee|2002"}, Details(doors, 0, "PersonLastName", "IDRF").OrderBy(Function(r) r).ToArray())
         Assert.Equal({"Kim|Always"}, Details(doors, 1, "PersonLastName", "TimescheduleName"))
+
+        ' A door of another device with the same name is a door of its own, with its own holders.
+        Global.SqlServer.Database.RunScript(DatabaseName, String.Join(vbLf,
+            "INSERT INTO System_Device_Door (SystemWorkID, DeviceID, DoorID, DoorName, DoorLocationArea, DoorLocationFloor) VALUES (N'1', N'2', N'1', N'Front', N'Lobby', N'2')",
+            "INSERT INTO Data_AccessRight_Detail (AccessRightID, SystemWorkID, DeviceID, DoorID, TimescheduleID) VALUES (N'2', N'1', N'2', N'1', N'1')"), Console.Error)
+        Click(form.btAAReportPreview)
+        Assert.Equal({"Back|1", "Front|1", "Front|2"}, Shown(doors, "DoorName", "DeviceID"))
+        Assert.Equal({"Kim|1001"}, Details(doors, 1, "PersonLastName", "IDRF"))
+        Assert.Equal({"Kim|1001", "Lee|2002"}, Details(doors, 2, "PersonLastName", "IDRF").OrderBy(Function(r) r).ToArray())
     End Sub
 
     <Fact>
