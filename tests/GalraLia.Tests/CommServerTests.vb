@@ -100,6 +100,12 @@ Public Class CommServerTests
         StartListening()
         Using terminal As New Terminal(7)
             Assert.True(WaitFor(Function() form.txtTerminalID.Text = "7"))
+
+            ' OK before any Add User sends the user as typed.
+            form.txtUserID.Text = "2000"
+            Click(form.btnOk)
+            Assert.True(WaitFor(Function() terminal.Lines.Length = 1))
+            Assert.False(form.btnOk.Enabled)
             form.tcgCommServer.SelectedTabPageIndex = 1
 
             ' Cancel ends the input and sends nothing.
@@ -123,11 +129,11 @@ Public Class CommServerTests
             Click(form.btnOk)
             Assert.True(WaitFor(Function() Items(form.lbxMessage).Contains("<-- Event Add User")))
             Assert.False(form.btnOk.Enabled)
-            Assert.Equal({"ADDUSER id=2001;name=Lee;admin=0;auth=010111;card=555;password=9999;fingers=1:400"}, terminal.Lines)
+            Assert.Equal({"ADDUSER id=2000;name=;admin=0;auth=010011;card=;password=;fingers=", "ADDUSER id=2001;name=Lee;admin=0;auth=010111;card=555;password=9999;fingers=1:400"}, terminal.Lines)
 
             form.lbxMessage.Items.Clear()
             Click(form.btnGetUserCount)
-            Assert.True(WaitFor(Function() Items(form.lbxMessage).Contains("   + Admin, User: 0, 1")))
+            Assert.True(WaitFor(Function() Items(form.lbxMessage).Contains("   + Admin, User: 0, 2")))
             Click(form.btnGetUserInfo)
             Assert.True(WaitFor(Function() Items(form.lbxMessage).Contains("<-- Event Get User Info List")))
             Click(form.btnGetUserData)
@@ -145,8 +151,8 @@ Public Class CommServerTests
             Assert.True(WaitFor(Function() Items(form.lbxMessage).Contains("<-- Event Delete User")))
             Click(form.btnDeleteAllUser)
             Assert.True(WaitFor(Function() Items(form.lbxMessage).Contains("<-- Event Delete All User")))
-            Assert.True(WaitFor(Function() terminal.Lines.Length = 3))
-            Assert.Equal({"DELETEUSER 2001", "DELETEALLUSER"}, terminal.Lines.Skip(1))
+            Assert.True(WaitFor(Function() terminal.Lines.Length = 4))
+            Assert.Equal({"DELETEUSER 2001", "DELETEALLUSER"}, terminal.Lines.Skip(2))
         End Using
     End Sub
 
