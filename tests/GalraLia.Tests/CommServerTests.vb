@@ -48,7 +48,8 @@ Public Class CommServerTests
         Assert.Contains("<-- Complete Terminal Disconnected", Items(form.lbxConnMessage))
     End Sub
 
-    ' REG sends the person, UREG deletes one user, URGA all; an unconnected terminal gives SE with the error code;
+    ' REG sends the person, UREG deletes one user, URGA all; an unconnected terminal gives SE with the error code, a
+    ' person with no fingerprint row SE with the error, and the packets after it still go;
     ' the sender is started (RSTART becomes CSTART); the packet of a sender with no control row, though it follows a
     ' started sender's, waits, as a stopped sender's does.
     <Fact>
@@ -61,13 +62,13 @@ Public Class CommServerTests
         StartListening()
         Using terminal As New Terminal(7)
             Assert.True(WaitFor(Function() form.lbxTerminals.Items.Count = 1))
-            For Each packet As String In {"N'10.0.0.5', N'7', N'REG', N'P1', N''", "N'10.0.0.5', N'7', N'UREG', N'P1', N'1001'", "N'10.0.0.5', N'8', N'REG', N'P1', N''",
+            For Each packet As String In {"N'10.0.0.5', N'7', N'REG', N'P1', N''", "N'10.0.0.5', N'7', N'REG', N'P9', N''", "N'10.0.0.5', N'7', N'UREG', N'P1', N'1001'", "N'10.0.0.5', N'8', N'REG', N'P1', N''",
                                           "N'10.0.0.5', N'7', N'URGA', N'', N''", "N'10.0.0.7', N'7', N'REG', N'P1', N''", "N'10.0.0.6', N'7', N'REG', N'P1', N''"}
                 DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Comm_Send_Packet_Fingerprint_UC (SenderIPAddress, TerminalID, PacketCommand, PacketData1, PacketData2, PacketStatus) VALUES (" & packet & ", N'SW')")
             Next
 
             Assert.True(WaitFor(Function() Rows("SELECT PacketIDX FROM Comm_Send_Packet_Fingerprint_UC WHERE PacketStatus = 'SW'").Length = 2, 20))
-            Assert.Equal({"REG|SC|OK", "UREG|SC|OK", "REG|SE|0201", "URGA|SC|OK", "REG|SW|", "REG|SW|"},
+            Assert.Equal({"REG|SC|OK", "REG|SE|Input string was not in a correct format.", "UREG|SC|OK", "REG|SE|0201", "URGA|SC|OK", "REG|SW|", "REG|SW|"},
                          Rows("SELECT PacketCommand, PacketStatus, PacketResult FROM Comm_Send_Packet_Fingerprint_UC ORDER BY PacketIDX"))
             Assert.Equal({"10.0.0.5|CSTART", "10.0.0.6|CSTOP"}, Rows("SELECT SenderIPAddress, CommCommand FROM Comm_Control_Fingerprint_UC ORDER BY SenderIPAddress"))
             Assert.True(WaitFor(Function() terminal.Lines.Length = 3))
