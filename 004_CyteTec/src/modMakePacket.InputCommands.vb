@@ -31,7 +31,8 @@ Partial Module modMakePacket
         strSQL = strSQL + "      AND InputStatusType=N'" & Replace(strData1, "'", "''") & "'"
         objExcuteReader = CyteTecon.DatabaseHelper.cmdExcuteReader(strSQL)
         ' Each matching row overwrites the same fields, so the last row wins. With no row, the
-        ' fields keep whatever the previous call left in this shared structure.
+        ' fields keep whatever the previous call left in this shared structure, so it is not sent.
+        Dim bFound As Boolean = objExcuteReader.HasRows
         While objExcuteReader.Read()
             With myPacketInput4StatusSetting
                 .byteInputStatusType = Trim(objExcuteReader("InputStatusType").ToString())
@@ -158,7 +159,7 @@ Partial Module modMakePacket
         objExcuteReader.Close()
 
         'Parse the Common Message Header
-        strParseCommon = ParseCommon(strCommand)
+        strParseCommon = If(bFound, ParseCommon(strCommand), "LE0000")
         '---------------------------------------------------------------
         '儲存回傳訊息 
         SaveReturnMessage(strDeviceIP, strCommand, strParseCommon, strData1, strData2, strData3, strData4, strData5)
@@ -213,6 +214,8 @@ Partial Module modMakePacket
         End If
 
         objExcuteReader = CyteTecon.DatabaseHelper.cmdExcuteReader(strSQL)
+        ' With no input row the shared packet still holds an earlier input, so it is not sent.
+        Dim bFound As Boolean = objExcuteReader.HasRows
         While objExcuteReader.Read()
             With myPacketInputBoardSetting0
                 .byteInputBoard = strData1
@@ -263,7 +266,7 @@ Partial Module modMakePacket
         objExcuteReader.Close()
 
         'Parse the Common Message Header
-        strParseCommon = ParseCommon(strCommand)
+        strParseCommon = If(bFound, ParseCommon(strCommand), "LE0000")
         '---------------------------------------------------------------
         '儲存回傳訊息 
         SaveReturnMessage(strDeviceIP, strCommand, strParseCommon, strData1, strData2, strData3, strData4, strData5)

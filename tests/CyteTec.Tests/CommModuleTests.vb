@@ -74,6 +74,7 @@ Public Class CommModuleTests
         CommModuleFixture.Seed("System_Device_Reader", "SystemWorkID=1", "DeviceID=1", "ReaderID=1", "ReaderName=Reader 1", "ReaderGlobalControllerID=1", "ReaderGlobalReaderID=1")
         CommModuleFixture.Seed("System_Device_Reader_Function", "SystemWorkID=1", "DeviceID=1", "ReaderID=1", "ReaderWiegandType=10: Standard 26bit (H10301)", "ReaderArmDisarmLevel=3", "ReaderArmDisarmDelayTime=20")
         CommModuleFixture.Seed("System_Device_Input", "SystemWorkID=1", "DeviceID=1", "InputID=1", "InputStatusType=0")
+        CommModuleFixture.Seed("System_Device_Input_Exp", "SystemWorkID=1", "DeviceID=1", "ExpBoardType=0", "ExpBoardIndex=1", "InputID=1", "InputStatusType=0")
         CommModuleFixture.Seed("System_Device_Output", "SystemWorkID=1", "DeviceID=1", "OutputID=1")
         Dim commands As String()() = {New String() {"CTR0"}, New String() {"CTR1"}, New String() {"CTR3", "FF", "FF", "FF", "FF"}, New String() {"RDD0", "1"}, New String() {"RDD1", "1"},
                                       New String() {"RDD2", "1"}, New String() {"RDD3", "1"}, New String() {"RDD4", "1", "1", "1"}, New String() {"ITO0", "0", "1"},
@@ -89,6 +90,15 @@ Public Class CommModuleTests
         ' CTR0: alive flag FE and the device's event overwrite flag; RDD3: reader 0, armed, level 3, delay 20
         Assert.EndsWith("data=FE01", F.Received("CTR0").Last())
         Assert.Contains("data=0001031400", F.Received("RDD3").Last())
+
+        ' an input with no row: nothing goes out (not the input before it), and the row is marked
+        Dim intSent As Integer = F.Received("ITO0").Length + F.Received("IIO0").Length
+        Queue("ITO0", "0", "9")
+        Queue("IIO0", "0", "", "0", "0", "9")
+        F.Form.MakeSendData()
+        Assert.Equal(intSent, F.Received("ITO0").Length + F.Received("IIO0").Length)
+        Assert.Equal("SELE0000", Status("ITO0"))
+        Assert.Equal("SELE0000", Status("IIO0"))
     End Sub
 
     <Fact>
