@@ -239,8 +239,8 @@ Partial Public Class frmDNXFWDN
             Dim strDestMacAddress As String
             For i As Integer = 0 To gvControllerList.DataRowCount - 1
                 strDestMacAddress = gvControllerList.GetRowCellValue(i, gvControllerList.Columns(0))
-                ' With m_bChangeMACAddr set, the first grid row is updated whatever its MAC.
-                If m_ModifiedMacAddress = strDestMacAddress Or m_bChangeMACAddr = True Then
+                ' With m_bChangeMACAddr set, the row picked for the MAC setup (its old MAC) is updated.
+                If m_ModifiedMacAddress = strDestMacAddress Or (m_bChangeMACAddr = True And m_DestMac = strDestMacAddress) Then
                     gvControllerList.SetRowCellValue(i, gvControllerList.Columns(2), m_ModifiedIPAddress)
                     gvControllerList.SetRowCellValue(i, gvControllerList.Columns(4), m_ModifiedSubnetmask)
                     gvControllerList.SetRowCellValue(i, gvControllerList.Columns(3), m_ModifiedGateway)

@@ -8,10 +8,17 @@ Friend Class ControllerStandIn
     Friend Const IP As String = "10.197.20.2"
     Private Const Name As String = "acu020"
     Friend Const Folder As String = "/tmp/controller-" & Name
+    Private ReadOnly Own As String
 
     Friend Sub New(ByVal ParamArray options As String())
-        Run("down " & Name)
-        If Run("up " & Name & " --net 10.197.20 -- " & String.Join(" ", options)) <> 0 Then Throw New InvalidOperationException("controller stand-in did not start")
+        Me.New(Name, "10.197.20", options)
+    End Sub
+
+    ''' <summary>A controller of its own name and network A.B.C (it is at A.B.C.2), beside the first one.</summary>
+    Friend Sub New(ByVal own As String, ByVal net As String, ByVal options As String())
+        Me.Own = own
+        Run("down " & own)
+        If Run("up " & own & " --net " & net & " -- " & String.Join(" ", options)) <> 0 Then Throw New InvalidOperationException("controller stand-in did not start")
     End Sub
 
     Friend Function Log() As String
@@ -29,6 +36,6 @@ Friend Class ControllerStandIn
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Run("down " & Name)
+        Run("down " & Own)
     End Sub
 End Class

@@ -46,6 +46,33 @@ Public Class ControllerTests
     End Sub
 
     <Fact>
+    Public Sub MacSetupShowsNewValuesInThePickedRowOnly()
+        Using ctl As New ControllerStandIn("--legacy"), other As New ControllerStandIn("acu020b", "10.197.21", {"--legacy", "--mac", "02-00-00-00-00-02"})
+            Dim form = ToolForm.Start()
+            Dim answer = ToolForm.AnswerMessageBoxes()
+            Try
+                ToolForm.SearchAndPick(form)
+                form.txtIPSearch.Text = "10.197.21.2"
+                form.btnSearchDevice.PerformClick()
+                Dim view = form.gvControllerList
+                Assert.True(ToolForm.WaitFor(Function() view.DataRowCount = 2))
+                view.FocusedRowHandle = 1
+                ToolForm.Raise(form, "GrdSrchControllers_Click", EventArgs.Empty)
+                ' The MAC setup button shows only in the tool's internal setting, so its handler is run.
+                form.txtMacAddress.Text = "02-00-00-00-00-09"
+                ToolForm.Raise(form, "btnMACSetup_Click", EventArgs.Empty)
+                Assert.True(ToolForm.WaitFor(Function() "02-00-00-00-00-09".Equals(view.GetRowCellValue(1, view.Columns(0)))))
+                Assert.Equal("v", view.GetRowCellValue(1, view.Columns(9)))
+                Assert.Equal("02-00-00-00-00-01", view.GetRowCellValue(0, view.Columns(0)))
+                Assert.NotEqual("v", view.GetRowCellValue(0, view.Columns(9)))
+            Finally
+                answer.Dispose()
+                ToolForm.Stop(form)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SetNetworkInfoRefusesAShortPasswordAndKeepsTheInputs()
         Using ctl As New ControllerStandIn("--type", "CD8X")
             Dim form = ToolForm.Start()
