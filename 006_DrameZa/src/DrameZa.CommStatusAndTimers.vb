@@ -587,9 +587,9 @@ Module modFireProcess
 
                 End While
 
-                ' This runs after every door command is queued. Each insert swallows its own
-                ' errors, so a failed door does not stop confirmation. All log rows with this code
-                ' are confirmed together.
+                ' This runs after every door command is queued. A door whose command cannot be
+                ' queued passes its error on, so the log stays unconfirmed and is read again on the
+                ' next tick. All log rows with this code are confirmed together.
                 SQL = ""
                 SQL = "UPDATE Fire_Alarm_Relation_Device_Log"
                 SQL = SQL & " SET Confirmed = 1"
@@ -600,7 +600,7 @@ Module modFireProcess
             dr.Close()
 
         Catch
-
+            If dr IsNot Nothing Then dr.Close()
         End Try
     End Sub
     Private Sub InsertFireDoorOpenCommand(ByVal pDEVICEIP As String, ByVal pSYSTEMWORKID As String, ByVal pDEVICEID As String, ByVal pOUTPUTID As String)
@@ -629,7 +629,7 @@ Module modFireProcess
 
 
         Catch
-
+            Throw
         End Try
 
     End Sub
@@ -707,7 +707,7 @@ Module modInputRelationProcess
             dr.Close()
 
         Catch
-
+            If dr IsNot Nothing Then dr.Close()
         End Try
     End Sub
 
@@ -757,7 +757,7 @@ Module modInputRelationProcess
                 Else
                     ' Seconds become tenths of a second: 30 gives 300 and 6000 gives 60000. The
                     ' time is a String, so non-numeric text makes this conversion throw. The Catch
-                    ' then ends the method without queuing a command.
+                    ' then passes the error on without queuing a command.
                     pInputRelationOPTime = (pInputRelationOPTime) * 10
                 End If
 
@@ -771,7 +771,7 @@ Module modInputRelationProcess
                 CommunicationFunctions.InsertUploadDataToDevice(pSYSTEMWORKID, pDEVICEID, strTerminalIP, pDEVICEIP, "OPC0", pOUTPUTID, "1", "65535", "0", "0", "", "SW")
             End If
         Catch
-
+            Throw
         End Try
 
     End Sub
