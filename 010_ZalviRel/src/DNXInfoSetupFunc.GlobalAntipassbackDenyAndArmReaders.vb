@@ -316,17 +316,16 @@ Partial Public Class DNXInfoSetupFunc
 
         Dim cc As Integer
         Dim ff As Integer
-        Dim leftRow As ReaderInfo
+        Dim leftRow As ReaderDetailInfo
         Dim rightRow As ReaderInfo
 
-        ' The backward walk keeps RemoveAt index-safe. The match uses ReaderName alone, so every
-        ' left-hand reader sharing a name with a related reader is dropped, whatever its door or
-        ' area.
+        ' The backward walk keeps RemoveAt index-safe. As in Add and Remove, the match uses
+        ' DoorName and ReaderName, so a same-named reader at another door stays on the left.
         For cc = alGADAReaderList.Count - 1 To 0 Step -1
             leftRow = alGADAReaderList(cc)
             For ff = alGADAArmReaderList.Count - 1 To 0 Step -1
                 rightRow = alGADAArmReaderList(ff)
-                If leftRow.ReaderName = rightRow.ReaderName Then
+                If leftRow.DoorName = rightRow.DoorName And leftRow.ReaderName = rightRow.ReaderName Then
                     alGADAReaderList.RemoveAt(cc)
                     Exit For
                 End If

@@ -398,8 +398,14 @@ Public Class FunctionTests
     Public Sub ArmDisarmButtonsReplaceAndDeleteTheLinksOfTheNamedReader()
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Global_Arm_Disarm (SystemWorkID, DeviceID, DoorID, ReaderID, RelatedSystemWorkID, RelatedDeviceID, RelatedDoorID, RelatedReaderID) " &
                                          "VALUES (N'1', N'001', N'1', N'1', N'1', N'002', N'1', N'1'), (N'1', N'001', N'2', N'2', N'1', N'002', N'2', N'2')")
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device_Reader SET ReaderName = N'Annex_Reader.01' WHERE DeviceID = N'001' AND ReaderID = N'3'")
         InDialog(Sub(f)
+                     ' Picked, the reader shows its related reader and the others; a reader at another door that
+                     ' bears the related reader's name stays among the others.
+                     f.cbeFuGADAGroup.Properties.Items.Add("Lobby_Reader.01")
                      f.cbeFuGADAGroup.Text = "Lobby_Reader.01"
+                     Assert.Equal(1, f.gvFuGADARelatedReaders.DataRowCount)
+                     Assert.Equal({"Annex_Door.02", "Lobby_Door.01", "Lobby_Door.02", "Lobby_Door.03", "Lobby_Door.04"}, Column(f.gvFuGADAReaders, 3))
                      messages.Answer = DialogResult.No
                      Click(f.btFuGADAUnregister)
                      Assert.Equal("2", Scalar("SELECT COUNT(*) FROM System_Device_Global_Arm_Disarm"))
