@@ -331,14 +331,19 @@ Partial Public Class DNXInfoSetupFunc
             strSelectSQL &= "     System_Device_Reader AS System_Device_Reader_1 ON System_Device_Global_AntiPassback.APBSystemWorkID = System_Device_Reader_1.SystemWorkID AND "
             strSelectSQL &= "     System_Device_Global_AntiPassback.APBDeviceID = System_Device_Reader_1.DeviceID AND System_Device_Global_AntiPassback.APBReaderID = System_Device_Reader_1.ReaderID"
             strSelectSQL &= " WHERE"
-            ' Detail rows are matched on reader name alone, not on work or device ID, so every
-            ' reader sharing this name contributes its partner entries here.
-            strSelectSQL &= "     System_Device_Reader.ReaderName = N'" & Replace(strReaderName, "'", "''") & "'"
+            ' Detail rows are matched on the outer row's work, device, door and reader IDs, so a
+            ' reader elsewhere with the same name keeps its partner entries to its own node.
+            strSelectSQL &= "     System_Device_Global_AntiPassback.SystemWorkID = ? AND System_Device_Global_AntiPassback.DeviceID = ? AND System_Device_Global_AntiPassback.DoorID = ? AND System_Device_Global_AntiPassback.ReaderID = ?"
             strSelectSQL &= " ORDER BY"
             ' Descending APBPermitDeny groups entries by that value before they are sorted by
             ' partner door, reader, area and floor.
             strSelectSQL &= "      APBPermitDeny DESC, GAPBDoorName ASC, GAPBReaderName ASC, GAPBDoorLocationArea ASC, GAPBDoorLocationFloor ASC"
-            oDataReader1 = cmdExcuteReader(strSelectSQL)
+            Dim cmd As New OleDbCommand(strSelectSQL, gDatabaseConnection)
+            cmd.Parameters.AddWithValue("@SystemWorkID", oDataReader("SystemWorkID").ToString)
+            cmd.Parameters.AddWithValue("@DeviceID", oDataReader("DeviceID").ToString)
+            cmd.Parameters.AddWithValue("@DoorID", oDataReader("DoorID").ToString)
+            cmd.Parameters.AddWithValue("@ReaderID", oDataReader("ReaderID").ToString)
+            oDataReader1 = cmd.ExecuteReader()
 
             If (oDataReader1.HasRows = True) Then
                 ' A root node is added only when the detail query returns rows, and iI rises only

@@ -87,6 +87,10 @@ Public Class FunctionTests
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Fire_Alarm_Door_Group_Code (FireAlarmCode, FireAlarmName, SystemWorkID, DeviceID, InputID, InputStatusType) VALUES (N'9', N'East', N'', N'', N'', N'')")
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO Fire_Alarm_Door_Group_List (FireAlarmCode, SystemWorkID, DeviceID, OutputID) VALUES (N'9', N'1', N'002', N'2')")
         DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Output_Group_Code (OutputGroupCode, OutputGroupName) VALUES (N'4', N'Gate')")
+        ' Two readers of one name, on two controllers, each with its own anti-passback partner.
+        DatabaseHelper.cmdExcuteNonQuery("UPDATE System_Device_Reader SET ReaderName = N'Lobby_Reader.01' WHERE DeviceID = N'002' AND ReaderID = N'1'")
+        DatabaseHelper.cmdExcuteNonQuery("INSERT INTO System_Device_Global_AntiPassback (SystemWorkID, DeviceID, DoorID, ReaderID, APBSystemWorkID, APBDeviceID, APBGlobalDeviceID, APBDoorID, APBReaderID, APBPermitDeny) " &
+                                         "VALUES (N'1', N'001', N'1', N'1', N'1', N'002', N'2', N'2', N'2', N'P'), (N'1', N'002', N'1', N'1', N'1', N'001', N'1', N'2', N'2', N'D')")
         InDialog(Sub(f)
                      Assert.Equal("Device Information Management", f.lbSetupTitle.Text)
                      Assert.Equal({"Door Unlock on Fire", "Outputs on Input Event", "Global Anti-passback", "Output Groups"},
@@ -98,6 +102,9 @@ Public Class FunctionTests
                      Assert.Equal({"9 :: East :: "}, Texts(f.tvwFuFireDoorLockGroupList.Nodes))
                      Assert.Equal({"Annex_Output.02_DoorLock -  - "}, Texts(f.tvwFuFireDoorLockGroupList.Nodes(0).Nodes))
                      Assert.Equal({"4 :: Gate"}, Texts(f.tvwFuOutputGroupList.Nodes))
+                     Assert.Equal({"Annex_Door.01 :: Lobby_Reader.01 ::  :: ", "Lobby_Door.01 :: Lobby_Reader.01 ::  :: "}, Texts(f.tvwFuGAPBReaderList.Nodes))
+                     Assert.Equal({"(Deny) Lobby_Door.02 - Lobby_Reader.02 -  - "}, Texts(f.tvwFuGAPBReaderList.Nodes(0).Nodes))
+                     Assert.Equal({"(Permit) Annex_Door.02 - Annex_Reader.02 -  - "}, Texts(f.tvwFuGAPBReaderList.Nodes(1).Nodes))
                      Assert.Empty(messages)
                  End Sub)
     End Sub
