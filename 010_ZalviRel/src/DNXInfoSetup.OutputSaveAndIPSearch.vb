@@ -552,12 +552,12 @@ Partial Public Class DNXInfoSetup
         m_DevicePassword = sPwdTmp(0) & sPwdTmp(1) & sPwdTmp(2) & sPwdTmp(3) & sPwdTmp(4) & sPwdTmp(5) & sPwdTmp(6) & sPwdTmp(7)
 
         If buffer.Length = 46 Then
-            m_HardwareVersion = Convert.ToString(New [Decimal](recv.ushortHardwareVersion))
-            m_SoftwareVersion = Convert.ToString(New [Decimal](recv.ushortSoftwareVersion))
+            m_HardwareVersion = Format(recv.ushortHardwareVersion, "000")
+            m_SoftwareVersion = Format(recv.ushortSoftwareVersion, "000")
 
             ' A dot goes before the last digit, then before the last four. For example, 10203
-            ' becomes "1020.3" and then "10.20.3". A value under 100 makes the second index
-            ' negative, and Insert then throws.
+            ' becomes "1020.3" and then "10.20.3". A value under 100 is padded to three digits
+            ' first, so 99 becomes ".09.9" and the second index is never negative.
             m_HardwareVersion = m_HardwareVersion.Insert(m_HardwareVersion.Length - 1, ".")
             m_HardwareVersion = m_HardwareVersion.Insert(m_HardwareVersion.Length - 4, ".")
             m_SoftwareVersion = m_SoftwareVersion.Insert(m_SoftwareVersion.Length - 1, ".")

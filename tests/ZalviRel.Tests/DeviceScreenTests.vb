@@ -133,7 +133,7 @@ Public Class DeviceScreenTests
 
     <Fact>
     Public Sub IPSearchFillsTheNetworkFieldsAndSearchesAgainAfterATimeout()
-        Using ctl As New ControllerStandIn("--type", "CD4X", "--mac", "02-00-00-00-00-15", "--port3", "2007", "--port4", "8080", "--password", "87654321")
+        Using ctl As New ControllerStandIn("--type", "CD4X", "--mac", "02-00-00-00-00-15", "--port3", "2007", "--port4", "8080", "--password", "87654321", "--hw", "99", "--sw", "10203")
             form = DeviceScreen.Start("admin", "admin")
             Click(form.btCoNew)
 
@@ -158,6 +158,8 @@ Public Class DeviceScreenTests
             Assert.Equal("2007", form.teCoPort.Text)
             Assert.Equal("8080", form.teCoWebPort.Text)
             Assert.Equal("87654321", form.teCoPassword.Text)
+            ' A version under 100 is shown too.
+            Assert.Equal("H/W: .09.9 - F/W: 10.20.3", form.teCoVersion.Text)
         End Using
     End Sub
 
