@@ -285,7 +285,6 @@ Partial Public Class DNXInfoSetupFunc
     Private Sub LoadGlobalAntipassbackTreeList()
         Dim strSelectSQL As String
         Dim iI As Integer
-        Dim strReaderName As String
 
         Dim oDataReader As OleDbDataReader
         Dim oDataReader1 As OleDbDataReader
@@ -314,7 +313,6 @@ Partial Public Class DNXInfoSetupFunc
         Cursor.Current = Cursors.WaitCursor
 
         Do While (oDataReader.Read() = True)
-            strReaderName = oDataReader("ReaderName").ToString
 
 
             strSelectSQL = "       SELECT System_Device_Global_AntiPassback.SystemWorkID, System_Device_Global_AntiPassback.DeviceID, System_Device_Global_AntiPassback.DoorID, System_Device_Global_AntiPassback.ReaderID, "
